@@ -1,0 +1,52 @@
+Partial Class frmRPAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Pick8_2 As DateTimePicker
+    Friend WithEvents Pick10_2 As DateTimePicker
+    Friend WithEvents Pick12_2 As DateTimePicker
+    Friend WithEvents Pick9_2 As DateTimePicker
+    Friend WithEvents Pick11_2 As DateTimePicker
+    Friend WithEvents Pick14_2 As DateTimePicker
+    Friend WithEvents Pick13_2 As DateTimePicker
+    Friend WithEvents Pick15_2 As DateTimePicker
+    Friend WithEvents Panel6 As Panel
+    Friend WithEvents rdoSettleDollar2 As RadioButton
+    Friend WithEvents rdoSettlePer2 As RadioButton
+    Friend WithEvents Panel7 As Panel
+    Friend WithEvents Label612 As Label
+    Friend WithEvents rdoSettleDollar1 As RadioButton
+    Friend WithEvents rdoSettlePer1 As RadioButton
+    Public WithEvents cmdScore1 As Button
+    Friend WithEvents txtPTPAmount10 As TextBox
+    Friend WithEvents txtPTPAmount9 As TextBox
+    Friend WithEvents txtPTPAmount8 As TextBox
+    Friend WithEvents txtPTPAmount7 As TextBox
+    Friend WithEvents txtPTPAmount6 As TextBox
+    Friend WithEvents txtPTPAmount5 As TextBox
+    Friend WithEvents txtPTPAmount4 As TextBox
+    Friend WithEvents txtPTPAmount3 As TextBox
+    Friend WithEvents txtPTPAmount2 As TextBox
+    Friend WithEvents lbl241 As Label
+    Friend WithEvents txtPTPAmount1 As TextBox
+    Public WithEvents cmdScore2 As Button
+    Friend WithEvents PickerLetters1_1 As DateTimePicker
+    Friend WithEvents PickerLetters2_1 As DateTimePicker
+    Friend WithEvents PickerLetters1_2 As DateTimePicker
+    Friend WithEvents PickerLetters2_2 As DateTimePicker
+    Friend WithEvents Panel8 As Panel
+    Friend WithEvents lbl604 As Label
+    Friend WithEvents ProgressBar3 As ProgressBar
+    Friend WithEvents PickerDebtorAddress1 As DateTimePicker
+    Friend WithEvents PickerDebtorAddress2 As DateTimePicker
+    Public WithEvents lblAccountNumber1 As Label
+    Friend WithEvents PickerPhone21 As DateTimePicker
+    Friend WithEvents PickerPhone11 As DateTimePicker
+    Friend WithEvents PickerPhone22 As DateTimePicker
+    Friend WithEvents PickerPhone12 As DateTimePicker
+    Public WithEvents Label606 As Label
+    Public WithEvents Label614 As Label
+    Public WithEvents Label613 As Label
+    Public WithEvents Label607 As Label
+    Public WithEvents Label617 As Label
+    Public WithEvents Label616 As Label
+End Class

@@ -1,0 +1,60 @@
+Partial Class frmRPAccount
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Label615 As Label
+    Friend WithEvents Panel9 As Panel
+    Friend WithEvents Label618 As Label
+    Friend WithEvents cboGarnishees As ComboBox
+    Friend WithEvents cmdNewGarnishees As Button
+    Friend WithEvents txtGarnishee As TextBox
+    Friend WithEvents txtGarnisheeID As TextBox
+    Public WithEvents cmdDeleteAccount As Button
+    Friend WithEvents cboJudgeType As ComboBox
+    Friend WithEvents Label619 As Label
+    Friend WithEvents lbl620 As Label
+    Friend WithEvents chkPayroll011 As CheckBox
+    Friend WithEvents chkPayroll021 As CheckBox
+    Friend WithEvents chkPayroll031 As CheckBox
+    Friend WithEvents chkPayroll041 As CheckBox
+    Friend WithEvents chkPayroll051 As CheckBox
+    Friend WithEvents chkPayroll061 As CheckBox
+    Friend WithEvents chkPayroll081 As CheckBox
+    Friend WithEvents chkPayroll091 As CheckBox
+    Friend WithEvents chkPayroll101 As CheckBox
+    Friend WithEvents chkPayroll111 As CheckBox
+    Friend WithEvents chkPayroll121 As CheckBox
+    Friend WithEvents Label621 As Label
+    Friend WithEvents chkPayroll071 As CheckBox
+    Friend WithEvents Label622 As Label
+    Friend WithEvents chkPayroll082 As CheckBox
+    Friend WithEvents chkPayroll092 As CheckBox
+    Friend WithEvents chkPayroll102 As CheckBox
+    Friend WithEvents chkPayroll112 As CheckBox
+    Friend WithEvents chkPayroll122 As CheckBox
+    Friend WithEvents Label624 As Label
+    Friend WithEvents chkPayroll072 As CheckBox
+    Friend WithEvents chkPayroll022 As CheckBox
+    Friend WithEvents chkPayroll032 As CheckBox
+    Friend WithEvents chkPayroll042 As CheckBox
+    Friend WithEvents chkPayroll052 As CheckBox
+    Friend WithEvents chkPayroll062 As CheckBox
+    Friend WithEvents lbl623 As Label
+    Friend WithEvents chkPayroll012 As CheckBox
+    Friend WithEvents txtPayrollPrint121 As TextBox
+    Friend WithEvents txtPayrollDue061 As TextBox
+    Friend WithEvents txtPayrollPrint061 As TextBox
+    Friend WithEvents txtPayrollDue051 As TextBox
+    Friend WithEvents txtPayrollPrint051 As TextBox
+    Friend WithEvents txtPayrollDue041 As TextBox
+    Friend WithEvents txtPayrollPrint041 As TextBox
+    Friend WithEvents txtPayrollPrint031 As TextBox
+    Friend WithEvents txtPayrollDue101 As TextBox
+    Friend WithEvents txtPayrollPrint091 As TextBox
+    Friend WithEvents txtPayrollPrint101 As TextBox
+    Friend WithEvents txtPayrollDue031 As TextBox
+    Friend WithEvents txtPayrollDue021 As TextBox
+    Friend WithEvents txtPayrollPrint021 As TextBox
+    Friend WithEvents txtPayrollDue011 As TextBox
+    Friend WithEvents txtPayrollPrint011 As TextBox
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmRPAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cboDebtorName2 As System.Windows.Forms.ComboBox
+    Public WithEvents lblOnlineDocName1 As System.Windows.Forms.Label
+    Friend WithEvents rdoUserDefined3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoUserDefined2 As System.Windows.Forms.RadioButton
+    Friend WithEvents cboEmployer1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboBank21 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboBank11 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboEmployer2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboBank22 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboBank12 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label564 As System.Windows.Forms.Label
+    Friend WithEvents Label576 As System.Windows.Forms.Label
+    Friend WithEvents txtBANKDATE21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtACCOUNT21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtROUTINGNUMBER21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBADDRESS21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBANKNAME21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankPhone21 As System.Windows.Forms.TextBox
+    Friend WithEvents Label577 As System.Windows.Forms.Label
+    Friend WithEvents txtBANKDATE22 As System.Windows.Forms.TextBox
+    Friend WithEvents Label610 As System.Windows.Forms.Label
+    Friend WithEvents txtBankPhone22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtACCOUNT22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtROUTINGNUMBER22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBADDRESS22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBANKNAME22 As System.Windows.Forms.TextBox
+    Friend WithEvents cmdNewEmployOrBank1 As System.Windows.Forms.Button
+    Friend WithEvents cmdNewEmployOrBank2 As System.Windows.Forms.Button
+    Friend WithEvents txtEmployID1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtEmployID2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankID22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankID12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankID21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankID11 As System.Windows.Forms.TextBox
+    Friend WithEvents cmdCourtsSheriffs As System.Windows.Forms.Button
+    Friend WithEvents cmdOtherAddresses As System.Windows.Forms.Button
+    Friend WithEvents chkUpLowD1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkUpLowD2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkUpLowC2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkUpLowC1 As System.Windows.Forms.CheckBox
+    Friend WithEvents PickerLettersS As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label249 As System.Windows.Forms.Label
+    Friend WithEvents TimerSync As System.Windows.Forms.Timer
+    Friend WithEvents Label250 As System.Windows.Forms.Label
+    Friend WithEvents Label594 As System.Windows.Forms.Label
+    Public WithEvents Label592 As System.Windows.Forms.Label
+    Public WithEvents Label590 As System.Windows.Forms.Label
+    Public WithEvents Label596 As System.Windows.Forms.Label
+    Public WithEvents Label637 As System.Windows.Forms.Label
+    Friend WithEvents lblAdmin As System.Windows.Forms.Label
+    Friend WithEvents lblAdmin1 As System.Windows.Forms.Label
+    Friend WithEvents lblAdmin2 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,44 @@
+Partial Class frmRPAccount
+    Inherits System.Windows.Forms.Form
+
+#Region "Windows Form Designer generated code "
+
+    Friend WithEvents txtSearch08_Date1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSearch11_Date1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSearch12_Date1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSearch03_Date1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSearch13_Date1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSearch10_Date1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSearch14_Date1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSearch07_Date1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSearch04_Date1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSkiptrace_Date1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSearch15_Date1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_LAST_NAME1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_MAILNAME1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_GENDER1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_FIRST_NAME1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAKA1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_SPOUSE_NAME1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_SPOUSE_DOB1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_SPOUSE_SSN1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_DOB1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_PHONE11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPhone1Date1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_PHONE21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPhone2Date1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_CITY1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_ADDRESS1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_State1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_Zip1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress_Date1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_DL_STATE1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress_Verified_Date1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_EMAIL1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCountyResidence1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLandlor_Date1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLandlor1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_DL1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSearch02_Date1 As System.Windows.Forms.TextBox
+#End Region
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmRPAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PickNonExpenseDate14 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickNonExpenseDate13 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickNonExpenseDate12 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickNonExpenseDate11 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickExpenseDate18 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickExpenseDate17 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickExpenseDate16 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickExpenseDate15 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickExpenseDate14 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickNonExpenseDate10 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickExpenseDate13 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickNonExpenseDate9 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickExpenseDate12 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickExpenseDate11 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickExpenseDate10 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickNonExpenseDate8 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickNonExpenseDate7 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickExpenseDate9 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickExpenseDate8 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickExpenseDate7 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickExpenseDate6 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickExpenseDate5 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickExpenseDate4 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickExpenseDate3 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickExpenseDate2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickEndDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickStartDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkDeleteSReview As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDeleteD2Review As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDeleteD1Review As System.Windows.Forms.CheckBox
+    Public WithEvents Label142 As System.Windows.Forms.Label
+    Public WithEvents Label141 As System.Windows.Forms.Label
+    Public WithEvents Label140 As System.Windows.Forms.Label
+    Public WithEvents Label137 As System.Windows.Forms.Label
+    Public WithEvents Label215 As System.Windows.Forms.Label
+    Public WithEvents Label214 As System.Windows.Forms.Label
+    Friend WithEvents Label216 As System.Windows.Forms.Label
+    Friend WithEvents tabSearches As System.Windows.Forms.TabPage
+    Friend WithEvents TabSearches2 As System.Windows.Forms.TabPage
+    Friend WithEvents cboDebtPool As System.Windows.Forms.ComboBox
+    Friend WithEvents lstWhoAssigned As System.Windows.Forms.ComboBox
+    Friend WithEvents Label218 As System.Windows.Forms.Label
+    Public WithEvents lblDebtPool As System.Windows.Forms.Label
+    Friend WithEvents txtESearchDate21 As System.Windows.Forms.TextBox
+    Friend WithEvents chkDoEmployment21 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtEResultsDate21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtESearchDate11 As System.Windows.Forms.TextBox
+    Friend WithEvents chkDoEmployment11 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtEResultsDate11 As System.Windows.Forms.TextBox
+End Class

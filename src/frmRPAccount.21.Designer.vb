@@ -1,0 +1,64 @@
+Partial Class frmRPAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtESearchDate22 As System.Windows.Forms.TextBox
+    Friend WithEvents chkDoEmployment22 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtEResultsDate22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtESearchDate12 As System.Windows.Forms.TextBox
+    Friend WithEvents chkDoEmployment12 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtEResultsDate12 As System.Windows.Forms.TextBox
+    Friend WithEvents Label272 As System.Windows.Forms.Label
+    Friend WithEvents Label273 As System.Windows.Forms.Label
+    Friend WithEvents Label371 As System.Windows.Forms.Label
+    Friend WithEvents Label274 As System.Windows.Forms.Label
+    Friend WithEvents Label374 As System.Windows.Forms.Label
+    Friend WithEvents Label373 As System.Windows.Forms.Label
+    Friend WithEvents Label104 As System.Windows.Forms.Label
+    Friend WithEvents Label217 As System.Windows.Forms.Label
+    Friend WithEvents Label241 As System.Windows.Forms.Label
+    Friend WithEvents Label243 As System.Windows.Forms.Label
+    Friend WithEvents Label219 As System.Windows.Forms.Label
+    Friend WithEvents Label376 As System.Windows.Forms.Label
+    Friend WithEvents Label377 As System.Windows.Forms.Label
+    Friend WithEvents Label378 As System.Windows.Forms.Label
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents Label257 As System.Windows.Forms.Label
+    Friend WithEvents Label258 As System.Windows.Forms.Label
+    Friend WithEvents Label264 As System.Windows.Forms.Label
+    Friend WithEvents Label267 As System.Windows.Forms.Label
+    Friend WithEvents Label379 As System.Windows.Forms.Label
+    Friend WithEvents Label380 As System.Windows.Forms.Label
+    Friend WithEvents Label381 As System.Windows.Forms.Label
+    Friend WithEvents Label383 As System.Windows.Forms.Label
+    Friend WithEvents Label382 As System.Windows.Forms.Label
+    Public WithEvents Label395 As System.Windows.Forms.Label
+    Public WithEvents Label386 As System.Windows.Forms.Label
+    Friend WithEvents Label384 As System.Windows.Forms.Label
+    Public WithEvents Label397 As System.Windows.Forms.Label
+    Public WithEvents Label396 As System.Windows.Forms.Label
+    Friend WithEvents cboCPaidTo2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCPaidTo8 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCPaidTo9 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCPaidTo10 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCPaidTo11 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCPaidTo12 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCPaidTo3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCPaidTo4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCPaidTo5 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCPaidTo6 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCPaidTo7 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label398 As System.Windows.Forms.Label
+    Friend WithEvents txtWorkDate As System.Windows.Forms.TextBox
+    Friend WithEvents Label399 As System.Windows.Forms.Label
+    Friend WithEvents Label400 As System.Windows.Forms.Label
+    Friend WithEvents Label401 As System.Windows.Forms.Label
+    Friend WithEvents Label402 As System.Windows.Forms.Label
+    Public WithEvents txtCostsPerC2 As System.Windows.Forms.TextBox
+    Public WithEvents txtOJCFeesPerC2 As System.Windows.Forms.TextBox
+    Public WithEvents txtPrincipalPerC2 As System.Windows.Forms.TextBox
+    Public WithEvents Label403 As System.Windows.Forms.Label
+    Public WithEvents Label406 As System.Windows.Forms.Label
+    Public WithEvents Label405 As System.Windows.Forms.Label
+    Public WithEvents Label404 As System.Windows.Forms.Label
+
+End Class

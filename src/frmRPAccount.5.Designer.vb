@@ -1,0 +1,55 @@
+Partial Class frmRPAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtExpenseMemo4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtExpenseMemo5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtExpenseMemo6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtExpenseMemo7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtExpenseMemo8 As System.Windows.Forms.TextBox
+    Public WithEvents Label320 As System.Windows.Forms.Label
+    Public WithEvents Label319 As System.Windows.Forms.Label
+    Public WithEvents Label318 As System.Windows.Forms.Label
+    Public WithEvents Label317 As System.Windows.Forms.Label
+    Public WithEvents Label316 As System.Windows.Forms.Label
+    Friend WithEvents Label315 As System.Windows.Forms.Label
+    Friend WithEvents Label321 As System.Windows.Forms.Label
+    Friend WithEvents txtPayment5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRecoveryFees5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppCreditorFees1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppCourtCosts1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppPrincipal1 As System.Windows.Forms.TextBox
+    Public WithEvents Label332 As System.Windows.Forms.Label
+    Public WithEvents Label331 As System.Windows.Forms.Label
+    Public WithEvents Label330 As System.Windows.Forms.Label
+    Public WithEvents Label329 As System.Windows.Forms.Label
+    Public WithEvents Label328 As System.Windows.Forms.Label
+    Public WithEvents Label327 As System.Windows.Forms.Label
+    Public WithEvents Label326 As System.Windows.Forms.Label
+    Public WithEvents Label325 As System.Windows.Forms.Label
+    Public WithEvents Label324 As System.Windows.Forms.Label
+    Public WithEvents Label323 As System.Windows.Forms.Label
+    Public WithEvents Label322 As System.Windows.Forms.Label
+    Public WithEvents lblCreditorTotals1 As System.Windows.Forms.Label
+    Public WithEvents lblCreditorTotals2 As System.Windows.Forms.Label
+    Public WithEvents lblCreditorTotals3 As System.Windows.Forms.Label
+    Public WithEvents lblCreditorTotals4 As System.Windows.Forms.Label
+    Public WithEvents lblOwedCreditor11 As System.Windows.Forms.Label
+    Public WithEvents lblOwedCreditor12 As System.Windows.Forms.Label
+    Public WithEvents lblOwedCreditor13 As System.Windows.Forms.Label
+    Public WithEvents lblOwedCreditor14 As System.Windows.Forms.Label
+    Friend WithEvents txtCreditorDate2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorDate3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorDate4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorDate5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorDate6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorDate7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorDate8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppCourtCosts5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppCourtCosts6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppCourtCosts7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppCourtCosts8 As System.Windows.Forms.TextBox
+End Class

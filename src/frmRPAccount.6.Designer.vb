@@ -1,0 +1,50 @@
+Partial Class frmRPAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtAppCreditorFees8 As TextBox
+    Friend WithEvents txtAppCreditorFees7 As TextBox
+    Friend WithEvents txtAppCreditorFees6 As TextBox
+    Friend WithEvents txtAppCreditorFees5 As TextBox
+    Friend WithEvents txtAppCourtCosts4 As TextBox
+    Friend WithEvents txtAppCourtCosts3 As TextBox
+    Friend WithEvents txtAppPrincipal8 As TextBox
+    Friend WithEvents txtAppPrincipal7 As TextBox
+    Friend WithEvents txtAppCreditorFees4 As TextBox
+    Friend WithEvents txtAppCreditorFees3 As TextBox
+    Friend WithEvents txtAppCourtCosts2 As TextBox
+    Friend WithEvents txtAppCreditorFees2 As TextBox
+    Friend WithEvents txtAppPrincipal6 As TextBox
+    Friend WithEvents txtAppPrincipal5 As TextBox
+    Friend WithEvents txtAppPrincipal4 As TextBox
+    Friend WithEvents txtAppPrincipal3 As TextBox
+    Friend WithEvents txtAppPrincipal2 As TextBox
+    Friend WithEvents txtAppDescription8 As TextBox
+    Friend WithEvents txtAppDescription7 As TextBox
+    Friend WithEvents txtAppDescription6 As TextBox
+    Friend WithEvents txtAppDescription5 As TextBox
+    Friend WithEvents txtAppDescription4 As TextBox
+    Friend WithEvents txtAppDescription3 As TextBox
+    Friend WithEvents txtAppDescription2 As TextBox
+    Public WithEvents Label335 As Label
+    Public WithEvents Label334 As Label
+    Public WithEvents Label333 As Label
+    Friend WithEvents Label336 As Label
+    Public WithEvents lblTotalIntPrin2 As Label
+    Public WithEvents Label339 As Label
+    Public WithEvents Label338 As Label
+    Public WithEvents lblTotalIntPrin1 As Label
+    Public WithEvents lblTotalIntPrin3 As Label
+    Public WithEvents lblTotalIntPrin4 As Label
+    Public WithEvents Label343 As Label
+    Friend WithEvents Label344 As Label
+    Friend WithEvents TabDebtorList As TabPage
+    Public WithEvents lstDebtorList As ListBox
+    Public WithEvents Label145 As Label
+    Public WithEvents Label144 As Label
+    Public WithEvents Line4 As Label
+    Public WithEvents Line6 As Label
+    Friend WithEvents lbl137 As Label
+    Friend WithEvents lbl136 As Label
+    Friend WithEvents cboInActiveDebtor As ComboBox
+    Friend WithEvents cboActiveDebtor As ComboBox
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmRPAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtPaymentStartDate2 As System.Windows.Forms.TextBox
+    Friend WithEvents chkLetter122 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter022 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter032 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter042 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter052 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter102 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter072 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter092 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter082 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtToPrintDate032 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate042 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate052 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate122 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate062 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate072 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate082 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate092 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate102 As System.Windows.Forms.TextBox
+    Friend WithEvents chkLetter062 As CheckBox
+    Friend WithEvents txtToPrintDate022 As System.Windows.Forms.TextBox
+    Public WithEvents lblPrintedDate022 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate032 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate042 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate052 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate062 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate102 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate092 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate082 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate072 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate122 As System.Windows.Forms.Label
+    Friend WithEvents txtDueDate082 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate092 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate102 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate062 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate072 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate032 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate042 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate052 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate122 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate022 As System.Windows.Forms.TextBox
+    Friend WithEvents chkNeedLetter022 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter032 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter042 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter052 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter062 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter072 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmRPAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkNeedLetter082 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter092 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter102 As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl75 As System.Windows.Forms.Label
+    Friend WithEvents lbl74 As System.Windows.Forms.Label
+    Friend WithEvents lbl73 As System.Windows.Forms.Label
+    Friend WithEvents lbl76 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents lbl79 As System.Windows.Forms.Label
+    Friend WithEvents lbl80 As System.Windows.Forms.Label
+    Friend WithEvents lbl81 As System.Windows.Forms.Label
+    Friend WithEvents TabExpenses As System.Windows.Forms.TabPage
+    Friend WithEvents txtAPR1 As System.Windows.Forms.TextBox
+    Public WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkChangeRate3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkChangeRate4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkChangeRate1 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAPR4 As System.Windows.Forms.TextBox
+    Public WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents txtAPR2 As System.Windows.Forms.TextBox
+    Public WithEvents Label85 As System.Windows.Forms.Label
+    Public WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents txtAPR5 As System.Windows.Forms.TextBox
+    Friend WithEvents chkChangeRate5 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtTempDate2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTempDate5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTempDate4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTempDate3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTempDate1 As System.Windows.Forms.TextBox
+    Public WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents txtAppDescription9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppCourtCosts9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppCreditorFees9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppPrincipal9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorDate9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppDescription12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppCourtCosts12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppCreditorFees12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppPrincipal12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorDate12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppDescription11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppCourtCosts11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppCreditorFees11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppPrincipal11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorDate11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppDescription10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppCourtCosts10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAppCreditorFees10 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmRPGarnishees
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents txtEmail As System.Windows.Forms.TextBox
+    Public WithEvents txtWebSite As System.Windows.Forms.TextBox
+    Public WithEvents cmdNew As System.Windows.Forms.Button
+    Public WithEvents lblHeader As System.Windows.Forms.Label
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Public WithEvents txtIdNumber As System.Windows.Forms.TextBox
+    Public WithEvents lstOtherNames As System.Windows.Forms.ListBox
+    Public WithEvents Label14 As System.Windows.Forms.Label
+    Public WithEvents Label13 As System.Windows.Forms.Label
+    Public WithEvents Label12 As System.Windows.Forms.Label
+    Public WithEvents txtPhone1 As System.Windows.Forms.TextBox
+    Public WithEvents Label11 As System.Windows.Forms.Label
+    Public WithEvents txtPhone2 As System.Windows.Forms.TextBox
+    Public WithEvents Label10 As System.Windows.Forms.Label
+    Public WithEvents txtCell As System.Windows.Forms.TextBox
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents txtContact As System.Windows.Forms.TextBox
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents txtAddress2 As System.Windows.Forms.TextBox
+    Public WithEvents Label5 As System.Windows.Forms.Label
+    Public WithEvents txtAddress1 As System.Windows.Forms.TextBox
+    Public WithEvents lblLastName As System.Windows.Forms.Label
+    Public WithEvents txtFullName As System.Windows.Forms.TextBox
+    Public WithEvents Label34 As System.Windows.Forms.Label
+    Public WithEvents txtFax As System.Windows.Forms.TextBox
+    Public WithEvents cmdSave As System.Windows.Forms.Button
+    Friend WithEvents cmdClose As System.Windows.Forms.Button
+    Public WithEvents cmdDelete As System.Windows.Forms.Button
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Public WithEvents txtListName As System.Windows.Forms.TextBox
+    Friend WithEvents TimerDelay As System.Windows.Forms.Timer
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lstDB As System.Windows.Forms.ListBox
+    Public WithEvents lblLetterName As System.Windows.Forms.Label
+    Friend WithEvents Label565 As System.Windows.Forms.Label
+    Public WithEvents lblPathName As System.Windows.Forms.Label
+    Friend WithEvents Label562 As System.Windows.Forms.Label
+    Friend WithEvents lstLetters As System.Windows.Forms.ListBox
+    Public WithEvents cmdOpenLetter3 As System.Windows.Forms.Button
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel3 As System.Windows.Forms.LinkLabel
+    Friend WithEvents TimerSync As System.Windows.Forms.Timer
+    Friend WithEvents chkUpLow As System.Windows.Forms.CheckBox
+    Friend WithEvents TimerUser As System.Windows.Forms.Timer
+    Friend WithEvents chkGroup6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGroup5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGroup2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGroup3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGroup4 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmRPMenu
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents cmdWIP As System.Windows.Forms.Button
+    Public WithEvents cmdMain As System.Windows.Forms.Button
+    Public WithEvents txtNewCaseNumber As System.Windows.Forms.TextBox
+    Public WithEvents cmdFindCaseNumber As System.Windows.Forms.Button
+    Public WithEvents cmdAssigned As System.Windows.Forms.Button
+    Public WithEvents cmdPendingJudgment As System.Windows.Forms.Button
+    Public WithEvents cmdPreferences As System.Windows.Forms.Button
+    Public WithEvents lstMain As System.Windows.Forms.ListBox
+    Public WithEvents cmdPurged As System.Windows.Forms.Button
+    Public WithEvents cmdPendingBK As System.Windows.Forms.Button
+    Public WithEvents cmdSatisfied As System.Windows.Forms.Button
+    Public WithEvents cmdCollections As System.Windows.Forms.Button
+    Public WithEvents cmdSolicitations As System.Windows.Forms.Button
+    Public WithEvents cmdExit As System.Windows.Forms.Button
+    Public WithEvents cmdJudgments As System.Windows.Forms.Button
+    Public WithEvents lblListCount As System.Windows.Forms.Label
+    Public WithEvents lblListCountLabel As System.Windows.Forms.Label
+    Public WithEvents Line10 As System.Windows.Forms.Label
+    Public WithEvents lblCaseNumberHeader As System.Windows.Forms.Label
+    Public WithEvents Line9 As System.Windows.Forms.Label
+    Public WithEvents Line6 As System.Windows.Forms.Label
+    Public WithEvents Line2 As System.Windows.Forms.Label
+    Public WithEvents Line5 As System.Windows.Forms.Label
+    Public WithEvents Line4 As System.Windows.Forms.Label
+    Public WithEvents Line3 As System.Windows.Forms.Label
+    Public WithEvents Line1 As System.Windows.Forms.Label
+    Public WithEvents LabelHeader As System.Windows.Forms.Label
+    Public WithEvents lblHeaderName As System.Windows.Forms.Label
+    Public WithEvents cmdNewCaseNumber As System.Windows.Forms.Button
+    Friend WithEvents rdoSolicitation As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoJudgment As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoCollection As System.Windows.Forms.RadioButton
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Public WithEvents txtOldNumber As System.Windows.Forms.TextBox
+    Public WithEvents Label2 As System.Windows.Forms.Label
+    Public WithEvents txtNewNumber As System.Windows.Forms.TextBox
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Public WithEvents Label4 As System.Windows.Forms.Label
+    Public WithEvents Label5 As System.Windows.Forms.Label
+    Public WithEvents cmdChangeNumber As System.Windows.Forms.Button
+    Friend WithEvents cmdColor1 As System.Windows.Forms.Button
+    Friend WithEvents cmdColor4 As System.Windows.Forms.Button
+    Friend WithEvents cmdColor6 As System.Windows.Forms.Button
+    Friend WithEvents cmdColor5 As System.Windows.Forms.Button
+    Friend WithEvents cmdColor3 As System.Windows.Forms.Button
+    Friend WithEvents cmdColor2 As System.Windows.Forms.Button
+    Friend WithEvents cmdDefault1 As System.Windows.Forms.Button
+    Friend WithEvents cmdDefault5 As System.Windows.Forms.Button
+    Friend WithEvents cmdDefault3 As System.Windows.Forms.Button
+    Friend WithEvents cmdDefault4 As System.Windows.Forms.Button
+    Friend WithEvents cmdDefault6 As System.Windows.Forms.Button
+    Friend WithEvents cmdDefault2 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmRPMenu
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents cmdToDoList As System.Windows.Forms.Button
+    Public WithEvents cmdLicensing As System.Windows.Forms.Button
+    Friend WithEvents cmdColor7 As System.Windows.Forms.Button
+    Friend WithEvents cmdDefault7 As System.Windows.Forms.Button
+    Public WithEvents cmdUserDefined1 As System.Windows.Forms.Button
+    Public WithEvents cmdStats As System.Windows.Forms.Button
+    Public WithEvents lstSearch As System.Windows.Forms.ListBox
+    Public WithEvents txtSearch As System.Windows.Forms.TextBox
+    Public WithEvents cmdSearch As System.Windows.Forms.Button
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents optFirstName As System.Windows.Forms.RadioButton
+    Friend WithEvents optLastName As System.Windows.Forms.RadioButton
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents cmdFind As System.Windows.Forms.Button
+    Public WithEvents cmdOtherAddresses As System.Windows.Forms.Button
+    Public WithEvents cmdCourtSheriff As System.Windows.Forms.Button
+    Public WithEvents cmdCreditors As System.Windows.Forms.Button
+    Public WithEvents cmdDebtors As System.Windows.Forms.Button
+    Friend WithEvents lblLicense As System.Windows.Forms.Label
+    Public WithEvents cmdMaintenance As System.Windows.Forms.Button
+    Public WithEvents cmdOwedCreditors As System.Windows.Forms.Button
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblSystem As System.Windows.Forms.Label
+    Public WithEvents cmdImport As System.Windows.Forms.Button
+    Public WithEvents cmdPhoneDialer As System.Windows.Forms.Button
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabDaily As System.Windows.Forms.TabPage
+    Friend WithEvents TabAdmin1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabOther As System.Windows.Forms.TabPage
+    Public WithEvents Label8 As System.Windows.Forms.Label
+    Public WithEvents cmdUpdates As System.Windows.Forms.Button
+    Public WithEvents cmdQuickCollection As System.Windows.Forms.Button
+    Friend WithEvents optActive As System.Windows.Forms.RadioButton
+    Friend WithEvents optInactive As System.Windows.Forms.RadioButton
+    Friend WithEvents optBoth As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Public WithEvents cmdAdmin As System.Windows.Forms.Button
+    Public WithEvents Label9 As System.Windows.Forms.Label
+    Public WithEvents Label10 As System.Windows.Forms.Label
+    Public WithEvents Label11 As System.Windows.Forms.Label
+    Public WithEvents cmdNewLead As System.Windows.Forms.Button
+    Public WithEvents cmdLeads As System.Windows.Forms.Button
+    Friend WithEvents PanelNew As System.Windows.Forms.Panel
+    Friend WithEvents lblLstNew As System.Windows.Forms.Label
+    Friend WithEvents lstNewAccount As System.Windows.Forms.ListBox
+    Friend WithEvents chkUseNextCol As System.Windows.Forms.CheckBox
+    Public WithEvents lstMain1 As System.Windows.Forms.ListBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmRPPreferences
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cboJ11 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboJ12 As System.Windows.Forms.ComboBox
+    Friend WithEvents LinkCboS2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkCboS3 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkCboS4 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkCboS5 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkCboS6 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkCboS7 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkCboS8 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkCboS9 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkCboS10 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkCboS11 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkCboS12 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkCboS1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents cboS1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS5 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS6 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS7 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS8 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS9 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS10 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS11 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS12 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboPayAsYouGo As System.Windows.Forms.ComboBox
+    Friend WithEvents cboJDStatementofAccount As System.Windows.Forms.ComboBox
+    Friend WithEvents cboJCPayments As System.Windows.Forms.ComboBox
+    Friend WithEvents cboJCStatusReport As System.Windows.Forms.ComboBox
+    Friend WithEvents cboJCStatementofAccount As System.Windows.Forms.ComboBox
+    Friend WithEvents cboJCMonthlyStatement As System.Windows.Forms.ComboBox
+    Friend WithEvents Label248 As System.Windows.Forms.Label
+    Public WithEvents cmdAdd As Button
+    Public WithEvents lstMrpt As ListBox
+    Friend WithEvents Label312 As Label
+    Friend WithEvents Label311 As Label
+    Friend WithEvents Label313 As Label
+    Public WithEvents Label314 As Label
+    Friend WithEvents Label315 As Label
+    Friend WithEvents LinkLabel1 As LinkLabel
+    Friend WithEvents linkLetter2 As LinkLabel
+    Friend WithEvents linkLetter3 As LinkLabel
+    Friend WithEvents linkLetter4 As LinkLabel
+    Public WithEvents Label316 As Label
+    Public WithEvents txtReplyTo As TextBox
+    Public WithEvents Label317 As Label
+    Public WithEvents txtSMPTPort As TextBox
+    Public WithEvents Label318 As Label
+    Public WithEvents Label319 As Label
+End Class

@@ -1,0 +1,67 @@
+Partial Class frmRPPreferences
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents txtFTPUsername As System.Windows.Forms.TextBox
+    Public WithEvents txtFTPServer As System.Windows.Forms.TextBox
+    Public WithEvents Label366 As System.Windows.Forms.Label
+    Public WithEvents Label367 As System.Windows.Forms.Label
+    Public WithEvents Label368 As System.Windows.Forms.Label
+    Public WithEvents Label369 As System.Windows.Forms.Label
+    Friend WithEvents chkRPSData As System.Windows.Forms.CheckBox
+    Friend WithEvents chkHostPaul As System.Windows.Forms.CheckBox
+    Public WithEvents Label370 As System.Windows.Forms.Label
+    Public WithEvents lblRemoteWarning As System.Windows.Forms.Label
+    Friend WithEvents txtUserDefinedName3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUserDefinedName2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUserDefinedName1 As System.Windows.Forms.TextBox
+    Friend WithEvents Panel43 As System.Windows.Forms.Panel
+    Friend WithEvents rdoUDS3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoUDJ3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoUDC3 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel42 As System.Windows.Forms.Panel
+    Friend WithEvents rdoUDS2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoUDJ2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoUDC2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label349 As System.Windows.Forms.Label
+    Friend WithEvents Label371 As System.Windows.Forms.Label
+    Friend WithEvents Panel40 As System.Windows.Forms.Panel
+    Friend WithEvents rdoUDS1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoUDJ1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoUDC1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label372 As System.Windows.Forms.Label
+    Friend WithEvents Label375 As System.Windows.Forms.Label
+    Public WithEvents Label374 As System.Windows.Forms.Label
+    Public WithEvents Label373 As System.Windows.Forms.Label
+    Friend WithEvents Label377 As System.Windows.Forms.Label
+    Friend WithEvents Label376 As System.Windows.Forms.Label
+    Friend WithEvents Label378 As System.Windows.Forms.Label
+    Public WithEvents txtPathS10 As System.Windows.Forms.TextBox
+    Public WithEvents txtPathS8 As System.Windows.Forms.TextBox
+    Public WithEvents txtPathS6 As System.Windows.Forms.TextBox
+    Public WithEvents txtPathS4 As System.Windows.Forms.TextBox
+    Friend WithEvents chkGarnishees As System.Windows.Forms.CheckBox
+    Friend WithEvents Label135 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel3 As System.Windows.Forms.LinkLabel
+    Friend WithEvents TimerSync As System.Windows.Forms.Timer
+    Friend WithEvents TabStatus As System.Windows.Forms.TabPage
+    Friend WithEvents Label130 As System.Windows.Forms.Label
+    Friend WithEvents pnlStatus1 As System.Windows.Forms.Panel
+    Public WithEvents lstStatus2 As System.Windows.Forms.ListBox
+    Public WithEvents lstStatus1 As System.Windows.Forms.ListBox
+    Friend WithEvents Label141 As System.Windows.Forms.Label
+    Friend WithEvents Label139 As System.Windows.Forms.Label
+    Public WithEvents cmdStatusDelete2 As System.Windows.Forms.Button
+    Public WithEvents cmdStatusDelete1 As System.Windows.Forms.Button
+    Public WithEvents cmdStatusNew2 As System.Windows.Forms.Button
+    Public WithEvents cmdStatusSave2 As System.Windows.Forms.Button
+    Public WithEvents cmdStatusNew1 As System.Windows.Forms.Button
+    Public WithEvents cmdStatusSave1 As System.Windows.Forms.Button
+    Public WithEvents Label143 As System.Windows.Forms.Label
+    Public WithEvents txtStatusName2 As System.Windows.Forms.TextBox
+    Public WithEvents txtStatusName1 As System.Windows.Forms.TextBox
+    Public WithEvents lblNotice As System.Windows.Forms.Label
+    Friend WithEvents chkRestrictedDoc As System.Windows.Forms.CheckBox
+    Friend WithEvents TimerUser As System.Windows.Forms.Timer
+    Friend WithEvents chkLoanMod As System.Windows.Forms.CheckBox
+
+End Class
