@@ -1,0 +1,52 @@
+Imports Mono.Data.Sqlite
+
+''' <summary>
+''' A fresh data folder for each test, laid out as ./start lays it out: data/C:/DraraFen/ with every database
+''' made from src/Data/*.sql, and the working folder set to it as the program runs.
+''' </summary>
+Module TestData
+
+    Public ReadOnly Repo As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
+
+    Public Function Fresh() As String
+        Dim strFolder As String = Path.Combine(Path.GetTempPath(), "galtevan-" & Guid.NewGuid().ToString("N"))
+        Dim strDB As String = Path.Combine(strFolder, "C:", "DraraFen")
+        Directory.CreateDirectory(Path.Combine(strDB, "Application", "Application Files"))
+        For Each pair In {"Path:Path", "Users:Users", "Main:DraraFenT1", "Main:DraraFenT2", "History:DraraFenH",
+                          "W:W", "M:M", "Contact1:Contact1", "Contact2:Contact2"}
+            Dim parts = pair.Split(":"c)
+            Using con As New SqliteConnection("Data Source=" & Path.Combine(strDB, parts(1) & ".mdb"))
+                con.Open()
+                Using cmd = con.CreateCommand()
+                    cmd.CommandText = File.ReadAllText(Path.Combine(Repo, "src", "Data", parts(0) & ".sql"))
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+        Next
+        Environment.CurrentDirectory = strFolder
+        Return strDB
+    End Function
+
+    ''' <summary>Rows of a query on one of the folder's databases, read with SQLite itself.</summary>
+    Public Function Query(strFile As String, strSQL As String) As DataTable
+        Dim table As New DataTable
+        Using con As New SqliteConnection("Data Source=" & Path.Combine(Environment.CurrentDirectory, "C:", "DraraFen", strFile))
+            con.Open()
+            Using da As New SqliteDataAdapter(strSQL, con)
+                da.Fill(table)
+            End Using
+        End Using
+        Return table
+    End Function
+
+    ''' <summary>Calls a form's own private method, as its event handler or caller would.</summary>
+    Public Function CallPrivate(target As Object, strName As String, ParamArray args() As Object) As Object
+        Dim method = target.GetType().GetMethod(strName, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Try
+            Return method.Invoke(target, args)
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Function
+
+End Module
