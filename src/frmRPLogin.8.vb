@@ -2543,7 +2543,7 @@ Partial Public Class frmRPLogin
                                 If m_Connection1.State = ConnectionState.Closed Or _
                                         m_Connection1.State = ConnectionState.Broken Then GetConnection1()
                                 m_daDataAdapter = New OleDbDataAdapter(m_strSQL, _
-                                        m_Connection)
+                                        m_Connection1)
                                 ' Inner lookups use m_recSelect, so the outer rows in
                                 ' m_recSelectBK3 are still there for the next pass.
                                 m_recSelect.Clear()

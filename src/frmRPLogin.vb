@@ -197,10 +197,10 @@ Partial Public Class frmRPLogin
     Private m_shoWhereToGo As Short
     Private m_shoStatusBar As Short
     ''' <summary>
-    ''' Starts at 1200. As a Short it holds at most 32,767, so assigning a larger value raises an
-    ''' overflow.
+    ''' The progress counter wraps to 0 past this value, so it must not exceed ProgressBar1.Maximum
+    ''' (50 in the designer); ProgressBar.Value throws outside Minimum to Maximum.
     ''' </summary>
-    Private m_shoBarMax As Short = 1200
+    Private m_shoBarMax As Short = 50
     Private m_strSQL As String
     Private m_shoUpdateAccount As Short
     Private m_strIDChanged1 As String
