@@ -1,0 +1,96 @@
+' Stand-in for the Jet OLE DB provider (System.Data.OleDb), which Mono does not have: a connection opens
+' the file named by "Data Source=" in its connection string as an SQLite database (Mono.Data.Sqlite).
+Imports System.IO
+Imports Mono.Data.Sqlite
+
+Namespace Global.System.Data.OleDb
+
+    Public Class OleDbConnection
+        Implements IDisposable
+
+        Private m_strConnectionString As String
+        Friend Sqlite As SqliteConnection
+        Friend FilePath As String
+
+        Public Sub New(ByVal connectionString As String)
+            m_strConnectionString = connectionString
+        End Sub
+
+        Public Property ConnectionString() As String
+            Get
+                Return If(m_strConnectionString, "")
+            End Get
+            Set(ByVal value As String)
+                m_strConnectionString = value
+            End Set
+        End Property
+
+        Public ReadOnly Property State() As ConnectionState
+            Get
+                If Sqlite Is Nothing Then Return ConnectionState.Closed
+                Return Sqlite.State
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' Opens the database file as Jet does: a missing file, an empty connection string or a Data Source
+        ''' that is no local file (a server, as for the licence server) throws.
+        ''' </summary>
+        Public Sub Open()
+            If State = ConnectionState.Open Then Throw New InvalidOperationException("The connection was not closed. The connection's current state is open.")
+            If ConnectionString = "" Then Throw New InvalidOperationException("The ConnectionString property has not been initialized.")
+            Dim strSource As String = DataSource(ConnectionString)
+            Dim strFile As String = FindFile(strSource)
+            If strFile Is Nothing Then Throw New Exception("Could not find file '" & strSource & "'.")
+            Dim cnn As New SqliteConnection("Data Source=" & strFile & ";FailIfMissing=True")
+            cnn.Open()
+            Using cmd As New SqliteCommand("PRAGMA busy_timeout = 5000;", cnn)
+                cmd.ExecuteNonQuery()
+            End Using
+            Sqlite = cnn
+            FilePath = strFile
+        End Sub
+
+        Public Sub Close()
+            If Sqlite IsNot Nothing Then Sqlite.Dispose()
+            Sqlite = Nothing
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Close()
+        End Sub
+
+        ' The value of the "Data Source" key; the other keys (provider, passwords) mean nothing here.
+        Private Shared Function DataSource(ByVal strConnection As String) As String
+            For Each strPart As String In strConnection.Split(";"c)
+                Dim intEquals As Integer = strPart.IndexOf("="c)
+                If intEquals > 0 AndAlso String.Equals(strPart.Substring(0, intEquals).Trim(), "Data Source", StringComparison.OrdinalIgnoreCase) Then
+                    Return strPart.Substring(intEquals + 1).Trim()
+                End If
+            Next
+            Return ""
+        End Function
+
+        ' C:\DraraFen\Path.mdb is the file C:/DraraFen/Path.mdb below the working folder; where the exact
+        ' name is missing each part of the path is matched without case, as MONO_IOMAP=all does.
+        Private Shared Function FindFile(ByVal strSource As String) As String
+            If strSource = "" Then Return Nothing
+            Dim strPath As String = Path.Combine(Environment.CurrentDirectory, strSource.Replace("\"c, "/"c))
+            If File.Exists(strPath) Then Return strPath
+            Dim strFound As String = "/"
+            For Each strName As String In strPath.Split(New Char() {"/"c}, StringSplitOptions.RemoveEmptyEntries)
+                If Not Directory.Exists(strFound) Then Return Nothing
+                Dim strNext As String = Nothing
+                For Each strEntry As String In Directory.GetFileSystemEntries(strFound)
+                    If String.Equals(Path.GetFileName(strEntry), strName, StringComparison.OrdinalIgnoreCase) Then strNext = strEntry : Exit For
+                Next
+                If strNext Is Nothing Then Return Nothing
+                strFound = strNext
+            Next
+            If File.Exists(strFound) Then Return strFound
+            Return Nothing
+        End Function
+
+    End Class
+
+End Namespace
