@@ -42,11 +42,14 @@ Namespace Global.System.Data.OleDb
             Dim strSource As String = DataSource(ConnectionString)
             Dim strFile As String = FindFile(strSource)
             If strFile Is Nothing Then Throw New Exception("Could not find file '" & strSource & "'.")
-            Dim cnn As New SqliteConnection("Data Source=" & strFile & ";FailIfMissing=True")
-            cnn.Open()
-            Using cmd As New SqliteCommand("PRAGMA busy_timeout = 5000;", cnn)
-                cmd.ExecuteNonQuery()
-            End Using
+            ' A statement on a locked database waits up to 5 seconds (the commands' timeout) before it fails.
+            Dim cnn As New SqliteConnection("Data Source=" & strFile & ";FailIfMissing=True;Default Timeout=5")
+            Try
+                cnn.Open()
+            Catch ex As SqliteException
+                cnn.Dispose()
+                Throw JetSql.Failure(ex)
+            End Try
             Sqlite = cnn
             FilePath = strFile
         End Sub
