@@ -122,8 +122,7 @@ Namespace Global.System.Data.OleDb
             strText = Regex.Replace(strText, "\x02\s*\+", ChrW(2) & " ||")
             strText = Regex.Replace(strText, "\+\s*\x01", "|| " & ChrW(1))
             If Regex.IsMatch(strText, "^UPDATE\b", Opts) Then strText = UpdateForm(strText)
-            ConvertValues(strText)
-            Return strText
+            Return ConvertValues(strText)
         End Function
 
         Private Function NextParam() As Integer
@@ -303,8 +302,9 @@ Namespace Global.System.Data.OleDb
 
         ' Dates the program writes as en-US text go to Date/Time columns as ISO text, so they compare and
         ' sort as dates; 'TRUE'/'FALSE' go to Yes/No columns as 1/0. Both for literals and ? values, in
-        ' INSERT INTO T (cols) VALUES (...), in SET c = v and in comparisons c >= v.
-        Private Sub ConvertValues(ByVal strText As String)
+        ' INSERT INTO T (cols) VALUES (...), in SET c = v and in comparisons c >= v. A Date/Time column
+        ' minus a number is that many days earlier (CurrentDate >= SOLDate - 30).
+        Private Function ConvertValues(ByVal strText As String) As String
             Dim lstTables As New List(Of String)
             For Each mt As Match In Regex.Matches(strText, "\b(?:FROM|JOIN|UPDATE|INTO)[\s(]+(\w+)", Opts)
                 lstTables.Add(mt.Groups(1).Value)
@@ -322,7 +322,10 @@ Namespace Global.System.Data.OleDb
             For Each mt As Match In Regex.Matches(strText, "((?:\w+\.)?\w+)\s*(?:=|<>|<=|>=|<|>)\s*(\x01\d+\x02|@p\d+)")
                 ConvertValue(ColumnType(lstTables, mt.Groups(1).Value), mt.Groups(2).Value)
             Next
-        End Sub
+            Return Regex.Replace(strText, "((?:\w+\.)?\w+)\s*-\s*(\d+(?:\.\d+)?)(?![\w.])",
+                Function(mt) If(If(ColumnType(lstTables, mt.Groups(1).Value), "").StartsWith("DATE"),
+                    "datetime(" & mt.Groups(1).Value & ", '-" & mt.Groups(2).Value & " days')", mt.Value))
+        End Function
 
         Private Function ColumnType(ByVal lstTables As List(Of String), ByVal strColumn As String) As String
             Dim strType As String = Nothing
