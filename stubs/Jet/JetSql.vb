@@ -100,6 +100,8 @@ Namespace Global.System.Data.OleDb
                 Function(mt) Literal("'" & If(IsoDate(mt.Groups(1).Value), mt.Groups(1).Value) & "'"))
             strText = Regex.Replace(strText, "\?", Function(mt) "@p" & NextParam())
             strText = Regex.Replace(strText.Trim(), ";\s*$", "")
+            ' A name that starts with a digit (1stFollowUp) is quoted.
+            strText = Regex.Replace(strText, "(?<![\w.@""])(\d+[A-Za-z_]\w*)", """$1""")
             Dim mt2 As Match
 
             ' ALTER COLUMN only widens a text column or makes it Memo; SQLite keeps no length: nothing to do.
@@ -224,14 +226,17 @@ Namespace Global.System.Data.OleDb
         ' A column definition in the form of DB-CONVENTIONS.md: text without case, Yes/No never Null,
         ' a counter or identity key numbered by SQLite.
         Private Shared Function ColumnDef(ByVal strDef As String) As String
-            Dim mt As Match = Regex.Match(strDef.Trim(), "^(\w+)\s+(\w+)(\s*\([^)]*\))?(.*)$", Opts)
+            Dim mt As Match = Regex.Match(strDef.Trim(), "^(""?\w+""?)\s+(\w+)(\s*\([^)]*\))?(.*)$", Opts)
             If Not mt.Success Then Return strDef
             Dim strName As String = mt.Groups(1).Value
             Dim strType As String = mt.Groups(2).Value & mt.Groups(3).Value
             Dim strRest As String = mt.Groups(4).Value
             If Regex.IsMatch(strType & strRest, "\b(COUNTER|AUTOINCREMENT|IDENTITY)\b", Opts) Then Return strName & " INTEGER PRIMARY KEY AUTOINCREMENT"
             Select Case UCase(mt.Groups(2).Value)
-                Case "CHAR", "VARCHAR", "NCHAR", "NVARCHAR", "TEXT" : strType &= " COLLATE NOCASE"
+                Case "CHAR", "VARCHAR", "NCHAR", "NVARCHAR", "TEXT"
+                    ' varchar(max) is SQL Server's Memo.
+                    If UCase(mt.Groups(3).Value).Contains("MAX") Then strType = "Text"
+                    strType &= " COLLATE NOCASE"
                 Case "MEMO" : strType = "Text COLLATE NOCASE"
                 Case "YESNO", "BIT", "LOGICAL" : strType = "YesNo NOT NULL DEFAULT 0"
                 Case "DATE" : strType = "DateTime"
