@@ -119,6 +119,15 @@ Namespace Global.System.Data.OleDb
             mt2 = Regex.Match(strText, "^ALTER\s+TABLE\s+(\w+)\s+ADD\s+(?:COLUMN\s+)?(.*)$", Opts)
             If mt2.Success Then Return AddColumn(mt2.Groups(1).Value, ColumnDef(mt2.Groups(2).Value))
 
+            ' INSERT INTO XH SELECT X.* FROM X ...: Jet fills the columns by name, SQLite by position.
+            mt2 = Regex.Match(strText, "^INSERT\s+INTO\s+(\w+)\s+SELECT\s+(\w+)\.\*\s+(FROM\b.*)$", Opts)
+            If mt2.Success Then
+                Dim lstNames As List(Of String) = ColumnInfo(mt2.Groups(2).Value).ConvertAll(Of String)(Function(ary) """" & ary(0) & """")
+                If lstNames.Count > 0 Then
+                    strText = "INSERT INTO " & mt2.Groups(1).Value & " (" & String.Join(", ", lstNames) & ") SELECT " &
+                        mt2.Groups(2).Value & "." & String.Join(", " & mt2.Groups(2).Value & ".", lstNames) & " " & mt2.Groups(3).Value
+                End If
+            End If
             strText = Regex.Replace(strText, "^DELETE\s+\w+\.\*\s+FROM\b", "DELETE FROM", Opts)
             ' + next to a string literal joins text.
             strText = Regex.Replace(strText, "\x02\s*\+", ChrW(2) & " ||")
