@@ -336,9 +336,18 @@ Namespace Global.System.Data.OleDb
             For Each mt As Match In Regex.Matches(strText, "((?:\w+\.)?\w+)\s*(?:=|<>|<=|>=|<|>)\s*(\x01\d+\x02|@p\d+)")
                 ConvertValue(ColumnType(lstTables, mt.Groups(1).Value), mt.Groups(2).Value)
             Next
-            Return Regex.Replace(strText, "((?:\w+\.)?\w+)\s*-\s*(\d+(?:\.\d+)?)(?![\w.])",
-                Function(mt) If(If(ColumnType(lstTables, mt.Groups(1).Value), "").StartsWith("DATE"),
+            strText = Regex.Replace(strText, "((?:\w+\.)?\w+)\s*-\s*(\d+(?:\.\d+)?)(?![\w.])",
+                Function(mt) If(IsDateColumn(lstTables, mt.Groups(1).Value),
                     "datetime(" & mt.Groups(1).Value & ", '-" & mt.Groups(2).Value & " days')", mt.Value))
+            ' Jet matches LIKE against a date as its text, m/d/yyyy (AwardDate LIKE '%2012').
+            Return Regex.Replace(strText, "((?:\w+\.)?\w+)(\s+LIKE\s)",
+                Function(mt) If(IsDateColumn(lstTables, mt.Groups(1).Value),
+                    "(ltrim(strftime('%m', " & mt.Groups(1).Value & "), '0') || '/' || ltrim(strftime('%d', " & mt.Groups(1).Value &
+                    "), '0') || '/' || strftime('%Y', " & mt.Groups(1).Value & "))" & mt.Groups(2).Value, mt.Value), Opts)
+        End Function
+
+        Private Function IsDateColumn(ByVal lstTables As List(Of String), ByVal strColumn As String) As Boolean
+            Return If(ColumnType(lstTables, strColumn), "").StartsWith("DATE")
         End Function
 
         Private Function ColumnType(ByVal lstTables As List(Of String), ByVal strColumn As String) As String
