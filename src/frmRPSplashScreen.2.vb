@@ -11,14 +11,19 @@ Partial Public NotInheritable Class frmRPSplashScreen
     Private m_Connection2 As System.Data.OleDb.OleDbConnection
     Private m_command2 As System.Data.OleDb.OleDbCommand
     Private m_Connection3 As System.Data.OleDb.OleDbConnection
+    Private m_command3 As System.Data.OleDb.OleDbCommand
     Private m_Connection7 As System.Data.OleDb.OleDbConnection
     Private m_Connection7A As System.Data.OleDb.OleDbConnection
     Private m_daDataAdapter As System.Data.OleDb.OleDbDataAdapter
+    Private m_daDataAdapterC As System.Data.OleDb.OleDbDataAdapter
+    Private m_daDataAdapterD As System.Data.OleDb.OleDbDataAdapter
     ''' <summary>
     ''' Reused by both OnlineID queries and cleared before each Fill, so it must already hold a
     ''' DataTable when ReadyToClose runs.
     ''' </summary>
     Private m_recSelect As DataTable
+    Private m_recSelectC As DataTable
+    Private m_recSelectD As DataTable
     Private m_strOnlineID As String
     Private m_strAssignDefault As String
     Private Sub ApplicationTitle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label1.Click

@@ -117,21 +117,22 @@ Partial Public NotInheritable Class frmRPSplashScreen
             ' This is a string comparison that is true for any non-blank value, so blank columns
             ' leave the existing global values in place.
             If strField > "" Then
-                p_strDraraFenPath = strField
+                p_strRecoveryProPath = strField
             End If
 
-            p_strDraraFenPathH = p_strDraraFenPath
+            p_strRecoveryProPathH = p_strRecoveryProPath
 
-            ' The H path is built from the main path by dropping its last 19 characters and
-            ' appending DraraFenH.mdb. Paths of 16 characters or fewer are used unchanged.
-            If Strings.Len(p_strDraraFenPathH) > 16 Then
-                p_strDraraFenPathH = Strings.Left(p_strDraraFenPathH, Strings.Len(p_strDraraFenPathH) - 19) & "DraraFenH.mdb"
+            ' The H path is built from the main path by dropping its last 16 characters (the file
+            ' name DraraFenData.mdb) and appending DraraFenH.mdb. Paths of 16 characters or fewer are
+            ' used unchanged.
+            If Strings.Len(p_strRecoveryProPathH) > 16 Then
+                p_strRecoveryProPathH = Strings.Left(p_strRecoveryProPathH, Strings.Len(p_strRecoveryProPathH) - 16) & "DraraFenH.mdb"
             End If
 
             strField = Trim(m_recSelect.Rows(0).Item("PathBK").ToString)
 
             If strField > "" Then
-                p_strDraraFenPathBK = strField
+                p_strRecoveryProPathBK = strField
             End If
 
             strField = Trim(m_recSelect.Rows(0).Item("PathUsers").ToString)
@@ -361,8 +362,8 @@ Partial Public NotInheritable Class frmRPSplashScreen
             p_strInitialDirectoryBK = p_strInitialDirectoryMain
             p_strInitialDirectoryUsers = p_strInitialDirectoryMain
 
-            p_strDraraFenPath = p_strInitialDirectoryMain & "DraraFenData.mdb"
-            p_strDraraFenPathBK = p_strInitialDirectoryBK & "DraraFenBK.mdb"
+            p_strRecoveryProPath = p_strInitialDirectoryMain & "DraraFenData.mdb"
+            p_strRecoveryProPathBK = p_strInitialDirectoryBK & "DraraFenBK.mdb"
 
             p_strUsersPath = strUsersPath
 
@@ -505,23 +506,23 @@ Partial Public NotInheritable Class frmRPSplashScreen
         '««««»»»»     T O D A Y & T O M O R R O W - G L O B A L   »««««««««««»»»»
 
         p_strTodaysDate(1) = Today
-        p_strTodaysDate(2) = Today + 1
-        p_strTodaysDate(3) = Today + 1 + 1
+        p_strTodaysDate(2) = DateAdd(DateInterval.Day, 1, Today)
+        p_strTodaysDate(3) = DateAdd(DateInterval.Day, 2, Today)
 
         '««««»»»»     C H E C K   F O R   R E C O V E RY P R O D A T A . M D B     »»»»
 
-        If Not File.Exists(p_strDraraFenPath) Then
+        If Not File.Exists(p_strRecoveryProPath) Then
 
             Dim strT1Path As String
 
             ' Builds the recovery file name by replacing the last 8 characters, e.g.
             ' C:\DraraFen\DraraFenData.mdb becomes C:\DraraFen\DraraFenT1.mdb. The copy only runs
             ' when the main file is missing, so an existing main file is never overwritten.
-            strT1Path = Strings.Left(p_strDraraFenPath, Len(p_strDraraFenPath) - 8) & "T1.mdb"
+            strT1Path = Strings.Left(p_strRecoveryProPath, Len(p_strRecoveryProPath) - 8) & "T1.mdb"
 
             If File.Exists(strT1Path) Then
 
-                File.Copy(strT1Path, p_strDraraFenPath)
+                File.Copy(strT1Path, p_strRecoveryProPath)
 
             End If
 
@@ -532,7 +533,7 @@ Partial Public NotInheritable Class frmRPSplashScreen
         ' is then used for both the main and the backup connection.
         Dim dbConnectionMain As OleDbConnection
 
-        dbConnectionMain = New OleDbConnection(p_strConnectionString & p_strDraraFenPath & p_strMainPassPost)
+        dbConnectionMain = New OleDbConnection(p_strConnectionString & p_strRecoveryProPath & p_strMainPassPost)
 
         Try
 
@@ -570,7 +571,7 @@ Partial Public NotInheritable Class frmRPSplashScreen
                 m_ConnectionMain.Close()
             End If
 
-            m_ConnectionMain.ConnectionString = p_strConnectionString & p_strDraraFenPath & p_strMainPassPost
+            m_ConnectionMain.ConnectionString = p_strConnectionString & p_strRecoveryProPath & p_strMainPassPost
 
             If m_ConnectionMain.State = ConnectionState.Broken Then
                 m_ConnectionMain.Close()
@@ -634,7 +635,7 @@ Partial Public NotInheritable Class frmRPSplashScreen
 
                 End If
 
-                If UCase(Strings.Right(strUsersPath, 19)) <> "DRARAFENDATA.MDB" Then
+                If UCase(Strings.Right(strUsersPath, 16)) <> "DRARAFENDATA.MDB" Then
 
                     strErrMsg = "Unable to locate the DraraFenData.mdb database."
                     strErrMsg = strErrMsg & "   DraraFen will now close."
@@ -651,7 +652,7 @@ Partial Public NotInheritable Class frmRPSplashScreen
 
                 strSQL = "UPDATE Path SET PathMain = '" & Replace(strUsersPath, "'", "''")
                 strSQL = strSQL & "', InitialDirectoryMain = '"
-                strSQL = strSQL & Replace(Strings.Left(strUsersPath, Len(strUsersPath) - 19), "'", "''")
+                strSQL = strSQL & Replace(Strings.Left(strUsersPath, Len(strUsersPath) - 16), "'", "''")
                 strSQL = strSQL & "';"
 
                 If m_Connection3.State = ConnectionState.Closed Or m_Connection3.State = ConnectionState.Broken Then
@@ -704,9 +705,9 @@ Partial Public NotInheritable Class frmRPSplashScreen
 
                 ' The in-memory path switches to the chosen file whether or not the Path update
                 ' above succeeded.
-                p_strDraraFenPath = strUsersPath
+                p_strRecoveryProPath = strUsersPath
 
-                m_ConnectionMain.ConnectionString = p_strConnectionString & p_strDraraFenPath & p_strMainPassPost
+                m_ConnectionMain.ConnectionString = p_strConnectionString & p_strRecoveryProPath & p_strMainPassPost
 
                 Try
 
@@ -738,17 +739,17 @@ Partial Public NotInheritable Class frmRPSplashScreen
 
         If p_shoUseBK = 1 Then
 
-            If Not File.Exists(p_strDraraFenPathBK) Then
+            If Not File.Exists(p_strRecoveryProPathBK) Then
 
                 Dim strT2Path As String
 
                 ' Same pattern with the last 6 characters: C:\DraraFen\DraraFenBK.mdb becomes
                 ' C:\DraraFen\DraraFenT2.mdb.
-                strT2Path = Strings.Left(p_strDraraFenPathBK, Len(p_strDraraFenPathBK) - 6) & "T2.mdb"
+                strT2Path = Strings.Left(p_strRecoveryProPathBK, Len(p_strRecoveryProPathBK) - 6) & "T2.mdb"
 
                 If File.Exists(strT2Path) Then
 
-                    File.Copy(strT2Path, p_strDraraFenPathBK)
+                    File.Copy(strT2Path, p_strRecoveryProPathBK)
 
                 End If
 
@@ -762,7 +763,7 @@ Partial Public NotInheritable Class frmRPSplashScreen
 
                 ' The backup uses the same password suffix as the main database, including the old
                 ' suffix if the test above fell back to it.
-                m_ConnectionBK.ConnectionString = p_strConnectionString & p_strDraraFenPathBK & p_strMainPassPost
+                m_ConnectionBK.ConnectionString = p_strConnectionString & p_strRecoveryProPathBK & p_strMainPassPost
 
                 If m_ConnectionBK.State = ConnectionState.Broken Then
                     m_ConnectionBK.Close()
