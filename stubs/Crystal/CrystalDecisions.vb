@@ -5,7 +5,7 @@
 ' the program calls.
 Imports System.IO
 
-Namespace CrystalDecisions.CrystalReports.Engine
+Namespace Global.CrystalDecisions.CrystalReports.Engine
 
     Public Class ReportDocument
 
@@ -22,7 +22,7 @@ Namespace CrystalDecisions.CrystalReports.Engine
 
         ''' <summary>Logs the print job: one tab-separated line per call.</summary>
         Public Sub PrintToPrinter(ByVal nCopies As Integer, ByVal collated As Boolean, ByVal startPageN As Integer, ByVal endPageN As Integer)
-            File.AppendAllText("PrintLog.txt", FileName & vbTab & nCopies & vbTab & IWshRuntimeLibrary.WshNetworkClass.DefaultPrinter & vbCrLf)
+            File.AppendAllText("PrintLog.txt", FileName & vbTab & nCopies & vbTab & Global.IWshRuntimeLibrary.WshNetworkClass.DefaultPrinter & vbCrLf)
         End Sub
 
         ''' <summary>Writes the export file at the disk destination, naming the report and its format.</summary>
@@ -36,7 +36,7 @@ Namespace CrystalDecisions.CrystalReports.Engine
 
 End Namespace
 
-Namespace CrystalDecisions.Shared
+Namespace Global.CrystalDecisions.Shared
 
     Public Enum ExportDestinationType
         NoDestination = 0

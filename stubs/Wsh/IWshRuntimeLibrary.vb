@@ -5,7 +5,7 @@
 Imports System.IO
 Imports System.Runtime.InteropServices
 
-Namespace IWshRuntimeLibrary
+Namespace Global.IWshRuntimeLibrary
 
     ''' <summary>The shell object's interface (named by an Imports alias in frmRPWIP.2.vb).</summary>
     Public Interface WshShell
