@@ -74,11 +74,12 @@ Namespace Global.System.Data.OleDb
             Return ""
         End Function
 
-        ' C:\DraraFen\Path.mdb is the file C:/DraraFen/Path.mdb below the working folder; where the exact
-        ' name is missing each part of the path is matched without case, as MONO_IOMAP=all does.
+        ' The file is found as the program's own File and Dir calls find it under Mono: relative to the working
+        ' folder, a backslash being part of the name (C:\DraraFen\Path.mdb is one file name there); where the
+        ' exact name is missing each part of the path is matched without case, as Jet on Windows does.
         Private Shared Function FindFile(ByVal strSource As String) As String
             If strSource = "" Then Return Nothing
-            Dim strPath As String = Path.Combine(Environment.CurrentDirectory, strSource.Replace("\"c, "/"c))
+            Dim strPath As String = Path.Combine(Environment.CurrentDirectory, strSource)
             If File.Exists(strPath) Then Return strPath
             Dim strFound As String = "/"
             For Each strName As String In strPath.Split(New Char() {"/"c}, StringSplitOptions.RemoveEmptyEntries)

@@ -1,7 +1,8 @@
 Imports Mono.Data.Sqlite
 
 ''' <summary>
-''' A fresh data folder for each test, laid out as ./start lays it out: data/C:/DraraFen/ with every database
+''' A fresh data folder for each test, laid out as ./start lays it out (the program's C:\DraraFen\Path.mdb is
+''' the file of that name in the folder: Mono takes the backslashes as part of the name), with every database
 ''' made from src/Data/*.sql, and the working folder set to it as the program runs.
 ''' </summary>
 Module TestData
@@ -10,12 +11,12 @@ Module TestData
 
     Public Function Fresh() As String
         Dim strFolder As String = Path.Combine(Path.GetTempPath(), "galtevan-" & Guid.NewGuid().ToString("N"))
-        Dim strDB As String = Path.Combine(strFolder, "C:", "DraraFen")
-        Directory.CreateDirectory(Path.Combine(strDB, "Application", "Application Files"))
+        Directory.CreateDirectory(Path.Combine(strFolder, "c:\drarafen\application\application files"))
+        Environment.CurrentDirectory = strFolder
         For Each pair In {"Path:Path", "Users:Users", "Main:DraraFenT1", "Main:DraraFenT2", "History:DraraFenH",
                           "W:W", "M:M", "Contact1:Contact1", "Contact2:Contact2"}
             Dim parts = pair.Split(":"c)
-            Using con As New SqliteConnection("Data Source=" & Path.Combine(strDB, parts(1) & ".mdb"))
+            Using con As New SqliteConnection("Data Source=" & DataFile(parts(1) & ".mdb"))
                 con.Open()
                 Using cmd = con.CreateCommand()
                     cmd.CommandText = File.ReadAllText(Path.Combine(Repo, "src", "Data", parts(0) & ".sql"))
@@ -23,14 +24,18 @@ Module TestData
                 End Using
             End Using
         Next
-        Environment.CurrentDirectory = strFolder
-        Return strDB
+        Return strFolder
+    End Function
+
+    ''' <summary>The full name of a database file the program calls C:\DraraFen\strFile.</summary>
+    Public Function DataFile(strFile As String) As String
+        Return Path.Combine(Environment.CurrentDirectory, "C:\DraraFen\" & strFile)
     End Function
 
     ''' <summary>Rows of a query on one of the folder's databases, read with SQLite itself.</summary>
     Public Function Query(strFile As String, strSQL As String) As DataTable
         Dim table As New DataTable
-        Using con As New SqliteConnection("Data Source=" & Path.Combine(Environment.CurrentDirectory, "C:", "DraraFen", strFile))
+        Using con As New SqliteConnection("Data Source=" & DataFile(strFile))
             con.Open()
             Using da As New SqliteDataAdapter(strSQL, con)
                 da.Fill(table)
