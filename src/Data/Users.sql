@@ -1,0 +1,88 @@
+-- Users.mdb (C:\DraraFen\Users.mdb): the users who may sign in and the program's own settings.
+--
+-- First sign-in: user name  admin  and password  admin  (an administrator with every permission).
+-- Users are made only in Preferences (frmRPPreferences.10.vb:107), which needs a signed-in user,
+-- so a fresh install ships this one row. Change its password in Preferences, Users tab.
+--
+-- Columns the program adds or drops itself are not shipped, so that its own upgrade steps run:
+--   Users: WipeRow, PreferencePassword (added at the first sign-in, frmRPLogin.6.vb:690, 1653);
+--   ProgramSettings: ActivateESearch1/2, ESearchCount1/2 (frmRPLogin.6.vb:246-330),
+--   UpdateDone20120813A/B (frmRPLogin.4.vb:345-385), shoBrisanixBK (frmRPSplashScreen.3.vb:508);
+--   PreferencePassword and the other columns frmRPLogin.6.vb:761-928, 1757-1770 drops.
+-- AssignDeleted, AssignDefault and CompanyUser are shipped although the code drops them: its
+-- one-time move of them to PreferencesOther (frmRPLogin.6.vb:986-1060) reads them first.
+
+CREATE TABLE Users (
+    UserName Char(25) COLLATE NOCASE,
+    UserPassword Char(25) COLLATE NOCASE,
+    LoggedIn Char(3) COLLATE NOCASE,
+    Admin YesNo NOT NULL DEFAULT 0,
+    SeeMain YesNo NOT NULL DEFAULT 0,
+    AddAcc YesNo NOT NULL DEFAULT 0,
+    ViewCreditor YesNo NOT NULL DEFAULT 0,
+    AssignAcc YesNo NOT NULL DEFAULT 0,
+    SeeRates YesNo NOT NULL DEFAULT 0,
+    DeleteRecord YesNo NOT NULL DEFAULT 0,
+    SeeFind YesNo NOT NULL DEFAULT 0,
+    PrintScheduled YesNo NOT NULL DEFAULT 0,
+    RestrictedDoc YesNo NOT NULL DEFAULT 0,
+    ProcessServe YesNo NOT NULL DEFAULT 0,
+    PICases YesNo NOT NULL DEFAULT 0,
+    LoanMod YesNo NOT NULL DEFAULT 0,
+    OnlineID Char(34) COLLATE NOCASE,
+    CurrentSigned DateTime,
+    SignOutTime DateTime,
+    TodayDate DateTime
+);
+
+-- LoggedIn holds the text 'Yes'/'No' (frmRPMenu.9.vb:318, frmRPShutDown.vb:102); the permission
+-- flags are Yes/No columns, read back as "True" (frmRPPreferences.7.vb:200-250). OnlineID is the
+-- company ID, blank while unregistered; the splash stamps it on every start (frmRPSplashScreen.2.vb:167).
+INSERT INTO Users (UserName, UserPassword, LoggedIn, Admin, SeeMain, AddAcc, ViewCreditor, AssignAcc,
+    SeeRates, DeleteRecord, SeeFind, PrintScheduled, RestrictedDoc, ProcessServe, PICases, LoanMod, OnlineID)
+VALUES ('admin', 'admin', 'No', 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, '');
+
+CREATE TABLE ProgramSettings (
+    CompanyID Char(34) COLLATE NOCASE,
+    OnlineID Char(34) COLLATE NOCASE,
+    NewOnlineID Char(34) COLLATE NOCASE,
+    License Char(50) COLLATE NOCASE,
+    StartLicense Char(20) COLLATE NOCASE,
+    StartDate DateTime,
+    MonthOfNotice Char(2) COLLATE NOCASE,
+    MonthStopNotice Char(2) COLLATE NOCASE,
+    AcceptedAgreement Char(50) COLLATE NOCASE,
+    DBUpdated Char(50) COLLATE NOCASE,
+    JustDownLoad Char(5) COLLATE NOCASE,
+    NumberOfUsers Char(5) COLLATE NOCASE,
+    NumberOfAccounts Char(5) COLLATE NOCASE,
+    AmountDue Char(15) COLLATE NOCASE,
+    UseBackUp Char(1) COLLATE NOCASE,
+    Conn4Open Char(3) COLLATE NOCASE,
+    ProcessServe YesNo NOT NULL DEFAULT 0,
+    PICases YesNo NOT NULL DEFAULT 0,
+    LoanMod YesNo NOT NULL DEFAULT 0,
+    AssignDeleted Char(15) COLLATE NOCASE,
+    AssignDefault Char(15) COLLATE NOCASE,
+    CompanyUser Char(25) COLLATE NOCASE,
+    OutEmail Char(100) COLLATE NOCASE,
+    OutMail Char(100) COLLATE NOCASE,
+    EmailPassword Char(50) COLLATE NOCASE,
+    ReplyTo Char(100) COLLATE NOCASE,
+    SMPTPort Char(10) COLLATE NOCASE,
+    ConnectString Text COLLATE NOCASE,
+    ActivateSubPrime YesNo NOT NULL DEFAULT 0,
+    ActivateSubPrime2 YesNo NOT NULL DEFAULT 0,
+    ActivateESearch3 YesNo NOT NULL DEFAULT 0,
+    ActivateESearch4 YesNo NOT NULL DEFAULT 0,
+    ESearchCount3 Char(3) COLLATE NOCASE,
+    ESearchCount4 Char(3) COLLATE NOCASE
+);
+
+-- One row, as every statement expects (no WHERE; Rows(0)). A fresh, unregistered install: no
+-- company ID and no licence. StartLicense and StartDate are the demo values the splash looks for
+-- (frmRPSplashScreen.2.vb:70): on the first start it stamps the trial's own start date and notice
+-- months. UseBackUp '1' keeps the backup copy (made from DraraFenT2.mdb on the first start).
+INSERT INTO ProgramSettings (CompanyID, OnlineID, NewOnlineID, License, StartLicense, StartDate,
+    AcceptedAgreement, DBUpdated, JustDownLoad, NumberOfUsers, UseBackUp, Conn4Open)
+VALUES ('', '', '', '', 'ABC123PQRBAH', '2000-01-01 00:00:00', '', '', '1', '3', '1', '0');
