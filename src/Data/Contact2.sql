@@ -1,6 +1,7 @@
--- Contact2.mdb (C:\DraraFen\Contact2.mdb, p_strOnlinePath7A): the second dialer exchange file, with
--- the same Contact1 table as Contact1.mdb (frmRPPhoneDialer.vb: one file for the power dialer, one for
--- the manual dialer). The table starts empty.
+-- Contact2.mdb (C:\DraraFen\Contact2.mdb, p_strOnlinePath7A): the second dialer exchange file, which
+-- the splash names beside Contact1.mdb (frmRPSplashScreen.2.vb:810). It holds the same Contact1 table
+-- as Contact1.mdb (the phone dialer's statements, frmRPPhoneDialer.vb:88-1389, name no other table).
+-- The table starts empty.
 CREATE TABLE Contact1 (
     ACCOUNTNO Char(30) COLLATE NOCASE,
     COMPANY Char(50) COLLATE NOCASE,
