@@ -8,9 +8,11 @@
 --   Users: WipeRow, PreferencePassword (added at the first sign-in, frmRPLogin.6.vb:690, 1653);
 --   ProgramSettings: ActivateESearch1/2, ESearchCount1/2 (frmRPLogin.6.vb:246-330),
 --   UpdateDone20120813A/B (frmRPLogin.4.vb:345-385), shoBrisanixBK (frmRPSplashScreen.3.vb:508);
---   PreferencePassword and the other columns frmRPLogin.6.vb:761-928, 1757-1770 drops.
--- AssignDeleted, AssignDefault and CompanyUser are shipped although the code drops them: its
--- one-time move of them to PreferencesOther (frmRPLogin.6.vb:986-1060) reads them first.
+--   PreferencePassword, AssignDeleted, AssignDefault, CompanyUser and the other columns
+--   frmRPLogin.6.vb:761-1060, 1757-1770 drops. The one-time moves that would read the dropped
+--   ones first (frmRPLogin.6.vb:986, 1671) are marked done in the main database's DBChanges
+--   (TranProSet20111120, Pass20111204), so they do not run; the splash then reads AssignDefault
+--   from PreferencesOther (frmRPSplashScreen.vb:474, 807).
 
 CREATE TABLE Users (
     UserName Char(25) COLLATE NOCASE,
@@ -62,9 +64,6 @@ CREATE TABLE ProgramSettings (
     ProcessServe YesNo NOT NULL DEFAULT 0,
     PICases YesNo NOT NULL DEFAULT 0,
     LoanMod YesNo NOT NULL DEFAULT 0,
-    AssignDeleted Char(15) COLLATE NOCASE,
-    AssignDefault Char(15) COLLATE NOCASE,
-    CompanyUser Char(25) COLLATE NOCASE,
     OutEmail Char(100) COLLATE NOCASE,
     OutMail Char(100) COLLATE NOCASE,
     EmailPassword Char(50) COLLATE NOCASE,
