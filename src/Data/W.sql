@@ -60,6 +60,8 @@ CREATE TABLE Creditors (
     OnlineID Char(34) COLLATE NOCASE
 );
 
+-- DebtorIndex is only emptied here (frmRPAccount.6.vb:56); its columns are those M's DebtorIndex is
+-- written with (frmRPAccount.21.vb:1205).
 CREATE TABLE DebtorIndex (
     AccountNumber Text COLLATE NOCASE,
     IDNumber Char(25) COLLATE NOCASE,
@@ -314,11 +316,13 @@ CREATE TABLE Payment2 (
     Tagged Text COLLATE NOCASE
 );
 
+-- Review is only emptied (frmRPToDoList.4.vb:191); its columns are those of the other staging tables.
 CREATE TABLE Review (
     AccountNumber Char(30) COLLATE NOCASE,
     OnlineID Char(34) COLLATE NOCASE
 );
 
+-- Field-name lists (seeded below).
 CREATE TABLE RPCreditors (
     FieldName Char(50) COLLATE NOCASE
 );
@@ -347,6 +351,7 @@ CREATE TABLE RPPayment11 (
     FieldName Char(50) COLLATE NOCASE
 );
 
+-- The names of the main-database tables an account-number change rewrites (frmRPMenu.6.vb:9-26).
 CREATE TABLE RPSyncChangeA (
     TableName Text COLLATE NOCASE
 );
