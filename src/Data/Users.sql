@@ -82,6 +82,9 @@ CREATE TABLE ProgramSettings (
 -- company ID and no licence. StartLicense and StartDate are the demo values the splash looks for
 -- (frmRPSplashScreen.2.vb:70): on the first start it stamps the trial's own start date and notice
 -- months. UseBackUp '1' keeps the backup copy (made from DraraFenT2.mdb on the first start).
+-- JustDownLoad '1': just installed (the splash loads it, frmRPSplashScreen.vb:410; nothing reads it
+-- further). NumberOfUsers '3': the least the menu's billing writes (frmRPMenu.8.vb:188-201).
+-- Conn4Open '0': no refused licence-server connection counted yet (frmRPLogin.3.vb:241-287).
 INSERT INTO ProgramSettings (CompanyID, OnlineID, NewOnlineID, License, StartLicense, StartDate,
     AcceptedAgreement, DBUpdated, JustDownLoad, NumberOfUsers, UseBackUp, Conn4Open)
 VALUES ('', '', '', '', 'ABC123PQRBAH', '2000-01-01 00:00:00', '', '', '1', '3', '1', '0');
