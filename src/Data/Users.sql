@@ -8,9 +8,11 @@
 --   Users: WipeRow, PreferencePassword (added at the first sign-in, frmRPLogin.6.vb:690, 1653);
 --   ProgramSettings: ActivateESearch1/2, ESearchCount1/2 (frmRPLogin.6.vb:246-330),
 --   UpdateDone20120813A/B (frmRPLogin.4.vb:345-385), shoBrisanixBK (frmRPSplashScreen.3.vb:508);
---   PreferencePassword and the other columns frmRPLogin.6.vb:761-928, 1757-1770 drops.
--- AssignDeleted, AssignDefault and CompanyUser are shipped although the code drops them: its
--- one-time move of them to PreferencesOther (frmRPLogin.6.vb:986-1060) reads them first.
+--   PreferencePassword, AssignDeleted, AssignDefault, CompanyUser and the other columns
+--   frmRPLogin.6.vb:761-1060, 1757-1770 drops. The one-time moves that would read the dropped
+--   ones first (frmRPLogin.6.vb:986, 1671) are marked done in the main database's DBChanges
+--   (TranProSet20111120, Pass20111204), so they do not run; the splash then reads AssignDefault
+--   from PreferencesOther (frmRPSplashScreen.vb:474, 807).
 
 CREATE TABLE Users (
     UserName Char(25) COLLATE NOCASE,
@@ -62,9 +64,6 @@ CREATE TABLE ProgramSettings (
     ProcessServe YesNo NOT NULL DEFAULT 0,
     PICases YesNo NOT NULL DEFAULT 0,
     LoanMod YesNo NOT NULL DEFAULT 0,
-    AssignDeleted Char(15) COLLATE NOCASE,
-    AssignDefault Char(15) COLLATE NOCASE,
-    CompanyUser Char(25) COLLATE NOCASE,
     OutEmail Char(100) COLLATE NOCASE,
     OutMail Char(100) COLLATE NOCASE,
     EmailPassword Char(50) COLLATE NOCASE,
@@ -83,6 +82,9 @@ CREATE TABLE ProgramSettings (
 -- company ID and no licence. StartLicense and StartDate are the demo values the splash looks for
 -- (frmRPSplashScreen.2.vb:70): on the first start it stamps the trial's own start date and notice
 -- months. UseBackUp '1' keeps the backup copy (made from DraraFenT2.mdb on the first start).
+-- JustDownLoad '1': just installed (the splash loads it, frmRPSplashScreen.vb:410; nothing reads it
+-- further). NumberOfUsers '3': the least the menu's billing writes (frmRPMenu.8.vb:188-201).
+-- Conn4Open '0': no refused licence-server connection counted yet (frmRPLogin.3.vb:241-287).
 INSERT INTO ProgramSettings (CompanyID, OnlineID, NewOnlineID, License, StartLicense, StartDate,
     AcceptedAgreement, DBUpdated, JustDownLoad, NumberOfUsers, UseBackUp, Conn4Open)
 VALUES ('', '', '', '', 'ABC123PQRBAH', '2000-01-01 00:00:00', '', '', '1', '3', '1', '0');
