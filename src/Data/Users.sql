@@ -4,15 +4,14 @@
 -- Users are made only in Preferences (frmRPPreferences.10.vb:107), which needs a signed-in user,
 -- so a fresh install ships this one row. Change its password in Preferences, Users tab.
 --
--- Columns the program adds or drops itself are not shipped, so that its own upgrade steps run:
---   Users: WipeRow, PreferencePassword (added at the first sign-in, frmRPLogin.6.vb:690, 1653);
---   ProgramSettings: ActivateESearch1/2, ESearchCount1/2 (frmRPLogin.6.vb:246-330),
---   UpdateDone20120813A/B (frmRPLogin.4.vb:345-385), shoBrisanixBK (frmRPSplashScreen.3.vb:508);
---   PreferencePassword, AssignDeleted, AssignDefault, CompanyUser and the other columns
---   frmRPLogin.6.vb:761-1060, 1757-1770 drops. The one-time moves that would read the dropped
---   ones first (frmRPLogin.6.vb:986, 1671) are marked done in the main database's DBChanges
---   (TranProSet20111120, Pass20111204), so they do not run; the splash then reads AssignDefault
---   from PreferencesOther (frmRPSplashScreen.vb:474, 807).
+-- The tables stand as the program's own sign-in upgrades leave them (as the main database does, Main.sql):
+-- the columns they add (Users: WipeRow, PreferencePassword; ProgramSettings: ActivateESearch1/2,
+-- ESearchCount1/2 and the markers UpdateDone20120813A/B, frmRPLogin.4.vb:345-385, frmRPLogin.6.vb:246-330,
+-- 690, 1653) are here, those they drop (ProgramSettings: PreferencePassword, AssignDeleted, AssignDefault,
+-- CompanyUser and the others frmRPLogin.6.vb:761-1060, 1757-1770 drops) are not. The one-time moves that
+-- would read the dropped ones (frmRPLogin.6.vb:986, 1671) are marked done in the main database's DBChanges
+-- (TranProSet20111120, Pass20111204); the splash then reads AssignDefault from PreferencesOther
+-- (frmRPSplashScreen.vb:474, 807).
 
 CREATE TABLE Users (
     UserName Char(25) COLLATE NOCASE,
@@ -32,6 +31,8 @@ CREATE TABLE Users (
     PICases YesNo NOT NULL DEFAULT 0,
     LoanMod YesNo NOT NULL DEFAULT 0,
     OnlineID Char(34) COLLATE NOCASE,
+    WipeRow YesNo NOT NULL DEFAULT 0,
+    PreferencePassword Char(30) COLLATE NOCASE,
     CurrentSigned DateTime,
     SignOutTime DateTime,
     TodayDate DateTime
@@ -75,7 +76,13 @@ CREATE TABLE ProgramSettings (
     ActivateESearch3 YesNo NOT NULL DEFAULT 0,
     ActivateESearch4 YesNo NOT NULL DEFAULT 0,
     ESearchCount3 Char(3) COLLATE NOCASE,
-    ESearchCount4 Char(3) COLLATE NOCASE
+    ESearchCount4 Char(3) COLLATE NOCASE,
+    ActivateESearch1 YesNo NOT NULL DEFAULT 0,
+    ActivateESearch2 YesNo NOT NULL DEFAULT 0,
+    ESearchCount1 Char(3) COLLATE NOCASE,
+    ESearchCount2 Char(3) COLLATE NOCASE,
+    UpdateDone20120813A Char(1) COLLATE NOCASE,
+    UpdateDone20120813B Char(1) COLLATE NOCASE
 );
 
 -- One row, as every statement expects (no WHERE; Rows(0)). A fresh, unregistered install: no
@@ -86,5 +93,6 @@ CREATE TABLE ProgramSettings (
 -- further). NumberOfUsers '3': the least the menu's billing writes (frmRPMenu.8.vb:188-201).
 -- Conn4Open '0': no refused licence-server connection counted yet (frmRPLogin.3.vb:241-287).
 INSERT INTO ProgramSettings (CompanyID, OnlineID, NewOnlineID, License, StartLicense, StartDate,
-    AcceptedAgreement, DBUpdated, JustDownLoad, NumberOfUsers, UseBackUp, Conn4Open)
-VALUES ('', '', '', '', 'ABC123PQRBAH', '2000-01-01 00:00:00', '', '', '1', '3', '1', '0');
+    AcceptedAgreement, DBUpdated, JustDownLoad, NumberOfUsers, UseBackUp, Conn4Open, ESearchCount1, ESearchCount2,
+    ESearchCount3, ESearchCount4)
+VALUES ('', '', '', '', 'ABC123PQRBAH', '2000-01-01 00:00:00', '', '', '1', '3', '1', '0', '10', '10', '10', '10');

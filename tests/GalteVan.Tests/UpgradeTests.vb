@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 ''' <summary>The sign-in upgrades of the login, on the databases the splash made.</summary>
 Public Class UpgradeTests
     Implements IDisposable
@@ -35,20 +33,20 @@ Public Class UpgradeTests
 
         CallPrivate(login, "UpdateMainData4")
 
-        Dim conMain As New OleDbConnection(p_strConnectionString & p_strRecoveryProPath & p_strMainPassPost)
-        conMain.Open()
-        Dim cmdMain As New OleDbCommand("", conMain)
-        cmdMain.CommandText = "INSERT INTO Judgment (AccountNumber, Satisfied, AwardDate) VALUES ('A1', TRUE, '" & CStr(CDate("3/4/2025")) & "');"
-        cmdMain.ExecuteNonQuery()
-        cmdMain.CommandText = "INSERT INTO JudgmentH SELECT Judgment.* FROM Judgment WHERE AccountNumber = 'A1';"
-        cmdMain.ExecuteNonQuery()
-        Dim table As New DataTable
-        Call New OleDbDataAdapter("SELECT * FROM JudgmentH;", conMain).Fill(table)
-        conMain.Close()
+        ' The program's own statements, run through the login's own helpers on the main database.
+        RunMain(login, "WriteMain", "INSERT INTO Judgment (AccountNumber, Satisfied, AwardDate) VALUES ('A1', TRUE, '" & CStr(CDate("3/4/2025")) & "');")
+        RunMain(login, "WriteMain", "INSERT INTO JudgmentH SELECT Judgment.* FROM Judgment WHERE AccountNumber = 'A1';")
+        Dim table As DataTable = RunMain(login, "ReadMain4", "SELECT * FROM JudgmentH;")
 
         Assert.Equal("True", table.Rows(0).Item("Satisfied").ToString)
         Assert.Equal(CDate("3/4/2025"), CDate(table.Rows(0).Item("AwardDate")))
     End Sub
+
+    Private Function RunMain(login As frmRPLogin, strHelper As String, strSQL As String) As DataTable
+        GetType(frmRPLogin).GetField("m_strSQL", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(login, strSQL)
+        CallPrivate(login, strHelper)
+        Return GetType(frmRPLogin).GetField("m_recSelectMain4", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(login)
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
