@@ -11,6 +11,13 @@ Public Class StartTests
     <Fact>
     Public Sub SplashHandsOverToTheLoginAndTheDatabasesExist()
         TestData.Fresh()
+        Using con As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & DataFile("DraraFenT1.mdb"))
+            con.Open()
+            Using cmd = con.CreateCommand()
+                cmd.CommandText = "INSERT INTO Judgment (AccountNumber, DebtPool) VALUES ('A1', '1')"
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
         Dim splash = RunSplash()
         CallPrivate(splash, "Timer_Tick", Nothing, EventArgs.Empty)
 
@@ -18,8 +25,8 @@ Public Class StartTests
         Assert.Contains(Application.OpenForms.Cast(Of Form)(), Function(f) TypeOf f Is frmRPLogin AndAlso f.Visible)
         Assert.True(File.Exists(DataFile("DraraFenData.mdb")))
         Assert.True(File.Exists(DataFile("DraraFenBK.mdb")))
-        ' The splash's upgrade ran to its every-start DebtPool clean-up, and the markers it checks are there.
-        Assert.Equal(1, Query("DraraFenData.mdb", "SELECT AutoNumber FROM DBChanges").Columns.Count)
+        ' The splash's upgrade of the main database (copied from its template) ran to its every-start clean-up.
+        Assert.Equal("Main", Query("DraraFenData.mdb", "SELECT DebtPool FROM Judgment WHERE AccountNumber = 'A1'").Rows(0)(0))
         ' Path lacked the screen columns: the splash added them.
         Dim columns = Query("Path.mdb", "PRAGMA table_info(Path)").Rows.Cast(Of DataRow)().Select(Function(r) r("name").ToString).ToList
         Assert.Contains("WhatHeight", columns)
