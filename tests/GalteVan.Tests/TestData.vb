@@ -13,7 +13,7 @@ Module TestData
         Dim strFolder As String = Path.Combine(Path.GetTempPath(), "galtevan-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(strFolder, "c:\drarafen\application\application files"))
         Environment.CurrentDirectory = strFolder
-        For Each pair In {"Path:Path", "Users:Users", "Main:DraraFenT1", "Main:DraraFenT2", "History:DraraFenH",
+        For Each pair In {"Path:Path", "Users:Users", "Main:DraraFenT1", "Main:DraraFenT2", "Main:DraraFenH",
                           "W:W", "M:M", "Contact1:Contact1", "Contact2:Contact2"}
             Dim parts = pair.Split(":"c)
             Using con As New SqliteConnection("Data Source=" & DataFile(parts(1) & ".mdb"))
