@@ -2597,8 +2597,9 @@ CREATE TABLE DefinedFieldsH (
 -- Single-row settings tables: the code UPDATEs them and reads Rows(0) but never INSERTs
 -- (DefinedLabels gets this row from the splash when it creates the table).
 -- CompanyInfo.DefaultHeader/DefaultPool are the values the upgrade itself sets;
--- JCJudgmentFee/JCCollectionFee are read with CShort and must hold a number.
-INSERT INTO PreferencesOther (JCCollectionFee, JCJudgmentFee) VALUES ('0', '0');
+-- JCJudgmentFee/JCCollectionFee (read with CShort) and VerifyDays/ExpiringSOL/ExpiringAgreement
+-- (read into Long members, frmRPCollection.vb:94-98) must hold a number.
+INSERT INTO PreferencesOther (ExpiringAgreement, ExpiringSOL, JCCollectionFee, JCJudgmentFee, VerifyDays) VALUES ('0', '0', '0', '0', '0');
 INSERT INTO PreferencesCollections DEFAULT VALUES;
 INSERT INTO PreferencesJudgments DEFAULT VALUES;
 INSERT INTO PreferencesSearches DEFAULT VALUES;
