@@ -1,6 +1,7 @@
 -- Schema of the main database template (DraraFenT1.mdb, and DraraFenT2.mdb for the backup copy).
 -- ./start loads it with `sqlite3 DraraFenT1.mdb < Main.sql`; the splash copies the templates to
--- DraraFenData.mdb / DraraFenBK.mdb on a first start. Types follow wt/DB-CONVENTIONS.md.
+-- DraraFenData.mdb / DraraFenBK.mdb on a first start. Text columns carry COLLATE NOCASE, Yes/No
+-- columns are YesNo NOT NULL DEFAULT 0, AutoNumber keys INTEGER PRIMARY KEY AUTOINCREMENT.
 --
 -- Every table is shipped in its FINAL state: the columns the start-up and sign-in upgrade routines
 -- add are present, and the columns they drop are absent. DBChanges holds AutoNumber and every
