@@ -91,15 +91,15 @@ Module RecoveryModule
     Public p_strOnlineName3 As String
     Public p_strOnlineName4 As String
     Public p_strOnlinePath4 As String
-    Public p_strOnlinePath7 As String
-    Public p_strOnlinePath7A As String
+    Public p_strOnlinePath7 As String = p_strConnectionString & "C:\DraraFen\Contact1.mdb" & p_strMainPassPost
+    Public p_strOnlinePath7A As String = p_strConnectionString & "C:\DraraFen\Contact2.mdb" & p_strMainPassPost
     Public p_strOnlinePathDB1 As String
     Public p_strOnlinePathDB2 As String
     Public p_strOnlinePathDB3 As String
     Public p_strOnlinePathDB4 As String
     Public p_strOnlinePathDB5 As String
-    Public p_strOnlinePathM As String
-    Public p_strOnlinePathW As String
+    Public p_strOnlinePathM As String = p_strConnectionString & "C:\DraraFen\M.mdb" & p_strMainPassPost
+    Public p_strOnlinePathW As String = p_strConnectionString & "C:\DraraFen\W.mdb" & p_strMainPassPost
     Public p_strOnlinePathZ As String
     Public p_strPassword(6) As String
     Public p_strPasswordTemp As String

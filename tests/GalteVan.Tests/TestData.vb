@@ -54,4 +54,39 @@ Module TestData
         End Try
     End Function
 
+    ''' <summary>
+    ''' Answers the message boxes the program shows while it is alive: each box's text goes into Messages and the
+    ''' next of the given buttons ("OK", "Yes", "No", ...) is clicked, the last one again once they run out.
+    ''' Under Mono a message box is a MessageBox+MessageBoxForm in Application.OpenForms, its text in msgbox_text.
+    ''' </summary>
+    Public Class MessageAnswers
+        Implements IDisposable
+        Public ReadOnly Messages As New List(Of String)
+        Private ReadOnly m_Buttons As New Queue(Of String)
+        Private m_strLast As String = "OK"
+        Private WithEvents m_Timer As New Timer With {.Interval = 50}
+
+        Public Sub New(ParamArray strButtons() As String)
+            For Each strButton In strButtons
+                m_Buttons.Enqueue(strButton)
+            Next
+            m_Timer.Start()
+        End Sub
+
+        Private Sub m_Timer_Tick(sender As Object, e As EventArgs) Handles m_Timer.Tick
+            For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
+                Messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
+                If m_Buttons.Count > 0 Then m_strLast = m_Buttons.Dequeue()
+                Dim button = box.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = m_strLast)
+                If button Is Nothing Then button = box.Controls.OfType(Of Button)().First()
+                button.PerformClick()
+            Next
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            m_Timer.Stop()
+            m_Timer.Dispose()
+        End Sub
+    End Class
+
 End Module
