@@ -192,7 +192,7 @@ Partial Public Class frmRPLicense
 
     End Sub
 
-    Private Sub cmdShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShow.Click
 
         ' The button text always names what the next click will do.
         If Panel1.Visible = True Then
