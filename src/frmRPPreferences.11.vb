@@ -311,16 +311,16 @@ Partial Public Class frmRPPreferences
                 End If
                 strNewTemp2 = Trim(m_recSelect1.Rows(lngTemp).Item("AccountType").ToString)
 
-                strTemp = Left(strTemp1, Len(strTemp1) - 5)
+                strTemp = Microsoft.VisualBasic.Left(strTemp1, Len(strTemp1) - 5)
                 shoTemp2 = InStr(strTemp, "/")
-                strNewTemp3 = "0" & Left(strTemp, shoTemp2 - 1)
-                strNewTemp3 = Right(strNewTemp3, 2)
-                strNewTemp4 = "0" & Right(strTemp, Len(strTemp) - shoTemp2)
-                strNewTemp4 = Right(strNewTemp4, 2)
+                strNewTemp3 = "0" & Microsoft.VisualBasic.Left(strTemp, shoTemp2 - 1)
+                strNewTemp3 = Microsoft.VisualBasic.Right(strNewTemp3, 2)
+                strNewTemp4 = "0" & Microsoft.VisualBasic.Right(strTemp, Len(strTemp) - shoTemp2)
+                strNewTemp4 = Microsoft.VisualBasic.Right(strNewTemp4, 2)
                 ' Puts a YYYYMMDD key in front of the fields so that text order equals date order.
                 ' The date text must be month/day/four-digit year. For "3/7/YYYY", "/YYYY" is
                 ' dropped, the month pads to "03" and the day to "07", giving "YYYY0307".
-                strData = Right(strTemp1, 4) & strNewTemp3 & strNewTemp4
+                strData = Microsoft.VisualBasic.Right(strTemp1, 4) & strNewTemp3 & strNewTemp4
                 ' Fields are joined with "#", so no field may contain "#". The exception is the
                 ' last field, account type, because the parse gives it whatever remains.
                 strData = strData & "#" & strTemp1
@@ -407,13 +407,13 @@ Partial Public Class frmRPPreferences
 
         ' A slot is read when it has a date or is marked as a rate change.
         If strTemp1 > "" Or blnRate = True Then
-            strTemp = Left(strTemp1, Len(strTemp1) - 5)
+            strTemp = Microsoft.VisualBasic.Left(strTemp1, Len(strTemp1) - 5)
             shoTemp2 = InStr(strTemp, "/")
-            strNewTemp3 = "0" & Left(strTemp, shoTemp2 - 1)
-            strNewTemp3 = Right(strNewTemp3, 2)
-            strNewTemp4 = "0" & Right(strTemp, Len(strTemp) - shoTemp2)
-            strNewTemp4 = Right(strNewTemp4, 2)
-            strData = Right(strTemp1, 4) & strNewTemp3 & strNewTemp4
+            strNewTemp3 = "0" & Microsoft.VisualBasic.Left(strTemp, shoTemp2 - 1)
+            strNewTemp3 = Microsoft.VisualBasic.Right(strNewTemp3, 2)
+            strNewTemp4 = "0" & Microsoft.VisualBasic.Right(strTemp, Len(strTemp) - shoTemp2)
+            strNewTemp4 = Microsoft.VisualBasic.Right(strNewTemp4, 2)
+            strData = Microsoft.VisualBasic.Right(strTemp1, 4) & strNewTemp3 & strNewTemp4
             strData = strData & "#" & strTemp1
             strData = strData & "#" & strTemp2
             strData = strData & "#" & strTemp3
@@ -450,13 +450,13 @@ Partial Public Class frmRPPreferences
         strNewTemp2 = Trim(m_recSelect1.Rows(0).Item("LastAccountType2").ToString)
 
         If strTemp1 > "" Or blnRate = True Then
-            strTemp = Left(strTemp1, Len(strTemp1) - 5)
+            strTemp = Microsoft.VisualBasic.Left(strTemp1, Len(strTemp1) - 5)
             shoTemp2 = InStr(strTemp, "/")
-            strNewTemp3 = "0" & Left(strTemp, shoTemp2 - 1)
-            strNewTemp3 = Right(strNewTemp3, 2)
-            strNewTemp4 = "0" & Right(strTemp, Len(strTemp) - shoTemp2)
-            strNewTemp4 = Right(strNewTemp4, 2)
-            strData = Right(strTemp1, 4) & strNewTemp3 & strNewTemp4
+            strNewTemp3 = "0" & Microsoft.VisualBasic.Left(strTemp, shoTemp2 - 1)
+            strNewTemp3 = Microsoft.VisualBasic.Right(strNewTemp3, 2)
+            strNewTemp4 = "0" & Microsoft.VisualBasic.Right(strTemp, Len(strTemp) - shoTemp2)
+            strNewTemp4 = Microsoft.VisualBasic.Right(strNewTemp4, 2)
+            strData = Microsoft.VisualBasic.Right(strTemp1, 4) & strNewTemp3 & strNewTemp4
             strData = strData & "#" & strTemp1
             strData = strData & "#" & strTemp2
             strData = strData & "#" & strTemp3
@@ -489,13 +489,13 @@ Partial Public Class frmRPPreferences
         strNewTemp2 = Trim(m_recSelect1.Rows(0).Item("LastAccountType3").ToString)
 
         If strTemp1 > "" Or blnRate = True Then
-            strTemp = Left(strTemp1, Len(strTemp1) - 5)
+            strTemp = Microsoft.VisualBasic.Left(strTemp1, Len(strTemp1) - 5)
             shoTemp2 = InStr(strTemp, "/")
-            strNewTemp3 = "0" & Left(strTemp, shoTemp2 - 1)
-            strNewTemp3 = Right(strNewTemp3, 2)
-            strNewTemp4 = "0" & Right(strTemp, Len(strTemp) - shoTemp2)
-            strNewTemp4 = Right(strNewTemp4, 2)
-            strData = Right(strTemp1, 4) & strNewTemp3 & strNewTemp4
+            strNewTemp3 = "0" & Microsoft.VisualBasic.Left(strTemp, shoTemp2 - 1)
+            strNewTemp3 = Microsoft.VisualBasic.Right(strNewTemp3, 2)
+            strNewTemp4 = "0" & Microsoft.VisualBasic.Right(strTemp, Len(strTemp) - shoTemp2)
+            strNewTemp4 = Microsoft.VisualBasic.Right(strNewTemp4, 2)
+            strData = Microsoft.VisualBasic.Right(strTemp1, 4) & strNewTemp3 & strNewTemp4
             strData = strData & "#" & strTemp1
             strData = strData & "#" & strTemp2
             strData = strData & "#" & strTemp3
@@ -528,13 +528,13 @@ Partial Public Class frmRPPreferences
         strNewTemp2 = Trim(m_recSelect1.Rows(0).Item("LastAccountType4").ToString)
 
         If strTemp1 > "" Or blnRate = True Then
-            strTemp = Left(strTemp1, Len(strTemp1) - 5)
+            strTemp = Microsoft.VisualBasic.Left(strTemp1, Len(strTemp1) - 5)
             shoTemp2 = InStr(strTemp, "/")
-            strNewTemp3 = "0" & Left(strTemp, shoTemp2 - 1)
-            strNewTemp3 = Right(strNewTemp3, 2)
-            strNewTemp4 = "0" & Right(strTemp, Len(strTemp) - shoTemp2)
-            strNewTemp4 = Right(strNewTemp4, 2)
-            strData = Right(strTemp1, 4) & strNewTemp3 & strNewTemp4
+            strNewTemp3 = "0" & Microsoft.VisualBasic.Left(strTemp, shoTemp2 - 1)
+            strNewTemp3 = Microsoft.VisualBasic.Right(strNewTemp3, 2)
+            strNewTemp4 = "0" & Microsoft.VisualBasic.Right(strTemp, Len(strTemp) - shoTemp2)
+            strNewTemp4 = Microsoft.VisualBasic.Right(strNewTemp4, 2)
+            strData = Microsoft.VisualBasic.Right(strTemp1, 4) & strNewTemp3 & strNewTemp4
             strData = strData & "#" & strTemp1
             strData = strData & "#" & strTemp2
             strData = strData & "#" & strTemp3
@@ -567,13 +567,13 @@ Partial Public Class frmRPPreferences
         strNewTemp2 = Trim(m_recSelect1.Rows(0).Item("LastAccountType5").ToString)
 
         If strTemp1 > "" Or blnRate = True Then
-            strTemp = Left(strTemp1, Len(strTemp1) - 5)
+            strTemp = Microsoft.VisualBasic.Left(strTemp1, Len(strTemp1) - 5)
             shoTemp2 = InStr(strTemp, "/")
-            strNewTemp3 = "0" & Left(strTemp, shoTemp2 - 1)
-            strNewTemp3 = Right(strNewTemp3, 2)
-            strNewTemp4 = "0" & Right(strTemp, Len(strTemp) - shoTemp2)
-            strNewTemp4 = Right(strNewTemp4, 2)
-            strData = Right(strTemp1, 4) & strNewTemp3 & strNewTemp4
+            strNewTemp3 = "0" & Microsoft.VisualBasic.Left(strTemp, shoTemp2 - 1)
+            strNewTemp3 = Microsoft.VisualBasic.Right(strNewTemp3, 2)
+            strNewTemp4 = "0" & Microsoft.VisualBasic.Right(strTemp, Len(strTemp) - shoTemp2)
+            strNewTemp4 = Microsoft.VisualBasic.Right(strNewTemp4, 2)
+            strData = Microsoft.VisualBasic.Right(strTemp1, 4) & strNewTemp3 & strNewTemp4
             strData = strData & "#" & strTemp1
             strData = strData & "#" & strTemp2
             strData = strData & "#" & strTemp3
@@ -635,52 +635,52 @@ Partial Public Class frmRPPreferences
             strData = lstPayments.Items(shoTemp4 - 1).ToString
             ' The first field is the sort key and is thrown away; the second field is the date.
             lngTemp = InStr(strData, "#")
-            strTemp = Left(strData, lngTemp)
-            strData = Right(strData, Len(strData) - lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strData, lngTemp)
+            strData = Microsoft.VisualBasic.Right(strData, Len(strData) - lngTemp)
             lngTemp = InStr(strData, "#")
-            strTemp = Left(strData, lngTemp)
-            strTemp = Left(strTemp, Len(strTemp) - 1)
-            strData = Right(strData, Len(strData) - lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strData, lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strTemp, Len(strTemp) - 1)
+            strData = Microsoft.VisualBasic.Right(strData, Len(strData) - lngTemp)
             datPaymentDate(shoTemp1) = CDate(strTemp)
             lngTemp = InStr(strData, "#")
-            strTemp = Left(strData, lngTemp)
-            strTemp = Left(strTemp, Len(strTemp) - 1)
-            strData = Right(strData, Len(strData) - lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strData, lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strTemp, Len(strTemp) - 1)
+            strData = Microsoft.VisualBasic.Right(strData, Len(strData) - lngTemp)
             curPayment(shoTemp1) = CDec(strTemp)
             lngTemp = InStr(strData, "#")
-            strTemp = Left(strData, lngTemp)
-            strTemp = Left(strTemp, Len(strTemp) - 1)
-            strData = Right(strData, Len(strData) - lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strData, lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strTemp, Len(strTemp) - 1)
+            strData = Microsoft.VisualBasic.Right(strData, Len(strData) - lngTemp)
             curRebate(shoTemp1) = CDec(strTemp)
             lngTemp = InStr(strData, "#")
-            strTemp = Left(strData, lngTemp)
-            strTemp = Left(strTemp, Len(strTemp) - 1)
-            strData = Right(strData, Len(strData) - lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strData, lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strTemp, Len(strTemp) - 1)
+            strData = Microsoft.VisualBasic.Right(strData, Len(strData) - lngTemp)
             curRecoveryFees(shoTemp1) = CDec(strTemp)
             lngTemp = InStr(strData, "#")
-            strTemp = Left(strData, lngTemp)
-            strTemp = Left(strTemp, Len(strTemp) - 1)
-            strData = Right(strData, Len(strData) - lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strData, lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strTemp, Len(strTemp) - 1)
+            strData = Microsoft.VisualBasic.Right(strData, Len(strData) - lngTemp)
             curOJCFees(shoTemp1) = CDec(strTemp)
             lngTemp = InStr(strData, "#")
-            strTemp = Left(strData, lngTemp)
-            strTemp = Left(strTemp, Len(strTemp) - 1)
-            strData = Right(strData, Len(strData) - lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strData, lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strTemp, Len(strTemp) - 1)
+            strData = Microsoft.VisualBasic.Right(strData, Len(strData) - lngTemp)
             curCourtCost(shoTemp1) = CDec(strTemp)
             lngTemp = InStr(strData, "#")
-            strTemp = Left(strData, lngTemp)
-            strTemp = Left(strTemp, Len(strTemp) - 1)
-            strData = Right(strData, Len(strData) - lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strData, lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strTemp, Len(strTemp) - 1)
+            strData = Microsoft.VisualBasic.Right(strData, Len(strData) - lngTemp)
             strAPR(shoTemp1) = strTemp
             lngTemp = InStr(strData, "#")
-            strTemp = Left(strData, lngTemp)
-            strTemp = Left(strTemp, Len(strTemp) - 1)
-            strData = Right(strData, Len(strData) - lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strData, lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strTemp, Len(strTemp) - 1)
+            strData = Microsoft.VisualBasic.Right(strData, Len(strData) - lngTemp)
             blnChangeRate(shoTemp1) = CBool(strTemp)
             lngTemp = InStr(strData, "#")
-            strTemp = Left(strData, lngTemp)
-            strTemp = Left(strTemp, Len(strTemp) - 1)
-            strData = Right(strData, Len(strData) - lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strData, lngTemp)
+            strTemp = Microsoft.VisualBasic.Left(strTemp, Len(strTemp) - 1)
+            strData = Microsoft.VisualBasic.Right(strData, Len(strData) - lngTemp)
             strDebtor(shoTemp1) = strTemp
             strAccountType(shoTemp1) = strData
         Next shoTemp4
@@ -1206,7 +1206,7 @@ Partial Public Class frmRPPreferences
                     strData = strData & " '" & Replace(strDebtor(lngTemp), "'", "''") & "',"
                     strData = strData & " '" & Replace(m_strStateName, "'", "''") & "',"
                     strData = strData & " '" & Replace(strAccountType(lngTemp), "'", "''") & "',"
-                    strData = strData & " '" & Replace(m_strOnlineID, "'", "''") & "'"
+                    strData = strData & " '" & strOnlineID & "'"
                     strData = strData & ");"
                     m_strWrite = strData
                     DatabaseWrite()

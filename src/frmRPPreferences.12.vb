@@ -34,11 +34,11 @@ Partial Public Class frmRPPreferences
         Dim strSQL As String = "SELECT C_CreditorsIDName, IDNUMBER FROM Creditors"
         strSQL = strSQL & " WHERE OnlineID = '" & p_strOnlineID(p_shoDataBase) & "'"
         If m_shoCreditorsClick = 1 Then 'only show those who have a username AND password
-            strSQL = strSQL & " AND UserName > '' AND CPassword > '';"
+            strSQL = strSQL & " AND UserName > '' AND CPassword > ''"
         End If
         If m_shoCreditorsClick = 0 Then
             strSQL = strSQL & " AND ((UserName = '' AND CPassword = '')"
-            strSQL = strSQL & " OR (UserName IS NULL AND CPassword IS NULL));"
+            strSQL = strSQL & " OR (UserName IS NULL AND CPassword IS NULL))"
         End If
         If p_shoDataBase > 1 Then
             strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "'"

@@ -104,7 +104,7 @@ Partial Class frmRPPreferences
         '
         Me.pnlOnlineDB.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.pnlOnlineDB.Controls.Add(Me.Label370)
-        Me.pnlOnlineDB.Controls.Add(Me.chkVALMEMEXData)
+        Me.pnlOnlineDB.Controls.Add(Me.chkRPSData)
         Me.pnlOnlineDB.Controls.Add(Me.chkHostMibelio)
         Me.pnlOnlineDB.Controls.Add(Me.Label369)
         Me.pnlOnlineDB.Controls.Add(Me.Label368)
@@ -156,18 +156,18 @@ Partial Class frmRPPreferences
         Me.Label370.Text = "Step #4"
         Me.Label370.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'chkVALMEMEXData
+        'chkRPSData
         '
-        Me.chkVALMEMEXData.AutoSize = True
-        Me.chkVALMEMEXData.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkVALMEMEXData.Location = New System.Drawing.Point(635, 588)
-        Me.chkVALMEMEXData.Margin = New System.Windows.Forms.Padding(4)
-        Me.chkVALMEMEXData.Name = "chkVALMEMEXData"
-        Me.chkVALMEMEXData.Size = New System.Drawing.Size(67, 21)
-        Me.chkVALMEMEXData.TabIndex = 3080
-        Me.chkVALMEMEXData.Text = "2 (R)"
-        Me.chkVALMEMEXData.UseVisualStyleBackColor = True
-        Me.chkVALMEMEXData.Visible = False
+        Me.chkRPSData.AutoSize = True
+        Me.chkRPSData.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkRPSData.Location = New System.Drawing.Point(635, 588)
+        Me.chkRPSData.Margin = New System.Windows.Forms.Padding(4)
+        Me.chkRPSData.Name = "chkRPSData"
+        Me.chkRPSData.Size = New System.Drawing.Size(67, 21)
+        Me.chkRPSData.TabIndex = 3080
+        Me.chkRPSData.Text = "2 (R)"
+        Me.chkRPSData.UseVisualStyleBackColor = True
+        Me.chkRPSData.Visible = False
         '
         'chkHostMibelio
         '

@@ -22,7 +22,7 @@ Partial Class frmRPPreferences
         Me.chkHasOnline = New System.Windows.Forms.CheckBox
         Me.Label359 = New System.Windows.Forms.Label
         Me.Panel41 = New System.Windows.Forms.Panel
-        Me.rdoRPS = New System.Windows.Forms.RadioButton
+        Me.rdoVALMEMEX = New System.Windows.Forms.RadioButton
         Me.rdoToggle = New System.Windows.Forms.RadioButton
         Me.Label358 = New System.Windows.Forms.Label
         Me.Label357 = New System.Windows.Forms.Label

@@ -14,7 +14,7 @@ Partial Public Class frmRPPreferences
             Application.DoEvents()
 
             Password()
-            DoOnShow()
+            If Not Me.IsDisposed Then DoOnShow()
         End If
     End Sub
 

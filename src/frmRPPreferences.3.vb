@@ -126,7 +126,7 @@ Partial Public Class frmRPPreferences
 			' item ending in "3" gives 3, and a non-digit gives 0.
 			p_shoDataBase = Val(VB.Right(CStr(lstDB.Items.Item(0)), 1))
 			Password()
-			Call DoOnShow()
+			If Not Me.IsDisposed Then DoOnShow()
 		End If
 		
 	End Sub

@@ -68,7 +68,6 @@ Partial Class frmRPPreferences
     Public WithEvents Label357 As System.Windows.Forms.Label
     Public WithEvents Label356 As System.Windows.Forms.Label
     Friend WithEvents Panel41 As System.Windows.Forms.Panel
-    Friend WithEvents rdoRPS As System.Windows.Forms.RadioButton
     Friend WithEvents rdoToggle As System.Windows.Forms.RadioButton
     Public WithEvents Label359 As System.Windows.Forms.Label
     Public WithEvents Label361 As System.Windows.Forms.Label

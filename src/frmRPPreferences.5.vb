@@ -379,7 +379,7 @@ Partial Public Class frmRPPreferences
             ' once per matching row.
             If p_shoHasOnline = 1 Or p_shoDataBase > 1 Then
                 strWrite = "SELECT AccountNumber FROM Judgment"
-                strWrite = strWrite & " WHERE WhoAssigned = '" & strUserName & "'"
+                strWrite = strWrite & " WHERE (WhoAssigned = '" & strUserName & "'"
                 strWrite = strWrite & " OR WhoMarked = '" & strUserName & "'"
                 strWrite = strWrite & " OR WhoOpened = '" & strUserName & "'"
                 strWrite = strWrite & " OR ReviewAssigned1 = '" & strUserName & "'"
@@ -391,7 +391,7 @@ Partial Public Class frmRPPreferences
                 strWrite = strWrite & " OR ReviewAssigned7 = '" & strUserName & "'"
                 strWrite = strWrite & " OR ReviewAssigned8 = '" & strUserName & "'"
                 strWrite = strWrite & " OR ReviewAssigned9 = '" & strUserName & "'"
-                strWrite = strWrite & " OR ReviewAssigned10 = '" & strUserName & "'"
+                strWrite = strWrite & " OR ReviewAssigned10 = '" & strUserName & "')"
                 If p_shoDataBase > 1 Then
                     strWrite = strWrite & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "'"
                 End If

@@ -463,7 +463,6 @@ Partial Public Class frmRPPreferences
         '
         ' SEARCHES (and Com Bureau)
         '
-        CheckSearches()
 
         '******************************
         '
