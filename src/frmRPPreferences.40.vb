@@ -7,6 +7,18 @@ Imports System.Data.OleDb
 Partial Public Class frmRPPreferences
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' A form closed in its own Load (no administrative privileges) returns from Show under .NET; Mono
+    ''' disposes it there and then fails to make the disposed form visible. That failure is the refusal, not
+    ''' an error (as frmRPAdmin).
+    ''' </summary>
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+        Try
+            MyBase.SetVisibleCore(value)
+        Catch ex As ObjectDisposedException When Me.IsDisposed
+        End Try
+    End Sub
+
     Private m_daDataAdapter_Company As OleDbDataAdapter
     Private m_daDataAdapter_Other As OleDbDataAdapter
     Private m_daDataAdapterP1 As OleDbDataAdapter

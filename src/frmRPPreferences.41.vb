@@ -772,8 +772,8 @@ Partial Public Class frmRPPreferences
         Dim lblReport As Label = CType(Me.Controls.Find("lbl" & Mid(sender.Name, 4), True)(0), Label)
         Dim strReport As String = Mid(sender.Name, 4)
         Select Case sender.SelectedIndex
-            Case 0 : lblReport.Text = "C:\RecoveryPro\Letters\Statements\Srpt" & strReport & "1.rpt"
-            Case 1 : lblReport.Text = "C:\RecoveryPro\Letters\Statements\Srpt" & strReport & "H1.rpt"
+            Case 0 : lblReport.Text = "C:\RecoveryPro\Letters\Scheduled Letters\Srpt" & strReport & "1.rpt"
+            Case 1 : lblReport.Text = "C:\RecoveryPro\Letters\Scheduled Letters\Srpt" & strReport & "H1.rpt"
         End Select
     End Sub
 

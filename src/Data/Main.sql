@@ -549,6 +549,7 @@ CREATE TABLE Debtors (
 CREATE TABLE DebtPools (
     DebtPool Char(30) COLLATE NOCASE,
     HeaderName Char(30) COLLATE NOCASE,
+    OnlineID Char(34) COLLATE NOCASE,
     WipeRow YesNo NOT NULL DEFAULT 0
 );
 CREATE TABLE DefinedFields (
