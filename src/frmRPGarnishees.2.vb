@@ -6,13 +6,22 @@ Imports System.Data.OleDb
 Partial Public Class frmRPGarnishees
 	Inherits System.Windows.Forms.Form
 	
-	Private m_Connection As OleDbConnection
-	Private m_ConnectionDB2 As OleDbConnection
-	Private m_ConnectionDB3 As OleDbConnection
-	Private m_ConnectionDB4 As OleDbConnection
-	Private m_ConnectionDB5 As OleDbConnection
+	Private m_Connection As OleDbConnection = New OleDbConnection(p_strConnectionString & p_strRecoveryProPath & p_strMainPassPost)
+	Private m_Connection1 As OleDbConnection = New OleDbConnection(p_strConnectionString & p_strRecoveryProPathBK & p_strMainPassPost)
+	Private m_ConnectionDB2 As OleDbConnection = New OleDbConnection(p_strOnlinePathDB2)
+	Private m_ConnectionDB3 As OleDbConnection = New OleDbConnection(p_strOnlinePathDB3)
+	Private m_ConnectionDB4 As OleDbConnection = New OleDbConnection(p_strOnlinePathDB4)
+	Private m_ConnectionDB5 As OleDbConnection = New OleDbConnection(p_strOnlinePathDB5)
+	Private m_ConnectionW As OleDbConnection = New OleDbConnection(p_strOnlinePathW)
+	Private m_command As OleDbCommand = New OleDbCommand("", m_Connection)
+	Private m_command1 As OleDbCommand = New OleDbCommand("", m_Connection1)
+	Private m_commandDB2 As OleDbCommand = New OleDbCommand("", m_ConnectionDB2)
+	Private m_commandDB3 As OleDbCommand = New OleDbCommand("", m_ConnectionDB3)
+	Private m_commandDB4 As OleDbCommand = New OleDbCommand("", m_ConnectionDB4)
+	Private m_commandDB5 As OleDbCommand = New OleDbCommand("", m_ConnectionDB5)
+	Private m_commandW As OleDbCommand = New OleDbCommand("", m_ConnectionW)
 	Private m_daDataAdapter As OleDbDataAdapter
-	Private m_recSelect As DataTable
+	Private m_recSelect As DataTable = New DataTable()
 	
 	
 	Private Sub PopulateNameList()

@@ -759,7 +759,14 @@ CREATE TABLE Garnishees (
     IdNumber Char(25) COLLATE NOCASE,
     TempID Char(3) COLLATE NOCASE,
     Notes Text COLLATE NOCASE,
-    OnlineID Text COLLATE NOCASE
+    OnlineID Text COLLATE NOCASE,
+    Group1 YesNo NOT NULL DEFAULT 0,
+    Group2 YesNo NOT NULL DEFAULT 0,
+    Group3 YesNo NOT NULL DEFAULT 0,
+    Group4 YesNo NOT NULL DEFAULT 0,
+    Group5 YesNo NOT NULL DEFAULT 0,
+    Group6 YesNo NOT NULL DEFAULT 0,
+    UpLow YesNo NOT NULL DEFAULT 0
 );
 CREATE TABLE Garnishments (
     AccountNumber Text COLLATE NOCASE,
