@@ -88,14 +88,13 @@ Partial Public Class frmRPCollection
         m_recSelect.Clear()
         m_daDataAdapter.Fill(m_recSelect)
         If m_recSelect.Rows.Count > 0 Then
-            ' These values are read as text and converted to the numeric members, so the
-            ' preference columns must hold numbers. If PreferencesOther has no row, the members
-            ' keep whatever values they had before.
-            m_lngVerifyDays = Trim(m_recSelect.Rows(0)("VerifyDays").ToString)
+            ' These values are read as text and converted with Val, so a blank preference gives
+            ' 0. If PreferencesOther has no row, the members keep whatever values they had before.
+            m_lngVerifyDays = Val(Trim(m_recSelect.Rows(0)("VerifyDays").ToString))
 
-            m_lngExpiringSOL = Trim(m_recSelect.Rows(0)("ExpiringSOL").ToString)
+            m_lngExpiringSOL = Val(Trim(m_recSelect.Rows(0)("ExpiringSOL").ToString))
 
-            m_lngExpiringAgreement = Trim(m_recSelect.Rows(0)("ExpiringAgreement").ToString)
+            m_lngExpiringAgreement = Val(Trim(m_recSelect.Rows(0)("ExpiringAgreement").ToString))
 
         End If
 
@@ -1199,6 +1198,11 @@ Partial Public Class frmRPCollection
                     If strState1 = "" Then shoAddressError = 1
                     If strZip = "" Then shoAddressError = 1
                     If shoAddressError = 0 And shoVerified = 1 Then
+                        ' A blank address or verified date counts as 1/1/2000, so it is always old.
+                        If strAddressDate = "" Then strAddressDate = "1/1/2000"
+                        If strVerifyDate = "" Then strVerifyDate = "1/1/2000"
+                        datPromiseDate = CDate(strAddressDate)
+                        datLastDate = CDate(strVerifyDate)
                         ' Day counts are whole days between each date and today.
                         intDaysVerify = DateDiff(DateInterval.Day, datPromiseDate, Today)
                         intDaysLast = DateDiff(DateInterval.Day, datLastDate, Today)
