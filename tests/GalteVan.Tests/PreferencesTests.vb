@@ -22,7 +22,8 @@ Public Class PreferencesTests
         TestData.Fresh()
         File.Copy(DataFile("DraraFenT1.mdb"), DataFile("DraraFenData.mdb"))
         File.Copy(DataFile("DraraFenT2.mdb"), DataFile("DraraFenBK.mdb"))
-        Execute("Users.mdb", "INSERT INTO Users (UserName, UserPassword, LoggedIn, Admin, OnlineID) VALUES ('admin', 'a', 'Yes', 1, 'local')")
+        ' The splash stamps the company ID on every user.
+        Execute("Users.mdb", "UPDATE Users SET LoggedIn = 'Yes', OnlineID = 'local' WHERE UserName = 'admin'")
         p_strOnlineID(1) = "local"
         p_strCompanyID = "local"
         p_shoIsAdmin(1) = 1
