@@ -325,7 +325,7 @@ Partial Public Class frmRPPreferences
         If chkRPSData.Checked = True Then strHost = "RPS"
 
         If strHost = "Own" Then
-            Dim strSchema As String = System.IO.Path.Combine(System.IO.Path.Combine(Application.StartupPath, "Data"), "Main.sql")
+            Dim strSchema As String = System.IO.Path.Combine(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data"), "Main.sql")
             Dim conOnline As New OleDbConnection(strConnect)
             Dim cmdOnline As New OleDbCommand("", conOnline)
             Dim shoTables As Short = 0
