@@ -268,6 +268,27 @@ Public Class PreferencesTests
         Assert.NotEqual("Branch court", Query("DraraFenData.mdb", "SELECT Court FROM PreferencesOther").Rows(0)(0).ToString())
     End Sub
 
+    <Fact>
+    Public Sub AddOnsAndPaidSearchesAreKeptInTheProgramSettingsAsTheyAreChanged()
+        LocalAdmin()
+        Dim prefs = Open()
+        prefs.chkActivateESearch2.Checked = True
+        prefs.chkActivateLoanMod.Checked = True
+        prefs.txtESearchCount2.Text = "50"
+        CallPrivate(prefs, "txtESearchCount_Leave", prefs.txtESearchCount2, EventArgs.Empty)
+        Dim settings = Query("Users.mdb", "SELECT ActivateESearch2, LoanMod, ESearchCount2, ActivateESearch1 FROM ProgramSettings").Rows(0)
+        Assert.Equal({"True", "True", "50", "False"}, settings.ItemArray.Select(Function(o) o.ToString()))
+        Assert.Equal(1, p_shoHasLoanMod(1))
+
+        prefs.txtESearchCount2.Text = "1000"
+        Using answers As New MessageAnswers("OK")
+            CallPrivate(prefs, "txtESearchCount_Leave", prefs.txtESearchCount2, EventArgs.Empty)
+            Assert.Equal({"You need to enter a number from 1 to 999 (999 for all)."}, answers.Messages)
+        End Using
+        Assert.Equal("50", Query("Users.mdb", "SELECT ESearchCount2 FROM ProgramSettings").Rows(0)(0))
+        p_shoHasLoanMod(1) = 0
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Reset()
     End Sub
