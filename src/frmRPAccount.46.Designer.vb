@@ -3785,7 +3785,7 @@ Partial Class frmRPAccount
         Me.TabControl5.Controls.Add(Me.TabImportantInfo)
         Me.TabControl5.Location = New System.Drawing.Point(6, 456)
         Me.TabControl5.Name = "TabControl5"
-        Me.TabControl5.Size = New System.Drawing.Size(844, 494)
+        Me.TabControl5.Size = New System.Drawing.Size(844, 354)
         Me.TabControl5.TabIndex = 130
         '
         'TabImportantInfo
@@ -3867,7 +3867,7 @@ Partial Class frmRPAccount
         Me.Panel14.Controls.Add(Me.txtReviewDescription10)
         Me.Panel14.Location = New System.Drawing.Point(6, 6)
         Me.Panel14.Name = "Panel14"
-        Me.Panel14.Size = New System.Drawing.Size(812, 450)
+        Me.Panel14.Size = New System.Drawing.Size(812, 310)
         Me.Panel14.TabIndex = 0
         '
         'Label144
@@ -3882,14 +3882,14 @@ Partial Class frmRPAccount
         '
         Me.lstReview.Location = New System.Drawing.Point(58, 24)
         Me.lstReview.Name = "lstReview"
-        Me.lstReview.Size = New System.Drawing.Size(260, 160)
+        Me.lstReview.Size = New System.Drawing.Size(120, 20)
         Me.lstReview.Sorted = True
         Me.lstReview.TabIndex = 1
         Me.lstReview.Visible = False
         '
         'lblReviewHeader
         '
-        Me.lblReviewHeader.Location = New System.Drawing.Point(328, 24)
+        Me.lblReviewHeader.Location = New System.Drawing.Point(188, 24)
         Me.lblReviewHeader.Name = "lblReviewHeader"
         Me.lblReviewHeader.Size = New System.Drawing.Size(101, 20)
         Me.lblReviewHeader.TabIndex = 2
@@ -3905,7 +3905,7 @@ Partial Class frmRPAccount
         '
         'Label148
         '
-        Me.Label148.Location = New System.Drawing.Point(152, 196)
+        Me.Label148.Location = New System.Drawing.Point(152, 56)
         Me.Label148.Name = "Label148"
         Me.Label148.Size = New System.Drawing.Size(150, 18)
         Me.Label148.TabIndex = 4
@@ -3913,7 +3913,7 @@ Partial Class frmRPAccount
         '
         'Label149
         '
-        Me.Label149.Location = New System.Drawing.Point(306, 196)
+        Me.Label149.Location = New System.Drawing.Point(306, 56)
         Me.Label149.Name = "Label149"
         Me.Label149.Size = New System.Drawing.Size(95, 18)
         Me.Label149.TabIndex = 5
@@ -3921,7 +3921,7 @@ Partial Class frmRPAccount
         '
         'Label150
         '
-        Me.Label150.Location = New System.Drawing.Point(405, 196)
+        Me.Label150.Location = New System.Drawing.Point(405, 56)
         Me.Label150.Name = "Label150"
         Me.Label150.Size = New System.Drawing.Size(87, 18)
         Me.Label150.TabIndex = 6
@@ -3929,7 +3929,7 @@ Partial Class frmRPAccount
         '
         'Label151
         '
-        Me.Label151.Location = New System.Drawing.Point(496, 196)
+        Me.Label151.Location = New System.Drawing.Point(496, 56)
         Me.Label151.Name = "Label151"
         Me.Label151.Size = New System.Drawing.Size(160, 18)
         Me.Label151.TabIndex = 7
@@ -3937,7 +3937,7 @@ Partial Class frmRPAccount
         '
         'chkDeleteReview1
         '
-        Me.chkDeleteReview1.Location = New System.Drawing.Point(6, 214)
+        Me.chkDeleteReview1.Location = New System.Drawing.Point(6, 74)
         Me.chkDeleteReview1.Name = "chkDeleteReview1"
         Me.chkDeleteReview1.Size = New System.Drawing.Size(142, 20)
         Me.chkDeleteReview1.TabIndex = 8
@@ -3946,28 +3946,28 @@ Partial Class frmRPAccount
         '
         'cboReviewAssigned1
         '
-        Me.cboReviewAssigned1.Location = New System.Drawing.Point(152, 214)
+        Me.cboReviewAssigned1.Location = New System.Drawing.Point(152, 74)
         Me.cboReviewAssigned1.Name = "cboReviewAssigned1"
         Me.cboReviewAssigned1.Size = New System.Drawing.Size(150, 20)
         Me.cboReviewAssigned1.TabIndex = 9
         '
         'txtPTPAmount1
         '
-        Me.txtPTPAmount1.Location = New System.Drawing.Point(306, 214)
+        Me.txtPTPAmount1.Location = New System.Drawing.Point(306, 74)
         Me.txtPTPAmount1.Name = "txtPTPAmount1"
         Me.txtPTPAmount1.Size = New System.Drawing.Size(95, 20)
         Me.txtPTPAmount1.TabIndex = 10
         '
         'txtReviewDate1
         '
-        Me.txtReviewDate1.Location = New System.Drawing.Point(405, 214)
+        Me.txtReviewDate1.Location = New System.Drawing.Point(405, 74)
         Me.txtReviewDate1.Name = "txtReviewDate1"
         Me.txtReviewDate1.Size = New System.Drawing.Size(80, 20)
         Me.txtReviewDate1.TabIndex = 11
         '
         'txtReviewDescription1
         '
-        Me.txtReviewDescription1.Location = New System.Drawing.Point(496, 214)
+        Me.txtReviewDescription1.Location = New System.Drawing.Point(496, 74)
         Me.txtReviewDescription1.Name = "txtReviewDescription1"
         Me.txtReviewDescription1.Size = New System.Drawing.Size(160, 20)
         Me.txtReviewDescription1.TabIndex = 12
@@ -3975,14 +3975,14 @@ Partial Class frmRPAccount
         'PickerImportant1
         '
         Me.PickerImportant1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerImportant1.Location = New System.Drawing.Point(680, 214)
+        Me.PickerImportant1.Location = New System.Drawing.Point(680, 74)
         Me.PickerImportant1.Name = "PickerImportant1"
         Me.PickerImportant1.Size = New System.Drawing.Size(100, 20)
         Me.PickerImportant1.TabIndex = 13
         '
         'chkDeleteReview2
         '
-        Me.chkDeleteReview2.Location = New System.Drawing.Point(6, 236)
+        Me.chkDeleteReview2.Location = New System.Drawing.Point(6, 96)
         Me.chkDeleteReview2.Name = "chkDeleteReview2"
         Me.chkDeleteReview2.Size = New System.Drawing.Size(142, 20)
         Me.chkDeleteReview2.TabIndex = 14
@@ -3991,28 +3991,28 @@ Partial Class frmRPAccount
         '
         'cboReviewAssigned2
         '
-        Me.cboReviewAssigned2.Location = New System.Drawing.Point(152, 236)
+        Me.cboReviewAssigned2.Location = New System.Drawing.Point(152, 96)
         Me.cboReviewAssigned2.Name = "cboReviewAssigned2"
         Me.cboReviewAssigned2.Size = New System.Drawing.Size(150, 20)
         Me.cboReviewAssigned2.TabIndex = 15
         '
         'txtPTPAmount2
         '
-        Me.txtPTPAmount2.Location = New System.Drawing.Point(306, 236)
+        Me.txtPTPAmount2.Location = New System.Drawing.Point(306, 96)
         Me.txtPTPAmount2.Name = "txtPTPAmount2"
         Me.txtPTPAmount2.Size = New System.Drawing.Size(95, 20)
         Me.txtPTPAmount2.TabIndex = 16
         '
         'txtReviewDate2
         '
-        Me.txtReviewDate2.Location = New System.Drawing.Point(405, 236)
+        Me.txtReviewDate2.Location = New System.Drawing.Point(405, 96)
         Me.txtReviewDate2.Name = "txtReviewDate2"
         Me.txtReviewDate2.Size = New System.Drawing.Size(80, 20)
         Me.txtReviewDate2.TabIndex = 17
         '
         'txtReviewDescription2
         '
-        Me.txtReviewDescription2.Location = New System.Drawing.Point(496, 236)
+        Me.txtReviewDescription2.Location = New System.Drawing.Point(496, 96)
         Me.txtReviewDescription2.Name = "txtReviewDescription2"
         Me.txtReviewDescription2.Size = New System.Drawing.Size(160, 20)
         Me.txtReviewDescription2.TabIndex = 18
@@ -4020,14 +4020,14 @@ Partial Class frmRPAccount
         'PickerImportant2
         '
         Me.PickerImportant2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerImportant2.Location = New System.Drawing.Point(680, 236)
+        Me.PickerImportant2.Location = New System.Drawing.Point(680, 96)
         Me.PickerImportant2.Name = "PickerImportant2"
         Me.PickerImportant2.Size = New System.Drawing.Size(100, 20)
         Me.PickerImportant2.TabIndex = 19
         '
         'chkDeleteReview3
         '
-        Me.chkDeleteReview3.Location = New System.Drawing.Point(6, 258)
+        Me.chkDeleteReview3.Location = New System.Drawing.Point(6, 118)
         Me.chkDeleteReview3.Name = "chkDeleteReview3"
         Me.chkDeleteReview3.Size = New System.Drawing.Size(142, 20)
         Me.chkDeleteReview3.TabIndex = 20
@@ -4036,28 +4036,28 @@ Partial Class frmRPAccount
         '
         'cboReviewAssigned3
         '
-        Me.cboReviewAssigned3.Location = New System.Drawing.Point(152, 258)
+        Me.cboReviewAssigned3.Location = New System.Drawing.Point(152, 118)
         Me.cboReviewAssigned3.Name = "cboReviewAssigned3"
         Me.cboReviewAssigned3.Size = New System.Drawing.Size(150, 20)
         Me.cboReviewAssigned3.TabIndex = 21
         '
         'txtPTPAmount3
         '
-        Me.txtPTPAmount3.Location = New System.Drawing.Point(306, 258)
+        Me.txtPTPAmount3.Location = New System.Drawing.Point(306, 118)
         Me.txtPTPAmount3.Name = "txtPTPAmount3"
         Me.txtPTPAmount3.Size = New System.Drawing.Size(95, 20)
         Me.txtPTPAmount3.TabIndex = 22
         '
         'txtReviewDate3
         '
-        Me.txtReviewDate3.Location = New System.Drawing.Point(405, 258)
+        Me.txtReviewDate3.Location = New System.Drawing.Point(405, 118)
         Me.txtReviewDate3.Name = "txtReviewDate3"
         Me.txtReviewDate3.Size = New System.Drawing.Size(80, 20)
         Me.txtReviewDate3.TabIndex = 23
         '
         'txtReviewDescription3
         '
-        Me.txtReviewDescription3.Location = New System.Drawing.Point(496, 258)
+        Me.txtReviewDescription3.Location = New System.Drawing.Point(496, 118)
         Me.txtReviewDescription3.Name = "txtReviewDescription3"
         Me.txtReviewDescription3.Size = New System.Drawing.Size(160, 20)
         Me.txtReviewDescription3.TabIndex = 24
@@ -4065,14 +4065,14 @@ Partial Class frmRPAccount
         'PickerImportant3
         '
         Me.PickerImportant3.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerImportant3.Location = New System.Drawing.Point(680, 258)
+        Me.PickerImportant3.Location = New System.Drawing.Point(680, 118)
         Me.PickerImportant3.Name = "PickerImportant3"
         Me.PickerImportant3.Size = New System.Drawing.Size(100, 20)
         Me.PickerImportant3.TabIndex = 25
         '
         'chkDeleteReview4
         '
-        Me.chkDeleteReview4.Location = New System.Drawing.Point(6, 280)
+        Me.chkDeleteReview4.Location = New System.Drawing.Point(6, 140)
         Me.chkDeleteReview4.Name = "chkDeleteReview4"
         Me.chkDeleteReview4.Size = New System.Drawing.Size(142, 20)
         Me.chkDeleteReview4.TabIndex = 26
@@ -4081,28 +4081,28 @@ Partial Class frmRPAccount
         '
         'cboReviewAssigned4
         '
-        Me.cboReviewAssigned4.Location = New System.Drawing.Point(152, 280)
+        Me.cboReviewAssigned4.Location = New System.Drawing.Point(152, 140)
         Me.cboReviewAssigned4.Name = "cboReviewAssigned4"
         Me.cboReviewAssigned4.Size = New System.Drawing.Size(150, 20)
         Me.cboReviewAssigned4.TabIndex = 27
         '
         'txtPTPAmount4
         '
-        Me.txtPTPAmount4.Location = New System.Drawing.Point(306, 280)
+        Me.txtPTPAmount4.Location = New System.Drawing.Point(306, 140)
         Me.txtPTPAmount4.Name = "txtPTPAmount4"
         Me.txtPTPAmount4.Size = New System.Drawing.Size(95, 20)
         Me.txtPTPAmount4.TabIndex = 28
         '
         'txtReviewDate4
         '
-        Me.txtReviewDate4.Location = New System.Drawing.Point(405, 280)
+        Me.txtReviewDate4.Location = New System.Drawing.Point(405, 140)
         Me.txtReviewDate4.Name = "txtReviewDate4"
         Me.txtReviewDate4.Size = New System.Drawing.Size(80, 20)
         Me.txtReviewDate4.TabIndex = 29
         '
         'txtReviewDescription4
         '
-        Me.txtReviewDescription4.Location = New System.Drawing.Point(496, 280)
+        Me.txtReviewDescription4.Location = New System.Drawing.Point(496, 140)
         Me.txtReviewDescription4.Name = "txtReviewDescription4"
         Me.txtReviewDescription4.Size = New System.Drawing.Size(160, 20)
         Me.txtReviewDescription4.TabIndex = 30
@@ -4110,14 +4110,14 @@ Partial Class frmRPAccount
         'PickerImportant4
         '
         Me.PickerImportant4.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerImportant4.Location = New System.Drawing.Point(680, 280)
+        Me.PickerImportant4.Location = New System.Drawing.Point(680, 140)
         Me.PickerImportant4.Name = "PickerImportant4"
         Me.PickerImportant4.Size = New System.Drawing.Size(100, 20)
         Me.PickerImportant4.TabIndex = 31
         '
         'chkDeleteReview5
         '
-        Me.chkDeleteReview5.Location = New System.Drawing.Point(6, 302)
+        Me.chkDeleteReview5.Location = New System.Drawing.Point(6, 162)
         Me.chkDeleteReview5.Name = "chkDeleteReview5"
         Me.chkDeleteReview5.Size = New System.Drawing.Size(142, 20)
         Me.chkDeleteReview5.TabIndex = 32
@@ -4126,28 +4126,28 @@ Partial Class frmRPAccount
         '
         'cboReviewAssigned5
         '
-        Me.cboReviewAssigned5.Location = New System.Drawing.Point(152, 302)
+        Me.cboReviewAssigned5.Location = New System.Drawing.Point(152, 162)
         Me.cboReviewAssigned5.Name = "cboReviewAssigned5"
         Me.cboReviewAssigned5.Size = New System.Drawing.Size(150, 20)
         Me.cboReviewAssigned5.TabIndex = 33
         '
         'txtPTPAmount5
         '
-        Me.txtPTPAmount5.Location = New System.Drawing.Point(306, 302)
+        Me.txtPTPAmount5.Location = New System.Drawing.Point(306, 162)
         Me.txtPTPAmount5.Name = "txtPTPAmount5"
         Me.txtPTPAmount5.Size = New System.Drawing.Size(95, 20)
         Me.txtPTPAmount5.TabIndex = 34
         '
         'txtReviewDate5
         '
-        Me.txtReviewDate5.Location = New System.Drawing.Point(405, 302)
+        Me.txtReviewDate5.Location = New System.Drawing.Point(405, 162)
         Me.txtReviewDate5.Name = "txtReviewDate5"
         Me.txtReviewDate5.Size = New System.Drawing.Size(80, 20)
         Me.txtReviewDate5.TabIndex = 35
         '
         'txtReviewDescription5
         '
-        Me.txtReviewDescription5.Location = New System.Drawing.Point(496, 302)
+        Me.txtReviewDescription5.Location = New System.Drawing.Point(496, 162)
         Me.txtReviewDescription5.Name = "txtReviewDescription5"
         Me.txtReviewDescription5.Size = New System.Drawing.Size(160, 20)
         Me.txtReviewDescription5.TabIndex = 36
@@ -4155,14 +4155,14 @@ Partial Class frmRPAccount
         'PickerImportant5
         '
         Me.PickerImportant5.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerImportant5.Location = New System.Drawing.Point(680, 302)
+        Me.PickerImportant5.Location = New System.Drawing.Point(680, 162)
         Me.PickerImportant5.Name = "PickerImportant5"
         Me.PickerImportant5.Size = New System.Drawing.Size(100, 20)
         Me.PickerImportant5.TabIndex = 37
         '
         'chkDeleteReview6
         '
-        Me.chkDeleteReview6.Location = New System.Drawing.Point(6, 324)
+        Me.chkDeleteReview6.Location = New System.Drawing.Point(6, 184)
         Me.chkDeleteReview6.Name = "chkDeleteReview6"
         Me.chkDeleteReview6.Size = New System.Drawing.Size(142, 20)
         Me.chkDeleteReview6.TabIndex = 38
@@ -4171,28 +4171,28 @@ Partial Class frmRPAccount
         '
         'cboReviewAssigned6
         '
-        Me.cboReviewAssigned6.Location = New System.Drawing.Point(152, 324)
+        Me.cboReviewAssigned6.Location = New System.Drawing.Point(152, 184)
         Me.cboReviewAssigned6.Name = "cboReviewAssigned6"
         Me.cboReviewAssigned6.Size = New System.Drawing.Size(150, 20)
         Me.cboReviewAssigned6.TabIndex = 39
         '
         'txtPTPAmount6
         '
-        Me.txtPTPAmount6.Location = New System.Drawing.Point(306, 324)
+        Me.txtPTPAmount6.Location = New System.Drawing.Point(306, 184)
         Me.txtPTPAmount6.Name = "txtPTPAmount6"
         Me.txtPTPAmount6.Size = New System.Drawing.Size(95, 20)
         Me.txtPTPAmount6.TabIndex = 40
         '
         'txtReviewDate6
         '
-        Me.txtReviewDate6.Location = New System.Drawing.Point(405, 324)
+        Me.txtReviewDate6.Location = New System.Drawing.Point(405, 184)
         Me.txtReviewDate6.Name = "txtReviewDate6"
         Me.txtReviewDate6.Size = New System.Drawing.Size(80, 20)
         Me.txtReviewDate6.TabIndex = 41
         '
         'txtReviewDescription6
         '
-        Me.txtReviewDescription6.Location = New System.Drawing.Point(496, 324)
+        Me.txtReviewDescription6.Location = New System.Drawing.Point(496, 184)
         Me.txtReviewDescription6.Name = "txtReviewDescription6"
         Me.txtReviewDescription6.Size = New System.Drawing.Size(160, 20)
         Me.txtReviewDescription6.TabIndex = 42
@@ -4200,14 +4200,14 @@ Partial Class frmRPAccount
         'PickerImportant6
         '
         Me.PickerImportant6.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerImportant6.Location = New System.Drawing.Point(680, 324)
+        Me.PickerImportant6.Location = New System.Drawing.Point(680, 184)
         Me.PickerImportant6.Name = "PickerImportant6"
         Me.PickerImportant6.Size = New System.Drawing.Size(100, 20)
         Me.PickerImportant6.TabIndex = 43
         '
         'chkDeleteReview7
         '
-        Me.chkDeleteReview7.Location = New System.Drawing.Point(6, 346)
+        Me.chkDeleteReview7.Location = New System.Drawing.Point(6, 206)
         Me.chkDeleteReview7.Name = "chkDeleteReview7"
         Me.chkDeleteReview7.Size = New System.Drawing.Size(142, 20)
         Me.chkDeleteReview7.TabIndex = 44
@@ -4216,28 +4216,28 @@ Partial Class frmRPAccount
         '
         'cboReviewAssigned7
         '
-        Me.cboReviewAssigned7.Location = New System.Drawing.Point(152, 346)
+        Me.cboReviewAssigned7.Location = New System.Drawing.Point(152, 206)
         Me.cboReviewAssigned7.Name = "cboReviewAssigned7"
         Me.cboReviewAssigned7.Size = New System.Drawing.Size(150, 20)
         Me.cboReviewAssigned7.TabIndex = 45
         '
         'txtPTPAmount7
         '
-        Me.txtPTPAmount7.Location = New System.Drawing.Point(306, 346)
+        Me.txtPTPAmount7.Location = New System.Drawing.Point(306, 206)
         Me.txtPTPAmount7.Name = "txtPTPAmount7"
         Me.txtPTPAmount7.Size = New System.Drawing.Size(95, 20)
         Me.txtPTPAmount7.TabIndex = 46
         '
         'txtReviewDate7
         '
-        Me.txtReviewDate7.Location = New System.Drawing.Point(405, 346)
+        Me.txtReviewDate7.Location = New System.Drawing.Point(405, 206)
         Me.txtReviewDate7.Name = "txtReviewDate7"
         Me.txtReviewDate7.Size = New System.Drawing.Size(80, 20)
         Me.txtReviewDate7.TabIndex = 47
         '
         'txtReviewDescription7
         '
-        Me.txtReviewDescription7.Location = New System.Drawing.Point(496, 346)
+        Me.txtReviewDescription7.Location = New System.Drawing.Point(496, 206)
         Me.txtReviewDescription7.Name = "txtReviewDescription7"
         Me.txtReviewDescription7.Size = New System.Drawing.Size(160, 20)
         Me.txtReviewDescription7.TabIndex = 48
@@ -4245,14 +4245,14 @@ Partial Class frmRPAccount
         'PickerImportant7
         '
         Me.PickerImportant7.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerImportant7.Location = New System.Drawing.Point(680, 346)
+        Me.PickerImportant7.Location = New System.Drawing.Point(680, 206)
         Me.PickerImportant7.Name = "PickerImportant7"
         Me.PickerImportant7.Size = New System.Drawing.Size(100, 20)
         Me.PickerImportant7.TabIndex = 49
         '
         'chkDeleteReview8
         '
-        Me.chkDeleteReview8.Location = New System.Drawing.Point(6, 368)
+        Me.chkDeleteReview8.Location = New System.Drawing.Point(6, 228)
         Me.chkDeleteReview8.Name = "chkDeleteReview8"
         Me.chkDeleteReview8.Size = New System.Drawing.Size(142, 20)
         Me.chkDeleteReview8.TabIndex = 50
@@ -4261,35 +4261,35 @@ Partial Class frmRPAccount
         '
         'cboReviewAssigned8
         '
-        Me.cboReviewAssigned8.Location = New System.Drawing.Point(152, 368)
+        Me.cboReviewAssigned8.Location = New System.Drawing.Point(152, 228)
         Me.cboReviewAssigned8.Name = "cboReviewAssigned8"
         Me.cboReviewAssigned8.Size = New System.Drawing.Size(150, 20)
         Me.cboReviewAssigned8.TabIndex = 51
         '
         'txtPTPAmount8
         '
-        Me.txtPTPAmount8.Location = New System.Drawing.Point(306, 368)
+        Me.txtPTPAmount8.Location = New System.Drawing.Point(306, 228)
         Me.txtPTPAmount8.Name = "txtPTPAmount8"
         Me.txtPTPAmount8.Size = New System.Drawing.Size(95, 20)
         Me.txtPTPAmount8.TabIndex = 52
         '
         'txtReviewDate8
         '
-        Me.txtReviewDate8.Location = New System.Drawing.Point(405, 368)
+        Me.txtReviewDate8.Location = New System.Drawing.Point(405, 228)
         Me.txtReviewDate8.Name = "txtReviewDate8"
         Me.txtReviewDate8.Size = New System.Drawing.Size(80, 20)
         Me.txtReviewDate8.TabIndex = 53
         '
         'txtReviewDescription8
         '
-        Me.txtReviewDescription8.Location = New System.Drawing.Point(496, 368)
+        Me.txtReviewDescription8.Location = New System.Drawing.Point(496, 228)
         Me.txtReviewDescription8.Name = "txtReviewDescription8"
         Me.txtReviewDescription8.Size = New System.Drawing.Size(160, 20)
         Me.txtReviewDescription8.TabIndex = 54
         '
         'chkDeleteReview9
         '
-        Me.chkDeleteReview9.Location = New System.Drawing.Point(6, 390)
+        Me.chkDeleteReview9.Location = New System.Drawing.Point(6, 250)
         Me.chkDeleteReview9.Name = "chkDeleteReview9"
         Me.chkDeleteReview9.Size = New System.Drawing.Size(142, 20)
         Me.chkDeleteReview9.TabIndex = 55
@@ -4298,35 +4298,35 @@ Partial Class frmRPAccount
         '
         'cboReviewAssigned9
         '
-        Me.cboReviewAssigned9.Location = New System.Drawing.Point(152, 390)
+        Me.cboReviewAssigned9.Location = New System.Drawing.Point(152, 250)
         Me.cboReviewAssigned9.Name = "cboReviewAssigned9"
         Me.cboReviewAssigned9.Size = New System.Drawing.Size(150, 20)
         Me.cboReviewAssigned9.TabIndex = 56
         '
         'txtPTPAmount9
         '
-        Me.txtPTPAmount9.Location = New System.Drawing.Point(306, 390)
+        Me.txtPTPAmount9.Location = New System.Drawing.Point(306, 250)
         Me.txtPTPAmount9.Name = "txtPTPAmount9"
         Me.txtPTPAmount9.Size = New System.Drawing.Size(95, 20)
         Me.txtPTPAmount9.TabIndex = 57
         '
         'txtReviewDate9
         '
-        Me.txtReviewDate9.Location = New System.Drawing.Point(405, 390)
+        Me.txtReviewDate9.Location = New System.Drawing.Point(405, 250)
         Me.txtReviewDate9.Name = "txtReviewDate9"
         Me.txtReviewDate9.Size = New System.Drawing.Size(80, 20)
         Me.txtReviewDate9.TabIndex = 58
         '
         'txtReviewDescription9
         '
-        Me.txtReviewDescription9.Location = New System.Drawing.Point(496, 390)
+        Me.txtReviewDescription9.Location = New System.Drawing.Point(496, 250)
         Me.txtReviewDescription9.Name = "txtReviewDescription9"
         Me.txtReviewDescription9.Size = New System.Drawing.Size(160, 20)
         Me.txtReviewDescription9.TabIndex = 59
         '
         'chkDeleteReview10
         '
-        Me.chkDeleteReview10.Location = New System.Drawing.Point(6, 412)
+        Me.chkDeleteReview10.Location = New System.Drawing.Point(6, 272)
         Me.chkDeleteReview10.Name = "chkDeleteReview10"
         Me.chkDeleteReview10.Size = New System.Drawing.Size(142, 20)
         Me.chkDeleteReview10.TabIndex = 60
@@ -4335,28 +4335,28 @@ Partial Class frmRPAccount
         '
         'cboReviewAssigned10
         '
-        Me.cboReviewAssigned10.Location = New System.Drawing.Point(152, 412)
+        Me.cboReviewAssigned10.Location = New System.Drawing.Point(152, 272)
         Me.cboReviewAssigned10.Name = "cboReviewAssigned10"
         Me.cboReviewAssigned10.Size = New System.Drawing.Size(150, 20)
         Me.cboReviewAssigned10.TabIndex = 61
         '
         'txtPTPAmount10
         '
-        Me.txtPTPAmount10.Location = New System.Drawing.Point(306, 412)
+        Me.txtPTPAmount10.Location = New System.Drawing.Point(306, 272)
         Me.txtPTPAmount10.Name = "txtPTPAmount10"
         Me.txtPTPAmount10.Size = New System.Drawing.Size(95, 20)
         Me.txtPTPAmount10.TabIndex = 62
         '
         'txtReviewDate10
         '
-        Me.txtReviewDate10.Location = New System.Drawing.Point(405, 412)
+        Me.txtReviewDate10.Location = New System.Drawing.Point(405, 272)
         Me.txtReviewDate10.Name = "txtReviewDate10"
         Me.txtReviewDate10.Size = New System.Drawing.Size(80, 20)
         Me.txtReviewDate10.TabIndex = 63
         '
         'txtReviewDescription10
         '
-        Me.txtReviewDescription10.Location = New System.Drawing.Point(496, 412)
+        Me.txtReviewDescription10.Location = New System.Drawing.Point(496, 272)
         Me.txtReviewDescription10.Name = "txtReviewDescription10"
         Me.txtReviewDescription10.Size = New System.Drawing.Size(160, 20)
         Me.txtReviewDescription10.TabIndex = 64
@@ -4512,31 +4512,31 @@ Partial Class frmRPAccount
         Me.TabDebtor1.Controls.Add(Me.txtNewNotes1)
         Me.TabDebtor1.Controls.Add(Me.txtNotes1)
         Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD11)
-        Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD110)
+        Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD12)
         Me.TabDebtor1.Controls.Add(Me.Label155)
         Me.TabDebtor1.Controls.Add(Me.Label156)
         Me.TabDebtor1.Controls.Add(Me.Label157)
         Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD11)
-        Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD110)
-        Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD12)
+        Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD12)
         Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD13)
         Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD14)
         Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD15)
         Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD16)
-        Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD12)
+        Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD17)
         Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD13)
         Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD14)
         Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD15)
         Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD16)
-        Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD17)
+        Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD17)
         Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD18)
         Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD19)
+        Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD110)
         Me.TabDebtor1.Controls.Add(Me.chkActiveDebtor1)
         Me.TabDebtor1.Controls.Add(Me.chkActiveExecution1)
         Me.TabDebtor1.Controls.Add(Me.chkActivePayment1)
-        Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD17)
         Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD18)
         Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD19)
+        Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD110)
         Me.TabDebtor1.Controls.Add(Me.chkDead_End1)
         Me.TabDebtor1.Controls.Add(Me.chkDoNotCall1)
         Me.TabDebtor1.Controls.Add(Me.chkIsCollection1)
@@ -5337,12 +5337,12 @@ Partial Class frmRPAccount
         Me.txtUserDefinedD11.Size = New System.Drawing.Size(95, 20)
         Me.txtUserDefinedD11.TabIndex = 104
         '
-        'txtUserDefinedD110
+        'txtUserDefinedD12
         '
-        Me.txtUserDefinedD110.Location = New System.Drawing.Point(1054, 294)
-        Me.txtUserDefinedD110.Name = "txtUserDefinedD110"
-        Me.txtUserDefinedD110.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD110.TabIndex = 105
+        Me.txtUserDefinedD12.Location = New System.Drawing.Point(1047, 294)
+        Me.txtUserDefinedD12.Name = "txtUserDefinedD12"
+        Me.txtUserDefinedD12.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD12.TabIndex = 105
         '
         'Label155
         '
@@ -5376,113 +5376,113 @@ Partial Class frmRPAccount
         Me.lblUserDefinedD11.TabIndex = 109
         Me.lblUserDefinedD11.Text = "User Defined D 11"
         '
-        'lblUserDefinedD110
+        'lblUserDefinedD12
         '
-        Me.lblUserDefinedD110.Location = New System.Drawing.Point(918, 297)
-        Me.lblUserDefinedD110.Name = "lblUserDefinedD110"
-        Me.lblUserDefinedD110.Size = New System.Drawing.Size(134, 18)
-        Me.lblUserDefinedD110.TabIndex = 110
-        Me.lblUserDefinedD110.Text = "User Defined D 110"
-        '
-        'txtUserDefinedD12
-        '
-        Me.txtUserDefinedD12.Location = New System.Drawing.Point(135, 318)
-        Me.txtUserDefinedD12.Name = "txtUserDefinedD12"
-        Me.txtUserDefinedD12.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD12.TabIndex = 111
+        Me.lblUserDefinedD12.Location = New System.Drawing.Point(918, 297)
+        Me.lblUserDefinedD12.Name = "lblUserDefinedD12"
+        Me.lblUserDefinedD12.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD12.TabIndex = 110
+        Me.lblUserDefinedD12.Text = "User Defined D 12"
         '
         'txtUserDefinedD13
         '
-        Me.txtUserDefinedD13.Location = New System.Drawing.Point(369, 318)
+        Me.txtUserDefinedD13.Location = New System.Drawing.Point(135, 318)
         Me.txtUserDefinedD13.Name = "txtUserDefinedD13"
         Me.txtUserDefinedD13.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD13.TabIndex = 112
+        Me.txtUserDefinedD13.TabIndex = 111
         '
         'txtUserDefinedD14
         '
-        Me.txtUserDefinedD14.Location = New System.Drawing.Point(603, 318)
+        Me.txtUserDefinedD14.Location = New System.Drawing.Point(369, 318)
         Me.txtUserDefinedD14.Name = "txtUserDefinedD14"
         Me.txtUserDefinedD14.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD14.TabIndex = 113
+        Me.txtUserDefinedD14.TabIndex = 112
         '
         'txtUserDefinedD15
         '
-        Me.txtUserDefinedD15.Location = New System.Drawing.Point(837, 318)
+        Me.txtUserDefinedD15.Location = New System.Drawing.Point(603, 318)
         Me.txtUserDefinedD15.Name = "txtUserDefinedD15"
         Me.txtUserDefinedD15.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD15.TabIndex = 114
+        Me.txtUserDefinedD15.TabIndex = 113
         '
         'txtUserDefinedD16
         '
-        Me.txtUserDefinedD16.Location = New System.Drawing.Point(1071, 318)
+        Me.txtUserDefinedD16.Location = New System.Drawing.Point(837, 318)
         Me.txtUserDefinedD16.Name = "txtUserDefinedD16"
         Me.txtUserDefinedD16.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD16.TabIndex = 115
+        Me.txtUserDefinedD16.TabIndex = 114
         '
-        'lblUserDefinedD12
+        'txtUserDefinedD17
         '
-        Me.lblUserDefinedD12.Location = New System.Drawing.Point(6, 321)
-        Me.lblUserDefinedD12.Name = "lblUserDefinedD12"
-        Me.lblUserDefinedD12.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD12.TabIndex = 116
-        Me.lblUserDefinedD12.Text = "User Defined D 12"
+        Me.txtUserDefinedD17.Location = New System.Drawing.Point(1071, 318)
+        Me.txtUserDefinedD17.Name = "txtUserDefinedD17"
+        Me.txtUserDefinedD17.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD17.TabIndex = 115
         '
         'lblUserDefinedD13
         '
-        Me.lblUserDefinedD13.Location = New System.Drawing.Point(240, 321)
+        Me.lblUserDefinedD13.Location = New System.Drawing.Point(6, 321)
         Me.lblUserDefinedD13.Name = "lblUserDefinedD13"
         Me.lblUserDefinedD13.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD13.TabIndex = 117
+        Me.lblUserDefinedD13.TabIndex = 116
         Me.lblUserDefinedD13.Text = "User Defined D 13"
         '
         'lblUserDefinedD14
         '
-        Me.lblUserDefinedD14.Location = New System.Drawing.Point(474, 321)
+        Me.lblUserDefinedD14.Location = New System.Drawing.Point(240, 321)
         Me.lblUserDefinedD14.Name = "lblUserDefinedD14"
         Me.lblUserDefinedD14.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD14.TabIndex = 118
+        Me.lblUserDefinedD14.TabIndex = 117
         Me.lblUserDefinedD14.Text = "User Defined D 14"
         '
         'lblUserDefinedD15
         '
-        Me.lblUserDefinedD15.Location = New System.Drawing.Point(708, 321)
+        Me.lblUserDefinedD15.Location = New System.Drawing.Point(474, 321)
         Me.lblUserDefinedD15.Name = "lblUserDefinedD15"
         Me.lblUserDefinedD15.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD15.TabIndex = 119
+        Me.lblUserDefinedD15.TabIndex = 118
         Me.lblUserDefinedD15.Text = "User Defined D 15"
         '
         'lblUserDefinedD16
         '
-        Me.lblUserDefinedD16.Location = New System.Drawing.Point(942, 321)
+        Me.lblUserDefinedD16.Location = New System.Drawing.Point(708, 321)
         Me.lblUserDefinedD16.Name = "lblUserDefinedD16"
         Me.lblUserDefinedD16.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD16.TabIndex = 120
+        Me.lblUserDefinedD16.TabIndex = 119
         Me.lblUserDefinedD16.Text = "User Defined D 16"
         '
-        'txtUserDefinedD17
+        'lblUserDefinedD17
         '
-        Me.txtUserDefinedD17.Location = New System.Drawing.Point(135, 342)
-        Me.txtUserDefinedD17.Name = "txtUserDefinedD17"
-        Me.txtUserDefinedD17.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD17.TabIndex = 121
+        Me.lblUserDefinedD17.Location = New System.Drawing.Point(942, 321)
+        Me.lblUserDefinedD17.Name = "lblUserDefinedD17"
+        Me.lblUserDefinedD17.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD17.TabIndex = 120
+        Me.lblUserDefinedD17.Text = "User Defined D 17"
         '
         'txtUserDefinedD18
         '
-        Me.txtUserDefinedD18.Location = New System.Drawing.Point(369, 342)
+        Me.txtUserDefinedD18.Location = New System.Drawing.Point(135, 342)
         Me.txtUserDefinedD18.Name = "txtUserDefinedD18"
         Me.txtUserDefinedD18.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD18.TabIndex = 122
+        Me.txtUserDefinedD18.TabIndex = 121
         '
         'txtUserDefinedD19
         '
-        Me.txtUserDefinedD19.Location = New System.Drawing.Point(603, 342)
+        Me.txtUserDefinedD19.Location = New System.Drawing.Point(369, 342)
         Me.txtUserDefinedD19.Name = "txtUserDefinedD19"
         Me.txtUserDefinedD19.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD19.TabIndex = 123
+        Me.txtUserDefinedD19.TabIndex = 122
+        '
+        'txtUserDefinedD110
+        '
+        Me.txtUserDefinedD110.Location = New System.Drawing.Point(610, 342)
+        Me.txtUserDefinedD110.Name = "txtUserDefinedD110"
+        Me.txtUserDefinedD110.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD110.TabIndex = 123
         '
         'chkActiveDebtor1
         '
-        Me.chkActiveDebtor1.Location = New System.Drawing.Point(708, 342)
+        Me.chkActiveDebtor1.Location = New System.Drawing.Point(715, 342)
         Me.chkActiveDebtor1.Name = "chkActiveDebtor1"
         Me.chkActiveDebtor1.Size = New System.Drawing.Size(135, 20)
         Me.chkActiveDebtor1.TabIndex = 124
@@ -5491,7 +5491,7 @@ Partial Class frmRPAccount
         '
         'chkActiveExecution1
         '
-        Me.chkActiveExecution1.Location = New System.Drawing.Point(853, 342)
+        Me.chkActiveExecution1.Location = New System.Drawing.Point(860, 342)
         Me.chkActiveExecution1.Name = "chkActiveExecution1"
         Me.chkActiveExecution1.Size = New System.Drawing.Size(156, 20)
         Me.chkActiveExecution1.TabIndex = 125
@@ -5500,36 +5500,36 @@ Partial Class frmRPAccount
         '
         'chkActivePayment1
         '
-        Me.chkActivePayment1.Location = New System.Drawing.Point(1019, 342)
+        Me.chkActivePayment1.Location = New System.Drawing.Point(1026, 342)
         Me.chkActivePayment1.Name = "chkActivePayment1"
         Me.chkActivePayment1.Size = New System.Drawing.Size(142, 20)
         Me.chkActivePayment1.TabIndex = 126
         Me.chkActivePayment1.Text = "Active Payment 1"
         Me.chkActivePayment1.UseVisualStyleBackColor = True
         '
-        'lblUserDefinedD17
-        '
-        Me.lblUserDefinedD17.Location = New System.Drawing.Point(6, 345)
-        Me.lblUserDefinedD17.Name = "lblUserDefinedD17"
-        Me.lblUserDefinedD17.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD17.TabIndex = 127
-        Me.lblUserDefinedD17.Text = "User Defined D 17"
-        '
         'lblUserDefinedD18
         '
-        Me.lblUserDefinedD18.Location = New System.Drawing.Point(240, 345)
+        Me.lblUserDefinedD18.Location = New System.Drawing.Point(6, 345)
         Me.lblUserDefinedD18.Name = "lblUserDefinedD18"
         Me.lblUserDefinedD18.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD18.TabIndex = 128
+        Me.lblUserDefinedD18.TabIndex = 127
         Me.lblUserDefinedD18.Text = "User Defined D 18"
         '
         'lblUserDefinedD19
         '
-        Me.lblUserDefinedD19.Location = New System.Drawing.Point(474, 345)
+        Me.lblUserDefinedD19.Location = New System.Drawing.Point(240, 345)
         Me.lblUserDefinedD19.Name = "lblUserDefinedD19"
         Me.lblUserDefinedD19.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD19.TabIndex = 129
+        Me.lblUserDefinedD19.TabIndex = 128
         Me.lblUserDefinedD19.Text = "User Defined D 19"
+        '
+        'lblUserDefinedD110
+        '
+        Me.lblUserDefinedD110.Location = New System.Drawing.Point(474, 345)
+        Me.lblUserDefinedD110.Name = "lblUserDefinedD110"
+        Me.lblUserDefinedD110.Size = New System.Drawing.Size(134, 18)
+        Me.lblUserDefinedD110.TabIndex = 129
+        Me.lblUserDefinedD110.Text = "User Defined D 110"
         '
         'chkDead_End1
         '
@@ -7587,32 +7587,32 @@ Partial Class frmRPAccount
         Me.TabDebtor2.Controls.Add(Me.txtNewNotes2)
         Me.TabDebtor2.Controls.Add(Me.txtNotes2)
         Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD21)
-        Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD210)
         Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD22)
+        Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD23)
         Me.TabDebtor2.Controls.Add(Me.Label338)
         Me.TabDebtor2.Controls.Add(Me.Label339)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD21)
-        Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD210)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD22)
-        Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD23)
+        Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD23)
         Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD24)
         Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD25)
         Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD26)
         Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD27)
-        Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD23)
+        Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD28)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD24)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD25)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD26)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD27)
-        Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD28)
+        Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD28)
         Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD29)
+        Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD210)
         Me.TabDebtor2.Controls.Add(Me.chkActiveDebtor2)
         Me.TabDebtor2.Controls.Add(Me.chkActiveExecution2)
         Me.TabDebtor2.Controls.Add(Me.chkActivePayment2)
         Me.TabDebtor2.Controls.Add(Me.chkDead_End2)
         Me.TabDebtor2.Controls.Add(Me.chkDoNotCall2)
-        Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD28)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD29)
+        Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD210)
         Me.TabDebtor2.Controls.Add(Me.cmdNewEmployOrBank2)
         Me.TabDebtor2.Controls.Add(Me.chkIsCollection2)
         Me.TabDebtor2.Controls.Add(Me.chkIsJudgment2)
@@ -8389,19 +8389,19 @@ Partial Class frmRPAccount
         Me.txtUserDefinedD21.Size = New System.Drawing.Size(95, 20)
         Me.txtUserDefinedD21.TabIndex = 101
         '
-        'txtUserDefinedD210
-        '
-        Me.txtUserDefinedD210.Location = New System.Drawing.Point(862, 294)
-        Me.txtUserDefinedD210.Name = "txtUserDefinedD210"
-        Me.txtUserDefinedD210.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD210.TabIndex = 102
-        '
         'txtUserDefinedD22
         '
-        Me.txtUserDefinedD22.Location = New System.Drawing.Point(1096, 294)
+        Me.txtUserDefinedD22.Location = New System.Drawing.Point(855, 294)
         Me.txtUserDefinedD22.Name = "txtUserDefinedD22"
         Me.txtUserDefinedD22.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD22.TabIndex = 103
+        Me.txtUserDefinedD22.TabIndex = 102
+        '
+        'txtUserDefinedD23
+        '
+        Me.txtUserDefinedD23.Location = New System.Drawing.Point(1089, 294)
+        Me.txtUserDefinedD23.Name = "txtUserDefinedD23"
+        Me.txtUserDefinedD23.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD23.TabIndex = 103
         '
         'Label338
         '
@@ -8427,114 +8427,114 @@ Partial Class frmRPAccount
         Me.lblUserDefinedD21.TabIndex = 106
         Me.lblUserDefinedD21.Text = "User Defined D 21"
         '
-        'lblUserDefinedD210
-        '
-        Me.lblUserDefinedD210.Location = New System.Drawing.Point(726, 297)
-        Me.lblUserDefinedD210.Name = "lblUserDefinedD210"
-        Me.lblUserDefinedD210.Size = New System.Drawing.Size(134, 18)
-        Me.lblUserDefinedD210.TabIndex = 107
-        Me.lblUserDefinedD210.Text = "User Defined D 210"
-        '
         'lblUserDefinedD22
         '
-        Me.lblUserDefinedD22.Location = New System.Drawing.Point(967, 297)
+        Me.lblUserDefinedD22.Location = New System.Drawing.Point(726, 297)
         Me.lblUserDefinedD22.Name = "lblUserDefinedD22"
         Me.lblUserDefinedD22.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD22.TabIndex = 108
+        Me.lblUserDefinedD22.TabIndex = 107
         Me.lblUserDefinedD22.Text = "User Defined D 22"
-        '
-        'txtUserDefinedD23
-        '
-        Me.txtUserDefinedD23.Location = New System.Drawing.Point(135, 318)
-        Me.txtUserDefinedD23.Name = "txtUserDefinedD23"
-        Me.txtUserDefinedD23.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD23.TabIndex = 109
-        '
-        'txtUserDefinedD24
-        '
-        Me.txtUserDefinedD24.Location = New System.Drawing.Point(369, 318)
-        Me.txtUserDefinedD24.Name = "txtUserDefinedD24"
-        Me.txtUserDefinedD24.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD24.TabIndex = 110
-        '
-        'txtUserDefinedD25
-        '
-        Me.txtUserDefinedD25.Location = New System.Drawing.Point(603, 318)
-        Me.txtUserDefinedD25.Name = "txtUserDefinedD25"
-        Me.txtUserDefinedD25.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD25.TabIndex = 111
-        '
-        'txtUserDefinedD26
-        '
-        Me.txtUserDefinedD26.Location = New System.Drawing.Point(837, 318)
-        Me.txtUserDefinedD26.Name = "txtUserDefinedD26"
-        Me.txtUserDefinedD26.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD26.TabIndex = 112
-        '
-        'txtUserDefinedD27
-        '
-        Me.txtUserDefinedD27.Location = New System.Drawing.Point(1071, 318)
-        Me.txtUserDefinedD27.Name = "txtUserDefinedD27"
-        Me.txtUserDefinedD27.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD27.TabIndex = 113
         '
         'lblUserDefinedD23
         '
-        Me.lblUserDefinedD23.Location = New System.Drawing.Point(6, 321)
+        Me.lblUserDefinedD23.Location = New System.Drawing.Point(960, 297)
         Me.lblUserDefinedD23.Name = "lblUserDefinedD23"
         Me.lblUserDefinedD23.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD23.TabIndex = 114
+        Me.lblUserDefinedD23.TabIndex = 108
         Me.lblUserDefinedD23.Text = "User Defined D 23"
+        '
+        'txtUserDefinedD24
+        '
+        Me.txtUserDefinedD24.Location = New System.Drawing.Point(135, 318)
+        Me.txtUserDefinedD24.Name = "txtUserDefinedD24"
+        Me.txtUserDefinedD24.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD24.TabIndex = 109
+        '
+        'txtUserDefinedD25
+        '
+        Me.txtUserDefinedD25.Location = New System.Drawing.Point(369, 318)
+        Me.txtUserDefinedD25.Name = "txtUserDefinedD25"
+        Me.txtUserDefinedD25.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD25.TabIndex = 110
+        '
+        'txtUserDefinedD26
+        '
+        Me.txtUserDefinedD26.Location = New System.Drawing.Point(603, 318)
+        Me.txtUserDefinedD26.Name = "txtUserDefinedD26"
+        Me.txtUserDefinedD26.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD26.TabIndex = 111
+        '
+        'txtUserDefinedD27
+        '
+        Me.txtUserDefinedD27.Location = New System.Drawing.Point(837, 318)
+        Me.txtUserDefinedD27.Name = "txtUserDefinedD27"
+        Me.txtUserDefinedD27.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD27.TabIndex = 112
+        '
+        'txtUserDefinedD28
+        '
+        Me.txtUserDefinedD28.Location = New System.Drawing.Point(1071, 318)
+        Me.txtUserDefinedD28.Name = "txtUserDefinedD28"
+        Me.txtUserDefinedD28.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD28.TabIndex = 113
         '
         'lblUserDefinedD24
         '
-        Me.lblUserDefinedD24.Location = New System.Drawing.Point(240, 321)
+        Me.lblUserDefinedD24.Location = New System.Drawing.Point(6, 321)
         Me.lblUserDefinedD24.Name = "lblUserDefinedD24"
         Me.lblUserDefinedD24.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD24.TabIndex = 115
+        Me.lblUserDefinedD24.TabIndex = 114
         Me.lblUserDefinedD24.Text = "User Defined D 24"
         '
         'lblUserDefinedD25
         '
-        Me.lblUserDefinedD25.Location = New System.Drawing.Point(474, 321)
+        Me.lblUserDefinedD25.Location = New System.Drawing.Point(240, 321)
         Me.lblUserDefinedD25.Name = "lblUserDefinedD25"
         Me.lblUserDefinedD25.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD25.TabIndex = 116
+        Me.lblUserDefinedD25.TabIndex = 115
         Me.lblUserDefinedD25.Text = "User Defined D 25"
         '
         'lblUserDefinedD26
         '
-        Me.lblUserDefinedD26.Location = New System.Drawing.Point(708, 321)
+        Me.lblUserDefinedD26.Location = New System.Drawing.Point(474, 321)
         Me.lblUserDefinedD26.Name = "lblUserDefinedD26"
         Me.lblUserDefinedD26.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD26.TabIndex = 117
+        Me.lblUserDefinedD26.TabIndex = 116
         Me.lblUserDefinedD26.Text = "User Defined D 26"
         '
         'lblUserDefinedD27
         '
-        Me.lblUserDefinedD27.Location = New System.Drawing.Point(942, 321)
+        Me.lblUserDefinedD27.Location = New System.Drawing.Point(708, 321)
         Me.lblUserDefinedD27.Name = "lblUserDefinedD27"
         Me.lblUserDefinedD27.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD27.TabIndex = 118
+        Me.lblUserDefinedD27.TabIndex = 117
         Me.lblUserDefinedD27.Text = "User Defined D 27"
         '
-        'txtUserDefinedD28
+        'lblUserDefinedD28
         '
-        Me.txtUserDefinedD28.Location = New System.Drawing.Point(135, 342)
-        Me.txtUserDefinedD28.Name = "txtUserDefinedD28"
-        Me.txtUserDefinedD28.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD28.TabIndex = 119
+        Me.lblUserDefinedD28.Location = New System.Drawing.Point(942, 321)
+        Me.lblUserDefinedD28.Name = "lblUserDefinedD28"
+        Me.lblUserDefinedD28.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD28.TabIndex = 118
+        Me.lblUserDefinedD28.Text = "User Defined D 28"
         '
         'txtUserDefinedD29
         '
-        Me.txtUserDefinedD29.Location = New System.Drawing.Point(369, 342)
+        Me.txtUserDefinedD29.Location = New System.Drawing.Point(135, 342)
         Me.txtUserDefinedD29.Name = "txtUserDefinedD29"
         Me.txtUserDefinedD29.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD29.TabIndex = 120
+        Me.txtUserDefinedD29.TabIndex = 119
+        '
+        'txtUserDefinedD210
+        '
+        Me.txtUserDefinedD210.Location = New System.Drawing.Point(376, 342)
+        Me.txtUserDefinedD210.Name = "txtUserDefinedD210"
+        Me.txtUserDefinedD210.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD210.TabIndex = 120
         '
         'chkActiveDebtor2
         '
-        Me.chkActiveDebtor2.Location = New System.Drawing.Point(474, 342)
+        Me.chkActiveDebtor2.Location = New System.Drawing.Point(481, 342)
         Me.chkActiveDebtor2.Name = "chkActiveDebtor2"
         Me.chkActiveDebtor2.Size = New System.Drawing.Size(135, 20)
         Me.chkActiveDebtor2.TabIndex = 121
@@ -8543,7 +8543,7 @@ Partial Class frmRPAccount
         '
         'chkActiveExecution2
         '
-        Me.chkActiveExecution2.Location = New System.Drawing.Point(619, 342)
+        Me.chkActiveExecution2.Location = New System.Drawing.Point(626, 342)
         Me.chkActiveExecution2.Name = "chkActiveExecution2"
         Me.chkActiveExecution2.Size = New System.Drawing.Size(156, 20)
         Me.chkActiveExecution2.TabIndex = 122
@@ -8552,7 +8552,7 @@ Partial Class frmRPAccount
         '
         'chkActivePayment2
         '
-        Me.chkActivePayment2.Location = New System.Drawing.Point(785, 342)
+        Me.chkActivePayment2.Location = New System.Drawing.Point(792, 342)
         Me.chkActivePayment2.Name = "chkActivePayment2"
         Me.chkActivePayment2.Size = New System.Drawing.Size(142, 20)
         Me.chkActivePayment2.TabIndex = 123
@@ -8561,7 +8561,7 @@ Partial Class frmRPAccount
         '
         'chkDead_End2
         '
-        Me.chkDead_End2.Location = New System.Drawing.Point(937, 342)
+        Me.chkDead_End2.Location = New System.Drawing.Point(944, 342)
         Me.chkDead_End2.Name = "chkDead_End2"
         Me.chkDead_End2.Size = New System.Drawing.Size(100, 20)
         Me.chkDead_End2.TabIndex = 124
@@ -8570,28 +8570,28 @@ Partial Class frmRPAccount
         '
         'chkDoNotCall2
         '
-        Me.chkDoNotCall2.Location = New System.Drawing.Point(1047, 342)
+        Me.chkDoNotCall2.Location = New System.Drawing.Point(1054, 342)
         Me.chkDoNotCall2.Name = "chkDoNotCall2"
         Me.chkDoNotCall2.Size = New System.Drawing.Size(121, 20)
         Me.chkDoNotCall2.TabIndex = 125
         Me.chkDoNotCall2.Text = "Do Not Call 2"
         Me.chkDoNotCall2.UseVisualStyleBackColor = True
         '
-        'lblUserDefinedD28
-        '
-        Me.lblUserDefinedD28.Location = New System.Drawing.Point(6, 345)
-        Me.lblUserDefinedD28.Name = "lblUserDefinedD28"
-        Me.lblUserDefinedD28.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD28.TabIndex = 126
-        Me.lblUserDefinedD28.Text = "User Defined D 28"
-        '
         'lblUserDefinedD29
         '
-        Me.lblUserDefinedD29.Location = New System.Drawing.Point(240, 345)
+        Me.lblUserDefinedD29.Location = New System.Drawing.Point(6, 345)
         Me.lblUserDefinedD29.Name = "lblUserDefinedD29"
         Me.lblUserDefinedD29.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD29.TabIndex = 127
+        Me.lblUserDefinedD29.TabIndex = 126
         Me.lblUserDefinedD29.Text = "User Defined D 29"
+        '
+        'lblUserDefinedD210
+        '
+        Me.lblUserDefinedD210.Location = New System.Drawing.Point(240, 345)
+        Me.lblUserDefinedD210.Name = "lblUserDefinedD210"
+        Me.lblUserDefinedD210.Size = New System.Drawing.Size(134, 18)
+        Me.lblUserDefinedD210.TabIndex = 127
+        Me.lblUserDefinedD210.Text = "User Defined D 210"
         '
         'cmdNewEmployOrBank2
         '
@@ -11369,19 +11369,19 @@ Partial Class frmRPAccount
         '
         'Line4
         '
+        Me.Line4.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.Line4.Location = New System.Drawing.Point(906, 6)
         Me.Line4.Name = "Line4"
-        Me.Line4.Size = New System.Drawing.Size(60, 20)
+        Me.Line4.Size = New System.Drawing.Size(200, 2)
         Me.Line4.TabIndex = 3
-        Me.Line4.Text = "Line 4"
         '
         'Line6
         '
+        Me.Line6.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.Line6.Location = New System.Drawing.Point(976, 6)
         Me.Line6.Name = "Line6"
-        Me.Line6.Size = New System.Drawing.Size(60, 20)
+        Me.Line6.Size = New System.Drawing.Size(200, 2)
         Me.Line6.TabIndex = 4
-        Me.Line6.Text = "Line 6"
         '
         'Label596
         '
@@ -16211,65 +16211,65 @@ Partial Class frmRPAccount
         '
         Me.TabUserDefined.AutoScroll = True
         Me.TabUserDefined.Controls.Add(Me.txtUserDefined1)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined10)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined11)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined12)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined13)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined1)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined10)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined11)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined12)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined13)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined14)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined15)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined16)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined17)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined18)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined14)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined15)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined16)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined17)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined18)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined19)
         Me.TabUserDefined.Controls.Add(Me.txtUserDefined2)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined20)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined21)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined22)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined19)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined2)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined20)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined21)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined22)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined23)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined24)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined25)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined26)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined27)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined23)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined24)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined25)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined26)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined27)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined28)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined29)
         Me.TabUserDefined.Controls.Add(Me.txtUserDefined3)
-        Me.TabUserDefined.Controls.Add(Me.txtUserDefined30)
         Me.TabUserDefined.Controls.Add(Me.txtUserDefined4)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined28)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined29)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined3)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined30)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined4)
         Me.TabUserDefined.Controls.Add(Me.txtUserDefined5)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined1)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined2)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined3)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined4)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined5)
         Me.TabUserDefined.Controls.Add(Me.txtUserDefined6)
         Me.TabUserDefined.Controls.Add(Me.txtUserDefined7)
         Me.TabUserDefined.Controls.Add(Me.txtUserDefined8)
         Me.TabUserDefined.Controls.Add(Me.txtUserDefined9)
-        Me.TabUserDefined.Controls.Add(Me.lblUserDefined5)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined10)
         Me.TabUserDefined.Controls.Add(Me.lblUserDefined6)
         Me.TabUserDefined.Controls.Add(Me.lblUserDefined7)
         Me.TabUserDefined.Controls.Add(Me.lblUserDefined8)
         Me.TabUserDefined.Controls.Add(Me.lblUserDefined9)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined10)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined11)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined12)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined13)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined14)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined15)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined11)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined12)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined13)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined14)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined15)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined16)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined17)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined18)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined19)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined20)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined16)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined17)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined18)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined19)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined20)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined21)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined22)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined23)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined24)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined25)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined21)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined22)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined23)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined24)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined25)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined26)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined27)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined28)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined29)
+        Me.TabUserDefined.Controls.Add(Me.txtUserDefined30)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined26)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined27)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined28)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined29)
+        Me.TabUserDefined.Controls.Add(Me.lblUserDefined30)
         Me.TabUserDefined.Controls.Add(Me.lbl620)
         Me.TabUserDefined.Controls.Add(Me.lblUserDefinedG1)
         Me.TabUserDefined.Controls.Add(Me.lblUserDefinedG2)
@@ -16292,33 +16292,33 @@ Partial Class frmRPAccount
         Me.txtUserDefined1.Size = New System.Drawing.Size(95, 20)
         Me.txtUserDefined1.TabIndex = 0
         '
-        'txtUserDefined10
+        'txtUserDefined2
         '
-        Me.txtUserDefined10.Location = New System.Drawing.Point(336, 6)
-        Me.txtUserDefined10.Name = "txtUserDefined10"
-        Me.txtUserDefined10.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined10.TabIndex = 1
+        Me.txtUserDefined2.Location = New System.Drawing.Point(331, 6)
+        Me.txtUserDefined2.Name = "txtUserDefined2"
+        Me.txtUserDefined2.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined2.TabIndex = 1
         '
-        'txtUserDefined11
+        'txtUserDefined3
         '
-        Me.txtUserDefined11.Location = New System.Drawing.Point(556, 6)
-        Me.txtUserDefined11.Name = "txtUserDefined11"
-        Me.txtUserDefined11.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined11.TabIndex = 2
+        Me.txtUserDefined3.Location = New System.Drawing.Point(546, 6)
+        Me.txtUserDefined3.Name = "txtUserDefined3"
+        Me.txtUserDefined3.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined3.TabIndex = 2
         '
-        'txtUserDefined12
+        'txtUserDefined4
         '
-        Me.txtUserDefined12.Location = New System.Drawing.Point(776, 6)
-        Me.txtUserDefined12.Name = "txtUserDefined12"
-        Me.txtUserDefined12.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined12.TabIndex = 3
+        Me.txtUserDefined4.Location = New System.Drawing.Point(761, 6)
+        Me.txtUserDefined4.Name = "txtUserDefined4"
+        Me.txtUserDefined4.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined4.TabIndex = 3
         '
-        'txtUserDefined13
+        'txtUserDefined5
         '
-        Me.txtUserDefined13.Location = New System.Drawing.Point(996, 6)
-        Me.txtUserDefined13.Name = "txtUserDefined13"
-        Me.txtUserDefined13.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined13.TabIndex = 4
+        Me.txtUserDefined5.Location = New System.Drawing.Point(976, 6)
+        Me.txtUserDefined5.Name = "txtUserDefined5"
+        Me.txtUserDefined5.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined5.TabIndex = 4
         '
         'lblUserDefined1
         '
@@ -16328,412 +16328,412 @@ Partial Class frmRPAccount
         Me.lblUserDefined1.TabIndex = 5
         Me.lblUserDefined1.Text = "User Defined 1"
         '
-        'lblUserDefined10
-        '
-        Me.lblUserDefined10.Location = New System.Drawing.Point(221, 9)
-        Me.lblUserDefined10.Name = "lblUserDefined10"
-        Me.lblUserDefined10.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined10.TabIndex = 6
-        Me.lblUserDefined10.Text = "User Defined 10"
-        '
-        'lblUserDefined11
-        '
-        Me.lblUserDefined11.Location = New System.Drawing.Point(441, 9)
-        Me.lblUserDefined11.Name = "lblUserDefined11"
-        Me.lblUserDefined11.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined11.TabIndex = 7
-        Me.lblUserDefined11.Text = "User Defined 11"
-        '
-        'lblUserDefined12
-        '
-        Me.lblUserDefined12.Location = New System.Drawing.Point(661, 9)
-        Me.lblUserDefined12.Name = "lblUserDefined12"
-        Me.lblUserDefined12.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined12.TabIndex = 8
-        Me.lblUserDefined12.Text = "User Defined 12"
-        '
-        'lblUserDefined13
-        '
-        Me.lblUserDefined13.Location = New System.Drawing.Point(881, 9)
-        Me.lblUserDefined13.Name = "lblUserDefined13"
-        Me.lblUserDefined13.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined13.TabIndex = 9
-        Me.lblUserDefined13.Text = "User Defined 13"
-        '
-        'txtUserDefined14
-        '
-        Me.txtUserDefined14.Location = New System.Drawing.Point(121, 30)
-        Me.txtUserDefined14.Name = "txtUserDefined14"
-        Me.txtUserDefined14.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined14.TabIndex = 10
-        '
-        'txtUserDefined15
-        '
-        Me.txtUserDefined15.Location = New System.Drawing.Point(341, 30)
-        Me.txtUserDefined15.Name = "txtUserDefined15"
-        Me.txtUserDefined15.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined15.TabIndex = 11
-        '
-        'txtUserDefined16
-        '
-        Me.txtUserDefined16.Location = New System.Drawing.Point(561, 30)
-        Me.txtUserDefined16.Name = "txtUserDefined16"
-        Me.txtUserDefined16.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined16.TabIndex = 12
-        '
-        'txtUserDefined17
-        '
-        Me.txtUserDefined17.Location = New System.Drawing.Point(781, 30)
-        Me.txtUserDefined17.Name = "txtUserDefined17"
-        Me.txtUserDefined17.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined17.TabIndex = 13
-        '
-        'txtUserDefined18
-        '
-        Me.txtUserDefined18.Location = New System.Drawing.Point(1001, 30)
-        Me.txtUserDefined18.Name = "txtUserDefined18"
-        Me.txtUserDefined18.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined18.TabIndex = 14
-        '
-        'lblUserDefined14
-        '
-        Me.lblUserDefined14.Location = New System.Drawing.Point(6, 33)
-        Me.lblUserDefined14.Name = "lblUserDefined14"
-        Me.lblUserDefined14.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined14.TabIndex = 15
-        Me.lblUserDefined14.Text = "User Defined 14"
-        '
-        'lblUserDefined15
-        '
-        Me.lblUserDefined15.Location = New System.Drawing.Point(226, 33)
-        Me.lblUserDefined15.Name = "lblUserDefined15"
-        Me.lblUserDefined15.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined15.TabIndex = 16
-        Me.lblUserDefined15.Text = "User Defined 15"
-        '
-        'lblUserDefined16
-        '
-        Me.lblUserDefined16.Location = New System.Drawing.Point(446, 33)
-        Me.lblUserDefined16.Name = "lblUserDefined16"
-        Me.lblUserDefined16.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined16.TabIndex = 17
-        Me.lblUserDefined16.Text = "User Defined 16"
-        '
-        'lblUserDefined17
-        '
-        Me.lblUserDefined17.Location = New System.Drawing.Point(666, 33)
-        Me.lblUserDefined17.Name = "lblUserDefined17"
-        Me.lblUserDefined17.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined17.TabIndex = 18
-        Me.lblUserDefined17.Text = "User Defined 17"
-        '
-        'lblUserDefined18
-        '
-        Me.lblUserDefined18.Location = New System.Drawing.Point(886, 33)
-        Me.lblUserDefined18.Name = "lblUserDefined18"
-        Me.lblUserDefined18.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined18.TabIndex = 19
-        Me.lblUserDefined18.Text = "User Defined 18"
-        '
-        'txtUserDefined19
-        '
-        Me.txtUserDefined19.Location = New System.Drawing.Point(121, 54)
-        Me.txtUserDefined19.Name = "txtUserDefined19"
-        Me.txtUserDefined19.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined19.TabIndex = 20
-        '
-        'txtUserDefined2
-        '
-        Me.txtUserDefined2.Location = New System.Drawing.Point(336, 54)
-        Me.txtUserDefined2.Name = "txtUserDefined2"
-        Me.txtUserDefined2.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined2.TabIndex = 21
-        '
-        'txtUserDefined20
-        '
-        Me.txtUserDefined20.Location = New System.Drawing.Point(556, 54)
-        Me.txtUserDefined20.Name = "txtUserDefined20"
-        Me.txtUserDefined20.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined20.TabIndex = 22
-        '
-        'txtUserDefined21
-        '
-        Me.txtUserDefined21.Location = New System.Drawing.Point(776, 54)
-        Me.txtUserDefined21.Name = "txtUserDefined21"
-        Me.txtUserDefined21.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined21.TabIndex = 23
-        '
-        'txtUserDefined22
-        '
-        Me.txtUserDefined22.Location = New System.Drawing.Point(996, 54)
-        Me.txtUserDefined22.Name = "txtUserDefined22"
-        Me.txtUserDefined22.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined22.TabIndex = 24
-        '
-        'lblUserDefined19
-        '
-        Me.lblUserDefined19.Location = New System.Drawing.Point(6, 57)
-        Me.lblUserDefined19.Name = "lblUserDefined19"
-        Me.lblUserDefined19.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined19.TabIndex = 25
-        Me.lblUserDefined19.Text = "User Defined 19"
-        '
         'lblUserDefined2
         '
-        Me.lblUserDefined2.Location = New System.Drawing.Point(226, 57)
+        Me.lblUserDefined2.Location = New System.Drawing.Point(221, 9)
         Me.lblUserDefined2.Name = "lblUserDefined2"
         Me.lblUserDefined2.Size = New System.Drawing.Size(108, 18)
-        Me.lblUserDefined2.TabIndex = 26
+        Me.lblUserDefined2.TabIndex = 6
         Me.lblUserDefined2.Text = "User Defined 2"
-        '
-        'lblUserDefined20
-        '
-        Me.lblUserDefined20.Location = New System.Drawing.Point(441, 57)
-        Me.lblUserDefined20.Name = "lblUserDefined20"
-        Me.lblUserDefined20.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined20.TabIndex = 27
-        Me.lblUserDefined20.Text = "User Defined 20"
-        '
-        'lblUserDefined21
-        '
-        Me.lblUserDefined21.Location = New System.Drawing.Point(661, 57)
-        Me.lblUserDefined21.Name = "lblUserDefined21"
-        Me.lblUserDefined21.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined21.TabIndex = 28
-        Me.lblUserDefined21.Text = "User Defined 21"
-        '
-        'lblUserDefined22
-        '
-        Me.lblUserDefined22.Location = New System.Drawing.Point(881, 57)
-        Me.lblUserDefined22.Name = "lblUserDefined22"
-        Me.lblUserDefined22.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined22.TabIndex = 29
-        Me.lblUserDefined22.Text = "User Defined 22"
-        '
-        'txtUserDefined23
-        '
-        Me.txtUserDefined23.Location = New System.Drawing.Point(121, 78)
-        Me.txtUserDefined23.Name = "txtUserDefined23"
-        Me.txtUserDefined23.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined23.TabIndex = 30
-        '
-        'txtUserDefined24
-        '
-        Me.txtUserDefined24.Location = New System.Drawing.Point(341, 78)
-        Me.txtUserDefined24.Name = "txtUserDefined24"
-        Me.txtUserDefined24.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined24.TabIndex = 31
-        '
-        'txtUserDefined25
-        '
-        Me.txtUserDefined25.Location = New System.Drawing.Point(561, 78)
-        Me.txtUserDefined25.Name = "txtUserDefined25"
-        Me.txtUserDefined25.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined25.TabIndex = 32
-        '
-        'txtUserDefined26
-        '
-        Me.txtUserDefined26.Location = New System.Drawing.Point(781, 78)
-        Me.txtUserDefined26.Name = "txtUserDefined26"
-        Me.txtUserDefined26.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined26.TabIndex = 33
-        '
-        'txtUserDefined27
-        '
-        Me.txtUserDefined27.Location = New System.Drawing.Point(1001, 78)
-        Me.txtUserDefined27.Name = "txtUserDefined27"
-        Me.txtUserDefined27.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined27.TabIndex = 34
-        '
-        'lblUserDefined23
-        '
-        Me.lblUserDefined23.Location = New System.Drawing.Point(6, 81)
-        Me.lblUserDefined23.Name = "lblUserDefined23"
-        Me.lblUserDefined23.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined23.TabIndex = 35
-        Me.lblUserDefined23.Text = "User Defined 23"
-        '
-        'lblUserDefined24
-        '
-        Me.lblUserDefined24.Location = New System.Drawing.Point(226, 81)
-        Me.lblUserDefined24.Name = "lblUserDefined24"
-        Me.lblUserDefined24.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined24.TabIndex = 36
-        Me.lblUserDefined24.Text = "User Defined 24"
-        '
-        'lblUserDefined25
-        '
-        Me.lblUserDefined25.Location = New System.Drawing.Point(446, 81)
-        Me.lblUserDefined25.Name = "lblUserDefined25"
-        Me.lblUserDefined25.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined25.TabIndex = 37
-        Me.lblUserDefined25.Text = "User Defined 25"
-        '
-        'lblUserDefined26
-        '
-        Me.lblUserDefined26.Location = New System.Drawing.Point(666, 81)
-        Me.lblUserDefined26.Name = "lblUserDefined26"
-        Me.lblUserDefined26.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined26.TabIndex = 38
-        Me.lblUserDefined26.Text = "User Defined 26"
-        '
-        'lblUserDefined27
-        '
-        Me.lblUserDefined27.Location = New System.Drawing.Point(886, 81)
-        Me.lblUserDefined27.Name = "lblUserDefined27"
-        Me.lblUserDefined27.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined27.TabIndex = 39
-        Me.lblUserDefined27.Text = "User Defined 27"
-        '
-        'txtUserDefined28
-        '
-        Me.txtUserDefined28.Location = New System.Drawing.Point(121, 102)
-        Me.txtUserDefined28.Name = "txtUserDefined28"
-        Me.txtUserDefined28.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined28.TabIndex = 40
-        '
-        'txtUserDefined29
-        '
-        Me.txtUserDefined29.Location = New System.Drawing.Point(341, 102)
-        Me.txtUserDefined29.Name = "txtUserDefined29"
-        Me.txtUserDefined29.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined29.TabIndex = 41
-        '
-        'txtUserDefined3
-        '
-        Me.txtUserDefined3.Location = New System.Drawing.Point(556, 102)
-        Me.txtUserDefined3.Name = "txtUserDefined3"
-        Me.txtUserDefined3.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined3.TabIndex = 42
-        '
-        'txtUserDefined30
-        '
-        Me.txtUserDefined30.Location = New System.Drawing.Point(776, 102)
-        Me.txtUserDefined30.Name = "txtUserDefined30"
-        Me.txtUserDefined30.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined30.TabIndex = 43
-        '
-        'txtUserDefined4
-        '
-        Me.txtUserDefined4.Location = New System.Drawing.Point(991, 102)
-        Me.txtUserDefined4.Name = "txtUserDefined4"
-        Me.txtUserDefined4.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined4.TabIndex = 44
-        '
-        'lblUserDefined28
-        '
-        Me.lblUserDefined28.Location = New System.Drawing.Point(6, 105)
-        Me.lblUserDefined28.Name = "lblUserDefined28"
-        Me.lblUserDefined28.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined28.TabIndex = 45
-        Me.lblUserDefined28.Text = "User Defined 28"
-        '
-        'lblUserDefined29
-        '
-        Me.lblUserDefined29.Location = New System.Drawing.Point(226, 105)
-        Me.lblUserDefined29.Name = "lblUserDefined29"
-        Me.lblUserDefined29.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined29.TabIndex = 46
-        Me.lblUserDefined29.Text = "User Defined 29"
         '
         'lblUserDefined3
         '
-        Me.lblUserDefined3.Location = New System.Drawing.Point(446, 105)
+        Me.lblUserDefined3.Location = New System.Drawing.Point(436, 9)
         Me.lblUserDefined3.Name = "lblUserDefined3"
         Me.lblUserDefined3.Size = New System.Drawing.Size(108, 18)
-        Me.lblUserDefined3.TabIndex = 47
+        Me.lblUserDefined3.TabIndex = 7
         Me.lblUserDefined3.Text = "User Defined 3"
-        '
-        'lblUserDefined30
-        '
-        Me.lblUserDefined30.Location = New System.Drawing.Point(661, 105)
-        Me.lblUserDefined30.Name = "lblUserDefined30"
-        Me.lblUserDefined30.Size = New System.Drawing.Size(113, 18)
-        Me.lblUserDefined30.TabIndex = 48
-        Me.lblUserDefined30.Text = "User Defined 30"
         '
         'lblUserDefined4
         '
-        Me.lblUserDefined4.Location = New System.Drawing.Point(881, 105)
+        Me.lblUserDefined4.Location = New System.Drawing.Point(651, 9)
         Me.lblUserDefined4.Name = "lblUserDefined4"
         Me.lblUserDefined4.Size = New System.Drawing.Size(108, 18)
-        Me.lblUserDefined4.TabIndex = 49
+        Me.lblUserDefined4.TabIndex = 8
         Me.lblUserDefined4.Text = "User Defined 4"
-        '
-        'txtUserDefined5
-        '
-        Me.txtUserDefined5.Location = New System.Drawing.Point(116, 126)
-        Me.txtUserDefined5.Name = "txtUserDefined5"
-        Me.txtUserDefined5.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined5.TabIndex = 50
-        '
-        'txtUserDefined6
-        '
-        Me.txtUserDefined6.Location = New System.Drawing.Point(331, 126)
-        Me.txtUserDefined6.Name = "txtUserDefined6"
-        Me.txtUserDefined6.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined6.TabIndex = 51
-        '
-        'txtUserDefined7
-        '
-        Me.txtUserDefined7.Location = New System.Drawing.Point(546, 126)
-        Me.txtUserDefined7.Name = "txtUserDefined7"
-        Me.txtUserDefined7.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined7.TabIndex = 52
-        '
-        'txtUserDefined8
-        '
-        Me.txtUserDefined8.Location = New System.Drawing.Point(761, 126)
-        Me.txtUserDefined8.Name = "txtUserDefined8"
-        Me.txtUserDefined8.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined8.TabIndex = 53
-        '
-        'txtUserDefined9
-        '
-        Me.txtUserDefined9.Location = New System.Drawing.Point(976, 126)
-        Me.txtUserDefined9.Name = "txtUserDefined9"
-        Me.txtUserDefined9.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefined9.TabIndex = 54
         '
         'lblUserDefined5
         '
-        Me.lblUserDefined5.Location = New System.Drawing.Point(6, 129)
+        Me.lblUserDefined5.Location = New System.Drawing.Point(866, 9)
         Me.lblUserDefined5.Name = "lblUserDefined5"
         Me.lblUserDefined5.Size = New System.Drawing.Size(108, 18)
-        Me.lblUserDefined5.TabIndex = 55
+        Me.lblUserDefined5.TabIndex = 9
         Me.lblUserDefined5.Text = "User Defined 5"
+        '
+        'txtUserDefined6
+        '
+        Me.txtUserDefined6.Location = New System.Drawing.Point(116, 30)
+        Me.txtUserDefined6.Name = "txtUserDefined6"
+        Me.txtUserDefined6.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined6.TabIndex = 10
+        '
+        'txtUserDefined7
+        '
+        Me.txtUserDefined7.Location = New System.Drawing.Point(331, 30)
+        Me.txtUserDefined7.Name = "txtUserDefined7"
+        Me.txtUserDefined7.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined7.TabIndex = 11
+        '
+        'txtUserDefined8
+        '
+        Me.txtUserDefined8.Location = New System.Drawing.Point(546, 30)
+        Me.txtUserDefined8.Name = "txtUserDefined8"
+        Me.txtUserDefined8.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined8.TabIndex = 12
+        '
+        'txtUserDefined9
+        '
+        Me.txtUserDefined9.Location = New System.Drawing.Point(761, 30)
+        Me.txtUserDefined9.Name = "txtUserDefined9"
+        Me.txtUserDefined9.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined9.TabIndex = 13
+        '
+        'txtUserDefined10
+        '
+        Me.txtUserDefined10.Location = New System.Drawing.Point(981, 30)
+        Me.txtUserDefined10.Name = "txtUserDefined10"
+        Me.txtUserDefined10.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined10.TabIndex = 14
         '
         'lblUserDefined6
         '
-        Me.lblUserDefined6.Location = New System.Drawing.Point(221, 129)
+        Me.lblUserDefined6.Location = New System.Drawing.Point(6, 33)
         Me.lblUserDefined6.Name = "lblUserDefined6"
         Me.lblUserDefined6.Size = New System.Drawing.Size(108, 18)
-        Me.lblUserDefined6.TabIndex = 56
+        Me.lblUserDefined6.TabIndex = 15
         Me.lblUserDefined6.Text = "User Defined 6"
         '
         'lblUserDefined7
         '
-        Me.lblUserDefined7.Location = New System.Drawing.Point(436, 129)
+        Me.lblUserDefined7.Location = New System.Drawing.Point(221, 33)
         Me.lblUserDefined7.Name = "lblUserDefined7"
         Me.lblUserDefined7.Size = New System.Drawing.Size(108, 18)
-        Me.lblUserDefined7.TabIndex = 57
+        Me.lblUserDefined7.TabIndex = 16
         Me.lblUserDefined7.Text = "User Defined 7"
         '
         'lblUserDefined8
         '
-        Me.lblUserDefined8.Location = New System.Drawing.Point(651, 129)
+        Me.lblUserDefined8.Location = New System.Drawing.Point(436, 33)
         Me.lblUserDefined8.Name = "lblUserDefined8"
         Me.lblUserDefined8.Size = New System.Drawing.Size(108, 18)
-        Me.lblUserDefined8.TabIndex = 58
+        Me.lblUserDefined8.TabIndex = 17
         Me.lblUserDefined8.Text = "User Defined 8"
         '
         'lblUserDefined9
         '
-        Me.lblUserDefined9.Location = New System.Drawing.Point(866, 129)
+        Me.lblUserDefined9.Location = New System.Drawing.Point(651, 33)
         Me.lblUserDefined9.Name = "lblUserDefined9"
         Me.lblUserDefined9.Size = New System.Drawing.Size(108, 18)
-        Me.lblUserDefined9.TabIndex = 59
+        Me.lblUserDefined9.TabIndex = 18
         Me.lblUserDefined9.Text = "User Defined 9"
+        '
+        'lblUserDefined10
+        '
+        Me.lblUserDefined10.Location = New System.Drawing.Point(866, 33)
+        Me.lblUserDefined10.Name = "lblUserDefined10"
+        Me.lblUserDefined10.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined10.TabIndex = 19
+        Me.lblUserDefined10.Text = "User Defined 10"
+        '
+        'txtUserDefined11
+        '
+        Me.txtUserDefined11.Location = New System.Drawing.Point(121, 54)
+        Me.txtUserDefined11.Name = "txtUserDefined11"
+        Me.txtUserDefined11.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined11.TabIndex = 20
+        '
+        'txtUserDefined12
+        '
+        Me.txtUserDefined12.Location = New System.Drawing.Point(341, 54)
+        Me.txtUserDefined12.Name = "txtUserDefined12"
+        Me.txtUserDefined12.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined12.TabIndex = 21
+        '
+        'txtUserDefined13
+        '
+        Me.txtUserDefined13.Location = New System.Drawing.Point(561, 54)
+        Me.txtUserDefined13.Name = "txtUserDefined13"
+        Me.txtUserDefined13.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined13.TabIndex = 22
+        '
+        'txtUserDefined14
+        '
+        Me.txtUserDefined14.Location = New System.Drawing.Point(781, 54)
+        Me.txtUserDefined14.Name = "txtUserDefined14"
+        Me.txtUserDefined14.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined14.TabIndex = 23
+        '
+        'txtUserDefined15
+        '
+        Me.txtUserDefined15.Location = New System.Drawing.Point(1001, 54)
+        Me.txtUserDefined15.Name = "txtUserDefined15"
+        Me.txtUserDefined15.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined15.TabIndex = 24
+        '
+        'lblUserDefined11
+        '
+        Me.lblUserDefined11.Location = New System.Drawing.Point(6, 57)
+        Me.lblUserDefined11.Name = "lblUserDefined11"
+        Me.lblUserDefined11.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined11.TabIndex = 25
+        Me.lblUserDefined11.Text = "User Defined 11"
+        '
+        'lblUserDefined12
+        '
+        Me.lblUserDefined12.Location = New System.Drawing.Point(226, 57)
+        Me.lblUserDefined12.Name = "lblUserDefined12"
+        Me.lblUserDefined12.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined12.TabIndex = 26
+        Me.lblUserDefined12.Text = "User Defined 12"
+        '
+        'lblUserDefined13
+        '
+        Me.lblUserDefined13.Location = New System.Drawing.Point(446, 57)
+        Me.lblUserDefined13.Name = "lblUserDefined13"
+        Me.lblUserDefined13.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined13.TabIndex = 27
+        Me.lblUserDefined13.Text = "User Defined 13"
+        '
+        'lblUserDefined14
+        '
+        Me.lblUserDefined14.Location = New System.Drawing.Point(666, 57)
+        Me.lblUserDefined14.Name = "lblUserDefined14"
+        Me.lblUserDefined14.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined14.TabIndex = 28
+        Me.lblUserDefined14.Text = "User Defined 14"
+        '
+        'lblUserDefined15
+        '
+        Me.lblUserDefined15.Location = New System.Drawing.Point(886, 57)
+        Me.lblUserDefined15.Name = "lblUserDefined15"
+        Me.lblUserDefined15.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined15.TabIndex = 29
+        Me.lblUserDefined15.Text = "User Defined 15"
+        '
+        'txtUserDefined16
+        '
+        Me.txtUserDefined16.Location = New System.Drawing.Point(121, 78)
+        Me.txtUserDefined16.Name = "txtUserDefined16"
+        Me.txtUserDefined16.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined16.TabIndex = 30
+        '
+        'txtUserDefined17
+        '
+        Me.txtUserDefined17.Location = New System.Drawing.Point(341, 78)
+        Me.txtUserDefined17.Name = "txtUserDefined17"
+        Me.txtUserDefined17.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined17.TabIndex = 31
+        '
+        'txtUserDefined18
+        '
+        Me.txtUserDefined18.Location = New System.Drawing.Point(561, 78)
+        Me.txtUserDefined18.Name = "txtUserDefined18"
+        Me.txtUserDefined18.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined18.TabIndex = 32
+        '
+        'txtUserDefined19
+        '
+        Me.txtUserDefined19.Location = New System.Drawing.Point(781, 78)
+        Me.txtUserDefined19.Name = "txtUserDefined19"
+        Me.txtUserDefined19.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined19.TabIndex = 33
+        '
+        'txtUserDefined20
+        '
+        Me.txtUserDefined20.Location = New System.Drawing.Point(1001, 78)
+        Me.txtUserDefined20.Name = "txtUserDefined20"
+        Me.txtUserDefined20.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined20.TabIndex = 34
+        '
+        'lblUserDefined16
+        '
+        Me.lblUserDefined16.Location = New System.Drawing.Point(6, 81)
+        Me.lblUserDefined16.Name = "lblUserDefined16"
+        Me.lblUserDefined16.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined16.TabIndex = 35
+        Me.lblUserDefined16.Text = "User Defined 16"
+        '
+        'lblUserDefined17
+        '
+        Me.lblUserDefined17.Location = New System.Drawing.Point(226, 81)
+        Me.lblUserDefined17.Name = "lblUserDefined17"
+        Me.lblUserDefined17.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined17.TabIndex = 36
+        Me.lblUserDefined17.Text = "User Defined 17"
+        '
+        'lblUserDefined18
+        '
+        Me.lblUserDefined18.Location = New System.Drawing.Point(446, 81)
+        Me.lblUserDefined18.Name = "lblUserDefined18"
+        Me.lblUserDefined18.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined18.TabIndex = 37
+        Me.lblUserDefined18.Text = "User Defined 18"
+        '
+        'lblUserDefined19
+        '
+        Me.lblUserDefined19.Location = New System.Drawing.Point(666, 81)
+        Me.lblUserDefined19.Name = "lblUserDefined19"
+        Me.lblUserDefined19.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined19.TabIndex = 38
+        Me.lblUserDefined19.Text = "User Defined 19"
+        '
+        'lblUserDefined20
+        '
+        Me.lblUserDefined20.Location = New System.Drawing.Point(886, 81)
+        Me.lblUserDefined20.Name = "lblUserDefined20"
+        Me.lblUserDefined20.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined20.TabIndex = 39
+        Me.lblUserDefined20.Text = "User Defined 20"
+        '
+        'txtUserDefined21
+        '
+        Me.txtUserDefined21.Location = New System.Drawing.Point(121, 102)
+        Me.txtUserDefined21.Name = "txtUserDefined21"
+        Me.txtUserDefined21.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined21.TabIndex = 40
+        '
+        'txtUserDefined22
+        '
+        Me.txtUserDefined22.Location = New System.Drawing.Point(341, 102)
+        Me.txtUserDefined22.Name = "txtUserDefined22"
+        Me.txtUserDefined22.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined22.TabIndex = 41
+        '
+        'txtUserDefined23
+        '
+        Me.txtUserDefined23.Location = New System.Drawing.Point(561, 102)
+        Me.txtUserDefined23.Name = "txtUserDefined23"
+        Me.txtUserDefined23.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined23.TabIndex = 42
+        '
+        'txtUserDefined24
+        '
+        Me.txtUserDefined24.Location = New System.Drawing.Point(781, 102)
+        Me.txtUserDefined24.Name = "txtUserDefined24"
+        Me.txtUserDefined24.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined24.TabIndex = 43
+        '
+        'txtUserDefined25
+        '
+        Me.txtUserDefined25.Location = New System.Drawing.Point(1001, 102)
+        Me.txtUserDefined25.Name = "txtUserDefined25"
+        Me.txtUserDefined25.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined25.TabIndex = 44
+        '
+        'lblUserDefined21
+        '
+        Me.lblUserDefined21.Location = New System.Drawing.Point(6, 105)
+        Me.lblUserDefined21.Name = "lblUserDefined21"
+        Me.lblUserDefined21.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined21.TabIndex = 45
+        Me.lblUserDefined21.Text = "User Defined 21"
+        '
+        'lblUserDefined22
+        '
+        Me.lblUserDefined22.Location = New System.Drawing.Point(226, 105)
+        Me.lblUserDefined22.Name = "lblUserDefined22"
+        Me.lblUserDefined22.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined22.TabIndex = 46
+        Me.lblUserDefined22.Text = "User Defined 22"
+        '
+        'lblUserDefined23
+        '
+        Me.lblUserDefined23.Location = New System.Drawing.Point(446, 105)
+        Me.lblUserDefined23.Name = "lblUserDefined23"
+        Me.lblUserDefined23.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined23.TabIndex = 47
+        Me.lblUserDefined23.Text = "User Defined 23"
+        '
+        'lblUserDefined24
+        '
+        Me.lblUserDefined24.Location = New System.Drawing.Point(666, 105)
+        Me.lblUserDefined24.Name = "lblUserDefined24"
+        Me.lblUserDefined24.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined24.TabIndex = 48
+        Me.lblUserDefined24.Text = "User Defined 24"
+        '
+        'lblUserDefined25
+        '
+        Me.lblUserDefined25.Location = New System.Drawing.Point(886, 105)
+        Me.lblUserDefined25.Name = "lblUserDefined25"
+        Me.lblUserDefined25.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined25.TabIndex = 49
+        Me.lblUserDefined25.Text = "User Defined 25"
+        '
+        'txtUserDefined26
+        '
+        Me.txtUserDefined26.Location = New System.Drawing.Point(121, 126)
+        Me.txtUserDefined26.Name = "txtUserDefined26"
+        Me.txtUserDefined26.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined26.TabIndex = 50
+        '
+        'txtUserDefined27
+        '
+        Me.txtUserDefined27.Location = New System.Drawing.Point(341, 126)
+        Me.txtUserDefined27.Name = "txtUserDefined27"
+        Me.txtUserDefined27.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined27.TabIndex = 51
+        '
+        'txtUserDefined28
+        '
+        Me.txtUserDefined28.Location = New System.Drawing.Point(561, 126)
+        Me.txtUserDefined28.Name = "txtUserDefined28"
+        Me.txtUserDefined28.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined28.TabIndex = 52
+        '
+        'txtUserDefined29
+        '
+        Me.txtUserDefined29.Location = New System.Drawing.Point(781, 126)
+        Me.txtUserDefined29.Name = "txtUserDefined29"
+        Me.txtUserDefined29.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined29.TabIndex = 53
+        '
+        'txtUserDefined30
+        '
+        Me.txtUserDefined30.Location = New System.Drawing.Point(1001, 126)
+        Me.txtUserDefined30.Name = "txtUserDefined30"
+        Me.txtUserDefined30.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefined30.TabIndex = 54
+        '
+        'lblUserDefined26
+        '
+        Me.lblUserDefined26.Location = New System.Drawing.Point(6, 129)
+        Me.lblUserDefined26.Name = "lblUserDefined26"
+        Me.lblUserDefined26.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined26.TabIndex = 55
+        Me.lblUserDefined26.Text = "User Defined 26"
+        '
+        'lblUserDefined27
+        '
+        Me.lblUserDefined27.Location = New System.Drawing.Point(226, 129)
+        Me.lblUserDefined27.Name = "lblUserDefined27"
+        Me.lblUserDefined27.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined27.TabIndex = 56
+        Me.lblUserDefined27.Text = "User Defined 27"
+        '
+        'lblUserDefined28
+        '
+        Me.lblUserDefined28.Location = New System.Drawing.Point(446, 129)
+        Me.lblUserDefined28.Name = "lblUserDefined28"
+        Me.lblUserDefined28.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined28.TabIndex = 57
+        Me.lblUserDefined28.Text = "User Defined 28"
+        '
+        'lblUserDefined29
+        '
+        Me.lblUserDefined29.Location = New System.Drawing.Point(666, 129)
+        Me.lblUserDefined29.Name = "lblUserDefined29"
+        Me.lblUserDefined29.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined29.TabIndex = 58
+        Me.lblUserDefined29.Text = "User Defined 29"
+        '
+        'lblUserDefined30
+        '
+        Me.lblUserDefined30.Location = New System.Drawing.Point(886, 129)
+        Me.lblUserDefined30.Name = "lblUserDefined30"
+        Me.lblUserDefined30.Size = New System.Drawing.Size(113, 18)
+        Me.lblUserDefined30.TabIndex = 59
+        Me.lblUserDefined30.Text = "User Defined 30"
         '
         'lbl620
         '
