@@ -1,4 +1,3 @@
-Imports Interop
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
 Imports System.Data

@@ -2,9 +2,17 @@ Partial Public Class frmRPAccount
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Runs after the form closes; the empty body adds no cleanup.
+    ''' Runs after the form closes: stops the timers and releases the account's locks, except when
+    ''' the load closed the screen for a lost connection (m_shoSkipClose = 1) or a number that is
+    ''' not an account (m_shoWhereToGo = 99), then closes the connections.
     ''' </summary>
     Private Sub frmAccount_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-
+        TimerUser.Enabled = False
+        TimerSync.Enabled = False
+        TimerInternet.Enabled = False
+        If m_shoSkipClose <> 1 And m_shoWhereToGo <> 99 Then
+            DoOnClose()
+        End If
+        CloseConnections()
     End Sub
 End Class

@@ -6,7 +6,7 @@ Imports System.Runtime.InteropServices
 Partial Public Class frmRPAccount
     Inherits Form
 
-    Private Sub cmdNext_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmdNext_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdNext.Click
         '****************************************************************************************
         'The user has selected the next record in the recordset to be displayed.                 *
         '****************************************************************************************
@@ -16,8 +16,9 @@ Partial Public Class frmRPAccount
         ' database once the reload finishes.
         shoCurrentClient = p_shoDataBase
 
-        ' This stops at the last row, so the row index never passes Rows.Count - 1.
-        If m_shoRowNumber = m_recSelectContact.Rows.Count - 1 Then
+        ' This stops at the last row, so the row index never passes Rows.Count - 1 (nor moves in
+        ' an empty list).
+        If m_shoRowNumber >= m_recSelectContact.Rows.Count - 1 Then
             Exit Sub
         End If
         Cursor.Current = Cursors.WaitCursor
@@ -85,7 +86,7 @@ Partial Public Class frmRPAccount
         Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub cmdPrevious_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmdPrevious_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPrevious.Click
         '****************************************************************************************
         'The user has selected the pervious record in the recordset to be displayed.               *
         '****************************************************************************************
@@ -120,6 +121,7 @@ Partial Public Class frmRPAccount
         ' This runs after the new account number and database are set and before the screen is
         ' cleared, the same order as in the next handler.
         DoOnClose()
+        ClearAll()
         ClearCreditor1()
         ClearCreditor2()
         ClearDebtor1()
