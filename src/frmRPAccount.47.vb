@@ -742,6 +742,67 @@ lbl_ConnectionBroken:
         lstGarnishmentList.Items.Clear()
     End Sub
 
+    ''' <summary>
+    ''' The user picks another account type (the buttons are unlocked by cmdLockUnlock): the code in
+    ''' txtAccountType, the type number and header are set as the load sets them, the judgment and
+    ''' collection fields and letter names follow, and the judgment is saved with the next save.
+    ''' </summary>
+    Private Sub AccountType_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rdoJudgment.CheckedChanged, rdoCollection.CheckedChanged, rdoSolicitation.CheckedChanged, rdoUserDefined1.CheckedChanged, rdoUserDefined2.CheckedChanged, rdoUserDefined3.CheckedChanged, rdoPendingBK.CheckedChanged, rdoPendingJudgment.CheckedChanged, rdoAssigned.CheckedChanged, rdoSatisfied.CheckedChanged, rdoPurged.CheckedChanged, rdoClosed.CheckedChanged, rdoContractsOut.CheckedChanged
+        If m_shoOnShow = 1 Then Exit Sub
+        If CType(sender, RadioButton).Checked = False Then Exit Sub
+
+        m_shoAccountType = 0
+        If rdoJudgment.Checked Then txtAccountType.Text = "1" : lblHeader.Text = "Judgment"
+        If rdoCollection.Checked Then txtAccountType.Text = "2" : lblHeader.Text = "Collection" : m_shoAccountType = 1
+        If rdoSolicitation.Checked Then txtAccountType.Text = "3" : lblHeader.Text = "Solicitation" : m_shoAccountType = 3
+        If rdoUserDefined1.Checked Then txtAccountType.Text = "4" : lblHeader.Text = m_strUserDefinedName1 : m_shoAccountType = m_shoUserDefinedType1
+        If rdoPendingBK.Checked Then txtAccountType.Text = "5" : lblHeader.Text = "PendingBK"
+        If rdoPendingJudgment.Checked Then txtAccountType.Text = "6" : lblHeader.Text = "Pending Judgment"
+        If rdoAssigned.Checked Then txtAccountType.Text = "7" : lblHeader.Text = "Assigned"
+        If rdoSatisfied.Checked Then txtAccountType.Text = "8" : lblHeader.Text = "Satisfied"
+        If rdoPurged.Checked Then txtAccountType.Text = "9" : lblHeader.Text = "Purged"
+        If rdoUserDefined2.Checked Then txtAccountType.Text = "10" : lblHeader.Text = m_strUserDefinedName2 : m_shoAccountType = m_shoUserDefinedType2
+        If rdoUserDefined3.Checked Then txtAccountType.Text = "11" : lblHeader.Text = m_strUserDefinedName3 : m_shoAccountType = m_shoUserDefinedType3
+        If rdoClosed.Checked Then txtAccountType.Text = "12" : lblHeader.Text = "Closed"
+        If rdoContractsOut.Checked Then txtAccountType.Text = "13" : lblHeader.Text = "Contracts Out" : m_shoAccountType = 3
+        cboCollectionType.Enabled = rdoCollection.Checked
+        cboStateName.Enabled = rdoJudgment.Checked
+
+        SetCollectionJudgmentLabels()
+        m_shoFromTypeChange = 1
+        SetLetterNames()
+        m_shoFromTypeChange = 0
+        m_shoJudgmentChanged = 1
+    End Sub
+
+    ''' <summary>
+    ''' txtAccountType is saved with the payments.
+    ''' </summary>
+    Private Sub txtAccountType_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtAccountType.TextChanged
+        If m_shoOnShow = 1 Then Exit Sub
+        m_shoPaymentChanged = 1
+    End Sub
+
+    ''' <summary>
+    ''' The user assigns the account: the list's names carry a leading space.
+    ''' </summary>
+    Private Sub lstWhoAssigned_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lstWhoAssigned.SelectedIndexChanged
+        If m_shoOnShow = 1 Then Exit Sub
+        lblWhoAssigned.Text = Trim(lstWhoAssigned.Text)
+        m_shoJudgmentChanged = 1
+    End Sub
+
+    Private Sub cboDebtPool_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboDebtPool.SelectedIndexChanged
+        If m_shoOnShow = 1 Then Exit Sub
+        m_strDebtPool = Trim(cboDebtPool.Text)
+        lblDebtPool.Text = m_strDebtPool
+    End Sub
+
+    Private Sub lblDebtPool_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lblDebtPool.TextChanged
+        If m_shoOnShow = 1 Then Exit Sub
+        m_shoJudgmentChanged = 1
+    End Sub
+
     Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdSave.Click
         SaveAll()
     End Sub
