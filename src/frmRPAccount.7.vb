@@ -48,7 +48,7 @@ Partial Public Class frmRPAccount
     ''' account-type buttons must be enabled and disabled together. The timer is stopped and the
     ''' panel hidden on every click.
     ''' </summary>
-    Private Sub cmdLockUnlock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdLockUnlock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLockUnlock.Click
 
         Timer1.Enabled = False
         pnlYourPercent.Visible = False
