@@ -16,7 +16,7 @@ Partial Public Class frmRPAccount
 	Friend WithEvents txtIDNumber1Letters As System.Windows.Forms.TextBox
 	Friend WithEvents txtIDNumber2Letters As System.Windows.Forms.TextBox
 	
-    Private Sub PaymentCheckBoxes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkChangeRate1.CheckedChanged, _
+    Private Sub PaymentCheckBoxes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkChangeRate1.CheckedChanged, chkChangeRate5.CheckedChanged, _
 		 chkChangeRate2.CheckedChanged, chkChangeRate3.CheckedChanged, chkChangeRate4.CheckedChanged
 		
 		'set the variable which says please update the payments
