@@ -7,7 +7,7 @@ Partial Public Class frmRPAccount
     ''' clears that slot, deletes the debtor's rows from four tables and queues the account for
     ''' sync. Nothing happens while no list item is selected.
     ''' </summary>
-    Private Sub cmdRemove_Click(sender As Object, e As EventArgs)
+    Private Sub cmdRemove_Click(sender As Object, e As EventArgs) Handles cmdRemove.Click
 
 
         If lstDebtorList.SelectedIndex > -1 Then

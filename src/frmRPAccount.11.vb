@@ -39,11 +39,11 @@ Partial Public Class frmRPAccount
 		Sender.backcolor = p_clrBackColorMove
 	End Sub
 	
-	Private Sub LabelLink_MouseLeave(ByVal Sender As Object, ByVal e As System.EventArgs)
+	Private Sub LabelLink_MouseLeave(ByVal Sender As Object, ByVal e As System.EventArgs) Handles LinkLabel5.MouseLeave, LinkLabel6.MouseLeave
 		System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
 	End Sub
 	
-	Private Sub LabelLink_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub LabelLink_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LinkLabel5.MouseMove, LinkLabel6.MouseMove
 		System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Hand 'Change mouse pointer
 	End Sub
 	

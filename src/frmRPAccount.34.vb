@@ -244,7 +244,7 @@ Partial Public Class frmRPAccount
     ''' Unlike the debtor handler, this ignores chkUpLowD1 and blank text. It always recases and
     ''' trims the sender's text.
     ''' </summary>
-    Private Sub Attorney_Leave(sender As Object, e As EventArgs)
+    Private Sub Attorney_Leave(sender As Object, e As EventArgs) Handles txtAttorney.Leave, txtAttorneyAddress.Leave
         m_strSender = Trim(LCase(sender.text))
         UpLow()
         sender.text = m_strSender

@@ -358,7 +358,7 @@ Partial Public Class frmRPAccount
         End If
     End Sub
 
-    Private Sub LinkLabel5_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel5_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
         If txtC_PrimaryEmail1.Text = "" Then
             Exit Sub
         End If
@@ -372,7 +372,7 @@ Partial Public Class frmRPAccount
         End Try
     End Sub
 
-    Private Sub LinkLabel6_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel6_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel6.LinkClicked
         If txtC_PrimaryEmail2.Text = "" Then
             Exit Sub
         End If
@@ -401,7 +401,7 @@ Partial Public Class frmRPAccount
     ''' Moves creditor 2 into slot 1 when slot 1 is removed. m_shoIsRemove stays 1 for every call
     ''' made in between and is back to 0 before UpdatePayments runs.
     ''' </summary>
-    Private Sub cmdRemoveCreditor1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdRemoveCreditor1_Click(sender As System.Object, e As System.EventArgs) Handles cmdRemoveCreditor1.Click
         m_shoIsRemove = 1
 
         NewCreditor1()
@@ -430,7 +430,7 @@ Partial Public Class frmRPAccount
     ''' <summary>
     ''' Unlike removing creditor 1, this moves no creditor and does not call UpdatePayments.
     ''' </summary>
-    Private Sub cmdRemoveCreditor2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdRemoveCreditor2_Click(sender As System.Object, e As System.EventArgs) Handles cmdRemoveCreditor2.Click
         m_shoIsRemove = 1
 
         NewCreditor2()
@@ -546,7 +546,7 @@ Convert5:
     ''' property. Only admins are asked. No is the default button, and only Yes makes the field
     ''' editable; other users keep it read-only.
     ''' </summary>
-    Private Sub MemoFields_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub MemoFields_Click(sender As System.Object, e As System.EventArgs) Handles txtDebtorRemarks1.Click, txtDebtorRemarks2.Click
         If sender.ReadOnly = False Then Exit Sub
         If m_shoIsAdmin = 1 Then
             Dim Msg As String, Title As String

@@ -117,7 +117,7 @@ Partial Public Class frmRPAccount
 
     End Sub
 
-    Private Sub cmdLockUnlockCreditor2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdLockUnlockCreditor2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLockUnlockCreditor2.Click
 
         ' Creditor 2 needs creditor 1, so an empty creditor 1 name always forces the creditor 2
         ' controls locked, whatever their state was.
@@ -147,7 +147,7 @@ Partial Public Class frmRPAccount
 
     End Sub
 
-    Private Sub cmdLockUnlockDebtor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdLockUnlockDebtor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLockUnlockDebtor.Click
 
         'determine what state we are
         If cboActiveDebtor.Enabled = False Then
