@@ -587,4 +587,102 @@ Partial Public Class frmRPAccount
 
 #End Region
 
+#Region "Employers and banks"
+
+    ''' <summary>
+    ''' The employer and bank pickers offer the names and addresses list (Garnishees: an employer
+    ''' or a bank is whom a wage or bank garnishment goes to), each item the list name, 100 spaces,
+    ''' "#" and the record's IdNumber, as frmRPGarnishees lists them.
+    ''' </summary>
+    Private Sub EmployOrBank_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+        Handles cboEmployer1.DropDown, cboEmployer2.DropDown, cboBank11.DropDown, cboBank21.DropDown, _
+        cboBank12.DropDown, cboBank22.DropDown
+        Dim recSelect As DataTable
+        Dim strSQL As String
+        Dim lngCount As Integer
+        Dim lstValues As New List(Of Object)
+
+        If p_shoDataBase > 1 And p_shoHasInternet = 0 Then Exit Sub
+        strSQL = "SELECT IdNumber, ListName FROM Garnishees"
+        If p_shoDataBase > 1 Then
+            strSQL = strSQL & " WHERE OnlineID = ?"
+            lstValues.Add(p_strOnlineID(p_shoDataBase))
+        End If
+        strSQL = strSQL & " ORDER BY ListName"
+        recSelect = FillTableDebt(strSQL, lstValues.ToArray())
+
+        sender.Items.Clear()
+        For lngCount = 0 To recSelect.Rows.Count - 1
+            sender.Items.Add(Trim(recSelect.Rows(lngCount)("ListName").ToString) & Space(100) & "#" & Trim(recSelect.Rows(lngCount)("IdNumber").ToString))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A picked employer or bank fills the debtor's employer or bank boxes and its ID box, and marks
+    ''' the debtor changed. cboBankXY is bank X of debtor Y, as txtBANKNAMEXY.
+    ''' </summary>
+    Private Sub EmployOrBank_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+        Handles cboEmployer1.SelectedIndexChanged, cboEmployer2.SelectedIndexChanged, cboBank11.SelectedIndexChanged, _
+        cboBank21.SelectedIndexChanged, cboBank12.SelectedIndexChanged, cboBank22.SelectedIndexChanged
+        Dim recSelect As DataTable
+        Dim strSQL As String
+        Dim strID As String
+        Dim strName As String
+        Dim strAddress As String
+        Dim lstValues As New List(Of Object)
+
+        If m_shoOnShow = 1 Or sender.SelectedIndex < 0 Then Exit Sub
+        strID = ListItemID(sender.Text)
+        If strID = "" Then Exit Sub
+
+        strSQL = "SELECT ListName, FullName, Contact, Address1, Address2, Phone1 FROM Garnishees WHERE IdNumber = ?"
+        lstValues.Add(strID)
+        AddOnlineFilter(strSQL, lstValues)
+        recSelect = FillTableDebt(strSQL, lstValues.ToArray())
+        If recSelect.Rows.Count = 0 Then Exit Sub
+
+        With recSelect.Rows(0)
+            strName = Trim(.Item("FullName").ToString)
+            If strName = "" Then strName = Trim(.Item("ListName").ToString)
+            strAddress = Trim(Trim(.Item("Address1").ToString) & " " & Trim(.Item("Address2").ToString))
+            Select Case sender.Name
+                Case "cboEmployer1"
+                    txtENAME1.Text = strName
+                    txtEADDRESS1.Text = strAddress
+                    txtEPHONE1.Text = Trim(.Item("Phone1").ToString)
+                    txtEContact_Name1.Text = Trim(.Item("Contact").ToString)
+                    txtEmployID1.Text = strID
+                Case "cboEmployer2"
+                    txtENAME2.Text = strName
+                    txtEADDRESS2.Text = strAddress
+                    txtEPHONE2.Text = Trim(.Item("Phone1").ToString)
+                    txtEContact_Name2.Text = Trim(.Item("Contact").ToString)
+                    txtEmployID2.Text = strID
+                Case "cboBank11"
+                    txtBANKNAME11.Text = strName
+                    txtBADDRESS11.Text = strAddress
+                    txtBankPhone11.Text = Trim(.Item("Phone1").ToString)
+                    txtBankID11.Text = strID
+                Case "cboBank21"
+                    txtBANKNAME21.Text = strName
+                    txtBADDRESS21.Text = strAddress
+                    txtBankPhone21.Text = Trim(.Item("Phone1").ToString)
+                    txtBankID21.Text = strID
+                Case "cboBank12"
+                    txtBANKNAME12.Text = strName
+                    txtBADDRESS12.Text = strAddress
+                    txtBankPhone12.Text = Trim(.Item("Phone1").ToString)
+                    txtBankID12.Text = strID
+                Case "cboBank22"
+                    txtBANKNAME22.Text = strName
+                    txtBADDRESS22.Text = strAddress
+                    txtBankPhone22.Text = Trim(.Item("Phone1").ToString)
+                    txtBankID22.Text = strID
+            End Select
+        End With
+        If sender Is cboEmployer1 Or sender Is cboBank11 Or sender Is cboBank21 Then m_shoDebtor1Changed = 1 Else m_shoDebtor2Changed = 1
+    End Sub
+
+#End Region
+
 End Class
