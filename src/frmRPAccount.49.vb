@@ -536,11 +536,12 @@ Partial Public Class frmRPAccount
     ''' The payment grid's box strPrefix &amp; shoSlot (txtPayment3, txtAppPrincipal10, cboCPaidTo2).
     ''' </summary>
     Private Function PaymentBox(ByVal strPrefix As String, ByVal shoSlot As Short) As System.Windows.Forms.Control
-        Return CallByName(Me, strPrefix & shoSlot, CallType.Get)
+        Return Me.GetType().GetProperty(strPrefix & shoSlot, System.Reflection.BindingFlags.Instance Or
+            System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.NonPublic).GetValue(Me, Nothing)
     End Function
 
     Private Function ChangeRateBox(ByVal shoSlot As Short) As System.Windows.Forms.CheckBox
-        Return CallByName(Me, "chkChangeRate" & shoSlot, CallType.Get)
+        Return PaymentBox("chkChangeRate", shoSlot)
     End Function
 
     ''' <summary>
