@@ -2318,7 +2318,6 @@ Partial Class frmRPAccount
         Me.lblHeader.Name = "lblHeader"
         Me.lblHeader.Size = New System.Drawing.Size(190, 20)
         Me.lblHeader.TabIndex = 4
-        Me.lblHeader.Text = "Header"
         '
         'lblAccountTypeHeader
         '
@@ -2637,7 +2636,7 @@ Partial Class frmRPAccount
         Me.TabJudgment.Controls.Add(Me.chkMarked)
         Me.TabJudgment.Controls.Add(Me.GroupBox1)
         Me.TabJudgment.Controls.Add(Me.TabControl5)
-        Me.TabJudgment.Controls.Add(Me.Label152)
+        Me.TabJudgment.Controls.Add(Me.Label151)
         Me.TabJudgment.Controls.Add(Me.txtAccountType1)
         Me.TabJudgment.Controls.Add(Me.txtAccountType2)
         Me.TabJudgment.Controls.Add(Me.txtAccountType3)
@@ -2660,33 +2659,33 @@ Partial Class frmRPAccount
         '
         Me.txtSOLDate.Location = New System.Drawing.Point(227, 6)
         Me.txtSOLDate.Name = "txtSOLDate"
-        Me.txtSOLDate.Size = New System.Drawing.Size(80, 20)
+        Me.txtSOLDate.Size = New System.Drawing.Size(76, 20)
         Me.txtSOLDate.TabIndex = 1
         '
         'txtSOLStartDate
         '
-        Me.txtSOLStartDate.Location = New System.Drawing.Point(311, 6)
+        Me.txtSOLStartDate.Location = New System.Drawing.Point(307, 6)
         Me.txtSOLStartDate.Name = "txtSOLStartDate"
-        Me.txtSOLStartDate.Size = New System.Drawing.Size(80, 20)
+        Me.txtSOLStartDate.Size = New System.Drawing.Size(76, 20)
         Me.txtSOLStartDate.TabIndex = 2
         '
         'txtAgreementSent
         '
-        Me.txtAgreementSent.Location = New System.Drawing.Point(571, 6)
+        Me.txtAgreementSent.Location = New System.Drawing.Point(563, 6)
         Me.txtAgreementSent.Name = "txtAgreementSent"
         Me.txtAgreementSent.Size = New System.Drawing.Size(95, 20)
         Me.txtAgreementSent.TabIndex = 3
         '
         'txtAgreementReceived
         '
-        Me.txtAgreementReceived.Location = New System.Drawing.Point(670, 6)
+        Me.txtAgreementReceived.Location = New System.Drawing.Point(662, 6)
         Me.txtAgreementReceived.Name = "txtAgreementReceived"
         Me.txtAgreementReceived.Size = New System.Drawing.Size(95, 20)
         Me.txtAgreementReceived.TabIndex = 4
         '
         'txtAgreementExpires
         '
-        Me.txtAgreementExpires.Location = New System.Drawing.Point(769, 6)
+        Me.txtAgreementExpires.Location = New System.Drawing.Point(761, 6)
         Me.txtAgreementExpires.Name = "txtAgreementExpires"
         Me.txtAgreementExpires.Size = New System.Drawing.Size(95, 20)
         Me.txtAgreementExpires.TabIndex = 5
@@ -2701,7 +2700,7 @@ Partial Class frmRPAccount
         '
         'Label79
         '
-        Me.Label79.Location = New System.Drawing.Point(401, 9)
+        Me.Label79.Location = New System.Drawing.Point(393, 9)
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(168, 18)
         Me.Label79.TabIndex = 7
@@ -2769,42 +2768,42 @@ Partial Class frmRPAccount
         '
         Me.txtAwardDate.Location = New System.Drawing.Point(86, 54)
         Me.txtAwardDate.Name = "txtAwardDate"
-        Me.txtAwardDate.Size = New System.Drawing.Size(80, 20)
+        Me.txtAwardDate.Size = New System.Drawing.Size(76, 20)
         Me.txtAwardDate.TabIndex = 16
         '
         'DateTimePicker13
         '
         Me.DateTimePicker13.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.DateTimePicker13.Location = New System.Drawing.Point(170, 54)
+        Me.DateTimePicker13.Location = New System.Drawing.Point(166, 54)
         Me.DateTimePicker13.Name = "DateTimePicker13"
         Me.DateTimePicker13.Size = New System.Drawing.Size(100, 20)
         Me.DateTimePicker13.TabIndex = 17
         '
         'txtInterestDate
         '
-        Me.txtInterestDate.Location = New System.Drawing.Point(381, 54)
+        Me.txtInterestDate.Location = New System.Drawing.Point(377, 54)
         Me.txtInterestDate.Name = "txtInterestDate"
-        Me.txtInterestDate.Size = New System.Drawing.Size(80, 20)
+        Me.txtInterestDate.Size = New System.Drawing.Size(76, 20)
         Me.txtInterestDate.TabIndex = 18
         '
         'DateTimePicker14
         '
         Me.DateTimePicker14.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.DateTimePicker14.Location = New System.Drawing.Point(465, 54)
+        Me.DateTimePicker14.Location = New System.Drawing.Point(457, 54)
         Me.DateTimePicker14.Name = "DateTimePicker14"
         Me.DateTimePicker14.Size = New System.Drawing.Size(100, 20)
         Me.DateTimePicker14.TabIndex = 19
         '
         'txtJCAgreementName
         '
-        Me.txtJCAgreementName.Location = New System.Drawing.Point(704, 54)
+        Me.txtJCAgreementName.Location = New System.Drawing.Point(696, 54)
         Me.txtJCAgreementName.Name = "txtJCAgreementName"
         Me.txtJCAgreementName.Size = New System.Drawing.Size(160, 20)
         Me.txtJCAgreementName.TabIndex = 20
         '
         'txtJDAgreementName
         '
-        Me.txtJDAgreementName.Location = New System.Drawing.Point(868, 54)
+        Me.txtJDAgreementName.Location = New System.Drawing.Point(860, 54)
         Me.txtJDAgreementName.Name = "txtJDAgreementName"
         Me.txtJDAgreementName.Size = New System.Drawing.Size(160, 20)
         Me.txtJDAgreementName.TabIndex = 21
@@ -2819,7 +2818,7 @@ Partial Class frmRPAccount
         '
         'Label83
         '
-        Me.Label83.Location = New System.Drawing.Point(280, 57)
+        Me.Label83.Location = New System.Drawing.Point(276, 57)
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(99, 18)
         Me.Label83.TabIndex = 23
@@ -2827,7 +2826,7 @@ Partial Class frmRPAccount
         '
         'Label84
         '
-        Me.Label84.Location = New System.Drawing.Point(575, 57)
+        Me.Label84.Location = New System.Drawing.Point(567, 57)
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(127, 18)
         Me.Label84.TabIndex = 24
@@ -2851,26 +2850,26 @@ Partial Class frmRPAccount
         '
         Me.txtSatisfiedDate.Location = New System.Drawing.Point(482, 78)
         Me.txtSatisfiedDate.Name = "txtSatisfiedDate"
-        Me.txtSatisfiedDate.Size = New System.Drawing.Size(80, 20)
+        Me.txtSatisfiedDate.Size = New System.Drawing.Size(76, 20)
         Me.txtSatisfiedDate.TabIndex = 27
         '
         'txtClosedDate
         '
-        Me.txtClosedDate.Location = New System.Drawing.Point(566, 78)
+        Me.txtClosedDate.Location = New System.Drawing.Point(562, 78)
         Me.txtClosedDate.Name = "txtClosedDate"
-        Me.txtClosedDate.Size = New System.Drawing.Size(80, 20)
+        Me.txtClosedDate.Size = New System.Drawing.Size(76, 20)
         Me.txtClosedDate.TabIndex = 28
         '
         'txtWorkDate
         '
-        Me.txtWorkDate.Location = New System.Drawing.Point(820, 78)
+        Me.txtWorkDate.Location = New System.Drawing.Point(812, 78)
         Me.txtWorkDate.Name = "txtWorkDate"
-        Me.txtWorkDate.Size = New System.Drawing.Size(80, 20)
+        Me.txtWorkDate.Size = New System.Drawing.Size(76, 20)
         Me.txtWorkDate.TabIndex = 29
         '
         'txtLastWorked
         '
-        Me.txtLastWorked.Location = New System.Drawing.Point(904, 78)
+        Me.txtLastWorked.Location = New System.Drawing.Point(892, 78)
         Me.txtLastWorked.Name = "txtLastWorked"
         Me.txtLastWorked.Size = New System.Drawing.Size(95, 20)
         Me.txtLastWorked.TabIndex = 30
@@ -2893,7 +2892,7 @@ Partial Class frmRPAccount
         '
         'Label99
         '
-        Me.Label99.Location = New System.Drawing.Point(656, 81)
+        Me.Label99.Location = New System.Drawing.Point(648, 81)
         Me.Label99.Name = "Label99"
         Me.Label99.Size = New System.Drawing.Size(162, 18)
         Me.Label99.TabIndex = 33
@@ -3166,36 +3165,36 @@ Partial Class frmRPAccount
         Me.lblDebtPool.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblDebtPool.Location = New System.Drawing.Point(319, 198)
         Me.lblDebtPool.Name = "lblDebtPool"
-        Me.lblDebtPool.Size = New System.Drawing.Size(73, 20)
+        Me.lblDebtPool.Size = New System.Drawing.Size(90, 20)
         Me.lblDebtPool.TabIndex = 69
         '
         'lblSettle
         '
         Me.lblSettle.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblSettle.Location = New System.Drawing.Point(454, 198)
+        Me.lblSettle.Location = New System.Drawing.Point(471, 198)
         Me.lblSettle.Name = "lblSettle"
-        Me.lblSettle.Size = New System.Drawing.Size(60, 20)
+        Me.lblSettle.Size = New System.Drawing.Size(90, 20)
         Me.lblSettle.TabIndex = 70
         '
         'lblWhoAssigned
         '
         Me.lblWhoAssigned.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblWhoAssigned.Location = New System.Drawing.Point(618, 198)
+        Me.lblWhoAssigned.Location = New System.Drawing.Point(665, 198)
         Me.lblWhoAssigned.Name = "lblWhoAssigned"
-        Me.lblWhoAssigned.Size = New System.Drawing.Size(94, 20)
+        Me.lblWhoAssigned.Size = New System.Drawing.Size(90, 20)
         Me.lblWhoAssigned.TabIndex = 71
         '
         'lstWhoAssigned
         '
         Me.lstWhoAssigned.Enabled = False
-        Me.lstWhoAssigned.Location = New System.Drawing.Point(816, 198)
+        Me.lstWhoAssigned.Location = New System.Drawing.Point(859, 198)
         Me.lstWhoAssigned.Name = "lstWhoAssigned"
         Me.lstWhoAssigned.Size = New System.Drawing.Size(150, 20)
         Me.lstWhoAssigned.TabIndex = 72
         '
         'txtAccountType
         '
-        Me.txtAccountType.Location = New System.Drawing.Point(1070, 198)
+        Me.txtAccountType.Location = New System.Drawing.Point(1113, 198)
         Me.txtAccountType.Name = "txtAccountType"
         Me.txtAccountType.Size = New System.Drawing.Size(95, 20)
         Me.txtAccountType.TabIndex = 73
@@ -3218,7 +3217,7 @@ Partial Class frmRPAccount
         '
         'Label119
         '
-        Me.Label119.Location = New System.Drawing.Point(402, 201)
+        Me.Label119.Location = New System.Drawing.Point(419, 201)
         Me.Label119.Name = "Label119"
         Me.Label119.Size = New System.Drawing.Size(50, 18)
         Me.Label119.TabIndex = 76
@@ -3226,7 +3225,7 @@ Partial Class frmRPAccount
         '
         'Label120
         '
-        Me.Label120.Location = New System.Drawing.Point(524, 201)
+        Me.Label120.Location = New System.Drawing.Point(571, 201)
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(92, 18)
         Me.Label120.TabIndex = 77
@@ -3234,7 +3233,7 @@ Partial Class frmRPAccount
         '
         'Label121
         '
-        Me.Label121.Location = New System.Drawing.Point(722, 201)
+        Me.Label121.Location = New System.Drawing.Point(765, 201)
         Me.Label121.Name = "Label121"
         Me.Label121.Size = New System.Drawing.Size(92, 18)
         Me.Label121.TabIndex = 78
@@ -3242,7 +3241,7 @@ Partial Class frmRPAccount
         '
         'Label122
         '
-        Me.Label122.Location = New System.Drawing.Point(976, 201)
+        Me.Label122.Location = New System.Drawing.Point(1019, 201)
         Me.Label122.Name = "Label122"
         Me.Label122.Size = New System.Drawing.Size(92, 18)
         Me.Label122.TabIndex = 79
@@ -3266,26 +3265,26 @@ Partial Class frmRPAccount
         '
         Me.txtAPR.Location = New System.Drawing.Point(400, 222)
         Me.txtAPR.Name = "txtAPR"
-        Me.txtAPR.Size = New System.Drawing.Size(80, 20)
+        Me.txtAPR.Size = New System.Drawing.Size(76, 20)
         Me.txtAPR.TabIndex = 82
         '
         'txtAttorneyFees
         '
-        Me.txtAttorneyFees.Location = New System.Drawing.Point(591, 222)
+        Me.txtAttorneyFees.Location = New System.Drawing.Point(587, 222)
         Me.txtAttorneyFees.Name = "txtAttorneyFees"
         Me.txtAttorneyFees.Size = New System.Drawing.Size(95, 20)
         Me.txtAttorneyFees.TabIndex = 83
         '
         'txtCaseNumber
         '
-        Me.txtCaseNumber.Location = New System.Drawing.Point(783, 222)
+        Me.txtCaseNumber.Location = New System.Drawing.Point(779, 222)
         Me.txtCaseNumber.Name = "txtCaseNumber"
         Me.txtCaseNumber.Size = New System.Drawing.Size(95, 20)
         Me.txtCaseNumber.TabIndex = 84
         '
         'txtCaseNumberLetters
         '
-        Me.txtCaseNumberLetters.Location = New System.Drawing.Point(1031, 222)
+        Me.txtCaseNumberLetters.Location = New System.Drawing.Point(1027, 222)
         Me.txtCaseNumberLetters.Name = "txtCaseNumberLetters"
         Me.txtCaseNumberLetters.Size = New System.Drawing.Size(95, 20)
         Me.txtCaseNumberLetters.TabIndex = 85
@@ -3316,7 +3315,7 @@ Partial Class frmRPAccount
         '
         'Label126
         '
-        Me.Label126.Location = New System.Drawing.Point(490, 225)
+        Me.Label126.Location = New System.Drawing.Point(486, 225)
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(99, 18)
         Me.Label126.TabIndex = 89
@@ -3324,7 +3323,7 @@ Partial Class frmRPAccount
         '
         'Label127
         '
-        Me.Label127.Location = New System.Drawing.Point(696, 225)
+        Me.Label127.Location = New System.Drawing.Point(692, 225)
         Me.Label127.Name = "Label127"
         Me.Label127.Size = New System.Drawing.Size(85, 18)
         Me.Label127.TabIndex = 90
@@ -3332,7 +3331,7 @@ Partial Class frmRPAccount
         '
         'Label128
         '
-        Me.Label128.Location = New System.Drawing.Point(888, 225)
+        Me.Label128.Location = New System.Drawing.Point(884, 225)
         Me.Label128.Name = "Label128"
         Me.Label128.Size = New System.Drawing.Size(141, 18)
         Me.Label128.TabIndex = 91
@@ -3370,7 +3369,7 @@ Partial Class frmRPAccount
         '
         Me.txtCurrentDate.Location = New System.Drawing.Point(1024, 246)
         Me.txtCurrentDate.Name = "txtCurrentDate"
-        Me.txtCurrentDate.Size = New System.Drawing.Size(80, 20)
+        Me.txtCurrentDate.Size = New System.Drawing.Size(76, 20)
         Me.txtCurrentDate.TabIndex = 96
         '
         'Label129
@@ -3417,33 +3416,33 @@ Partial Class frmRPAccount
         '
         Me.txtDateOwed.Location = New System.Drawing.Point(79, 270)
         Me.txtDateOwed.Name = "txtDateOwed"
-        Me.txtDateOwed.Size = New System.Drawing.Size(80, 20)
+        Me.txtDateOwed.Size = New System.Drawing.Size(76, 20)
         Me.txtDateOwed.TabIndex = 102
         '
         'txtOJCFees
         '
-        Me.txtOJCFees.Location = New System.Drawing.Point(235, 270)
+        Me.txtOJCFees.Location = New System.Drawing.Point(231, 270)
         Me.txtOJCFees.Name = "txtOJCFees"
         Me.txtOJCFees.Size = New System.Drawing.Size(95, 20)
         Me.txtOJCFees.TabIndex = 103
         '
         'txtOriginalAccountStatus
         '
-        Me.txtOriginalAccountStatus.Location = New System.Drawing.Point(510, 270)
+        Me.txtOriginalAccountStatus.Location = New System.Drawing.Point(506, 270)
         Me.txtOriginalAccountStatus.Name = "txtOriginalAccountStatus"
         Me.txtOriginalAccountStatus.Size = New System.Drawing.Size(95, 20)
         Me.txtOriginalAccountStatus.TabIndex = 104
         '
         'txtPreJudgmentInterest
         '
-        Me.txtPreJudgmentInterest.Location = New System.Drawing.Point(772, 270)
+        Me.txtPreJudgmentInterest.Location = New System.Drawing.Point(768, 270)
         Me.txtPreJudgmentInterest.Name = "txtPreJudgmentInterest"
         Me.txtPreJudgmentInterest.Size = New System.Drawing.Size(95, 20)
         Me.txtPreJudgmentInterest.TabIndex = 105
         '
         'txtReasonForClose
         '
-        Me.txtReasonForClose.Location = New System.Drawing.Point(999, 270)
+        Me.txtReasonForClose.Location = New System.Drawing.Point(995, 270)
         Me.txtReasonForClose.Name = "txtReasonForClose"
         Me.txtReasonForClose.Size = New System.Drawing.Size(160, 20)
         Me.txtReasonForClose.TabIndex = 106
@@ -3458,7 +3457,7 @@ Partial Class frmRPAccount
         '
         'Label135
         '
-        Me.Label135.Location = New System.Drawing.Point(169, 273)
+        Me.Label135.Location = New System.Drawing.Point(165, 273)
         Me.Label135.Name = "Label135"
         Me.Label135.Size = New System.Drawing.Size(64, 18)
         Me.Label135.TabIndex = 108
@@ -3466,7 +3465,7 @@ Partial Class frmRPAccount
         '
         'Label136
         '
-        Me.Label136.Location = New System.Drawing.Point(340, 273)
+        Me.Label136.Location = New System.Drawing.Point(336, 273)
         Me.Label136.Name = "Label136"
         Me.Label136.Size = New System.Drawing.Size(168, 18)
         Me.Label136.TabIndex = 109
@@ -3474,7 +3473,7 @@ Partial Class frmRPAccount
         '
         'Label137
         '
-        Me.Label137.Location = New System.Drawing.Point(615, 273)
+        Me.Label137.Location = New System.Drawing.Point(611, 273)
         Me.Label137.Name = "Label137"
         Me.Label137.Size = New System.Drawing.Size(155, 18)
         Me.Label137.TabIndex = 110
@@ -3482,7 +3481,7 @@ Partial Class frmRPAccount
         '
         'Label138
         '
-        Me.Label138.Location = New System.Drawing.Point(877, 273)
+        Me.Label138.Location = New System.Drawing.Point(873, 273)
         Me.Label138.Name = "Label138"
         Me.Label138.Size = New System.Drawing.Size(120, 18)
         Me.Label138.TabIndex = 111
@@ -3492,33 +3491,33 @@ Partial Class frmRPAccount
         '
         Me.txtReviewDate.Location = New System.Drawing.Point(93, 294)
         Me.txtReviewDate.Name = "txtReviewDate"
-        Me.txtReviewDate.Size = New System.Drawing.Size(80, 20)
+        Me.txtReviewDate.Size = New System.Drawing.Size(76, 20)
         Me.txtReviewDate.TabIndex = 112
         '
         'txtReviewInterest
         '
-        Me.txtReviewInterest.Location = New System.Drawing.Point(298, 294)
+        Me.txtReviewInterest.Location = New System.Drawing.Point(294, 294)
         Me.txtReviewInterest.Name = "txtReviewInterest"
         Me.txtReviewInterest.Size = New System.Drawing.Size(95, 20)
         Me.txtReviewInterest.TabIndex = 113
         '
         'txtSettlement
         '
-        Me.txtSettlement.Location = New System.Drawing.Point(483, 294)
+        Me.txtSettlement.Location = New System.Drawing.Point(479, 294)
         Me.txtSettlement.Name = "txtSettlement"
         Me.txtSettlement.Size = New System.Drawing.Size(95, 20)
         Me.txtSettlement.TabIndex = 114
         '
         'txtState
         '
-        Me.txtState.Location = New System.Drawing.Point(633, 294)
+        Me.txtState.Location = New System.Drawing.Point(629, 294)
         Me.txtState.Name = "txtState"
-        Me.txtState.Size = New System.Drawing.Size(80, 20)
+        Me.txtState.Size = New System.Drawing.Size(76, 20)
         Me.txtState.TabIndex = 115
         '
         'chkActiveExecution
         '
-        Me.chkActiveExecution.Location = New System.Drawing.Point(723, 294)
+        Me.chkActiveExecution.Location = New System.Drawing.Point(715, 294)
         Me.chkActiveExecution.Name = "chkActiveExecution"
         Me.chkActiveExecution.Size = New System.Drawing.Size(142, 20)
         Me.chkActiveExecution.TabIndex = 116
@@ -3527,7 +3526,7 @@ Partial Class frmRPAccount
         '
         'chkActivePayments
         '
-        Me.chkActivePayments.Location = New System.Drawing.Point(875, 294)
+        Me.chkActivePayments.Location = New System.Drawing.Point(867, 294)
         Me.chkActivePayments.Name = "chkActivePayments"
         Me.chkActivePayments.Size = New System.Drawing.Size(135, 20)
         Me.chkActivePayments.TabIndex = 117
@@ -3536,7 +3535,7 @@ Partial Class frmRPAccount
         '
         'chkCollectionFee
         '
-        Me.chkCollectionFee.Location = New System.Drawing.Point(1020, 294)
+        Me.chkCollectionFee.Location = New System.Drawing.Point(1012, 294)
         Me.chkCollectionFee.Name = "chkCollectionFee"
         Me.chkCollectionFee.Size = New System.Drawing.Size(128, 20)
         Me.chkCollectionFee.TabIndex = 118
@@ -3553,7 +3552,7 @@ Partial Class frmRPAccount
         '
         'Label140
         '
-        Me.Label140.Location = New System.Drawing.Point(183, 297)
+        Me.Label140.Location = New System.Drawing.Point(179, 297)
         Me.Label140.Name = "Label140"
         Me.Label140.Size = New System.Drawing.Size(113, 18)
         Me.Label140.TabIndex = 120
@@ -3561,7 +3560,7 @@ Partial Class frmRPAccount
         '
         'Label141
         '
-        Me.Label141.Location = New System.Drawing.Point(403, 297)
+        Me.Label141.Location = New System.Drawing.Point(399, 297)
         Me.Label141.Name = "Label141"
         Me.Label141.Size = New System.Drawing.Size(78, 18)
         Me.Label141.TabIndex = 121
@@ -3569,7 +3568,7 @@ Partial Class frmRPAccount
         '
         'Label142
         '
-        Me.Label142.Location = New System.Drawing.Point(588, 297)
+        Me.Label142.Location = New System.Drawing.Point(584, 297)
         Me.Label142.Name = "Label142"
         Me.Label142.Size = New System.Drawing.Size(43, 18)
         Me.Label142.TabIndex = 122
@@ -3785,7 +3784,7 @@ Partial Class frmRPAccount
         Me.TabControl5.Controls.Add(Me.TabImportantInfo)
         Me.TabControl5.Location = New System.Drawing.Point(6, 456)
         Me.TabControl5.Name = "TabControl5"
-        Me.TabControl5.Size = New System.Drawing.Size(844, 354)
+        Me.TabControl5.Size = New System.Drawing.Size(838, 336)
         Me.TabControl5.TabIndex = 130
         '
         'TabImportantInfo
@@ -3800,14 +3799,13 @@ Partial Class frmRPAccount
         '
         'Panel14
         '
-        Me.Panel14.Controls.Add(Me.Label144)
         Me.Panel14.Controls.Add(Me.lstReview)
         Me.Panel14.Controls.Add(Me.lblReviewHeader)
+        Me.Panel14.Controls.Add(Me.Label144)
         Me.Panel14.Controls.Add(Me.Label145)
         Me.Panel14.Controls.Add(Me.Label148)
         Me.Panel14.Controls.Add(Me.Label149)
         Me.Panel14.Controls.Add(Me.Label150)
-        Me.Panel14.Controls.Add(Me.Label151)
         Me.Panel14.Controls.Add(Me.chkDeleteReview1)
         Me.Panel14.Controls.Add(Me.cboReviewAssigned1)
         Me.Panel14.Controls.Add(Me.txtPTPAmount1)
@@ -3867,539 +3865,531 @@ Partial Class frmRPAccount
         Me.Panel14.Controls.Add(Me.txtReviewDescription10)
         Me.Panel14.Location = New System.Drawing.Point(6, 6)
         Me.Panel14.Name = "Panel14"
-        Me.Panel14.Size = New System.Drawing.Size(812, 310)
+        Me.Panel14.Size = New System.Drawing.Size(806, 292)
         Me.Panel14.TabIndex = 0
-        '
-        'Label144
-        '
-        Me.Label144.Location = New System.Drawing.Point(6, 4)
-        Me.Label144.Name = "Label144"
-        Me.Label144.Size = New System.Drawing.Size(104, 18)
-        Me.Label144.TabIndex = 0
-        Me.Label144.Text = "Review diary"
         '
         'lstReview
         '
-        Me.lstReview.Location = New System.Drawing.Point(58, 24)
+        Me.lstReview.Location = New System.Drawing.Point(58, 6)
         Me.lstReview.Name = "lstReview"
         Me.lstReview.Size = New System.Drawing.Size(120, 20)
         Me.lstReview.Sorted = True
-        Me.lstReview.TabIndex = 1
+        Me.lstReview.TabIndex = 0
         Me.lstReview.Visible = False
         '
         'lblReviewHeader
         '
-        Me.lblReviewHeader.Location = New System.Drawing.Point(188, 24)
+        Me.lblReviewHeader.Location = New System.Drawing.Point(188, 6)
         Me.lblReviewHeader.Name = "lblReviewHeader"
         Me.lblReviewHeader.Size = New System.Drawing.Size(101, 20)
-        Me.lblReviewHeader.TabIndex = 2
+        Me.lblReviewHeader.TabIndex = 1
         Me.lblReviewHeader.Text = "Review Header"
+        '
+        'Label144
+        '
+        Me.Label144.Location = New System.Drawing.Point(6, 9)
+        Me.Label144.Name = "Label144"
+        Me.Label144.Size = New System.Drawing.Size(50, 18)
+        Me.Label144.TabIndex = 2
+        Me.Label144.Text = "Review"
         '
         'Label145
         '
-        Me.Label145.Location = New System.Drawing.Point(6, 27)
+        Me.Label145.Location = New System.Drawing.Point(152, 38)
         Me.Label145.Name = "Label145"
-        Me.Label145.Size = New System.Drawing.Size(50, 18)
+        Me.Label145.Size = New System.Drawing.Size(150, 18)
         Me.Label145.TabIndex = 3
-        Me.Label145.Text = "Review"
+        Me.Label145.Text = "Review Assigned"
         '
         'Label148
         '
-        Me.Label148.Location = New System.Drawing.Point(152, 56)
+        Me.Label148.Location = New System.Drawing.Point(306, 38)
         Me.Label148.Name = "Label148"
-        Me.Label148.Size = New System.Drawing.Size(150, 18)
+        Me.Label148.Size = New System.Drawing.Size(95, 18)
         Me.Label148.TabIndex = 4
-        Me.Label148.Text = "Review Assigned"
+        Me.Label148.Text = "PTP Amount"
         '
         'Label149
         '
-        Me.Label149.Location = New System.Drawing.Point(306, 56)
+        Me.Label149.Location = New System.Drawing.Point(405, 38)
         Me.Label149.Name = "Label149"
-        Me.Label149.Size = New System.Drawing.Size(95, 18)
+        Me.Label149.Size = New System.Drawing.Size(81, 18)
         Me.Label149.TabIndex = 5
-        Me.Label149.Text = "PTP Amount"
+        Me.Label149.Text = "Review Date"
         '
         'Label150
         '
-        Me.Label150.Location = New System.Drawing.Point(405, 56)
+        Me.Label150.Location = New System.Drawing.Point(490, 38)
         Me.Label150.Name = "Label150"
-        Me.Label150.Size = New System.Drawing.Size(87, 18)
+        Me.Label150.Size = New System.Drawing.Size(160, 18)
         Me.Label150.TabIndex = 6
-        Me.Label150.Text = "Review Date"
-        '
-        'Label151
-        '
-        Me.Label151.Location = New System.Drawing.Point(496, 56)
-        Me.Label151.Name = "Label151"
-        Me.Label151.Size = New System.Drawing.Size(160, 18)
-        Me.Label151.TabIndex = 7
-        Me.Label151.Text = "Review Description"
+        Me.Label150.Text = "Review Description"
         '
         'chkDeleteReview1
         '
-        Me.chkDeleteReview1.Location = New System.Drawing.Point(6, 74)
+        Me.chkDeleteReview1.Location = New System.Drawing.Point(6, 56)
         Me.chkDeleteReview1.Name = "chkDeleteReview1"
         Me.chkDeleteReview1.Size = New System.Drawing.Size(142, 20)
-        Me.chkDeleteReview1.TabIndex = 8
+        Me.chkDeleteReview1.TabIndex = 7
         Me.chkDeleteReview1.Text = "Delete Review 1"
         Me.chkDeleteReview1.UseVisualStyleBackColor = True
         '
         'cboReviewAssigned1
         '
-        Me.cboReviewAssigned1.Location = New System.Drawing.Point(152, 74)
+        Me.cboReviewAssigned1.Location = New System.Drawing.Point(152, 56)
         Me.cboReviewAssigned1.Name = "cboReviewAssigned1"
         Me.cboReviewAssigned1.Size = New System.Drawing.Size(150, 20)
-        Me.cboReviewAssigned1.TabIndex = 9
+        Me.cboReviewAssigned1.TabIndex = 8
         '
         'txtPTPAmount1
         '
-        Me.txtPTPAmount1.Location = New System.Drawing.Point(306, 74)
+        Me.txtPTPAmount1.Location = New System.Drawing.Point(306, 56)
         Me.txtPTPAmount1.Name = "txtPTPAmount1"
         Me.txtPTPAmount1.Size = New System.Drawing.Size(95, 20)
-        Me.txtPTPAmount1.TabIndex = 10
+        Me.txtPTPAmount1.TabIndex = 9
         '
         'txtReviewDate1
         '
-        Me.txtReviewDate1.Location = New System.Drawing.Point(405, 74)
+        Me.txtReviewDate1.Location = New System.Drawing.Point(405, 56)
         Me.txtReviewDate1.Name = "txtReviewDate1"
-        Me.txtReviewDate1.Size = New System.Drawing.Size(80, 20)
-        Me.txtReviewDate1.TabIndex = 11
+        Me.txtReviewDate1.Size = New System.Drawing.Size(76, 20)
+        Me.txtReviewDate1.TabIndex = 10
         '
         'txtReviewDescription1
         '
-        Me.txtReviewDescription1.Location = New System.Drawing.Point(496, 74)
+        Me.txtReviewDescription1.Location = New System.Drawing.Point(490, 56)
         Me.txtReviewDescription1.Name = "txtReviewDescription1"
         Me.txtReviewDescription1.Size = New System.Drawing.Size(160, 20)
-        Me.txtReviewDescription1.TabIndex = 12
+        Me.txtReviewDescription1.TabIndex = 11
         '
         'PickerImportant1
         '
         Me.PickerImportant1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerImportant1.Location = New System.Drawing.Point(680, 74)
+        Me.PickerImportant1.Location = New System.Drawing.Point(674, 56)
         Me.PickerImportant1.Name = "PickerImportant1"
         Me.PickerImportant1.Size = New System.Drawing.Size(100, 20)
-        Me.PickerImportant1.TabIndex = 13
+        Me.PickerImportant1.TabIndex = 12
         '
         'chkDeleteReview2
         '
-        Me.chkDeleteReview2.Location = New System.Drawing.Point(6, 96)
+        Me.chkDeleteReview2.Location = New System.Drawing.Point(6, 78)
         Me.chkDeleteReview2.Name = "chkDeleteReview2"
         Me.chkDeleteReview2.Size = New System.Drawing.Size(142, 20)
-        Me.chkDeleteReview2.TabIndex = 14
+        Me.chkDeleteReview2.TabIndex = 13
         Me.chkDeleteReview2.Text = "Delete Review 2"
         Me.chkDeleteReview2.UseVisualStyleBackColor = True
         '
         'cboReviewAssigned2
         '
-        Me.cboReviewAssigned2.Location = New System.Drawing.Point(152, 96)
+        Me.cboReviewAssigned2.Location = New System.Drawing.Point(152, 78)
         Me.cboReviewAssigned2.Name = "cboReviewAssigned2"
         Me.cboReviewAssigned2.Size = New System.Drawing.Size(150, 20)
-        Me.cboReviewAssigned2.TabIndex = 15
+        Me.cboReviewAssigned2.TabIndex = 14
         '
         'txtPTPAmount2
         '
-        Me.txtPTPAmount2.Location = New System.Drawing.Point(306, 96)
+        Me.txtPTPAmount2.Location = New System.Drawing.Point(306, 78)
         Me.txtPTPAmount2.Name = "txtPTPAmount2"
         Me.txtPTPAmount2.Size = New System.Drawing.Size(95, 20)
-        Me.txtPTPAmount2.TabIndex = 16
+        Me.txtPTPAmount2.TabIndex = 15
         '
         'txtReviewDate2
         '
-        Me.txtReviewDate2.Location = New System.Drawing.Point(405, 96)
+        Me.txtReviewDate2.Location = New System.Drawing.Point(405, 78)
         Me.txtReviewDate2.Name = "txtReviewDate2"
-        Me.txtReviewDate2.Size = New System.Drawing.Size(80, 20)
-        Me.txtReviewDate2.TabIndex = 17
+        Me.txtReviewDate2.Size = New System.Drawing.Size(76, 20)
+        Me.txtReviewDate2.TabIndex = 16
         '
         'txtReviewDescription2
         '
-        Me.txtReviewDescription2.Location = New System.Drawing.Point(496, 96)
+        Me.txtReviewDescription2.Location = New System.Drawing.Point(490, 78)
         Me.txtReviewDescription2.Name = "txtReviewDescription2"
         Me.txtReviewDescription2.Size = New System.Drawing.Size(160, 20)
-        Me.txtReviewDescription2.TabIndex = 18
+        Me.txtReviewDescription2.TabIndex = 17
         '
         'PickerImportant2
         '
         Me.PickerImportant2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerImportant2.Location = New System.Drawing.Point(680, 96)
+        Me.PickerImportant2.Location = New System.Drawing.Point(674, 78)
         Me.PickerImportant2.Name = "PickerImportant2"
         Me.PickerImportant2.Size = New System.Drawing.Size(100, 20)
-        Me.PickerImportant2.TabIndex = 19
+        Me.PickerImportant2.TabIndex = 18
         '
         'chkDeleteReview3
         '
-        Me.chkDeleteReview3.Location = New System.Drawing.Point(6, 118)
+        Me.chkDeleteReview3.Location = New System.Drawing.Point(6, 100)
         Me.chkDeleteReview3.Name = "chkDeleteReview3"
         Me.chkDeleteReview3.Size = New System.Drawing.Size(142, 20)
-        Me.chkDeleteReview3.TabIndex = 20
+        Me.chkDeleteReview3.TabIndex = 19
         Me.chkDeleteReview3.Text = "Delete Review 3"
         Me.chkDeleteReview3.UseVisualStyleBackColor = True
         '
         'cboReviewAssigned3
         '
-        Me.cboReviewAssigned3.Location = New System.Drawing.Point(152, 118)
+        Me.cboReviewAssigned3.Location = New System.Drawing.Point(152, 100)
         Me.cboReviewAssigned3.Name = "cboReviewAssigned3"
         Me.cboReviewAssigned3.Size = New System.Drawing.Size(150, 20)
-        Me.cboReviewAssigned3.TabIndex = 21
+        Me.cboReviewAssigned3.TabIndex = 20
         '
         'txtPTPAmount3
         '
-        Me.txtPTPAmount3.Location = New System.Drawing.Point(306, 118)
+        Me.txtPTPAmount3.Location = New System.Drawing.Point(306, 100)
         Me.txtPTPAmount3.Name = "txtPTPAmount3"
         Me.txtPTPAmount3.Size = New System.Drawing.Size(95, 20)
-        Me.txtPTPAmount3.TabIndex = 22
+        Me.txtPTPAmount3.TabIndex = 21
         '
         'txtReviewDate3
         '
-        Me.txtReviewDate3.Location = New System.Drawing.Point(405, 118)
+        Me.txtReviewDate3.Location = New System.Drawing.Point(405, 100)
         Me.txtReviewDate3.Name = "txtReviewDate3"
-        Me.txtReviewDate3.Size = New System.Drawing.Size(80, 20)
-        Me.txtReviewDate3.TabIndex = 23
+        Me.txtReviewDate3.Size = New System.Drawing.Size(76, 20)
+        Me.txtReviewDate3.TabIndex = 22
         '
         'txtReviewDescription3
         '
-        Me.txtReviewDescription3.Location = New System.Drawing.Point(496, 118)
+        Me.txtReviewDescription3.Location = New System.Drawing.Point(490, 100)
         Me.txtReviewDescription3.Name = "txtReviewDescription3"
         Me.txtReviewDescription3.Size = New System.Drawing.Size(160, 20)
-        Me.txtReviewDescription3.TabIndex = 24
+        Me.txtReviewDescription3.TabIndex = 23
         '
         'PickerImportant3
         '
         Me.PickerImportant3.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerImportant3.Location = New System.Drawing.Point(680, 118)
+        Me.PickerImportant3.Location = New System.Drawing.Point(674, 100)
         Me.PickerImportant3.Name = "PickerImportant3"
         Me.PickerImportant3.Size = New System.Drawing.Size(100, 20)
-        Me.PickerImportant3.TabIndex = 25
+        Me.PickerImportant3.TabIndex = 24
         '
         'chkDeleteReview4
         '
-        Me.chkDeleteReview4.Location = New System.Drawing.Point(6, 140)
+        Me.chkDeleteReview4.Location = New System.Drawing.Point(6, 122)
         Me.chkDeleteReview4.Name = "chkDeleteReview4"
         Me.chkDeleteReview4.Size = New System.Drawing.Size(142, 20)
-        Me.chkDeleteReview4.TabIndex = 26
+        Me.chkDeleteReview4.TabIndex = 25
         Me.chkDeleteReview4.Text = "Delete Review 4"
         Me.chkDeleteReview4.UseVisualStyleBackColor = True
         '
         'cboReviewAssigned4
         '
-        Me.cboReviewAssigned4.Location = New System.Drawing.Point(152, 140)
+        Me.cboReviewAssigned4.Location = New System.Drawing.Point(152, 122)
         Me.cboReviewAssigned4.Name = "cboReviewAssigned4"
         Me.cboReviewAssigned4.Size = New System.Drawing.Size(150, 20)
-        Me.cboReviewAssigned4.TabIndex = 27
+        Me.cboReviewAssigned4.TabIndex = 26
         '
         'txtPTPAmount4
         '
-        Me.txtPTPAmount4.Location = New System.Drawing.Point(306, 140)
+        Me.txtPTPAmount4.Location = New System.Drawing.Point(306, 122)
         Me.txtPTPAmount4.Name = "txtPTPAmount4"
         Me.txtPTPAmount4.Size = New System.Drawing.Size(95, 20)
-        Me.txtPTPAmount4.TabIndex = 28
+        Me.txtPTPAmount4.TabIndex = 27
         '
         'txtReviewDate4
         '
-        Me.txtReviewDate4.Location = New System.Drawing.Point(405, 140)
+        Me.txtReviewDate4.Location = New System.Drawing.Point(405, 122)
         Me.txtReviewDate4.Name = "txtReviewDate4"
-        Me.txtReviewDate4.Size = New System.Drawing.Size(80, 20)
-        Me.txtReviewDate4.TabIndex = 29
+        Me.txtReviewDate4.Size = New System.Drawing.Size(76, 20)
+        Me.txtReviewDate4.TabIndex = 28
         '
         'txtReviewDescription4
         '
-        Me.txtReviewDescription4.Location = New System.Drawing.Point(496, 140)
+        Me.txtReviewDescription4.Location = New System.Drawing.Point(490, 122)
         Me.txtReviewDescription4.Name = "txtReviewDescription4"
         Me.txtReviewDescription4.Size = New System.Drawing.Size(160, 20)
-        Me.txtReviewDescription4.TabIndex = 30
+        Me.txtReviewDescription4.TabIndex = 29
         '
         'PickerImportant4
         '
         Me.PickerImportant4.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerImportant4.Location = New System.Drawing.Point(680, 140)
+        Me.PickerImportant4.Location = New System.Drawing.Point(674, 122)
         Me.PickerImportant4.Name = "PickerImportant4"
         Me.PickerImportant4.Size = New System.Drawing.Size(100, 20)
-        Me.PickerImportant4.TabIndex = 31
+        Me.PickerImportant4.TabIndex = 30
         '
         'chkDeleteReview5
         '
-        Me.chkDeleteReview5.Location = New System.Drawing.Point(6, 162)
+        Me.chkDeleteReview5.Location = New System.Drawing.Point(6, 144)
         Me.chkDeleteReview5.Name = "chkDeleteReview5"
         Me.chkDeleteReview5.Size = New System.Drawing.Size(142, 20)
-        Me.chkDeleteReview5.TabIndex = 32
+        Me.chkDeleteReview5.TabIndex = 31
         Me.chkDeleteReview5.Text = "Delete Review 5"
         Me.chkDeleteReview5.UseVisualStyleBackColor = True
         '
         'cboReviewAssigned5
         '
-        Me.cboReviewAssigned5.Location = New System.Drawing.Point(152, 162)
+        Me.cboReviewAssigned5.Location = New System.Drawing.Point(152, 144)
         Me.cboReviewAssigned5.Name = "cboReviewAssigned5"
         Me.cboReviewAssigned5.Size = New System.Drawing.Size(150, 20)
-        Me.cboReviewAssigned5.TabIndex = 33
+        Me.cboReviewAssigned5.TabIndex = 32
         '
         'txtPTPAmount5
         '
-        Me.txtPTPAmount5.Location = New System.Drawing.Point(306, 162)
+        Me.txtPTPAmount5.Location = New System.Drawing.Point(306, 144)
         Me.txtPTPAmount5.Name = "txtPTPAmount5"
         Me.txtPTPAmount5.Size = New System.Drawing.Size(95, 20)
-        Me.txtPTPAmount5.TabIndex = 34
+        Me.txtPTPAmount5.TabIndex = 33
         '
         'txtReviewDate5
         '
-        Me.txtReviewDate5.Location = New System.Drawing.Point(405, 162)
+        Me.txtReviewDate5.Location = New System.Drawing.Point(405, 144)
         Me.txtReviewDate5.Name = "txtReviewDate5"
-        Me.txtReviewDate5.Size = New System.Drawing.Size(80, 20)
-        Me.txtReviewDate5.TabIndex = 35
+        Me.txtReviewDate5.Size = New System.Drawing.Size(76, 20)
+        Me.txtReviewDate5.TabIndex = 34
         '
         'txtReviewDescription5
         '
-        Me.txtReviewDescription5.Location = New System.Drawing.Point(496, 162)
+        Me.txtReviewDescription5.Location = New System.Drawing.Point(490, 144)
         Me.txtReviewDescription5.Name = "txtReviewDescription5"
         Me.txtReviewDescription5.Size = New System.Drawing.Size(160, 20)
-        Me.txtReviewDescription5.TabIndex = 36
+        Me.txtReviewDescription5.TabIndex = 35
         '
         'PickerImportant5
         '
         Me.PickerImportant5.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerImportant5.Location = New System.Drawing.Point(680, 162)
+        Me.PickerImportant5.Location = New System.Drawing.Point(674, 144)
         Me.PickerImportant5.Name = "PickerImportant5"
         Me.PickerImportant5.Size = New System.Drawing.Size(100, 20)
-        Me.PickerImportant5.TabIndex = 37
+        Me.PickerImportant5.TabIndex = 36
         '
         'chkDeleteReview6
         '
-        Me.chkDeleteReview6.Location = New System.Drawing.Point(6, 184)
+        Me.chkDeleteReview6.Location = New System.Drawing.Point(6, 166)
         Me.chkDeleteReview6.Name = "chkDeleteReview6"
         Me.chkDeleteReview6.Size = New System.Drawing.Size(142, 20)
-        Me.chkDeleteReview6.TabIndex = 38
+        Me.chkDeleteReview6.TabIndex = 37
         Me.chkDeleteReview6.Text = "Delete Review 6"
         Me.chkDeleteReview6.UseVisualStyleBackColor = True
         '
         'cboReviewAssigned6
         '
-        Me.cboReviewAssigned6.Location = New System.Drawing.Point(152, 184)
+        Me.cboReviewAssigned6.Location = New System.Drawing.Point(152, 166)
         Me.cboReviewAssigned6.Name = "cboReviewAssigned6"
         Me.cboReviewAssigned6.Size = New System.Drawing.Size(150, 20)
-        Me.cboReviewAssigned6.TabIndex = 39
+        Me.cboReviewAssigned6.TabIndex = 38
         '
         'txtPTPAmount6
         '
-        Me.txtPTPAmount6.Location = New System.Drawing.Point(306, 184)
+        Me.txtPTPAmount6.Location = New System.Drawing.Point(306, 166)
         Me.txtPTPAmount6.Name = "txtPTPAmount6"
         Me.txtPTPAmount6.Size = New System.Drawing.Size(95, 20)
-        Me.txtPTPAmount6.TabIndex = 40
+        Me.txtPTPAmount6.TabIndex = 39
         '
         'txtReviewDate6
         '
-        Me.txtReviewDate6.Location = New System.Drawing.Point(405, 184)
+        Me.txtReviewDate6.Location = New System.Drawing.Point(405, 166)
         Me.txtReviewDate6.Name = "txtReviewDate6"
-        Me.txtReviewDate6.Size = New System.Drawing.Size(80, 20)
-        Me.txtReviewDate6.TabIndex = 41
+        Me.txtReviewDate6.Size = New System.Drawing.Size(76, 20)
+        Me.txtReviewDate6.TabIndex = 40
         '
         'txtReviewDescription6
         '
-        Me.txtReviewDescription6.Location = New System.Drawing.Point(496, 184)
+        Me.txtReviewDescription6.Location = New System.Drawing.Point(490, 166)
         Me.txtReviewDescription6.Name = "txtReviewDescription6"
         Me.txtReviewDescription6.Size = New System.Drawing.Size(160, 20)
-        Me.txtReviewDescription6.TabIndex = 42
+        Me.txtReviewDescription6.TabIndex = 41
         '
         'PickerImportant6
         '
         Me.PickerImportant6.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerImportant6.Location = New System.Drawing.Point(680, 184)
+        Me.PickerImportant6.Location = New System.Drawing.Point(674, 166)
         Me.PickerImportant6.Name = "PickerImportant6"
         Me.PickerImportant6.Size = New System.Drawing.Size(100, 20)
-        Me.PickerImportant6.TabIndex = 43
+        Me.PickerImportant6.TabIndex = 42
         '
         'chkDeleteReview7
         '
-        Me.chkDeleteReview7.Location = New System.Drawing.Point(6, 206)
+        Me.chkDeleteReview7.Location = New System.Drawing.Point(6, 188)
         Me.chkDeleteReview7.Name = "chkDeleteReview7"
         Me.chkDeleteReview7.Size = New System.Drawing.Size(142, 20)
-        Me.chkDeleteReview7.TabIndex = 44
+        Me.chkDeleteReview7.TabIndex = 43
         Me.chkDeleteReview7.Text = "Delete Review 7"
         Me.chkDeleteReview7.UseVisualStyleBackColor = True
         '
         'cboReviewAssigned7
         '
-        Me.cboReviewAssigned7.Location = New System.Drawing.Point(152, 206)
+        Me.cboReviewAssigned7.Location = New System.Drawing.Point(152, 188)
         Me.cboReviewAssigned7.Name = "cboReviewAssigned7"
         Me.cboReviewAssigned7.Size = New System.Drawing.Size(150, 20)
-        Me.cboReviewAssigned7.TabIndex = 45
+        Me.cboReviewAssigned7.TabIndex = 44
         '
         'txtPTPAmount7
         '
-        Me.txtPTPAmount7.Location = New System.Drawing.Point(306, 206)
+        Me.txtPTPAmount7.Location = New System.Drawing.Point(306, 188)
         Me.txtPTPAmount7.Name = "txtPTPAmount7"
         Me.txtPTPAmount7.Size = New System.Drawing.Size(95, 20)
-        Me.txtPTPAmount7.TabIndex = 46
+        Me.txtPTPAmount7.TabIndex = 45
         '
         'txtReviewDate7
         '
-        Me.txtReviewDate7.Location = New System.Drawing.Point(405, 206)
+        Me.txtReviewDate7.Location = New System.Drawing.Point(405, 188)
         Me.txtReviewDate7.Name = "txtReviewDate7"
-        Me.txtReviewDate7.Size = New System.Drawing.Size(80, 20)
-        Me.txtReviewDate7.TabIndex = 47
+        Me.txtReviewDate7.Size = New System.Drawing.Size(76, 20)
+        Me.txtReviewDate7.TabIndex = 46
         '
         'txtReviewDescription7
         '
-        Me.txtReviewDescription7.Location = New System.Drawing.Point(496, 206)
+        Me.txtReviewDescription7.Location = New System.Drawing.Point(490, 188)
         Me.txtReviewDescription7.Name = "txtReviewDescription7"
         Me.txtReviewDescription7.Size = New System.Drawing.Size(160, 20)
-        Me.txtReviewDescription7.TabIndex = 48
+        Me.txtReviewDescription7.TabIndex = 47
         '
         'PickerImportant7
         '
         Me.PickerImportant7.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerImportant7.Location = New System.Drawing.Point(680, 206)
+        Me.PickerImportant7.Location = New System.Drawing.Point(674, 188)
         Me.PickerImportant7.Name = "PickerImportant7"
         Me.PickerImportant7.Size = New System.Drawing.Size(100, 20)
-        Me.PickerImportant7.TabIndex = 49
+        Me.PickerImportant7.TabIndex = 48
         '
         'chkDeleteReview8
         '
-        Me.chkDeleteReview8.Location = New System.Drawing.Point(6, 228)
+        Me.chkDeleteReview8.Location = New System.Drawing.Point(6, 210)
         Me.chkDeleteReview8.Name = "chkDeleteReview8"
         Me.chkDeleteReview8.Size = New System.Drawing.Size(142, 20)
-        Me.chkDeleteReview8.TabIndex = 50
+        Me.chkDeleteReview8.TabIndex = 49
         Me.chkDeleteReview8.Text = "Delete Review 8"
         Me.chkDeleteReview8.UseVisualStyleBackColor = True
         '
         'cboReviewAssigned8
         '
-        Me.cboReviewAssigned8.Location = New System.Drawing.Point(152, 228)
+        Me.cboReviewAssigned8.Location = New System.Drawing.Point(152, 210)
         Me.cboReviewAssigned8.Name = "cboReviewAssigned8"
         Me.cboReviewAssigned8.Size = New System.Drawing.Size(150, 20)
-        Me.cboReviewAssigned8.TabIndex = 51
+        Me.cboReviewAssigned8.TabIndex = 50
         '
         'txtPTPAmount8
         '
-        Me.txtPTPAmount8.Location = New System.Drawing.Point(306, 228)
+        Me.txtPTPAmount8.Location = New System.Drawing.Point(306, 210)
         Me.txtPTPAmount8.Name = "txtPTPAmount8"
         Me.txtPTPAmount8.Size = New System.Drawing.Size(95, 20)
-        Me.txtPTPAmount8.TabIndex = 52
+        Me.txtPTPAmount8.TabIndex = 51
         '
         'txtReviewDate8
         '
-        Me.txtReviewDate8.Location = New System.Drawing.Point(405, 228)
+        Me.txtReviewDate8.Location = New System.Drawing.Point(405, 210)
         Me.txtReviewDate8.Name = "txtReviewDate8"
-        Me.txtReviewDate8.Size = New System.Drawing.Size(80, 20)
-        Me.txtReviewDate8.TabIndex = 53
+        Me.txtReviewDate8.Size = New System.Drawing.Size(76, 20)
+        Me.txtReviewDate8.TabIndex = 52
         '
         'txtReviewDescription8
         '
-        Me.txtReviewDescription8.Location = New System.Drawing.Point(496, 228)
+        Me.txtReviewDescription8.Location = New System.Drawing.Point(490, 210)
         Me.txtReviewDescription8.Name = "txtReviewDescription8"
         Me.txtReviewDescription8.Size = New System.Drawing.Size(160, 20)
-        Me.txtReviewDescription8.TabIndex = 54
+        Me.txtReviewDescription8.TabIndex = 53
         '
         'chkDeleteReview9
         '
-        Me.chkDeleteReview9.Location = New System.Drawing.Point(6, 250)
+        Me.chkDeleteReview9.Location = New System.Drawing.Point(6, 232)
         Me.chkDeleteReview9.Name = "chkDeleteReview9"
         Me.chkDeleteReview9.Size = New System.Drawing.Size(142, 20)
-        Me.chkDeleteReview9.TabIndex = 55
+        Me.chkDeleteReview9.TabIndex = 54
         Me.chkDeleteReview9.Text = "Delete Review 9"
         Me.chkDeleteReview9.UseVisualStyleBackColor = True
         '
         'cboReviewAssigned9
         '
-        Me.cboReviewAssigned9.Location = New System.Drawing.Point(152, 250)
+        Me.cboReviewAssigned9.Location = New System.Drawing.Point(152, 232)
         Me.cboReviewAssigned9.Name = "cboReviewAssigned9"
         Me.cboReviewAssigned9.Size = New System.Drawing.Size(150, 20)
-        Me.cboReviewAssigned9.TabIndex = 56
+        Me.cboReviewAssigned9.TabIndex = 55
         '
         'txtPTPAmount9
         '
-        Me.txtPTPAmount9.Location = New System.Drawing.Point(306, 250)
+        Me.txtPTPAmount9.Location = New System.Drawing.Point(306, 232)
         Me.txtPTPAmount9.Name = "txtPTPAmount9"
         Me.txtPTPAmount9.Size = New System.Drawing.Size(95, 20)
-        Me.txtPTPAmount9.TabIndex = 57
+        Me.txtPTPAmount9.TabIndex = 56
         '
         'txtReviewDate9
         '
-        Me.txtReviewDate9.Location = New System.Drawing.Point(405, 250)
+        Me.txtReviewDate9.Location = New System.Drawing.Point(405, 232)
         Me.txtReviewDate9.Name = "txtReviewDate9"
-        Me.txtReviewDate9.Size = New System.Drawing.Size(80, 20)
-        Me.txtReviewDate9.TabIndex = 58
+        Me.txtReviewDate9.Size = New System.Drawing.Size(76, 20)
+        Me.txtReviewDate9.TabIndex = 57
         '
         'txtReviewDescription9
         '
-        Me.txtReviewDescription9.Location = New System.Drawing.Point(496, 250)
+        Me.txtReviewDescription9.Location = New System.Drawing.Point(490, 232)
         Me.txtReviewDescription9.Name = "txtReviewDescription9"
         Me.txtReviewDescription9.Size = New System.Drawing.Size(160, 20)
-        Me.txtReviewDescription9.TabIndex = 59
+        Me.txtReviewDescription9.TabIndex = 58
         '
         'chkDeleteReview10
         '
-        Me.chkDeleteReview10.Location = New System.Drawing.Point(6, 272)
+        Me.chkDeleteReview10.Location = New System.Drawing.Point(6, 254)
         Me.chkDeleteReview10.Name = "chkDeleteReview10"
         Me.chkDeleteReview10.Size = New System.Drawing.Size(142, 20)
-        Me.chkDeleteReview10.TabIndex = 60
+        Me.chkDeleteReview10.TabIndex = 59
         Me.chkDeleteReview10.Text = "Delete Review 10"
         Me.chkDeleteReview10.UseVisualStyleBackColor = True
         '
         'cboReviewAssigned10
         '
-        Me.cboReviewAssigned10.Location = New System.Drawing.Point(152, 272)
+        Me.cboReviewAssigned10.Location = New System.Drawing.Point(152, 254)
         Me.cboReviewAssigned10.Name = "cboReviewAssigned10"
         Me.cboReviewAssigned10.Size = New System.Drawing.Size(150, 20)
-        Me.cboReviewAssigned10.TabIndex = 61
+        Me.cboReviewAssigned10.TabIndex = 60
         '
         'txtPTPAmount10
         '
-        Me.txtPTPAmount10.Location = New System.Drawing.Point(306, 272)
+        Me.txtPTPAmount10.Location = New System.Drawing.Point(306, 254)
         Me.txtPTPAmount10.Name = "txtPTPAmount10"
         Me.txtPTPAmount10.Size = New System.Drawing.Size(95, 20)
-        Me.txtPTPAmount10.TabIndex = 62
+        Me.txtPTPAmount10.TabIndex = 61
         '
         'txtReviewDate10
         '
-        Me.txtReviewDate10.Location = New System.Drawing.Point(405, 272)
+        Me.txtReviewDate10.Location = New System.Drawing.Point(405, 254)
         Me.txtReviewDate10.Name = "txtReviewDate10"
-        Me.txtReviewDate10.Size = New System.Drawing.Size(80, 20)
-        Me.txtReviewDate10.TabIndex = 63
+        Me.txtReviewDate10.Size = New System.Drawing.Size(76, 20)
+        Me.txtReviewDate10.TabIndex = 62
         '
         'txtReviewDescription10
         '
-        Me.txtReviewDescription10.Location = New System.Drawing.Point(496, 272)
+        Me.txtReviewDescription10.Location = New System.Drawing.Point(490, 254)
         Me.txtReviewDescription10.Name = "txtReviewDescription10"
         Me.txtReviewDescription10.Size = New System.Drawing.Size(160, 20)
-        Me.txtReviewDescription10.TabIndex = 64
+        Me.txtReviewDescription10.TabIndex = 63
         '
-        'Label152
+        'Label151
         '
-        Me.Label152.Location = New System.Drawing.Point(862, 460)
-        Me.Label152.Name = "Label152"
-        Me.Label152.Size = New System.Drawing.Size(95, 18)
-        Me.Label152.TabIndex = 131
-        Me.Label152.Text = "Account Type"
+        Me.Label151.Location = New System.Drawing.Point(856, 460)
+        Me.Label151.Name = "Label151"
+        Me.Label151.Size = New System.Drawing.Size(95, 18)
+        Me.Label151.TabIndex = 131
+        Me.Label151.Text = "Account Type"
         '
         'txtAccountType1
         '
-        Me.txtAccountType1.Location = New System.Drawing.Point(862, 478)
+        Me.txtAccountType1.Location = New System.Drawing.Point(856, 478)
         Me.txtAccountType1.Name = "txtAccountType1"
         Me.txtAccountType1.Size = New System.Drawing.Size(95, 20)
         Me.txtAccountType1.TabIndex = 132
         '
         'txtAccountType2
         '
-        Me.txtAccountType2.Location = New System.Drawing.Point(862, 500)
+        Me.txtAccountType2.Location = New System.Drawing.Point(856, 500)
         Me.txtAccountType2.Name = "txtAccountType2"
         Me.txtAccountType2.Size = New System.Drawing.Size(95, 20)
         Me.txtAccountType2.TabIndex = 133
         '
         'txtAccountType3
         '
-        Me.txtAccountType3.Location = New System.Drawing.Point(862, 522)
+        Me.txtAccountType3.Location = New System.Drawing.Point(856, 522)
         Me.txtAccountType3.Name = "txtAccountType3"
         Me.txtAccountType3.Size = New System.Drawing.Size(95, 20)
         Me.txtAccountType3.TabIndex = 134
         '
         'txtAccountType4
         '
-        Me.txtAccountType4.Location = New System.Drawing.Point(862, 544)
+        Me.txtAccountType4.Location = New System.Drawing.Point(856, 544)
         Me.txtAccountType4.Name = "txtAccountType4"
         Me.txtAccountType4.Size = New System.Drawing.Size(95, 20)
         Me.txtAccountType4.TabIndex = 135
         '
         'txtAccountType5
         '
-        Me.txtAccountType5.Location = New System.Drawing.Point(862, 566)
+        Me.txtAccountType5.Location = New System.Drawing.Point(856, 566)
         Me.txtAccountType5.Name = "txtAccountType5"
         Me.txtAccountType5.Size = New System.Drawing.Size(95, 20)
         Me.txtAccountType5.TabIndex = 136
@@ -4506,16 +4496,16 @@ Partial Class frmRPAccount
         Me.TabDebtor1.Controls.Add(Me.lblDebtorForm38)
         Me.TabDebtor1.Controls.Add(Me.lblDebtorForm39)
         Me.TabDebtor1.Controls.Add(Me.lblDebtorForm40)
+        Me.TabDebtor1.Controls.Add(Me.Label152)
         Me.TabDebtor1.Controls.Add(Me.Label153)
-        Me.TabDebtor1.Controls.Add(Me.Label154)
         Me.TabDebtor1.Controls.Add(Me.txtFollowUp1)
         Me.TabDebtor1.Controls.Add(Me.txtNewNotes1)
         Me.TabDebtor1.Controls.Add(Me.txtNotes1)
         Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD11)
         Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD12)
+        Me.TabDebtor1.Controls.Add(Me.Label154)
         Me.TabDebtor1.Controls.Add(Me.Label155)
         Me.TabDebtor1.Controls.Add(Me.Label156)
-        Me.TabDebtor1.Controls.Add(Me.Label157)
         Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD11)
         Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD12)
         Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD13)
@@ -4647,34 +4637,34 @@ Partial Class frmRPAccount
         '
         Me.txtD_State1.Location = New System.Drawing.Point(439, 30)
         Me.txtD_State1.Name = "txtD_State1"
-        Me.txtD_State1.Size = New System.Drawing.Size(80, 20)
+        Me.txtD_State1.Size = New System.Drawing.Size(76, 20)
         Me.txtD_State1.TabIndex = 10
         '
         'txtD_Zip1
         '
-        Me.txtD_Zip1.Location = New System.Drawing.Point(523, 30)
+        Me.txtD_Zip1.Location = New System.Drawing.Point(519, 30)
         Me.txtD_Zip1.Name = "txtD_Zip1"
-        Me.txtD_Zip1.Size = New System.Drawing.Size(80, 20)
+        Me.txtD_Zip1.Size = New System.Drawing.Size(76, 20)
         Me.txtD_Zip1.TabIndex = 11
         '
         'txtAddress_Date1
         '
-        Me.txtAddress_Date1.Location = New System.Drawing.Point(777, 30)
+        Me.txtAddress_Date1.Location = New System.Drawing.Point(769, 30)
         Me.txtAddress_Date1.Name = "txtAddress_Date1"
-        Me.txtAddress_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtAddress_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtAddress_Date1.TabIndex = 12
         '
         'txtAddress_Verified_Date1
         '
-        Me.txtAddress_Verified_Date1.Location = New System.Drawing.Point(861, 30)
+        Me.txtAddress_Verified_Date1.Location = New System.Drawing.Point(849, 30)
         Me.txtAddress_Verified_Date1.Name = "txtAddress_Verified_Date1"
-        Me.txtAddress_Verified_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtAddress_Verified_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtAddress_Verified_Date1.TabIndex = 13
         '
         'PickerDebtorAddress1
         '
         Me.PickerDebtorAddress1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerDebtorAddress1.Location = New System.Drawing.Point(945, 30)
+        Me.PickerDebtorAddress1.Location = New System.Drawing.Point(929, 30)
         Me.PickerDebtorAddress1.Name = "PickerDebtorAddress1"
         Me.PickerDebtorAddress1.Size = New System.Drawing.Size(100, 20)
         Me.PickerDebtorAddress1.TabIndex = 14
@@ -4689,7 +4679,7 @@ Partial Class frmRPAccount
         '
         'lblDebtorForm5
         '
-        Me.lblDebtorForm5.Location = New System.Drawing.Point(613, 33)
+        Me.lblDebtorForm5.Location = New System.Drawing.Point(605, 33)
         Me.lblDebtorForm5.Name = "lblDebtorForm5"
         Me.lblDebtorForm5.Size = New System.Drawing.Size(162, 18)
         Me.lblDebtorForm5.TabIndex = 16
@@ -4699,49 +4689,49 @@ Partial Class frmRPAccount
         '
         Me.txtPhone1Date1.Location = New System.Drawing.Point(93, 54)
         Me.txtPhone1Date1.Name = "txtPhone1Date1"
-        Me.txtPhone1Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtPhone1Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtPhone1Date1.TabIndex = 17
         '
         'PickerPhone11
         '
         Me.PickerPhone11.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerPhone11.Location = New System.Drawing.Point(177, 54)
+        Me.PickerPhone11.Location = New System.Drawing.Point(173, 54)
         Me.PickerPhone11.Name = "PickerPhone11"
         Me.PickerPhone11.Size = New System.Drawing.Size(100, 20)
         Me.PickerPhone11.TabIndex = 18
         '
         'txtPhone2Date1
         '
-        Me.txtPhone2Date1.Location = New System.Drawing.Point(281, 54)
+        Me.txtPhone2Date1.Location = New System.Drawing.Point(277, 54)
         Me.txtPhone2Date1.Name = "txtPhone2Date1"
-        Me.txtPhone2Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtPhone2Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtPhone2Date1.TabIndex = 19
         '
         'PickerPhone21
         '
         Me.PickerPhone21.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerPhone21.Location = New System.Drawing.Point(365, 54)
+        Me.PickerPhone21.Location = New System.Drawing.Point(357, 54)
         Me.PickerPhone21.Name = "PickerPhone21"
         Me.PickerPhone21.Size = New System.Drawing.Size(100, 20)
         Me.PickerPhone21.TabIndex = 20
         '
         'txtD_SSN1
         '
-        Me.txtD_SSN1.Location = New System.Drawing.Point(597, 54)
+        Me.txtD_SSN1.Location = New System.Drawing.Point(589, 54)
         Me.txtD_SSN1.Name = "txtD_SSN1"
         Me.txtD_SSN1.Size = New System.Drawing.Size(95, 20)
         Me.txtD_SSN1.TabIndex = 21
         '
         'txtD_DOB1
         '
-        Me.txtD_DOB1.Location = New System.Drawing.Point(696, 54)
+        Me.txtD_DOB1.Location = New System.Drawing.Point(688, 54)
         Me.txtD_DOB1.Name = "txtD_DOB1"
-        Me.txtD_DOB1.Size = New System.Drawing.Size(80, 20)
+        Me.txtD_DOB1.Size = New System.Drawing.Size(76, 20)
         Me.txtD_DOB1.TabIndex = 22
         '
         'txtD_GENDER1
         '
-        Me.txtD_GENDER1.Location = New System.Drawing.Point(780, 54)
+        Me.txtD_GENDER1.Location = New System.Drawing.Point(768, 54)
         Me.txtD_GENDER1.Name = "txtD_GENDER1"
         Me.txtD_GENDER1.Size = New System.Drawing.Size(95, 20)
         Me.txtD_GENDER1.TabIndex = 23
@@ -4756,7 +4746,7 @@ Partial Class frmRPAccount
         '
         'lblDebtorForm10
         '
-        Me.lblDebtorForm10.Location = New System.Drawing.Point(475, 57)
+        Me.lblDebtorForm10.Location = New System.Drawing.Point(467, 57)
         Me.lblDebtorForm10.Name = "lblDebtorForm10"
         Me.lblDebtorForm10.Size = New System.Drawing.Size(120, 18)
         Me.lblDebtorForm10.TabIndex = 25
@@ -4801,7 +4791,7 @@ Partial Class frmRPAccount
         '
         Me.txtD_SPOUSE_DOB1.Location = New System.Drawing.Point(958, 78)
         Me.txtD_SPOUSE_DOB1.Name = "txtD_SPOUSE_DOB1"
-        Me.txtD_SPOUSE_DOB1.Size = New System.Drawing.Size(80, 20)
+        Me.txtD_SPOUSE_DOB1.Size = New System.Drawing.Size(76, 20)
         Me.txtD_SPOUSE_DOB1.TabIndex = 31
         '
         'lblDebtorForm11
@@ -4845,7 +4835,7 @@ Partial Class frmRPAccount
         '
         Me.txtLandlor_Date1.Location = New System.Drawing.Point(574, 102)
         Me.txtLandlor_Date1.Name = "txtLandlor_Date1"
-        Me.txtLandlor_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtLandlor_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtLandlor_Date1.TabIndex = 37
         '
         'lblDebtorForm13
@@ -5107,49 +5097,49 @@ Partial Class frmRPAccount
         '
         Me.txtOtherDate11.Location = New System.Drawing.Point(250, 222)
         Me.txtOtherDate11.Name = "txtOtherDate11"
-        Me.txtOtherDate11.Size = New System.Drawing.Size(80, 20)
+        Me.txtOtherDate11.Size = New System.Drawing.Size(76, 20)
         Me.txtOtherDate11.TabIndex = 73
         '
         'txtOTHER21
         '
-        Me.txtOTHER21.Location = New System.Drawing.Point(334, 222)
+        Me.txtOTHER21.Location = New System.Drawing.Point(330, 222)
         Me.txtOTHER21.Name = "txtOTHER21"
         Me.txtOTHER21.Size = New System.Drawing.Size(160, 20)
         Me.txtOTHER21.TabIndex = 74
         '
         'txtOtherDate21
         '
-        Me.txtOtherDate21.Location = New System.Drawing.Point(498, 222)
+        Me.txtOtherDate21.Location = New System.Drawing.Point(494, 222)
         Me.txtOtherDate21.Name = "txtOtherDate21"
-        Me.txtOtherDate21.Size = New System.Drawing.Size(80, 20)
+        Me.txtOtherDate21.Size = New System.Drawing.Size(76, 20)
         Me.txtOtherDate21.TabIndex = 75
         '
         'txtOTHER31
         '
-        Me.txtOTHER31.Location = New System.Drawing.Point(668, 222)
+        Me.txtOTHER31.Location = New System.Drawing.Point(660, 222)
         Me.txtOTHER31.Name = "txtOTHER31"
         Me.txtOTHER31.Size = New System.Drawing.Size(160, 20)
         Me.txtOTHER31.TabIndex = 76
         '
         'txtOtherDate31
         '
-        Me.txtOtherDate31.Location = New System.Drawing.Point(832, 222)
+        Me.txtOtherDate31.Location = New System.Drawing.Point(824, 222)
         Me.txtOtherDate31.Name = "txtOtherDate31"
-        Me.txtOtherDate31.Size = New System.Drawing.Size(80, 20)
+        Me.txtOtherDate31.Size = New System.Drawing.Size(76, 20)
         Me.txtOtherDate31.TabIndex = 77
         '
         'txtOTHER41
         '
-        Me.txtOTHER41.Location = New System.Drawing.Point(916, 222)
+        Me.txtOTHER41.Location = New System.Drawing.Point(904, 222)
         Me.txtOTHER41.Name = "txtOTHER41"
         Me.txtOTHER41.Size = New System.Drawing.Size(160, 20)
         Me.txtOTHER41.TabIndex = 78
         '
         'txtOtherDate41
         '
-        Me.txtOtherDate41.Location = New System.Drawing.Point(1080, 222)
+        Me.txtOtherDate41.Location = New System.Drawing.Point(1068, 222)
         Me.txtOtherDate41.Name = "txtOtherDate41"
-        Me.txtOtherDate41.Size = New System.Drawing.Size(80, 20)
+        Me.txtOtherDate41.Size = New System.Drawing.Size(76, 20)
         Me.txtOtherDate41.TabIndex = 79
         '
         'lblDebtorForm33
@@ -5162,7 +5152,7 @@ Partial Class frmRPAccount
         '
         'lblDebtorForm34
         '
-        Me.lblDebtorForm34.Location = New System.Drawing.Point(588, 225)
+        Me.lblDebtorForm34.Location = New System.Drawing.Point(580, 225)
         Me.lblDebtorForm34.Name = "lblDebtorForm34"
         Me.lblDebtorForm34.Size = New System.Drawing.Size(78, 18)
         Me.lblDebtorForm34.TabIndex = 81
@@ -5266,7 +5256,7 @@ Partial Class frmRPAccount
         '
         Me.txtDOB1.Location = New System.Drawing.Point(1038, 270)
         Me.txtDOB1.Name = "txtDOB1"
-        Me.txtDOB1.Size = New System.Drawing.Size(80, 20)
+        Me.txtDOB1.Size = New System.Drawing.Size(76, 20)
         Me.txtDOB1.TabIndex = 95
         '
         'lblDebtorForm38
@@ -5293,21 +5283,21 @@ Partial Class frmRPAccount
         Me.lblDebtorForm40.TabIndex = 98
         Me.lblDebtorForm40.Text = "Phone"
         '
+        'Label152
+        '
+        Me.Label152.Location = New System.Drawing.Point(701, 273)
+        Me.Label152.Name = "Label152"
+        Me.Label152.Size = New System.Drawing.Size(120, 18)
+        Me.Label152.TabIndex = 99
+        Me.Label152.Text = "Debtor Remarks 1"
+        '
         'Label153
         '
-        Me.Label153.Location = New System.Drawing.Point(701, 273)
+        Me.Label153.Location = New System.Drawing.Point(993, 273)
         Me.Label153.Name = "Label153"
-        Me.Label153.Size = New System.Drawing.Size(120, 18)
-        Me.Label153.TabIndex = 99
-        Me.Label153.Text = "Debtor Remarks 1"
-        '
-        'Label154
-        '
-        Me.Label154.Location = New System.Drawing.Point(993, 273)
-        Me.Label154.Name = "Label154"
-        Me.Label154.Size = New System.Drawing.Size(43, 18)
-        Me.Label154.TabIndex = 100
-        Me.Label154.Text = "DOB 1"
+        Me.Label153.Size = New System.Drawing.Size(43, 18)
+        Me.Label153.TabIndex = 100
+        Me.Label153.Text = "DOB 1"
         '
         'txtFollowUp1
         '
@@ -5344,29 +5334,29 @@ Partial Class frmRPAccount
         Me.txtUserDefinedD12.Size = New System.Drawing.Size(95, 20)
         Me.txtUserDefinedD12.TabIndex = 105
         '
+        'Label154
+        '
+        Me.Label154.Location = New System.Drawing.Point(6, 297)
+        Me.Label154.Name = "Label154"
+        Me.Label154.Size = New System.Drawing.Size(85, 18)
+        Me.Label154.TabIndex = 106
+        Me.Label154.Text = "Follow Up 1"
+        '
         'Label155
         '
-        Me.Label155.Location = New System.Drawing.Point(6, 297)
+        Me.Label155.Location = New System.Drawing.Point(198, 297)
         Me.Label155.Name = "Label155"
         Me.Label155.Size = New System.Drawing.Size(85, 18)
-        Me.Label155.TabIndex = 106
-        Me.Label155.Text = "Follow Up 1"
+        Me.Label155.TabIndex = 107
+        Me.Label155.Text = "New Notes 1"
         '
         'Label156
         '
-        Me.Label156.Location = New System.Drawing.Point(198, 297)
+        Me.Label156.Location = New System.Drawing.Point(455, 297)
         Me.Label156.Name = "Label156"
-        Me.Label156.Size = New System.Drawing.Size(85, 18)
-        Me.Label156.TabIndex = 107
-        Me.Label156.Text = "New Notes 1"
-        '
-        'Label157
-        '
-        Me.Label157.Location = New System.Drawing.Point(455, 297)
-        Me.Label157.Name = "Label157"
-        Me.Label157.Size = New System.Drawing.Size(57, 18)
-        Me.Label157.TabIndex = 108
-        Me.Label157.Text = "Notes 1"
+        Me.Label156.Size = New System.Drawing.Size(57, 18)
+        Me.Label156.TabIndex = 108
+        Me.Label156.Text = "Notes 1"
         '
         'lblUserDefinedD11
         '
@@ -5652,7 +5642,7 @@ Partial Class frmRPAccount
         Me.tbcControl1.Controls.Add(Me.tabSearches)
         Me.tbcControl1.Location = New System.Drawing.Point(6, 418)
         Me.tbcControl1.Name = "tbcControl1"
-        Me.tbcControl1.Size = New System.Drawing.Size(470, 670)
+        Me.tbcControl1.Size = New System.Drawing.Size(454, 670)
         Me.tbcControl1.TabIndex = 143
         '
         'tabSearches
@@ -5660,25 +5650,25 @@ Partial Class frmRPAccount
         Me.tabSearches.AutoScroll = True
         Me.tabSearches.Controls.Add(Me.txtSubSearchDate11)
         Me.tabSearches.Controls.Add(Me.txtSubSearchDate21)
-        Me.tabSearches.Controls.Add(Me.Label214)
+        Me.tabSearches.Controls.Add(Me.Label157)
         Me.tabSearches.Controls.Add(Me.txtSubPrimeDate11)
         Me.tabSearches.Controls.Add(Me.txtSubPrimeDate21)
-        Me.tabSearches.Controls.Add(Me.Label215)
+        Me.tabSearches.Controls.Add(Me.Label214)
         Me.tabSearches.Controls.Add(Me.txtScore11)
         Me.tabSearches.Controls.Add(Me.txtScore21)
-        Me.tabSearches.Controls.Add(Me.Label216)
+        Me.tabSearches.Controls.Add(Me.Label215)
         Me.tabSearches.Controls.Add(Me.txtSkiptrace_Date1)
-        Me.tabSearches.Controls.Add(Me.Label217)
+        Me.tabSearches.Controls.Add(Me.Label216)
         Me.tabSearches.Controls.Add(Me.txtEResultsDate11)
         Me.tabSearches.Controls.Add(Me.txtEResultsDate21)
         Me.tabSearches.Controls.Add(Me.txtEResultsDate31)
         Me.tabSearches.Controls.Add(Me.txtEResultsDate41)
-        Me.tabSearches.Controls.Add(Me.Label218)
+        Me.tabSearches.Controls.Add(Me.Label217)
         Me.tabSearches.Controls.Add(Me.txtESearchDate11)
         Me.tabSearches.Controls.Add(Me.txtESearchDate21)
         Me.tabSearches.Controls.Add(Me.txtESearchDate31)
         Me.tabSearches.Controls.Add(Me.txtESearchDate41)
-        Me.tabSearches.Controls.Add(Me.Label219)
+        Me.tabSearches.Controls.Add(Me.Label218)
         Me.tabSearches.Controls.Add(Me.chkDoEmployment11)
         Me.tabSearches.Controls.Add(Me.chkDoEmployment21)
         Me.tabSearches.Controls.Add(Me.chkDoEmployment31)
@@ -5691,7 +5681,7 @@ Partial Class frmRPAccount
         Me.tabSearches.Controls.Add(Me.cmdSend1)
         Me.tabSearches.Controls.Add(Me.cmdSubprime)
         Me.tabSearches.Controls.Add(Me.lblAdmin1)
-        Me.tabSearches.Controls.Add(Me.Label241)
+        Me.tabSearches.Controls.Add(Me.Label219)
         Me.tabSearches.Controls.Add(Me.Pick1_1)
         Me.tabSearches.Controls.Add(Me.chkSearch02_Needed1)
         Me.tabSearches.Controls.Add(Me.Pick2_1)
@@ -5745,45 +5735,45 @@ Partial Class frmRPAccount
         '
         Me.txtSubSearchDate11.Location = New System.Drawing.Point(128, 6)
         Me.txtSubSearchDate11.Name = "txtSubSearchDate11"
-        Me.txtSubSearchDate11.Size = New System.Drawing.Size(80, 20)
+        Me.txtSubSearchDate11.Size = New System.Drawing.Size(76, 20)
         Me.txtSubSearchDate11.TabIndex = 0
         '
         'txtSubSearchDate21
         '
-        Me.txtSubSearchDate21.Location = New System.Drawing.Point(212, 6)
+        Me.txtSubSearchDate21.Location = New System.Drawing.Point(208, 6)
         Me.txtSubSearchDate21.Name = "txtSubSearchDate21"
-        Me.txtSubSearchDate21.Size = New System.Drawing.Size(80, 20)
+        Me.txtSubSearchDate21.Size = New System.Drawing.Size(76, 20)
         Me.txtSubSearchDate21.TabIndex = 1
         '
-        'Label214
+        'Label157
         '
-        Me.Label214.Location = New System.Drawing.Point(6, 9)
-        Me.Label214.Name = "Label214"
-        Me.Label214.Size = New System.Drawing.Size(120, 18)
-        Me.Label214.TabIndex = 2
-        Me.Label214.Text = "Sub search dates"
+        Me.Label157.Location = New System.Drawing.Point(6, 9)
+        Me.Label157.Name = "Label157"
+        Me.Label157.Size = New System.Drawing.Size(120, 18)
+        Me.Label157.TabIndex = 2
+        Me.Label157.Text = "Sub search dates"
         '
         'txtSubPrimeDate11
         '
         Me.txtSubPrimeDate11.Location = New System.Drawing.Point(121, 30)
         Me.txtSubPrimeDate11.Name = "txtSubPrimeDate11"
-        Me.txtSubPrimeDate11.Size = New System.Drawing.Size(80, 20)
+        Me.txtSubPrimeDate11.Size = New System.Drawing.Size(76, 20)
         Me.txtSubPrimeDate11.TabIndex = 3
         '
         'txtSubPrimeDate21
         '
-        Me.txtSubPrimeDate21.Location = New System.Drawing.Point(205, 30)
+        Me.txtSubPrimeDate21.Location = New System.Drawing.Point(201, 30)
         Me.txtSubPrimeDate21.Name = "txtSubPrimeDate21"
-        Me.txtSubPrimeDate21.Size = New System.Drawing.Size(80, 20)
+        Me.txtSubPrimeDate21.Size = New System.Drawing.Size(76, 20)
         Me.txtSubPrimeDate21.TabIndex = 4
         '
-        'Label215
+        'Label214
         '
-        Me.Label215.Location = New System.Drawing.Point(6, 33)
-        Me.Label215.Name = "Label215"
-        Me.Label215.Size = New System.Drawing.Size(113, 18)
-        Me.Label215.TabIndex = 5
-        Me.Label215.Text = "Sub prime dates"
+        Me.Label214.Location = New System.Drawing.Point(6, 33)
+        Me.Label214.Name = "Label214"
+        Me.Label214.Size = New System.Drawing.Size(113, 18)
+        Me.Label214.TabIndex = 5
+        Me.Label214.Text = "Sub prime dates"
         '
         'txtScore11
         '
@@ -5799,100 +5789,100 @@ Partial Class frmRPAccount
         Me.txtScore21.Size = New System.Drawing.Size(95, 20)
         Me.txtScore21.TabIndex = 7
         '
-        'Label216
+        'Label215
         '
-        Me.Label216.Location = New System.Drawing.Point(6, 57)
-        Me.Label216.Name = "Label216"
-        Me.Label216.Size = New System.Drawing.Size(50, 18)
-        Me.Label216.TabIndex = 8
-        Me.Label216.Text = "Scores"
+        Me.Label215.Location = New System.Drawing.Point(6, 57)
+        Me.Label215.Name = "Label215"
+        Me.Label215.Size = New System.Drawing.Size(50, 18)
+        Me.Label215.TabIndex = 8
+        Me.Label215.Text = "Scores"
         '
         'txtSkiptrace_Date1
         '
         Me.txtSkiptrace_Date1.Location = New System.Drawing.Point(114, 78)
         Me.txtSkiptrace_Date1.Name = "txtSkiptrace_Date1"
-        Me.txtSkiptrace_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtSkiptrace_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtSkiptrace_Date1.TabIndex = 9
         '
-        'Label217
+        'Label216
         '
-        Me.Label217.Location = New System.Drawing.Point(6, 81)
-        Me.Label217.Name = "Label217"
-        Me.Label217.Size = New System.Drawing.Size(106, 18)
-        Me.Label217.TabIndex = 10
-        Me.Label217.Text = "Skiptrace date"
+        Me.Label216.Location = New System.Drawing.Point(6, 81)
+        Me.Label216.Name = "Label216"
+        Me.Label216.Size = New System.Drawing.Size(106, 18)
+        Me.Label216.TabIndex = 10
+        Me.Label216.Text = "Skiptrace date"
         '
         'txtEResultsDate11
         '
         Me.txtEResultsDate11.Location = New System.Drawing.Point(114, 102)
         Me.txtEResultsDate11.Name = "txtEResultsDate11"
-        Me.txtEResultsDate11.Size = New System.Drawing.Size(80, 20)
+        Me.txtEResultsDate11.Size = New System.Drawing.Size(76, 20)
         Me.txtEResultsDate11.TabIndex = 11
         '
         'txtEResultsDate21
         '
-        Me.txtEResultsDate21.Location = New System.Drawing.Point(198, 102)
+        Me.txtEResultsDate21.Location = New System.Drawing.Point(194, 102)
         Me.txtEResultsDate21.Name = "txtEResultsDate21"
-        Me.txtEResultsDate21.Size = New System.Drawing.Size(80, 20)
+        Me.txtEResultsDate21.Size = New System.Drawing.Size(76, 20)
         Me.txtEResultsDate21.TabIndex = 12
         '
         'txtEResultsDate31
         '
-        Me.txtEResultsDate31.Location = New System.Drawing.Point(282, 102)
+        Me.txtEResultsDate31.Location = New System.Drawing.Point(274, 102)
         Me.txtEResultsDate31.Name = "txtEResultsDate31"
-        Me.txtEResultsDate31.Size = New System.Drawing.Size(80, 20)
+        Me.txtEResultsDate31.Size = New System.Drawing.Size(76, 20)
         Me.txtEResultsDate31.TabIndex = 13
         '
         'txtEResultsDate41
         '
-        Me.txtEResultsDate41.Location = New System.Drawing.Point(366, 102)
+        Me.txtEResultsDate41.Location = New System.Drawing.Point(354, 102)
         Me.txtEResultsDate41.Name = "txtEResultsDate41"
-        Me.txtEResultsDate41.Size = New System.Drawing.Size(80, 20)
+        Me.txtEResultsDate41.Size = New System.Drawing.Size(76, 20)
         Me.txtEResultsDate41.TabIndex = 14
         '
-        'Label218
+        'Label217
         '
-        Me.Label218.Location = New System.Drawing.Point(6, 105)
-        Me.Label218.Name = "Label218"
-        Me.Label218.Size = New System.Drawing.Size(106, 18)
-        Me.Label218.TabIndex = 15
-        Me.Label218.Text = "E Results Date"
+        Me.Label217.Location = New System.Drawing.Point(6, 105)
+        Me.Label217.Name = "Label217"
+        Me.Label217.Size = New System.Drawing.Size(106, 18)
+        Me.Label217.TabIndex = 15
+        Me.Label217.Text = "E Results Date"
         '
         'txtESearchDate11
         '
         Me.txtESearchDate11.Location = New System.Drawing.Point(107, 126)
         Me.txtESearchDate11.Name = "txtESearchDate11"
-        Me.txtESearchDate11.Size = New System.Drawing.Size(80, 20)
+        Me.txtESearchDate11.Size = New System.Drawing.Size(76, 20)
         Me.txtESearchDate11.TabIndex = 16
         '
         'txtESearchDate21
         '
-        Me.txtESearchDate21.Location = New System.Drawing.Point(191, 126)
+        Me.txtESearchDate21.Location = New System.Drawing.Point(187, 126)
         Me.txtESearchDate21.Name = "txtESearchDate21"
-        Me.txtESearchDate21.Size = New System.Drawing.Size(80, 20)
+        Me.txtESearchDate21.Size = New System.Drawing.Size(76, 20)
         Me.txtESearchDate21.TabIndex = 17
         '
         'txtESearchDate31
         '
-        Me.txtESearchDate31.Location = New System.Drawing.Point(275, 126)
+        Me.txtESearchDate31.Location = New System.Drawing.Point(267, 126)
         Me.txtESearchDate31.Name = "txtESearchDate31"
-        Me.txtESearchDate31.Size = New System.Drawing.Size(80, 20)
+        Me.txtESearchDate31.Size = New System.Drawing.Size(76, 20)
         Me.txtESearchDate31.TabIndex = 18
         '
         'txtESearchDate41
         '
-        Me.txtESearchDate41.Location = New System.Drawing.Point(359, 126)
+        Me.txtESearchDate41.Location = New System.Drawing.Point(347, 126)
         Me.txtESearchDate41.Name = "txtESearchDate41"
-        Me.txtESearchDate41.Size = New System.Drawing.Size(80, 20)
+        Me.txtESearchDate41.Size = New System.Drawing.Size(76, 20)
         Me.txtESearchDate41.TabIndex = 19
         '
-        'Label219
+        'Label218
         '
-        Me.Label219.Location = New System.Drawing.Point(6, 129)
-        Me.Label219.Name = "Label219"
-        Me.Label219.Size = New System.Drawing.Size(99, 18)
-        Me.Label219.TabIndex = 20
-        Me.Label219.Text = "E Search Date"
+        Me.Label218.Location = New System.Drawing.Point(6, 129)
+        Me.Label218.Name = "Label218"
+        Me.Label218.Size = New System.Drawing.Size(99, 18)
+        Me.Label218.TabIndex = 20
+        Me.Label218.Text = "E Search Date"
         '
         'chkDoEmployment11
         '
@@ -6001,13 +5991,13 @@ Partial Class frmRPAccount
         Me.lblAdmin1.Size = New System.Drawing.Size(60, 20)
         Me.lblAdmin1.TabIndex = 32
         '
-        'Label241
+        'Label219
         '
-        Me.Label241.Location = New System.Drawing.Point(270, 278)
-        Me.Label241.Name = "Label241"
-        Me.Label241.Size = New System.Drawing.Size(101, 18)
-        Me.Label241.TabIndex = 33
-        Me.Label241.Text = "Search Date 1"
+        Me.Label219.Location = New System.Drawing.Point(270, 278)
+        Me.Label219.Name = "Label219"
+        Me.Label219.Size = New System.Drawing.Size(95, 18)
+        Me.Label219.TabIndex = 33
+        Me.Label219.Text = "Search Date 1"
         '
         'Pick1_1
         '
@@ -6038,7 +6028,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch02_Date1.Location = New System.Drawing.Point(270, 318)
         Me.txtSearch02_Date1.Name = "txtSearch02_Date1"
-        Me.txtSearch02_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch02_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch02_Date1.TabIndex = 37
         '
         'chkSearch03_Needed1
@@ -6062,7 +6052,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch03_Date1.Location = New System.Drawing.Point(270, 340)
         Me.txtSearch03_Date1.Name = "txtSearch03_Date1"
-        Me.txtSearch03_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch03_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch03_Date1.TabIndex = 40
         '
         'chkSearch04_Needed1
@@ -6086,7 +6076,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch04_Date1.Location = New System.Drawing.Point(270, 362)
         Me.txtSearch04_Date1.Name = "txtSearch04_Date1"
-        Me.txtSearch04_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch04_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch04_Date1.TabIndex = 43
         '
         'chkSearch05_Needed1
@@ -6110,7 +6100,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch05_Date1.Location = New System.Drawing.Point(270, 384)
         Me.txtSearch05_Date1.Name = "txtSearch05_Date1"
-        Me.txtSearch05_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch05_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch05_Date1.TabIndex = 46
         '
         'chkSearch06_Needed1
@@ -6134,7 +6124,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch06_Date1.Location = New System.Drawing.Point(270, 406)
         Me.txtSearch06_Date1.Name = "txtSearch06_Date1"
-        Me.txtSearch06_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch06_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch06_Date1.TabIndex = 49
         '
         'chkSearch07_Needed1
@@ -6158,7 +6148,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch07_Date1.Location = New System.Drawing.Point(270, 428)
         Me.txtSearch07_Date1.Name = "txtSearch07_Date1"
-        Me.txtSearch07_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch07_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch07_Date1.TabIndex = 52
         '
         'chkSearch08_Needed1
@@ -6182,7 +6172,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch08_Date1.Location = New System.Drawing.Point(270, 450)
         Me.txtSearch08_Date1.Name = "txtSearch08_Date1"
-        Me.txtSearch08_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch08_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch08_Date1.TabIndex = 55
         '
         'chkSearch09_Needed1
@@ -6206,7 +6196,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch09_Date1.Location = New System.Drawing.Point(270, 472)
         Me.txtSearch09_Date1.Name = "txtSearch09_Date1"
-        Me.txtSearch09_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch09_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch09_Date1.TabIndex = 58
         '
         'chkSearch10_Needed1
@@ -6230,7 +6220,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch10_Date1.Location = New System.Drawing.Point(270, 494)
         Me.txtSearch10_Date1.Name = "txtSearch10_Date1"
-        Me.txtSearch10_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch10_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch10_Date1.TabIndex = 61
         '
         'chkSearch11_Needed1
@@ -6254,7 +6244,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch11_Date1.Location = New System.Drawing.Point(270, 516)
         Me.txtSearch11_Date1.Name = "txtSearch11_Date1"
-        Me.txtSearch11_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch11_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch11_Date1.TabIndex = 64
         '
         'chkSearch12_Needed1
@@ -6278,7 +6268,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch12_Date1.Location = New System.Drawing.Point(270, 538)
         Me.txtSearch12_Date1.Name = "txtSearch12_Date1"
-        Me.txtSearch12_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch12_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch12_Date1.TabIndex = 67
         '
         'chkSearch13_Needed1
@@ -6302,7 +6292,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch13_Date1.Location = New System.Drawing.Point(270, 560)
         Me.txtSearch13_Date1.Name = "txtSearch13_Date1"
-        Me.txtSearch13_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch13_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch13_Date1.TabIndex = 70
         '
         'chkSearch14_Needed1
@@ -6326,7 +6316,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch14_Date1.Location = New System.Drawing.Point(270, 582)
         Me.txtSearch14_Date1.Name = "txtSearch14_Date1"
-        Me.txtSearch14_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch14_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch14_Date1.TabIndex = 73
         '
         'chkSearch15_Needed1
@@ -6350,34 +6340,35 @@ Partial Class frmRPAccount
         '
         Me.txtSearch15_Date1.Location = New System.Drawing.Point(270, 604)
         Me.txtSearch15_Date1.Name = "txtSearch15_Date1"
-        Me.txtSearch15_Date1.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch15_Date1.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch15_Date1.TabIndex = 76
         '
         'Panel10
         '
-        Me.Panel10.Controls.Add(Me.Label243)
+        Me.Panel10.Controls.Add(Me.Label241)
         Me.Panel10.Controls.Add(Me.txtAccountNumber1Letters)
         Me.Panel10.Controls.Add(Me.txtIDNumber1Letters)
         Me.Panel10.Controls.Add(Me.txtLetterSettle1)
         Me.Panel10.Controls.Add(Me.txtLetterSettlePer1)
+        Me.Panel10.Controls.Add(Me.Label243)
         Me.Panel10.Controls.Add(Me.Label249)
-        Me.Panel10.Controls.Add(Me.Label250)
         Me.Panel10.Controls.Add(Me.txtPaymentStartDate1)
         Me.Panel10.Controls.Add(Me.txtNumberofDays1)
         Me.Panel10.Controls.Add(Me.txtPaymentAmount1)
-        Me.Panel10.Controls.Add(Me.Label251)
+        Me.Panel10.Controls.Add(Me.Label250)
         Me.Panel10.Controls.Add(Me.txtLetterReviewDate1)
         Me.Panel10.Controls.Add(Me.txtLastDueDate1)
         Me.Panel10.Controls.Add(Me.PickerLetters1_1)
         Me.Panel10.Controls.Add(Me.PickerLetters2_1)
         Me.Panel10.Controls.Add(Me.chkDeleteD1Review)
-        Me.Panel10.Controls.Add(Me.Label252)
+        Me.Panel10.Controls.Add(Me.Label251)
         Me.Panel10.Controls.Add(Me.cmdNote2Debtor1)
         Me.Panel10.Controls.Add(Me.cmdResetDates1)
         Me.Panel10.Controls.Add(Me.rdoDays1)
         Me.Panel10.Controls.Add(Me.rdoMonthly1)
         Me.Panel10.Controls.Add(Me.lblSettle1)
         Me.Panel10.Controls.Add(Me.Panel7)
+        Me.Panel10.Controls.Add(Me.Label254)
         Me.Panel10.Controls.Add(Me.Label257)
         Me.Panel10.Controls.Add(Me.Label258)
         Me.Panel10.Controls.Add(Me.Label260)
@@ -6391,6 +6382,7 @@ Partial Class frmRPAccount
         Me.Panel10.Controls.Add(Me.txtDueDate011)
         Me.Panel10.Controls.Add(Me.txtPayrollDue011)
         Me.Panel10.Controls.Add(Me.txtPayrollPrint011)
+        Me.Panel10.Controls.Add(Me.txtToPrintDate011)
         Me.Panel10.Controls.Add(Me.chkLetter021)
         Me.Panel10.Controls.Add(Me.chkNeedLetter021)
         Me.Panel10.Controls.Add(Me.chkPayroll021)
@@ -6398,6 +6390,7 @@ Partial Class frmRPAccount
         Me.Panel10.Controls.Add(Me.txtDueDate021)
         Me.Panel10.Controls.Add(Me.txtPayrollDue021)
         Me.Panel10.Controls.Add(Me.txtPayrollPrint021)
+        Me.Panel10.Controls.Add(Me.txtToPrintDate021)
         Me.Panel10.Controls.Add(Me.chkLetter031)
         Me.Panel10.Controls.Add(Me.chkNeedLetter031)
         Me.Panel10.Controls.Add(Me.chkPayroll031)
@@ -6405,6 +6398,7 @@ Partial Class frmRPAccount
         Me.Panel10.Controls.Add(Me.txtDueDate031)
         Me.Panel10.Controls.Add(Me.txtPayrollDue031)
         Me.Panel10.Controls.Add(Me.txtPayrollPrint031)
+        Me.Panel10.Controls.Add(Me.txtToPrintDate031)
         Me.Panel10.Controls.Add(Me.chkLetter041)
         Me.Panel10.Controls.Add(Me.chkNeedLetter041)
         Me.Panel10.Controls.Add(Me.chkPayroll041)
@@ -6412,6 +6406,7 @@ Partial Class frmRPAccount
         Me.Panel10.Controls.Add(Me.txtDueDate041)
         Me.Panel10.Controls.Add(Me.txtPayrollDue041)
         Me.Panel10.Controls.Add(Me.txtPayrollPrint041)
+        Me.Panel10.Controls.Add(Me.txtToPrintDate041)
         Me.Panel10.Controls.Add(Me.chkLetter051)
         Me.Panel10.Controls.Add(Me.chkNeedLetter051)
         Me.Panel10.Controls.Add(Me.chkPayroll051)
@@ -6419,6 +6414,7 @@ Partial Class frmRPAccount
         Me.Panel10.Controls.Add(Me.txtDueDate051)
         Me.Panel10.Controls.Add(Me.txtPayrollDue051)
         Me.Panel10.Controls.Add(Me.txtPayrollPrint051)
+        Me.Panel10.Controls.Add(Me.txtToPrintDate051)
         Me.Panel10.Controls.Add(Me.chkLetter061)
         Me.Panel10.Controls.Add(Me.chkNeedLetter061)
         Me.Panel10.Controls.Add(Me.chkPayroll061)
@@ -6426,6 +6422,7 @@ Partial Class frmRPAccount
         Me.Panel10.Controls.Add(Me.txtDueDate061)
         Me.Panel10.Controls.Add(Me.txtPayrollDue061)
         Me.Panel10.Controls.Add(Me.txtPayrollPrint061)
+        Me.Panel10.Controls.Add(Me.txtToPrintDate061)
         Me.Panel10.Controls.Add(Me.chkLetter071)
         Me.Panel10.Controls.Add(Me.chkNeedLetter071)
         Me.Panel10.Controls.Add(Me.chkPayroll071)
@@ -6433,6 +6430,7 @@ Partial Class frmRPAccount
         Me.Panel10.Controls.Add(Me.txtDueDate071)
         Me.Panel10.Controls.Add(Me.txtPayrollDue071)
         Me.Panel10.Controls.Add(Me.txtPayrollPrint071)
+        Me.Panel10.Controls.Add(Me.txtToPrintDate071)
         Me.Panel10.Controls.Add(Me.chkLetter081)
         Me.Panel10.Controls.Add(Me.chkNeedLetter081)
         Me.Panel10.Controls.Add(Me.chkPayroll081)
@@ -6440,6 +6438,7 @@ Partial Class frmRPAccount
         Me.Panel10.Controls.Add(Me.txtDueDate081)
         Me.Panel10.Controls.Add(Me.txtPayrollDue081)
         Me.Panel10.Controls.Add(Me.txtPayrollPrint081)
+        Me.Panel10.Controls.Add(Me.txtToPrintDate081)
         Me.Panel10.Controls.Add(Me.chkLetter091)
         Me.Panel10.Controls.Add(Me.chkNeedLetter091)
         Me.Panel10.Controls.Add(Me.chkPayroll091)
@@ -6447,6 +6446,7 @@ Partial Class frmRPAccount
         Me.Panel10.Controls.Add(Me.txtDueDate091)
         Me.Panel10.Controls.Add(Me.txtPayrollDue091)
         Me.Panel10.Controls.Add(Me.txtPayrollPrint091)
+        Me.Panel10.Controls.Add(Me.txtToPrintDate091)
         Me.Panel10.Controls.Add(Me.chkLetter101)
         Me.Panel10.Controls.Add(Me.chkNeedLetter101)
         Me.Panel10.Controls.Add(Me.chkPayroll101)
@@ -6454,6 +6454,7 @@ Partial Class frmRPAccount
         Me.Panel10.Controls.Add(Me.txtDueDate101)
         Me.Panel10.Controls.Add(Me.txtPayrollDue101)
         Me.Panel10.Controls.Add(Me.txtPayrollPrint101)
+        Me.Panel10.Controls.Add(Me.txtToPrintDate101)
         Me.Panel10.Controls.Add(Me.chkLetter111)
         Me.Panel10.Controls.Add(Me.chkNeedLetter111)
         Me.Panel10.Controls.Add(Me.chkPayroll111)
@@ -6461,6 +6462,7 @@ Partial Class frmRPAccount
         Me.Panel10.Controls.Add(Me.txtDueDate111)
         Me.Panel10.Controls.Add(Me.txtPayrollDue111)
         Me.Panel10.Controls.Add(Me.txtPayrollPrint111)
+        Me.Panel10.Controls.Add(Me.txtToPrintDate111)
         Me.Panel10.Controls.Add(Me.chkLetter121)
         Me.Panel10.Controls.Add(Me.chkNeedLetter121)
         Me.Panel10.Controls.Add(Me.chkPayroll121)
@@ -6468,31 +6470,19 @@ Partial Class frmRPAccount
         Me.Panel10.Controls.Add(Me.txtDueDate121)
         Me.Panel10.Controls.Add(Me.txtPayrollDue121)
         Me.Panel10.Controls.Add(Me.txtPayrollPrint121)
-        Me.Panel10.Controls.Add(Me.Label266)
-        Me.Panel10.Controls.Add(Me.txtToPrintDate011)
-        Me.Panel10.Controls.Add(Me.txtToPrintDate021)
-        Me.Panel10.Controls.Add(Me.txtToPrintDate031)
-        Me.Panel10.Controls.Add(Me.txtToPrintDate041)
-        Me.Panel10.Controls.Add(Me.txtToPrintDate051)
-        Me.Panel10.Controls.Add(Me.txtToPrintDate061)
-        Me.Panel10.Controls.Add(Me.txtToPrintDate071)
-        Me.Panel10.Controls.Add(Me.txtToPrintDate081)
-        Me.Panel10.Controls.Add(Me.txtToPrintDate091)
-        Me.Panel10.Controls.Add(Me.txtToPrintDate101)
-        Me.Panel10.Controls.Add(Me.txtToPrintDate111)
         Me.Panel10.Controls.Add(Me.txtToPrintDate121)
-        Me.Panel10.Location = New System.Drawing.Point(488, 418)
+        Me.Panel10.Location = New System.Drawing.Point(472, 418)
         Me.Panel10.Name = "Panel10"
-        Me.Panel10.Size = New System.Drawing.Size(712, 790)
+        Me.Panel10.Size = New System.Drawing.Size(739, 490)
         Me.Panel10.TabIndex = 144
         '
-        'Label243
+        'Label241
         '
-        Me.Label243.Location = New System.Drawing.Point(6, 4)
-        Me.Label243.Name = "Label243"
-        Me.Label243.Size = New System.Drawing.Size(132, 18)
-        Me.Label243.TabIndex = 0
-        Me.Label243.Text = "Debtor 1 letters"
+        Me.Label241.Location = New System.Drawing.Point(6, 4)
+        Me.Label241.Name = "Label241"
+        Me.Label241.Size = New System.Drawing.Size(132, 18)
+        Me.Label241.TabIndex = 0
+        Me.Label241.Text = "Debtor 1 letters"
         '
         'txtAccountNumber1Letters
         '
@@ -6519,72 +6509,72 @@ Partial Class frmRPAccount
         '
         Me.txtLetterSettlePer1.Location = New System.Drawing.Point(560, 24)
         Me.txtLetterSettlePer1.Name = "txtLetterSettlePer1"
-        Me.txtLetterSettlePer1.Size = New System.Drawing.Size(80, 20)
+        Me.txtLetterSettlePer1.Size = New System.Drawing.Size(76, 20)
         Me.txtLetterSettlePer1.TabIndex = 4
+        '
+        'Label243
+        '
+        Me.Label243.Location = New System.Drawing.Point(6, 27)
+        Me.Label243.Name = "Label243"
+        Me.Label243.Size = New System.Drawing.Size(162, 18)
+        Me.Label243.TabIndex = 5
+        Me.Label243.Text = "Account / ID (letters)"
         '
         'Label249
         '
-        Me.Label249.Location = New System.Drawing.Point(6, 27)
+        Me.Label249.Location = New System.Drawing.Point(374, 27)
         Me.Label249.Name = "Label249"
-        Me.Label249.Size = New System.Drawing.Size(162, 18)
-        Me.Label249.TabIndex = 5
-        Me.Label249.Text = "Account / ID (letters)"
-        '
-        'Label250
-        '
-        Me.Label250.Location = New System.Drawing.Point(374, 27)
-        Me.Label250.Name = "Label250"
-        Me.Label250.Size = New System.Drawing.Size(85, 18)
-        Me.Label250.TabIndex = 6
-        Me.Label250.Text = "Settle $, %"
+        Me.Label249.Size = New System.Drawing.Size(85, 18)
+        Me.Label249.TabIndex = 6
+        Me.Label249.Text = "Settle $, %"
         '
         'txtPaymentStartDate1
         '
         Me.txtPaymentStartDate1.Location = New System.Drawing.Point(176, 48)
         Me.txtPaymentStartDate1.Name = "txtPaymentStartDate1"
-        Me.txtPaymentStartDate1.Size = New System.Drawing.Size(80, 20)
+        Me.txtPaymentStartDate1.Size = New System.Drawing.Size(76, 20)
         Me.txtPaymentStartDate1.TabIndex = 7
         '
         'txtNumberofDays1
         '
-        Me.txtNumberofDays1.Location = New System.Drawing.Point(260, 48)
+        Me.txtNumberofDays1.Location = New System.Drawing.Point(256, 48)
         Me.txtNumberofDays1.Name = "txtNumberofDays1"
-        Me.txtNumberofDays1.Size = New System.Drawing.Size(80, 20)
+        Me.txtNumberofDays1.Size = New System.Drawing.Size(76, 20)
         Me.txtNumberofDays1.TabIndex = 8
         '
         'txtPaymentAmount1
         '
-        Me.txtPaymentAmount1.Location = New System.Drawing.Point(344, 48)
+        Me.txtPaymentAmount1.Location = New System.Drawing.Point(336, 48)
         Me.txtPaymentAmount1.Name = "txtPaymentAmount1"
         Me.txtPaymentAmount1.Size = New System.Drawing.Size(95, 20)
         Me.txtPaymentAmount1.TabIndex = 9
         '
-        'Label251
+        'Label250
         '
-        Me.Label251.Location = New System.Drawing.Point(6, 51)
-        Me.Label251.Name = "Label251"
-        Me.Label251.Size = New System.Drawing.Size(168, 18)
-        Me.Label251.TabIndex = 10
-        Me.Label251.Text = "Start date, days, amount"
+        Me.Label250.Location = New System.Drawing.Point(6, 51)
+        Me.Label250.Name = "Label250"
+        Me.Label250.Size = New System.Drawing.Size(168, 18)
+        Me.Label250.TabIndex = 10
+        Me.Label250.Text = "Start date, days, amount"
         '
         'txtLetterReviewDate1
         '
         Me.txtLetterReviewDate1.Location = New System.Drawing.Point(163, 72)
         Me.txtLetterReviewDate1.Name = "txtLetterReviewDate1"
-        Me.txtLetterReviewDate1.Size = New System.Drawing.Size(80, 20)
+        Me.txtLetterReviewDate1.Size = New System.Drawing.Size(76, 20)
         Me.txtLetterReviewDate1.TabIndex = 11
         '
         'txtLastDueDate1
         '
-        Me.txtLastDueDate1.Location = New System.Drawing.Point(247, 72)
+        Me.txtLastDueDate1.Location = New System.Drawing.Point(243, 72)
         Me.txtLastDueDate1.Name = "txtLastDueDate1"
-        Me.txtLastDueDate1.Size = New System.Drawing.Size(80, 20)
+        Me.txtLastDueDate1.Size = New System.Drawing.Size(76, 20)
         Me.txtLastDueDate1.TabIndex = 12
         '
         'PickerLetters1_1
         '
         Me.PickerLetters1_1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerLetters1_1.Location = New System.Drawing.Point(331, 72)
+        Me.PickerLetters1_1.Location = New System.Drawing.Point(323, 72)
         Me.PickerLetters1_1.Name = "PickerLetters1_1"
         Me.PickerLetters1_1.Size = New System.Drawing.Size(100, 20)
         Me.PickerLetters1_1.TabIndex = 13
@@ -6592,27 +6582,27 @@ Partial Class frmRPAccount
         'PickerLetters2_1
         '
         Me.PickerLetters2_1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerLetters2_1.Location = New System.Drawing.Point(435, 72)
+        Me.PickerLetters2_1.Location = New System.Drawing.Point(427, 72)
         Me.PickerLetters2_1.Name = "PickerLetters2_1"
         Me.PickerLetters2_1.Size = New System.Drawing.Size(100, 20)
         Me.PickerLetters2_1.TabIndex = 14
         '
         'chkDeleteD1Review
         '
-        Me.chkDeleteD1Review.Location = New System.Drawing.Point(545, 72)
+        Me.chkDeleteD1Review.Location = New System.Drawing.Point(537, 72)
         Me.chkDeleteD1Review.Name = "chkDeleteD1Review"
         Me.chkDeleteD1Review.Size = New System.Drawing.Size(149, 20)
         Me.chkDeleteD1Review.TabIndex = 15
         Me.chkDeleteD1Review.Text = "Delete D 1 Review"
         Me.chkDeleteD1Review.UseVisualStyleBackColor = True
         '
-        'Label252
+        'Label251
         '
-        Me.Label252.Location = New System.Drawing.Point(6, 75)
-        Me.Label252.Name = "Label252"
-        Me.Label252.Size = New System.Drawing.Size(155, 18)
-        Me.Label252.TabIndex = 16
-        Me.Label252.Text = "Review, last due date"
+        Me.Label251.Location = New System.Drawing.Point(6, 75)
+        Me.Label251.Name = "Label251"
+        Me.Label251.Size = New System.Drawing.Size(155, 18)
+        Me.Label251.TabIndex = 16
+        Me.Label251.Text = "Review, last due date"
         '
         'cmdNote2Debtor1
         '
@@ -6660,7 +6650,7 @@ Partial Class frmRPAccount
         '
         'Panel7
         '
-        Me.Panel7.Controls.Add(Me.Label254)
+        Me.Panel7.Controls.Add(Me.Label252)
         Me.Panel7.Controls.Add(Me.rdoSettleDollar1)
         Me.Panel7.Controls.Add(Me.rdoSettlePer1)
         Me.Panel7.Location = New System.Drawing.Point(6, 124)
@@ -6668,13 +6658,13 @@ Partial Class frmRPAccount
         Me.Panel7.Size = New System.Drawing.Size(283, 56)
         Me.Panel7.TabIndex = 22
         '
-        'Label254
+        'Label252
         '
-        Me.Label254.Location = New System.Drawing.Point(6, 4)
-        Me.Label254.Name = "Label254"
-        Me.Label254.Size = New System.Drawing.Size(83, 18)
-        Me.Label254.TabIndex = 0
-        Me.Label254.Text = "Settle by"
+        Me.Label252.Location = New System.Drawing.Point(6, 4)
+        Me.Label252.Name = "Label252"
+        Me.Label252.Size = New System.Drawing.Size(83, 18)
+        Me.Label252.TabIndex = 0
+        Me.Label252.Text = "Settle by"
         '
         'rdoSettleDollar1
         '
@@ -6694,60 +6684,68 @@ Partial Class frmRPAccount
         Me.rdoSettlePer1.Text = "Settle Per 1"
         Me.rdoSettlePer1.UseVisualStyleBackColor = True
         '
+        'Label254
+        '
+        Me.Label254.Location = New System.Drawing.Point(110, 192)
+        Me.Label254.Name = "Label254"
+        Me.Label254.Size = New System.Drawing.Size(83, 18)
+        Me.Label254.TabIndex = 23
+        Me.Label254.Text = "Need Letter"
+        '
         'Label257
         '
-        Me.Label257.Location = New System.Drawing.Point(110, 192)
+        Me.Label257.Location = New System.Drawing.Point(197, 192)
         Me.Label257.Name = "Label257"
-        Me.Label257.Size = New System.Drawing.Size(83, 18)
-        Me.Label257.TabIndex = 23
-        Me.Label257.Text = "Need Letter"
+        Me.Label257.Size = New System.Drawing.Size(55, 18)
+        Me.Label257.TabIndex = 24
+        Me.Label257.Text = "Payroll"
         '
         'Label258
         '
-        Me.Label258.Location = New System.Drawing.Point(197, 192)
+        Me.Label258.Location = New System.Drawing.Point(256, 192)
         Me.Label258.Name = "Label258"
-        Me.Label258.Size = New System.Drawing.Size(55, 18)
-        Me.Label258.TabIndex = 24
-        Me.Label258.Text = "Payroll"
+        Me.Label258.Size = New System.Drawing.Size(88, 18)
+        Me.Label258.TabIndex = 25
+        Me.Label258.Text = "Printed Date"
         '
         'Label260
         '
-        Me.Label260.Location = New System.Drawing.Point(256, 192)
+        Me.Label260.Location = New System.Drawing.Point(348, 192)
         Me.Label260.Name = "Label260"
-        Me.Label260.Size = New System.Drawing.Size(122, 18)
-        Me.Label260.TabIndex = 25
-        Me.Label260.Text = "Printed Date"
+        Me.Label260.Size = New System.Drawing.Size(76, 18)
+        Me.Label260.TabIndex = 26
+        Me.Label260.Text = "Due Date"
         '
         'Label262
         '
-        Me.Label262.Location = New System.Drawing.Point(382, 192)
+        Me.Label262.Location = New System.Drawing.Point(428, 192)
         Me.Label262.Name = "Label262"
-        Me.Label262.Size = New System.Drawing.Size(80, 18)
-        Me.Label262.TabIndex = 26
-        Me.Label262.Text = "Due Date"
+        Me.Label262.Size = New System.Drawing.Size(81, 18)
+        Me.Label262.TabIndex = 27
+        Me.Label262.Text = "Payroll Due"
         '
         'Label264
         '
-        Me.Label264.Location = New System.Drawing.Point(466, 192)
+        Me.Label264.Location = New System.Drawing.Point(513, 192)
         Me.Label264.Name = "Label264"
         Me.Label264.Size = New System.Drawing.Size(95, 18)
-        Me.Label264.TabIndex = 27
-        Me.Label264.Text = "Payroll Due"
+        Me.Label264.TabIndex = 28
+        Me.Label264.Text = "Payroll Print"
         '
         'Label265
         '
-        Me.Label265.Location = New System.Drawing.Point(565, 192)
+        Me.Label265.Location = New System.Drawing.Point(612, 192)
         Me.Label265.Name = "Label265"
-        Me.Label265.Size = New System.Drawing.Size(101, 18)
-        Me.Label265.TabIndex = 28
-        Me.Label265.Text = "Payroll Print"
+        Me.Label265.Size = New System.Drawing.Size(95, 18)
+        Me.Label265.TabIndex = 29
+        Me.Label265.Text = "To Print Date"
         '
         'chkLetter011
         '
         Me.chkLetter011.Location = New System.Drawing.Point(6, 210)
         Me.chkLetter011.Name = "chkLetter011"
         Me.chkLetter011.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter011.TabIndex = 29
+        Me.chkLetter011.TabIndex = 30
         Me.chkLetter011.Text = "Letter 011"
         Me.chkLetter011.UseVisualStyleBackColor = True
         '
@@ -6756,7 +6754,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter011.Location = New System.Drawing.Point(110, 210)
         Me.chkNeedLetter011.Name = "chkNeedLetter011"
         Me.chkNeedLetter011.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter011.TabIndex = 30
+        Me.chkNeedLetter011.TabIndex = 31
         Me.chkNeedLetter011.UseVisualStyleBackColor = True
         '
         'chkPayroll011
@@ -6764,7 +6762,7 @@ Partial Class frmRPAccount
         Me.chkPayroll011.Location = New System.Drawing.Point(197, 210)
         Me.chkPayroll011.Name = "chkPayroll011"
         Me.chkPayroll011.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll011.TabIndex = 31
+        Me.chkPayroll011.TabIndex = 32
         Me.chkPayroll011.UseVisualStyleBackColor = True
         '
         'lblPrintedDate011
@@ -6772,36 +6770,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate011.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate011.Location = New System.Drawing.Point(256, 210)
         Me.lblPrintedDate011.Name = "lblPrintedDate011"
-        Me.lblPrintedDate011.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate011.TabIndex = 32
+        Me.lblPrintedDate011.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate011.TabIndex = 33
         '
         'txtDueDate011
         '
-        Me.txtDueDate011.Location = New System.Drawing.Point(382, 210)
+        Me.txtDueDate011.Location = New System.Drawing.Point(348, 210)
         Me.txtDueDate011.Name = "txtDueDate011"
-        Me.txtDueDate011.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate011.TabIndex = 33
+        Me.txtDueDate011.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate011.TabIndex = 34
         '
         'txtPayrollDue011
         '
-        Me.txtPayrollDue011.Location = New System.Drawing.Point(466, 210)
+        Me.txtPayrollDue011.Location = New System.Drawing.Point(428, 210)
         Me.txtPayrollDue011.Name = "txtPayrollDue011"
-        Me.txtPayrollDue011.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue011.TabIndex = 34
+        Me.txtPayrollDue011.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue011.TabIndex = 35
         '
         'txtPayrollPrint011
         '
-        Me.txtPayrollPrint011.Location = New System.Drawing.Point(565, 210)
+        Me.txtPayrollPrint011.Location = New System.Drawing.Point(513, 210)
         Me.txtPayrollPrint011.Name = "txtPayrollPrint011"
-        Me.txtPayrollPrint011.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint011.TabIndex = 35
+        Me.txtPayrollPrint011.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint011.TabIndex = 36
+        '
+        'txtToPrintDate011
+        '
+        Me.txtToPrintDate011.Location = New System.Drawing.Point(612, 210)
+        Me.txtToPrintDate011.Name = "txtToPrintDate011"
+        Me.txtToPrintDate011.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate011.TabIndex = 37
         '
         'chkLetter021
         '
         Me.chkLetter021.Location = New System.Drawing.Point(6, 232)
         Me.chkLetter021.Name = "chkLetter021"
         Me.chkLetter021.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter021.TabIndex = 36
+        Me.chkLetter021.TabIndex = 38
         Me.chkLetter021.Text = "Letter 021"
         Me.chkLetter021.UseVisualStyleBackColor = True
         '
@@ -6810,7 +6815,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter021.Location = New System.Drawing.Point(110, 232)
         Me.chkNeedLetter021.Name = "chkNeedLetter021"
         Me.chkNeedLetter021.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter021.TabIndex = 37
+        Me.chkNeedLetter021.TabIndex = 39
         Me.chkNeedLetter021.UseVisualStyleBackColor = True
         '
         'chkPayroll021
@@ -6818,7 +6823,7 @@ Partial Class frmRPAccount
         Me.chkPayroll021.Location = New System.Drawing.Point(197, 232)
         Me.chkPayroll021.Name = "chkPayroll021"
         Me.chkPayroll021.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll021.TabIndex = 38
+        Me.chkPayroll021.TabIndex = 40
         Me.chkPayroll021.UseVisualStyleBackColor = True
         '
         'lblPrintedDate021
@@ -6826,36 +6831,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate021.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate021.Location = New System.Drawing.Point(256, 232)
         Me.lblPrintedDate021.Name = "lblPrintedDate021"
-        Me.lblPrintedDate021.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate021.TabIndex = 39
+        Me.lblPrintedDate021.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate021.TabIndex = 41
         '
         'txtDueDate021
         '
-        Me.txtDueDate021.Location = New System.Drawing.Point(382, 232)
+        Me.txtDueDate021.Location = New System.Drawing.Point(348, 232)
         Me.txtDueDate021.Name = "txtDueDate021"
-        Me.txtDueDate021.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate021.TabIndex = 40
+        Me.txtDueDate021.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate021.TabIndex = 42
         '
         'txtPayrollDue021
         '
-        Me.txtPayrollDue021.Location = New System.Drawing.Point(466, 232)
+        Me.txtPayrollDue021.Location = New System.Drawing.Point(428, 232)
         Me.txtPayrollDue021.Name = "txtPayrollDue021"
-        Me.txtPayrollDue021.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue021.TabIndex = 41
+        Me.txtPayrollDue021.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue021.TabIndex = 43
         '
         'txtPayrollPrint021
         '
-        Me.txtPayrollPrint021.Location = New System.Drawing.Point(565, 232)
+        Me.txtPayrollPrint021.Location = New System.Drawing.Point(513, 232)
         Me.txtPayrollPrint021.Name = "txtPayrollPrint021"
-        Me.txtPayrollPrint021.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint021.TabIndex = 42
+        Me.txtPayrollPrint021.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint021.TabIndex = 44
+        '
+        'txtToPrintDate021
+        '
+        Me.txtToPrintDate021.Location = New System.Drawing.Point(612, 232)
+        Me.txtToPrintDate021.Name = "txtToPrintDate021"
+        Me.txtToPrintDate021.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate021.TabIndex = 45
         '
         'chkLetter031
         '
         Me.chkLetter031.Location = New System.Drawing.Point(6, 254)
         Me.chkLetter031.Name = "chkLetter031"
         Me.chkLetter031.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter031.TabIndex = 43
+        Me.chkLetter031.TabIndex = 46
         Me.chkLetter031.Text = "Letter 031"
         Me.chkLetter031.UseVisualStyleBackColor = True
         '
@@ -6864,7 +6876,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter031.Location = New System.Drawing.Point(110, 254)
         Me.chkNeedLetter031.Name = "chkNeedLetter031"
         Me.chkNeedLetter031.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter031.TabIndex = 44
+        Me.chkNeedLetter031.TabIndex = 47
         Me.chkNeedLetter031.UseVisualStyleBackColor = True
         '
         'chkPayroll031
@@ -6872,7 +6884,7 @@ Partial Class frmRPAccount
         Me.chkPayroll031.Location = New System.Drawing.Point(197, 254)
         Me.chkPayroll031.Name = "chkPayroll031"
         Me.chkPayroll031.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll031.TabIndex = 45
+        Me.chkPayroll031.TabIndex = 48
         Me.chkPayroll031.UseVisualStyleBackColor = True
         '
         'lblPrintedDate031
@@ -6880,36 +6892,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate031.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate031.Location = New System.Drawing.Point(256, 254)
         Me.lblPrintedDate031.Name = "lblPrintedDate031"
-        Me.lblPrintedDate031.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate031.TabIndex = 46
+        Me.lblPrintedDate031.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate031.TabIndex = 49
         '
         'txtDueDate031
         '
-        Me.txtDueDate031.Location = New System.Drawing.Point(382, 254)
+        Me.txtDueDate031.Location = New System.Drawing.Point(348, 254)
         Me.txtDueDate031.Name = "txtDueDate031"
-        Me.txtDueDate031.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate031.TabIndex = 47
+        Me.txtDueDate031.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate031.TabIndex = 50
         '
         'txtPayrollDue031
         '
-        Me.txtPayrollDue031.Location = New System.Drawing.Point(466, 254)
+        Me.txtPayrollDue031.Location = New System.Drawing.Point(428, 254)
         Me.txtPayrollDue031.Name = "txtPayrollDue031"
-        Me.txtPayrollDue031.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue031.TabIndex = 48
+        Me.txtPayrollDue031.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue031.TabIndex = 51
         '
         'txtPayrollPrint031
         '
-        Me.txtPayrollPrint031.Location = New System.Drawing.Point(565, 254)
+        Me.txtPayrollPrint031.Location = New System.Drawing.Point(513, 254)
         Me.txtPayrollPrint031.Name = "txtPayrollPrint031"
-        Me.txtPayrollPrint031.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint031.TabIndex = 49
+        Me.txtPayrollPrint031.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint031.TabIndex = 52
+        '
+        'txtToPrintDate031
+        '
+        Me.txtToPrintDate031.Location = New System.Drawing.Point(612, 254)
+        Me.txtToPrintDate031.Name = "txtToPrintDate031"
+        Me.txtToPrintDate031.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate031.TabIndex = 53
         '
         'chkLetter041
         '
         Me.chkLetter041.Location = New System.Drawing.Point(6, 276)
         Me.chkLetter041.Name = "chkLetter041"
         Me.chkLetter041.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter041.TabIndex = 50
+        Me.chkLetter041.TabIndex = 54
         Me.chkLetter041.Text = "Letter 041"
         Me.chkLetter041.UseVisualStyleBackColor = True
         '
@@ -6918,7 +6937,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter041.Location = New System.Drawing.Point(110, 276)
         Me.chkNeedLetter041.Name = "chkNeedLetter041"
         Me.chkNeedLetter041.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter041.TabIndex = 51
+        Me.chkNeedLetter041.TabIndex = 55
         Me.chkNeedLetter041.UseVisualStyleBackColor = True
         '
         'chkPayroll041
@@ -6926,7 +6945,7 @@ Partial Class frmRPAccount
         Me.chkPayroll041.Location = New System.Drawing.Point(197, 276)
         Me.chkPayroll041.Name = "chkPayroll041"
         Me.chkPayroll041.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll041.TabIndex = 52
+        Me.chkPayroll041.TabIndex = 56
         Me.chkPayroll041.UseVisualStyleBackColor = True
         '
         'lblPrintedDate041
@@ -6934,36 +6953,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate041.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate041.Location = New System.Drawing.Point(256, 276)
         Me.lblPrintedDate041.Name = "lblPrintedDate041"
-        Me.lblPrintedDate041.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate041.TabIndex = 53
+        Me.lblPrintedDate041.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate041.TabIndex = 57
         '
         'txtDueDate041
         '
-        Me.txtDueDate041.Location = New System.Drawing.Point(382, 276)
+        Me.txtDueDate041.Location = New System.Drawing.Point(348, 276)
         Me.txtDueDate041.Name = "txtDueDate041"
-        Me.txtDueDate041.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate041.TabIndex = 54
+        Me.txtDueDate041.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate041.TabIndex = 58
         '
         'txtPayrollDue041
         '
-        Me.txtPayrollDue041.Location = New System.Drawing.Point(466, 276)
+        Me.txtPayrollDue041.Location = New System.Drawing.Point(428, 276)
         Me.txtPayrollDue041.Name = "txtPayrollDue041"
-        Me.txtPayrollDue041.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue041.TabIndex = 55
+        Me.txtPayrollDue041.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue041.TabIndex = 59
         '
         'txtPayrollPrint041
         '
-        Me.txtPayrollPrint041.Location = New System.Drawing.Point(565, 276)
+        Me.txtPayrollPrint041.Location = New System.Drawing.Point(513, 276)
         Me.txtPayrollPrint041.Name = "txtPayrollPrint041"
-        Me.txtPayrollPrint041.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint041.TabIndex = 56
+        Me.txtPayrollPrint041.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint041.TabIndex = 60
+        '
+        'txtToPrintDate041
+        '
+        Me.txtToPrintDate041.Location = New System.Drawing.Point(612, 276)
+        Me.txtToPrintDate041.Name = "txtToPrintDate041"
+        Me.txtToPrintDate041.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate041.TabIndex = 61
         '
         'chkLetter051
         '
         Me.chkLetter051.Location = New System.Drawing.Point(6, 298)
         Me.chkLetter051.Name = "chkLetter051"
         Me.chkLetter051.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter051.TabIndex = 57
+        Me.chkLetter051.TabIndex = 62
         Me.chkLetter051.Text = "Letter 051"
         Me.chkLetter051.UseVisualStyleBackColor = True
         '
@@ -6972,7 +6998,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter051.Location = New System.Drawing.Point(110, 298)
         Me.chkNeedLetter051.Name = "chkNeedLetter051"
         Me.chkNeedLetter051.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter051.TabIndex = 58
+        Me.chkNeedLetter051.TabIndex = 63
         Me.chkNeedLetter051.UseVisualStyleBackColor = True
         '
         'chkPayroll051
@@ -6980,7 +7006,7 @@ Partial Class frmRPAccount
         Me.chkPayroll051.Location = New System.Drawing.Point(197, 298)
         Me.chkPayroll051.Name = "chkPayroll051"
         Me.chkPayroll051.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll051.TabIndex = 59
+        Me.chkPayroll051.TabIndex = 64
         Me.chkPayroll051.UseVisualStyleBackColor = True
         '
         'lblPrintedDate051
@@ -6988,36 +7014,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate051.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate051.Location = New System.Drawing.Point(256, 298)
         Me.lblPrintedDate051.Name = "lblPrintedDate051"
-        Me.lblPrintedDate051.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate051.TabIndex = 60
+        Me.lblPrintedDate051.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate051.TabIndex = 65
         '
         'txtDueDate051
         '
-        Me.txtDueDate051.Location = New System.Drawing.Point(382, 298)
+        Me.txtDueDate051.Location = New System.Drawing.Point(348, 298)
         Me.txtDueDate051.Name = "txtDueDate051"
-        Me.txtDueDate051.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate051.TabIndex = 61
+        Me.txtDueDate051.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate051.TabIndex = 66
         '
         'txtPayrollDue051
         '
-        Me.txtPayrollDue051.Location = New System.Drawing.Point(466, 298)
+        Me.txtPayrollDue051.Location = New System.Drawing.Point(428, 298)
         Me.txtPayrollDue051.Name = "txtPayrollDue051"
-        Me.txtPayrollDue051.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue051.TabIndex = 62
+        Me.txtPayrollDue051.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue051.TabIndex = 67
         '
         'txtPayrollPrint051
         '
-        Me.txtPayrollPrint051.Location = New System.Drawing.Point(565, 298)
+        Me.txtPayrollPrint051.Location = New System.Drawing.Point(513, 298)
         Me.txtPayrollPrint051.Name = "txtPayrollPrint051"
-        Me.txtPayrollPrint051.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint051.TabIndex = 63
+        Me.txtPayrollPrint051.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint051.TabIndex = 68
+        '
+        'txtToPrintDate051
+        '
+        Me.txtToPrintDate051.Location = New System.Drawing.Point(612, 298)
+        Me.txtToPrintDate051.Name = "txtToPrintDate051"
+        Me.txtToPrintDate051.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate051.TabIndex = 69
         '
         'chkLetter061
         '
         Me.chkLetter061.Location = New System.Drawing.Point(6, 320)
         Me.chkLetter061.Name = "chkLetter061"
         Me.chkLetter061.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter061.TabIndex = 64
+        Me.chkLetter061.TabIndex = 70
         Me.chkLetter061.Text = "Letter 061"
         Me.chkLetter061.UseVisualStyleBackColor = True
         '
@@ -7026,7 +7059,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter061.Location = New System.Drawing.Point(110, 320)
         Me.chkNeedLetter061.Name = "chkNeedLetter061"
         Me.chkNeedLetter061.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter061.TabIndex = 65
+        Me.chkNeedLetter061.TabIndex = 71
         Me.chkNeedLetter061.UseVisualStyleBackColor = True
         '
         'chkPayroll061
@@ -7034,7 +7067,7 @@ Partial Class frmRPAccount
         Me.chkPayroll061.Location = New System.Drawing.Point(197, 320)
         Me.chkPayroll061.Name = "chkPayroll061"
         Me.chkPayroll061.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll061.TabIndex = 66
+        Me.chkPayroll061.TabIndex = 72
         Me.chkPayroll061.UseVisualStyleBackColor = True
         '
         'lblPrintedDate061
@@ -7042,36 +7075,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate061.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate061.Location = New System.Drawing.Point(256, 320)
         Me.lblPrintedDate061.Name = "lblPrintedDate061"
-        Me.lblPrintedDate061.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate061.TabIndex = 67
+        Me.lblPrintedDate061.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate061.TabIndex = 73
         '
         'txtDueDate061
         '
-        Me.txtDueDate061.Location = New System.Drawing.Point(382, 320)
+        Me.txtDueDate061.Location = New System.Drawing.Point(348, 320)
         Me.txtDueDate061.Name = "txtDueDate061"
-        Me.txtDueDate061.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate061.TabIndex = 68
+        Me.txtDueDate061.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate061.TabIndex = 74
         '
         'txtPayrollDue061
         '
-        Me.txtPayrollDue061.Location = New System.Drawing.Point(466, 320)
+        Me.txtPayrollDue061.Location = New System.Drawing.Point(428, 320)
         Me.txtPayrollDue061.Name = "txtPayrollDue061"
-        Me.txtPayrollDue061.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue061.TabIndex = 69
+        Me.txtPayrollDue061.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue061.TabIndex = 75
         '
         'txtPayrollPrint061
         '
-        Me.txtPayrollPrint061.Location = New System.Drawing.Point(565, 320)
+        Me.txtPayrollPrint061.Location = New System.Drawing.Point(513, 320)
         Me.txtPayrollPrint061.Name = "txtPayrollPrint061"
-        Me.txtPayrollPrint061.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint061.TabIndex = 70
+        Me.txtPayrollPrint061.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint061.TabIndex = 76
+        '
+        'txtToPrintDate061
+        '
+        Me.txtToPrintDate061.Location = New System.Drawing.Point(612, 320)
+        Me.txtToPrintDate061.Name = "txtToPrintDate061"
+        Me.txtToPrintDate061.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate061.TabIndex = 77
         '
         'chkLetter071
         '
         Me.chkLetter071.Location = New System.Drawing.Point(6, 342)
         Me.chkLetter071.Name = "chkLetter071"
         Me.chkLetter071.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter071.TabIndex = 71
+        Me.chkLetter071.TabIndex = 78
         Me.chkLetter071.Text = "Letter 071"
         Me.chkLetter071.UseVisualStyleBackColor = True
         '
@@ -7080,7 +7120,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter071.Location = New System.Drawing.Point(110, 342)
         Me.chkNeedLetter071.Name = "chkNeedLetter071"
         Me.chkNeedLetter071.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter071.TabIndex = 72
+        Me.chkNeedLetter071.TabIndex = 79
         Me.chkNeedLetter071.UseVisualStyleBackColor = True
         '
         'chkPayroll071
@@ -7088,7 +7128,7 @@ Partial Class frmRPAccount
         Me.chkPayroll071.Location = New System.Drawing.Point(197, 342)
         Me.chkPayroll071.Name = "chkPayroll071"
         Me.chkPayroll071.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll071.TabIndex = 73
+        Me.chkPayroll071.TabIndex = 80
         Me.chkPayroll071.UseVisualStyleBackColor = True
         '
         'lblPrintedDate071
@@ -7096,36 +7136,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate071.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate071.Location = New System.Drawing.Point(256, 342)
         Me.lblPrintedDate071.Name = "lblPrintedDate071"
-        Me.lblPrintedDate071.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate071.TabIndex = 74
+        Me.lblPrintedDate071.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate071.TabIndex = 81
         '
         'txtDueDate071
         '
-        Me.txtDueDate071.Location = New System.Drawing.Point(382, 342)
+        Me.txtDueDate071.Location = New System.Drawing.Point(348, 342)
         Me.txtDueDate071.Name = "txtDueDate071"
-        Me.txtDueDate071.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate071.TabIndex = 75
+        Me.txtDueDate071.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate071.TabIndex = 82
         '
         'txtPayrollDue071
         '
-        Me.txtPayrollDue071.Location = New System.Drawing.Point(466, 342)
+        Me.txtPayrollDue071.Location = New System.Drawing.Point(428, 342)
         Me.txtPayrollDue071.Name = "txtPayrollDue071"
-        Me.txtPayrollDue071.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue071.TabIndex = 76
+        Me.txtPayrollDue071.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue071.TabIndex = 83
         '
         'txtPayrollPrint071
         '
-        Me.txtPayrollPrint071.Location = New System.Drawing.Point(565, 342)
+        Me.txtPayrollPrint071.Location = New System.Drawing.Point(513, 342)
         Me.txtPayrollPrint071.Name = "txtPayrollPrint071"
-        Me.txtPayrollPrint071.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint071.TabIndex = 77
+        Me.txtPayrollPrint071.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint071.TabIndex = 84
+        '
+        'txtToPrintDate071
+        '
+        Me.txtToPrintDate071.Location = New System.Drawing.Point(612, 342)
+        Me.txtToPrintDate071.Name = "txtToPrintDate071"
+        Me.txtToPrintDate071.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate071.TabIndex = 85
         '
         'chkLetter081
         '
         Me.chkLetter081.Location = New System.Drawing.Point(6, 364)
         Me.chkLetter081.Name = "chkLetter081"
         Me.chkLetter081.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter081.TabIndex = 78
+        Me.chkLetter081.TabIndex = 86
         Me.chkLetter081.Text = "Letter 081"
         Me.chkLetter081.UseVisualStyleBackColor = True
         '
@@ -7134,7 +7181,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter081.Location = New System.Drawing.Point(110, 364)
         Me.chkNeedLetter081.Name = "chkNeedLetter081"
         Me.chkNeedLetter081.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter081.TabIndex = 79
+        Me.chkNeedLetter081.TabIndex = 87
         Me.chkNeedLetter081.UseVisualStyleBackColor = True
         '
         'chkPayroll081
@@ -7142,7 +7189,7 @@ Partial Class frmRPAccount
         Me.chkPayroll081.Location = New System.Drawing.Point(197, 364)
         Me.chkPayroll081.Name = "chkPayroll081"
         Me.chkPayroll081.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll081.TabIndex = 80
+        Me.chkPayroll081.TabIndex = 88
         Me.chkPayroll081.UseVisualStyleBackColor = True
         '
         'lblPrintedDate081
@@ -7150,36 +7197,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate081.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate081.Location = New System.Drawing.Point(256, 364)
         Me.lblPrintedDate081.Name = "lblPrintedDate081"
-        Me.lblPrintedDate081.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate081.TabIndex = 81
+        Me.lblPrintedDate081.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate081.TabIndex = 89
         '
         'txtDueDate081
         '
-        Me.txtDueDate081.Location = New System.Drawing.Point(382, 364)
+        Me.txtDueDate081.Location = New System.Drawing.Point(348, 364)
         Me.txtDueDate081.Name = "txtDueDate081"
-        Me.txtDueDate081.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate081.TabIndex = 82
+        Me.txtDueDate081.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate081.TabIndex = 90
         '
         'txtPayrollDue081
         '
-        Me.txtPayrollDue081.Location = New System.Drawing.Point(466, 364)
+        Me.txtPayrollDue081.Location = New System.Drawing.Point(428, 364)
         Me.txtPayrollDue081.Name = "txtPayrollDue081"
-        Me.txtPayrollDue081.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue081.TabIndex = 83
+        Me.txtPayrollDue081.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue081.TabIndex = 91
         '
         'txtPayrollPrint081
         '
-        Me.txtPayrollPrint081.Location = New System.Drawing.Point(565, 364)
+        Me.txtPayrollPrint081.Location = New System.Drawing.Point(513, 364)
         Me.txtPayrollPrint081.Name = "txtPayrollPrint081"
-        Me.txtPayrollPrint081.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint081.TabIndex = 84
+        Me.txtPayrollPrint081.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint081.TabIndex = 92
+        '
+        'txtToPrintDate081
+        '
+        Me.txtToPrintDate081.Location = New System.Drawing.Point(612, 364)
+        Me.txtToPrintDate081.Name = "txtToPrintDate081"
+        Me.txtToPrintDate081.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate081.TabIndex = 93
         '
         'chkLetter091
         '
         Me.chkLetter091.Location = New System.Drawing.Point(6, 386)
         Me.chkLetter091.Name = "chkLetter091"
         Me.chkLetter091.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter091.TabIndex = 85
+        Me.chkLetter091.TabIndex = 94
         Me.chkLetter091.Text = "Letter 091"
         Me.chkLetter091.UseVisualStyleBackColor = True
         '
@@ -7188,7 +7242,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter091.Location = New System.Drawing.Point(110, 386)
         Me.chkNeedLetter091.Name = "chkNeedLetter091"
         Me.chkNeedLetter091.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter091.TabIndex = 86
+        Me.chkNeedLetter091.TabIndex = 95
         Me.chkNeedLetter091.UseVisualStyleBackColor = True
         '
         'chkPayroll091
@@ -7196,7 +7250,7 @@ Partial Class frmRPAccount
         Me.chkPayroll091.Location = New System.Drawing.Point(197, 386)
         Me.chkPayroll091.Name = "chkPayroll091"
         Me.chkPayroll091.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll091.TabIndex = 87
+        Me.chkPayroll091.TabIndex = 96
         Me.chkPayroll091.UseVisualStyleBackColor = True
         '
         'lblPrintedDate091
@@ -7204,36 +7258,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate091.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate091.Location = New System.Drawing.Point(256, 386)
         Me.lblPrintedDate091.Name = "lblPrintedDate091"
-        Me.lblPrintedDate091.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate091.TabIndex = 88
+        Me.lblPrintedDate091.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate091.TabIndex = 97
         '
         'txtDueDate091
         '
-        Me.txtDueDate091.Location = New System.Drawing.Point(382, 386)
+        Me.txtDueDate091.Location = New System.Drawing.Point(348, 386)
         Me.txtDueDate091.Name = "txtDueDate091"
-        Me.txtDueDate091.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate091.TabIndex = 89
+        Me.txtDueDate091.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate091.TabIndex = 98
         '
         'txtPayrollDue091
         '
-        Me.txtPayrollDue091.Location = New System.Drawing.Point(466, 386)
+        Me.txtPayrollDue091.Location = New System.Drawing.Point(428, 386)
         Me.txtPayrollDue091.Name = "txtPayrollDue091"
-        Me.txtPayrollDue091.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue091.TabIndex = 90
+        Me.txtPayrollDue091.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue091.TabIndex = 99
         '
         'txtPayrollPrint091
         '
-        Me.txtPayrollPrint091.Location = New System.Drawing.Point(565, 386)
+        Me.txtPayrollPrint091.Location = New System.Drawing.Point(513, 386)
         Me.txtPayrollPrint091.Name = "txtPayrollPrint091"
-        Me.txtPayrollPrint091.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint091.TabIndex = 91
+        Me.txtPayrollPrint091.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint091.TabIndex = 100
+        '
+        'txtToPrintDate091
+        '
+        Me.txtToPrintDate091.Location = New System.Drawing.Point(612, 386)
+        Me.txtToPrintDate091.Name = "txtToPrintDate091"
+        Me.txtToPrintDate091.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate091.TabIndex = 101
         '
         'chkLetter101
         '
         Me.chkLetter101.Location = New System.Drawing.Point(6, 408)
         Me.chkLetter101.Name = "chkLetter101"
         Me.chkLetter101.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter101.TabIndex = 92
+        Me.chkLetter101.TabIndex = 102
         Me.chkLetter101.Text = "Letter 101"
         Me.chkLetter101.UseVisualStyleBackColor = True
         '
@@ -7242,7 +7303,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter101.Location = New System.Drawing.Point(110, 408)
         Me.chkNeedLetter101.Name = "chkNeedLetter101"
         Me.chkNeedLetter101.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter101.TabIndex = 93
+        Me.chkNeedLetter101.TabIndex = 103
         Me.chkNeedLetter101.UseVisualStyleBackColor = True
         '
         'chkPayroll101
@@ -7250,7 +7311,7 @@ Partial Class frmRPAccount
         Me.chkPayroll101.Location = New System.Drawing.Point(197, 408)
         Me.chkPayroll101.Name = "chkPayroll101"
         Me.chkPayroll101.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll101.TabIndex = 94
+        Me.chkPayroll101.TabIndex = 104
         Me.chkPayroll101.UseVisualStyleBackColor = True
         '
         'lblPrintedDate101
@@ -7258,36 +7319,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate101.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate101.Location = New System.Drawing.Point(256, 408)
         Me.lblPrintedDate101.Name = "lblPrintedDate101"
-        Me.lblPrintedDate101.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate101.TabIndex = 95
+        Me.lblPrintedDate101.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate101.TabIndex = 105
         '
         'txtDueDate101
         '
-        Me.txtDueDate101.Location = New System.Drawing.Point(382, 408)
+        Me.txtDueDate101.Location = New System.Drawing.Point(348, 408)
         Me.txtDueDate101.Name = "txtDueDate101"
-        Me.txtDueDate101.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate101.TabIndex = 96
+        Me.txtDueDate101.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate101.TabIndex = 106
         '
         'txtPayrollDue101
         '
-        Me.txtPayrollDue101.Location = New System.Drawing.Point(466, 408)
+        Me.txtPayrollDue101.Location = New System.Drawing.Point(428, 408)
         Me.txtPayrollDue101.Name = "txtPayrollDue101"
-        Me.txtPayrollDue101.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue101.TabIndex = 97
+        Me.txtPayrollDue101.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue101.TabIndex = 107
         '
         'txtPayrollPrint101
         '
-        Me.txtPayrollPrint101.Location = New System.Drawing.Point(565, 408)
+        Me.txtPayrollPrint101.Location = New System.Drawing.Point(513, 408)
         Me.txtPayrollPrint101.Name = "txtPayrollPrint101"
-        Me.txtPayrollPrint101.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint101.TabIndex = 98
+        Me.txtPayrollPrint101.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint101.TabIndex = 108
+        '
+        'txtToPrintDate101
+        '
+        Me.txtToPrintDate101.Location = New System.Drawing.Point(612, 408)
+        Me.txtToPrintDate101.Name = "txtToPrintDate101"
+        Me.txtToPrintDate101.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate101.TabIndex = 109
         '
         'chkLetter111
         '
         Me.chkLetter111.Location = New System.Drawing.Point(6, 430)
         Me.chkLetter111.Name = "chkLetter111"
         Me.chkLetter111.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter111.TabIndex = 99
+        Me.chkLetter111.TabIndex = 110
         Me.chkLetter111.Text = "Letter 111"
         Me.chkLetter111.UseVisualStyleBackColor = True
         '
@@ -7296,7 +7364,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter111.Location = New System.Drawing.Point(110, 430)
         Me.chkNeedLetter111.Name = "chkNeedLetter111"
         Me.chkNeedLetter111.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter111.TabIndex = 100
+        Me.chkNeedLetter111.TabIndex = 111
         Me.chkNeedLetter111.UseVisualStyleBackColor = True
         '
         'chkPayroll111
@@ -7304,7 +7372,7 @@ Partial Class frmRPAccount
         Me.chkPayroll111.Location = New System.Drawing.Point(197, 430)
         Me.chkPayroll111.Name = "chkPayroll111"
         Me.chkPayroll111.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll111.TabIndex = 101
+        Me.chkPayroll111.TabIndex = 112
         Me.chkPayroll111.UseVisualStyleBackColor = True
         '
         'lblPrintedDate111
@@ -7312,36 +7380,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate111.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate111.Location = New System.Drawing.Point(256, 430)
         Me.lblPrintedDate111.Name = "lblPrintedDate111"
-        Me.lblPrintedDate111.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate111.TabIndex = 102
+        Me.lblPrintedDate111.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate111.TabIndex = 113
         '
         'txtDueDate111
         '
-        Me.txtDueDate111.Location = New System.Drawing.Point(382, 430)
+        Me.txtDueDate111.Location = New System.Drawing.Point(348, 430)
         Me.txtDueDate111.Name = "txtDueDate111"
-        Me.txtDueDate111.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate111.TabIndex = 103
+        Me.txtDueDate111.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate111.TabIndex = 114
         '
         'txtPayrollDue111
         '
-        Me.txtPayrollDue111.Location = New System.Drawing.Point(466, 430)
+        Me.txtPayrollDue111.Location = New System.Drawing.Point(428, 430)
         Me.txtPayrollDue111.Name = "txtPayrollDue111"
-        Me.txtPayrollDue111.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue111.TabIndex = 104
+        Me.txtPayrollDue111.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue111.TabIndex = 115
         '
         'txtPayrollPrint111
         '
-        Me.txtPayrollPrint111.Location = New System.Drawing.Point(565, 430)
+        Me.txtPayrollPrint111.Location = New System.Drawing.Point(513, 430)
         Me.txtPayrollPrint111.Name = "txtPayrollPrint111"
-        Me.txtPayrollPrint111.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint111.TabIndex = 105
+        Me.txtPayrollPrint111.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint111.TabIndex = 116
+        '
+        'txtToPrintDate111
+        '
+        Me.txtToPrintDate111.Location = New System.Drawing.Point(612, 430)
+        Me.txtToPrintDate111.Name = "txtToPrintDate111"
+        Me.txtToPrintDate111.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate111.TabIndex = 117
         '
         'chkLetter121
         '
         Me.chkLetter121.Location = New System.Drawing.Point(6, 452)
         Me.chkLetter121.Name = "chkLetter121"
         Me.chkLetter121.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter121.TabIndex = 106
+        Me.chkLetter121.TabIndex = 118
         Me.chkLetter121.Text = "Letter 121"
         Me.chkLetter121.UseVisualStyleBackColor = True
         '
@@ -7350,7 +7425,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter121.Location = New System.Drawing.Point(110, 452)
         Me.chkNeedLetter121.Name = "chkNeedLetter121"
         Me.chkNeedLetter121.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter121.TabIndex = 107
+        Me.chkNeedLetter121.TabIndex = 119
         Me.chkNeedLetter121.UseVisualStyleBackColor = True
         '
         'chkPayroll121
@@ -7358,7 +7433,7 @@ Partial Class frmRPAccount
         Me.chkPayroll121.Location = New System.Drawing.Point(197, 452)
         Me.chkPayroll121.Name = "chkPayroll121"
         Me.chkPayroll121.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll121.TabIndex = 108
+        Me.chkPayroll121.TabIndex = 120
         Me.chkPayroll121.UseVisualStyleBackColor = True
         '
         'lblPrintedDate121
@@ -7366,120 +7441,35 @@ Partial Class frmRPAccount
         Me.lblPrintedDate121.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate121.Location = New System.Drawing.Point(256, 452)
         Me.lblPrintedDate121.Name = "lblPrintedDate121"
-        Me.lblPrintedDate121.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate121.TabIndex = 109
+        Me.lblPrintedDate121.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate121.TabIndex = 121
         '
         'txtDueDate121
         '
-        Me.txtDueDate121.Location = New System.Drawing.Point(382, 452)
+        Me.txtDueDate121.Location = New System.Drawing.Point(348, 452)
         Me.txtDueDate121.Name = "txtDueDate121"
-        Me.txtDueDate121.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate121.TabIndex = 110
+        Me.txtDueDate121.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate121.TabIndex = 122
         '
         'txtPayrollDue121
         '
-        Me.txtPayrollDue121.Location = New System.Drawing.Point(466, 452)
+        Me.txtPayrollDue121.Location = New System.Drawing.Point(428, 452)
         Me.txtPayrollDue121.Name = "txtPayrollDue121"
-        Me.txtPayrollDue121.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue121.TabIndex = 111
+        Me.txtPayrollDue121.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue121.TabIndex = 123
         '
         'txtPayrollPrint121
         '
-        Me.txtPayrollPrint121.Location = New System.Drawing.Point(565, 452)
+        Me.txtPayrollPrint121.Location = New System.Drawing.Point(513, 452)
         Me.txtPayrollPrint121.Name = "txtPayrollPrint121"
-        Me.txtPayrollPrint121.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint121.TabIndex = 112
-        '
-        'Label266
-        '
-        Me.Label266.Location = New System.Drawing.Point(6, 492)
-        Me.Label266.Name = "Label266"
-        Me.Label266.Size = New System.Drawing.Size(101, 18)
-        Me.Label266.TabIndex = 113
-        Me.Label266.Text = "To Print Date"
-        '
-        'txtToPrintDate011
-        '
-        Me.txtToPrintDate011.Location = New System.Drawing.Point(6, 510)
-        Me.txtToPrintDate011.Name = "txtToPrintDate011"
-        Me.txtToPrintDate011.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate011.TabIndex = 114
-        '
-        'txtToPrintDate021
-        '
-        Me.txtToPrintDate021.Location = New System.Drawing.Point(6, 532)
-        Me.txtToPrintDate021.Name = "txtToPrintDate021"
-        Me.txtToPrintDate021.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate021.TabIndex = 115
-        '
-        'txtToPrintDate031
-        '
-        Me.txtToPrintDate031.Location = New System.Drawing.Point(6, 554)
-        Me.txtToPrintDate031.Name = "txtToPrintDate031"
-        Me.txtToPrintDate031.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate031.TabIndex = 116
-        '
-        'txtToPrintDate041
-        '
-        Me.txtToPrintDate041.Location = New System.Drawing.Point(6, 576)
-        Me.txtToPrintDate041.Name = "txtToPrintDate041"
-        Me.txtToPrintDate041.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate041.TabIndex = 117
-        '
-        'txtToPrintDate051
-        '
-        Me.txtToPrintDate051.Location = New System.Drawing.Point(6, 598)
-        Me.txtToPrintDate051.Name = "txtToPrintDate051"
-        Me.txtToPrintDate051.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate051.TabIndex = 118
-        '
-        'txtToPrintDate061
-        '
-        Me.txtToPrintDate061.Location = New System.Drawing.Point(6, 620)
-        Me.txtToPrintDate061.Name = "txtToPrintDate061"
-        Me.txtToPrintDate061.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate061.TabIndex = 119
-        '
-        'txtToPrintDate071
-        '
-        Me.txtToPrintDate071.Location = New System.Drawing.Point(6, 642)
-        Me.txtToPrintDate071.Name = "txtToPrintDate071"
-        Me.txtToPrintDate071.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate071.TabIndex = 120
-        '
-        'txtToPrintDate081
-        '
-        Me.txtToPrintDate081.Location = New System.Drawing.Point(6, 664)
-        Me.txtToPrintDate081.Name = "txtToPrintDate081"
-        Me.txtToPrintDate081.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate081.TabIndex = 121
-        '
-        'txtToPrintDate091
-        '
-        Me.txtToPrintDate091.Location = New System.Drawing.Point(6, 686)
-        Me.txtToPrintDate091.Name = "txtToPrintDate091"
-        Me.txtToPrintDate091.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate091.TabIndex = 122
-        '
-        'txtToPrintDate101
-        '
-        Me.txtToPrintDate101.Location = New System.Drawing.Point(6, 708)
-        Me.txtToPrintDate101.Name = "txtToPrintDate101"
-        Me.txtToPrintDate101.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate101.TabIndex = 123
-        '
-        'txtToPrintDate111
-        '
-        Me.txtToPrintDate111.Location = New System.Drawing.Point(6, 730)
-        Me.txtToPrintDate111.Name = "txtToPrintDate111"
-        Me.txtToPrintDate111.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate111.TabIndex = 124
+        Me.txtPayrollPrint121.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint121.TabIndex = 124
         '
         'txtToPrintDate121
         '
-        Me.txtToPrintDate121.Location = New System.Drawing.Point(6, 752)
+        Me.txtToPrintDate121.Location = New System.Drawing.Point(612, 452)
         Me.txtToPrintDate121.Name = "txtToPrintDate121"
-        Me.txtToPrintDate121.Size = New System.Drawing.Size(80, 20)
+        Me.txtToPrintDate121.Size = New System.Drawing.Size(76, 20)
         Me.txtToPrintDate121.TabIndex = 125
         '
         'TabDebtor2
@@ -7491,8 +7481,8 @@ Partial Class frmRPAccount
         Me.TabDebtor2.Controls.Add(Me.txtD_FIRST_NAME2)
         Me.TabDebtor2.Controls.Add(Me.txtD_MAILNAME2)
         Me.TabDebtor2.Controls.Add(Me.txtAKA2)
+        Me.TabDebtor2.Controls.Add(Me.Label266)
         Me.TabDebtor2.Controls.Add(Me.Label267)
-        Me.TabDebtor2.Controls.Add(Me.Label272)
         Me.TabDebtor2.Controls.Add(Me.txtD_ADDRESS2)
         Me.TabDebtor2.Controls.Add(Me.txtD_CITY2)
         Me.TabDebtor2.Controls.Add(Me.txtD_State2)
@@ -7500,8 +7490,8 @@ Partial Class frmRPAccount
         Me.TabDebtor2.Controls.Add(Me.txtAddress_Date2)
         Me.TabDebtor2.Controls.Add(Me.txtAddress_Verified_Date2)
         Me.TabDebtor2.Controls.Add(Me.PickerDebtorAddress2)
+        Me.TabDebtor2.Controls.Add(Me.Label272)
         Me.TabDebtor2.Controls.Add(Me.Label273)
-        Me.TabDebtor2.Controls.Add(Me.Label274)
         Me.TabDebtor2.Controls.Add(Me.txtPhone1Date2)
         Me.TabDebtor2.Controls.Add(Me.PickerPhone12)
         Me.TabDebtor2.Controls.Add(Me.txtPhone2Date2)
@@ -7509,30 +7499,30 @@ Partial Class frmRPAccount
         Me.TabDebtor2.Controls.Add(Me.txtD_SSN2)
         Me.TabDebtor2.Controls.Add(Me.txtD_DOB2)
         Me.TabDebtor2.Controls.Add(Me.txtD_GENDER2)
+        Me.TabDebtor2.Controls.Add(Me.Label274)
         Me.TabDebtor2.Controls.Add(Me.Label297)
-        Me.TabDebtor2.Controls.Add(Me.Label315)
         Me.TabDebtor2.Controls.Add(Me.txtD_DL2)
         Me.TabDebtor2.Controls.Add(Me.txtD_DL_STATE2)
         Me.TabDebtor2.Controls.Add(Me.txtD_EMAIL2)
         Me.TabDebtor2.Controls.Add(Me.txtD_SPOUSE_NAME2)
         Me.TabDebtor2.Controls.Add(Me.txtD_SPOUSE_SSN2)
         Me.TabDebtor2.Controls.Add(Me.txtD_SPOUSE_DOB2)
+        Me.TabDebtor2.Controls.Add(Me.Label315)
         Me.TabDebtor2.Controls.Add(Me.Label316)
-        Me.TabDebtor2.Controls.Add(Me.Label317)
         Me.TabDebtor2.Controls.Add(Me.txtD_SPOUSE_DL2)
         Me.TabDebtor2.Controls.Add(Me.txtD_SPOUSE_DL_STATE2)
         Me.TabDebtor2.Controls.Add(Me.txtLandlor2)
         Me.TabDebtor2.Controls.Add(Me.txtLandlor_Date2)
+        Me.TabDebtor2.Controls.Add(Me.Label317)
         Me.TabDebtor2.Controls.Add(Me.Label318)
-        Me.TabDebtor2.Controls.Add(Me.Label319)
         Me.TabDebtor2.Controls.Add(Me.txtENAME2)
         Me.TabDebtor2.Controls.Add(Me.txtEADDRESS2)
         Me.TabDebtor2.Controls.Add(Me.txtEPHONE2)
         Me.TabDebtor2.Controls.Add(Me.txtEContact_Name2)
         Me.TabDebtor2.Controls.Add(Me.txtEDATE2)
         Me.TabDebtor2.Controls.Add(Me.txtEmployID2)
+        Me.TabDebtor2.Controls.Add(Me.Label319)
         Me.TabDebtor2.Controls.Add(Me.Label320)
-        Me.TabDebtor2.Controls.Add(Me.Label321)
         Me.TabDebtor2.Controls.Add(Me.txtBANKNAME12)
         Me.TabDebtor2.Controls.Add(Me.txtBADDRESS12)
         Me.TabDebtor2.Controls.Add(Me.txtBankPhone12)
@@ -7540,8 +7530,8 @@ Partial Class frmRPAccount
         Me.TabDebtor2.Controls.Add(Me.txtACCOUNT12)
         Me.TabDebtor2.Controls.Add(Me.txtBANKDATE12)
         Me.TabDebtor2.Controls.Add(Me.txtBankID12)
+        Me.TabDebtor2.Controls.Add(Me.Label321)
         Me.TabDebtor2.Controls.Add(Me.Label322)
-        Me.TabDebtor2.Controls.Add(Me.Label323)
         Me.TabDebtor2.Controls.Add(Me.txtBANKNAME22)
         Me.TabDebtor2.Controls.Add(Me.txtBADDRESS22)
         Me.TabDebtor2.Controls.Add(Me.txtBankPhone22)
@@ -7549,14 +7539,14 @@ Partial Class frmRPAccount
         Me.TabDebtor2.Controls.Add(Me.txtACCOUNT22)
         Me.TabDebtor2.Controls.Add(Me.txtBANKDATE22)
         Me.TabDebtor2.Controls.Add(Me.txtBankID22)
+        Me.TabDebtor2.Controls.Add(Me.Label323)
         Me.TabDebtor2.Controls.Add(Me.Label324)
-        Me.TabDebtor2.Controls.Add(Me.Label325)
         Me.TabDebtor2.Controls.Add(Me.txtASSETS12)
         Me.TabDebtor2.Controls.Add(Me.txtASSETSDATE12)
         Me.TabDebtor2.Controls.Add(Me.txtASSETS22)
         Me.TabDebtor2.Controls.Add(Me.txtASSETSDATE22)
+        Me.TabDebtor2.Controls.Add(Me.Label325)
         Me.TabDebtor2.Controls.Add(Me.Label326)
-        Me.TabDebtor2.Controls.Add(Me.Label327)
         Me.TabDebtor2.Controls.Add(Me.txtOTHER12)
         Me.TabDebtor2.Controls.Add(Me.txtOtherDate12)
         Me.TabDebtor2.Controls.Add(Me.txtOTHER22)
@@ -7565,32 +7555,32 @@ Partial Class frmRPAccount
         Me.TabDebtor2.Controls.Add(Me.txtOtherDate32)
         Me.TabDebtor2.Controls.Add(Me.txtOTHER42)
         Me.TabDebtor2.Controls.Add(Me.txtOtherDate42)
+        Me.TabDebtor2.Controls.Add(Me.Label327)
         Me.TabDebtor2.Controls.Add(Me.Label328)
-        Me.TabDebtor2.Controls.Add(Me.Label329)
         Me.TabDebtor2.Controls.Add(Me.txtIdNumber2)
         Me.TabDebtor2.Controls.Add(Me.txtCountyResidence2)
         Me.TabDebtor2.Controls.Add(Me.cboBank12)
         Me.TabDebtor2.Controls.Add(Me.cboBank22)
         Me.TabDebtor2.Controls.Add(Me.cboEmployer2)
+        Me.TabDebtor2.Controls.Add(Me.Label329)
         Me.TabDebtor2.Controls.Add(Me.Label330)
         Me.TabDebtor2.Controls.Add(Me.Label331)
-        Me.TabDebtor2.Controls.Add(Me.Label332)
         Me.TabDebtor2.Controls.Add(Me.cboLastResult2)
         Me.TabDebtor2.Controls.Add(Me.txtD_PHONE12)
         Me.TabDebtor2.Controls.Add(Me.txtD_PHONE22)
         Me.TabDebtor2.Controls.Add(Me.txtDebtorRemarks2)
         Me.TabDebtor2.Controls.Add(Me.txtFollowUp2)
+        Me.TabDebtor2.Controls.Add(Me.Label332)
         Me.TabDebtor2.Controls.Add(Me.Label333)
         Me.TabDebtor2.Controls.Add(Me.Label334)
         Me.TabDebtor2.Controls.Add(Me.Label335)
-        Me.TabDebtor2.Controls.Add(Me.Label336)
         Me.TabDebtor2.Controls.Add(Me.txtNewNotes2)
         Me.TabDebtor2.Controls.Add(Me.txtNotes2)
         Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD21)
         Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD22)
         Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD23)
+        Me.TabDebtor2.Controls.Add(Me.Label336)
         Me.TabDebtor2.Controls.Add(Me.Label338)
-        Me.TabDebtor2.Controls.Add(Me.Label339)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD21)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD22)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD23)
@@ -7687,21 +7677,21 @@ Partial Class frmRPAccount
         Me.txtAKA2.Size = New System.Drawing.Size(95, 20)
         Me.txtAKA2.TabIndex = 5
         '
+        'Label266
+        '
+        Me.Label266.Location = New System.Drawing.Point(6, 9)
+        Me.Label266.Name = "Label266"
+        Me.Label266.Size = New System.Drawing.Size(120, 18)
+        Me.Label266.TabIndex = 6
+        Me.Label266.Text = "Last, first name"
+        '
         'Label267
         '
-        Me.Label267.Location = New System.Drawing.Point(6, 9)
+        Me.Label267.Location = New System.Drawing.Point(462, 9)
         Me.Label267.Name = "Label267"
-        Me.Label267.Size = New System.Drawing.Size(120, 18)
-        Me.Label267.TabIndex = 6
-        Me.Label267.Text = "Last, first name"
-        '
-        'Label272
-        '
-        Me.Label272.Location = New System.Drawing.Point(462, 9)
-        Me.Label272.Name = "Label272"
-        Me.Label272.Size = New System.Drawing.Size(106, 18)
-        Me.Label272.TabIndex = 7
-        Me.Label272.Text = "Mail name, AKA"
+        Me.Label267.Size = New System.Drawing.Size(106, 18)
+        Me.Label267.TabIndex = 7
+        Me.Label267.Text = "Mail name, AKA"
         '
         'txtD_ADDRESS2
         '
@@ -7721,120 +7711,120 @@ Partial Class frmRPAccount
         '
         Me.txtD_State2.Location = New System.Drawing.Point(439, 30)
         Me.txtD_State2.Name = "txtD_State2"
-        Me.txtD_State2.Size = New System.Drawing.Size(80, 20)
+        Me.txtD_State2.Size = New System.Drawing.Size(76, 20)
         Me.txtD_State2.TabIndex = 10
         '
         'txtD_Zip2
         '
-        Me.txtD_Zip2.Location = New System.Drawing.Point(523, 30)
+        Me.txtD_Zip2.Location = New System.Drawing.Point(519, 30)
         Me.txtD_Zip2.Name = "txtD_Zip2"
-        Me.txtD_Zip2.Size = New System.Drawing.Size(80, 20)
+        Me.txtD_Zip2.Size = New System.Drawing.Size(76, 20)
         Me.txtD_Zip2.TabIndex = 11
         '
         'txtAddress_Date2
         '
-        Me.txtAddress_Date2.Location = New System.Drawing.Point(777, 30)
+        Me.txtAddress_Date2.Location = New System.Drawing.Point(769, 30)
         Me.txtAddress_Date2.Name = "txtAddress_Date2"
-        Me.txtAddress_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtAddress_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtAddress_Date2.TabIndex = 12
         '
         'txtAddress_Verified_Date2
         '
-        Me.txtAddress_Verified_Date2.Location = New System.Drawing.Point(861, 30)
+        Me.txtAddress_Verified_Date2.Location = New System.Drawing.Point(849, 30)
         Me.txtAddress_Verified_Date2.Name = "txtAddress_Verified_Date2"
-        Me.txtAddress_Verified_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtAddress_Verified_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtAddress_Verified_Date2.TabIndex = 13
         '
         'PickerDebtorAddress2
         '
         Me.PickerDebtorAddress2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerDebtorAddress2.Location = New System.Drawing.Point(945, 30)
+        Me.PickerDebtorAddress2.Location = New System.Drawing.Point(929, 30)
         Me.PickerDebtorAddress2.Name = "PickerDebtorAddress2"
         Me.PickerDebtorAddress2.Size = New System.Drawing.Size(100, 20)
         Me.PickerDebtorAddress2.TabIndex = 14
         '
+        'Label272
+        '
+        Me.Label272.Location = New System.Drawing.Point(6, 33)
+        Me.Label272.Name = "Label272"
+        Me.Label272.Size = New System.Drawing.Size(168, 18)
+        Me.Label272.TabIndex = 15
+        Me.Label272.Text = "Address, city, state, zip"
+        '
         'Label273
         '
-        Me.Label273.Location = New System.Drawing.Point(6, 33)
+        Me.Label273.Location = New System.Drawing.Point(605, 33)
         Me.Label273.Name = "Label273"
-        Me.Label273.Size = New System.Drawing.Size(168, 18)
-        Me.Label273.TabIndex = 15
-        Me.Label273.Text = "Address, city, state, zip"
-        '
-        'Label274
-        '
-        Me.Label274.Location = New System.Drawing.Point(613, 33)
-        Me.Label274.Name = "Label274"
-        Me.Label274.Size = New System.Drawing.Size(162, 18)
-        Me.Label274.TabIndex = 16
-        Me.Label274.Text = "Address date, verified"
+        Me.Label273.Size = New System.Drawing.Size(162, 18)
+        Me.Label273.TabIndex = 16
+        Me.Label273.Text = "Address date, verified"
         '
         'txtPhone1Date2
         '
         Me.txtPhone1Date2.Location = New System.Drawing.Point(93, 54)
         Me.txtPhone1Date2.Name = "txtPhone1Date2"
-        Me.txtPhone1Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtPhone1Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtPhone1Date2.TabIndex = 17
         '
         'PickerPhone12
         '
         Me.PickerPhone12.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerPhone12.Location = New System.Drawing.Point(177, 54)
+        Me.PickerPhone12.Location = New System.Drawing.Point(173, 54)
         Me.PickerPhone12.Name = "PickerPhone12"
         Me.PickerPhone12.Size = New System.Drawing.Size(100, 20)
         Me.PickerPhone12.TabIndex = 18
         '
         'txtPhone2Date2
         '
-        Me.txtPhone2Date2.Location = New System.Drawing.Point(281, 54)
+        Me.txtPhone2Date2.Location = New System.Drawing.Point(277, 54)
         Me.txtPhone2Date2.Name = "txtPhone2Date2"
-        Me.txtPhone2Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtPhone2Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtPhone2Date2.TabIndex = 19
         '
         'PickerPhone22
         '
         Me.PickerPhone22.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerPhone22.Location = New System.Drawing.Point(365, 54)
+        Me.PickerPhone22.Location = New System.Drawing.Point(357, 54)
         Me.PickerPhone22.Name = "PickerPhone22"
         Me.PickerPhone22.Size = New System.Drawing.Size(100, 20)
         Me.PickerPhone22.TabIndex = 20
         '
         'txtD_SSN2
         '
-        Me.txtD_SSN2.Location = New System.Drawing.Point(597, 54)
+        Me.txtD_SSN2.Location = New System.Drawing.Point(589, 54)
         Me.txtD_SSN2.Name = "txtD_SSN2"
         Me.txtD_SSN2.Size = New System.Drawing.Size(95, 20)
         Me.txtD_SSN2.TabIndex = 21
         '
         'txtD_DOB2
         '
-        Me.txtD_DOB2.Location = New System.Drawing.Point(696, 54)
+        Me.txtD_DOB2.Location = New System.Drawing.Point(688, 54)
         Me.txtD_DOB2.Name = "txtD_DOB2"
-        Me.txtD_DOB2.Size = New System.Drawing.Size(80, 20)
+        Me.txtD_DOB2.Size = New System.Drawing.Size(76, 20)
         Me.txtD_DOB2.TabIndex = 22
         '
         'txtD_GENDER2
         '
-        Me.txtD_GENDER2.Location = New System.Drawing.Point(780, 54)
+        Me.txtD_GENDER2.Location = New System.Drawing.Point(768, 54)
         Me.txtD_GENDER2.Name = "txtD_GENDER2"
         Me.txtD_GENDER2.Size = New System.Drawing.Size(95, 20)
         Me.txtD_GENDER2.TabIndex = 23
         '
+        'Label274
+        '
+        Me.Label274.Location = New System.Drawing.Point(6, 57)
+        Me.Label274.Name = "Label274"
+        Me.Label274.Size = New System.Drawing.Size(85, 18)
+        Me.Label274.TabIndex = 24
+        Me.Label274.Text = "Phone dates"
+        '
         'Label297
         '
-        Me.Label297.Location = New System.Drawing.Point(6, 57)
+        Me.Label297.Location = New System.Drawing.Point(467, 57)
         Me.Label297.Name = "Label297"
-        Me.Label297.Size = New System.Drawing.Size(85, 18)
-        Me.Label297.TabIndex = 24
-        Me.Label297.Text = "Phone dates"
-        '
-        'Label315
-        '
-        Me.Label315.Location = New System.Drawing.Point(475, 57)
-        Me.Label315.Name = "Label315"
-        Me.Label315.Size = New System.Drawing.Size(120, 18)
-        Me.Label315.TabIndex = 25
-        Me.Label315.Text = "SSN, DOB, gender"
+        Me.Label297.Size = New System.Drawing.Size(120, 18)
+        Me.Label297.TabIndex = 25
+        Me.Label297.Text = "SSN, DOB, gender"
         '
         'txtD_DL2
         '
@@ -7875,24 +7865,24 @@ Partial Class frmRPAccount
         '
         Me.txtD_SPOUSE_DOB2.Location = New System.Drawing.Point(958, 78)
         Me.txtD_SPOUSE_DOB2.Name = "txtD_SPOUSE_DOB2"
-        Me.txtD_SPOUSE_DOB2.Size = New System.Drawing.Size(80, 20)
+        Me.txtD_SPOUSE_DOB2.Size = New System.Drawing.Size(76, 20)
         Me.txtD_SPOUSE_DOB2.TabIndex = 31
+        '
+        'Label315
+        '
+        Me.Label315.Location = New System.Drawing.Point(6, 81)
+        Me.Label315.Name = "Label315"
+        Me.Label315.Size = New System.Drawing.Size(162, 18)
+        Me.Label315.TabIndex = 32
+        Me.Label315.Text = "Licence, state, e-mail"
         '
         'Label316
         '
-        Me.Label316.Location = New System.Drawing.Point(6, 81)
+        Me.Label316.Location = New System.Drawing.Point(538, 81)
         Me.Label316.Name = "Label316"
-        Me.Label316.Size = New System.Drawing.Size(162, 18)
-        Me.Label316.TabIndex = 32
-        Me.Label316.Text = "Licence, state, e-mail"
-        '
-        'Label317
-        '
-        Me.Label317.Location = New System.Drawing.Point(538, 81)
-        Me.Label317.Name = "Label317"
-        Me.Label317.Size = New System.Drawing.Size(155, 18)
-        Me.Label317.TabIndex = 33
-        Me.Label317.Text = "Spouse name, SSN, DOB"
+        Me.Label316.Size = New System.Drawing.Size(155, 18)
+        Me.Label316.TabIndex = 33
+        Me.Label316.Text = "Spouse name, SSN, DOB"
         '
         'txtD_SPOUSE_DL2
         '
@@ -7919,24 +7909,24 @@ Partial Class frmRPAccount
         '
         Me.txtLandlor_Date2.Location = New System.Drawing.Point(574, 102)
         Me.txtLandlor_Date2.Name = "txtLandlor_Date2"
-        Me.txtLandlor_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtLandlor_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtLandlor_Date2.TabIndex = 37
+        '
+        'Label317
+        '
+        Me.Label317.Location = New System.Drawing.Point(6, 105)
+        Me.Label317.Name = "Label317"
+        Me.Label317.Size = New System.Drawing.Size(155, 18)
+        Me.Label317.TabIndex = 38
+        Me.Label317.Text = "Spouse licence, state"
         '
         'Label318
         '
-        Me.Label318.Location = New System.Drawing.Point(6, 105)
+        Me.Label318.Location = New System.Drawing.Point(367, 105)
         Me.Label318.Name = "Label318"
-        Me.Label318.Size = New System.Drawing.Size(155, 18)
-        Me.Label318.TabIndex = 38
-        Me.Label318.Text = "Spouse licence, state"
-        '
-        'Label319
-        '
-        Me.Label319.Location = New System.Drawing.Point(367, 105)
-        Me.Label319.Name = "Label319"
-        Me.Label319.Size = New System.Drawing.Size(106, 18)
-        Me.Label319.TabIndex = 39
-        Me.Label319.Text = "Landlord, date"
+        Me.Label318.Size = New System.Drawing.Size(106, 18)
+        Me.Label318.TabIndex = 39
+        Me.Label318.Text = "Landlord, date"
         '
         'txtENAME2
         '
@@ -7980,21 +7970,21 @@ Partial Class frmRPAccount
         Me.txtEmployID2.Size = New System.Drawing.Size(95, 20)
         Me.txtEmployID2.TabIndex = 45
         '
+        'Label319
+        '
+        Me.Label319.Location = New System.Drawing.Point(6, 129)
+        Me.Label319.Name = "Label319"
+        Me.Label319.Size = New System.Drawing.Size(168, 18)
+        Me.Label319.TabIndex = 46
+        Me.Label319.Text = "Employer, address, phone"
+        '
         'Label320
         '
-        Me.Label320.Location = New System.Drawing.Point(6, 129)
+        Me.Label320.Location = New System.Drawing.Point(609, 129)
         Me.Label320.Name = "Label320"
         Me.Label320.Size = New System.Drawing.Size(168, 18)
-        Me.Label320.TabIndex = 46
-        Me.Label320.Text = "Employer, address, phone"
-        '
-        'Label321
-        '
-        Me.Label321.Location = New System.Drawing.Point(609, 129)
-        Me.Label321.Name = "Label321"
-        Me.Label321.Size = New System.Drawing.Size(168, 18)
-        Me.Label321.TabIndex = 47
-        Me.Label321.Text = "Employer contact, date, ID"
+        Me.Label320.TabIndex = 47
+        Me.Label320.Text = "Employer contact, date, ID"
         '
         'txtBANKNAME12
         '
@@ -8045,21 +8035,21 @@ Partial Class frmRPAccount
         Me.txtBankID12.Size = New System.Drawing.Size(95, 20)
         Me.txtBankID12.TabIndex = 54
         '
+        'Label321
+        '
+        Me.Label321.Location = New System.Drawing.Point(6, 153)
+        Me.Label321.Name = "Label321"
+        Me.Label321.Size = New System.Drawing.Size(168, 18)
+        Me.Label321.TabIndex = 55
+        Me.Label321.Text = "Bank 1: name, address, phone"
+        '
         'Label322
         '
-        Me.Label322.Location = New System.Drawing.Point(6, 153)
+        Me.Label322.Location = New System.Drawing.Point(609, 153)
         Me.Label322.Name = "Label322"
         Me.Label322.Size = New System.Drawing.Size(168, 18)
-        Me.Label322.TabIndex = 55
-        Me.Label322.Text = "Bank 1: name, address, phone"
-        '
-        'Label323
-        '
-        Me.Label323.Location = New System.Drawing.Point(609, 153)
-        Me.Label323.Name = "Label323"
-        Me.Label323.Size = New System.Drawing.Size(168, 18)
-        Me.Label323.TabIndex = 56
-        Me.Label323.Text = "Bank 1: routing, account, date, ID"
+        Me.Label322.TabIndex = 56
+        Me.Label322.Text = "Bank 1: routing, account, date, ID"
         '
         'txtBANKNAME22
         '
@@ -8110,21 +8100,21 @@ Partial Class frmRPAccount
         Me.txtBankID22.Size = New System.Drawing.Size(95, 20)
         Me.txtBankID22.TabIndex = 63
         '
+        'Label323
+        '
+        Me.Label323.Location = New System.Drawing.Point(6, 177)
+        Me.Label323.Name = "Label323"
+        Me.Label323.Size = New System.Drawing.Size(168, 18)
+        Me.Label323.TabIndex = 64
+        Me.Label323.Text = "Bank 2: name, address, phone"
+        '
         'Label324
         '
-        Me.Label324.Location = New System.Drawing.Point(6, 177)
+        Me.Label324.Location = New System.Drawing.Point(609, 177)
         Me.Label324.Name = "Label324"
         Me.Label324.Size = New System.Drawing.Size(168, 18)
-        Me.Label324.TabIndex = 64
-        Me.Label324.Text = "Bank 2: name, address, phone"
-        '
-        'Label325
-        '
-        Me.Label325.Location = New System.Drawing.Point(609, 177)
-        Me.Label325.Name = "Label325"
-        Me.Label325.Size = New System.Drawing.Size(168, 18)
-        Me.Label325.TabIndex = 65
-        Me.Label325.Text = "Bank 2: routing, account, date, ID"
+        Me.Label324.TabIndex = 65
+        Me.Label324.Text = "Bank 2: routing, account, date, ID"
         '
         'txtASSETS12
         '
@@ -8154,21 +8144,21 @@ Partial Class frmRPAccount
         Me.txtASSETSDATE22.Size = New System.Drawing.Size(160, 20)
         Me.txtASSETSDATE22.TabIndex = 69
         '
+        'Label325
+        '
+        Me.Label325.Location = New System.Drawing.Point(6, 201)
+        Me.Label325.Name = "Label325"
+        Me.Label325.Size = New System.Drawing.Size(106, 18)
+        Me.Label325.TabIndex = 70
+        Me.Label325.Text = "Assets 1, date"
+        '
         'Label326
         '
-        Me.Label326.Location = New System.Drawing.Point(6, 201)
+        Me.Label326.Location = New System.Drawing.Point(448, 201)
         Me.Label326.Name = "Label326"
         Me.Label326.Size = New System.Drawing.Size(106, 18)
-        Me.Label326.TabIndex = 70
-        Me.Label326.Text = "Assets 1, date"
-        '
-        'Label327
-        '
-        Me.Label327.Location = New System.Drawing.Point(448, 201)
-        Me.Label327.Name = "Label327"
-        Me.Label327.Size = New System.Drawing.Size(106, 18)
-        Me.Label327.TabIndex = 71
-        Me.Label327.Text = "Assets 2, date"
+        Me.Label326.TabIndex = 71
+        Me.Label326.Text = "Assets 2, date"
         '
         'txtOTHER12
         '
@@ -8181,66 +8171,66 @@ Partial Class frmRPAccount
         '
         Me.txtOtherDate12.Location = New System.Drawing.Point(250, 222)
         Me.txtOtherDate12.Name = "txtOtherDate12"
-        Me.txtOtherDate12.Size = New System.Drawing.Size(80, 20)
+        Me.txtOtherDate12.Size = New System.Drawing.Size(76, 20)
         Me.txtOtherDate12.TabIndex = 73
         '
         'txtOTHER22
         '
-        Me.txtOTHER22.Location = New System.Drawing.Point(334, 222)
+        Me.txtOTHER22.Location = New System.Drawing.Point(330, 222)
         Me.txtOTHER22.Name = "txtOTHER22"
         Me.txtOTHER22.Size = New System.Drawing.Size(160, 20)
         Me.txtOTHER22.TabIndex = 74
         '
         'txtOtherDate22
         '
-        Me.txtOtherDate22.Location = New System.Drawing.Point(498, 222)
+        Me.txtOtherDate22.Location = New System.Drawing.Point(494, 222)
         Me.txtOtherDate22.Name = "txtOtherDate22"
-        Me.txtOtherDate22.Size = New System.Drawing.Size(80, 20)
+        Me.txtOtherDate22.Size = New System.Drawing.Size(76, 20)
         Me.txtOtherDate22.TabIndex = 75
         '
         'txtOTHER32
         '
-        Me.txtOTHER32.Location = New System.Drawing.Point(668, 222)
+        Me.txtOTHER32.Location = New System.Drawing.Point(660, 222)
         Me.txtOTHER32.Name = "txtOTHER32"
         Me.txtOTHER32.Size = New System.Drawing.Size(160, 20)
         Me.txtOTHER32.TabIndex = 76
         '
         'txtOtherDate32
         '
-        Me.txtOtherDate32.Location = New System.Drawing.Point(832, 222)
+        Me.txtOtherDate32.Location = New System.Drawing.Point(824, 222)
         Me.txtOtherDate32.Name = "txtOtherDate32"
-        Me.txtOtherDate32.Size = New System.Drawing.Size(80, 20)
+        Me.txtOtherDate32.Size = New System.Drawing.Size(76, 20)
         Me.txtOtherDate32.TabIndex = 77
         '
         'txtOTHER42
         '
-        Me.txtOTHER42.Location = New System.Drawing.Point(916, 222)
+        Me.txtOTHER42.Location = New System.Drawing.Point(904, 222)
         Me.txtOTHER42.Name = "txtOTHER42"
         Me.txtOTHER42.Size = New System.Drawing.Size(160, 20)
         Me.txtOTHER42.TabIndex = 78
         '
         'txtOtherDate42
         '
-        Me.txtOtherDate42.Location = New System.Drawing.Point(1080, 222)
+        Me.txtOtherDate42.Location = New System.Drawing.Point(1068, 222)
         Me.txtOtherDate42.Name = "txtOtherDate42"
-        Me.txtOtherDate42.Size = New System.Drawing.Size(80, 20)
+        Me.txtOtherDate42.Size = New System.Drawing.Size(76, 20)
         Me.txtOtherDate42.TabIndex = 79
+        '
+        'Label327
+        '
+        Me.Label327.Location = New System.Drawing.Point(6, 225)
+        Me.Label327.Name = "Label327"
+        Me.Label327.Size = New System.Drawing.Size(78, 18)
+        Me.Label327.TabIndex = 80
+        Me.Label327.Text = "Other 1, 2"
         '
         'Label328
         '
-        Me.Label328.Location = New System.Drawing.Point(6, 225)
+        Me.Label328.Location = New System.Drawing.Point(580, 225)
         Me.Label328.Name = "Label328"
         Me.Label328.Size = New System.Drawing.Size(78, 18)
-        Me.Label328.TabIndex = 80
-        Me.Label328.Text = "Other 1, 2"
-        '
-        'Label329
-        '
-        Me.Label329.Location = New System.Drawing.Point(588, 225)
-        Me.Label329.Name = "Label329"
-        Me.Label329.Size = New System.Drawing.Size(78, 18)
-        Me.Label329.TabIndex = 81
-        Me.Label329.Text = "Other 3, 4"
+        Me.Label328.TabIndex = 81
+        Me.Label328.Text = "Other 3, 4"
         '
         'txtIdNumber2
         '
@@ -8277,29 +8267,29 @@ Partial Class frmRPAccount
         Me.cboEmployer2.Size = New System.Drawing.Size(150, 20)
         Me.cboEmployer2.TabIndex = 86
         '
+        'Label329
+        '
+        Me.Label329.Location = New System.Drawing.Point(6, 249)
+        Me.Label329.Name = "Label329"
+        Me.Label329.Size = New System.Drawing.Size(168, 18)
+        Me.Label329.TabIndex = 87
+        Me.Label329.Text = "ID, county of residence"
+        '
         'Label330
         '
-        Me.Label330.Location = New System.Drawing.Point(6, 249)
+        Me.Label330.Location = New System.Drawing.Point(380, 249)
         Me.Label330.Name = "Label330"
-        Me.Label330.Size = New System.Drawing.Size(168, 18)
-        Me.Label330.TabIndex = 87
-        Me.Label330.Text = "ID, county of residence"
+        Me.Label330.Size = New System.Drawing.Size(36, 18)
+        Me.Label330.TabIndex = 88
+        Me.Label330.Text = "Bank"
         '
         'Label331
         '
-        Me.Label331.Location = New System.Drawing.Point(380, 249)
+        Me.Label331.Location = New System.Drawing.Point(732, 249)
         Me.Label331.Name = "Label331"
-        Me.Label331.Size = New System.Drawing.Size(36, 18)
-        Me.Label331.TabIndex = 88
-        Me.Label331.Text = "Bank"
-        '
-        'Label332
-        '
-        Me.Label332.Location = New System.Drawing.Point(732, 249)
-        Me.Label332.Name = "Label332"
-        Me.Label332.Size = New System.Drawing.Size(78, 18)
-        Me.Label332.TabIndex = 89
-        Me.Label332.Text = "Employer 2"
+        Me.Label331.Size = New System.Drawing.Size(78, 18)
+        Me.Label331.TabIndex = 89
+        Me.Label331.Text = "Employer 2"
         '
         'cboLastResult2
         '
@@ -8336,37 +8326,37 @@ Partial Class frmRPAccount
         Me.txtFollowUp2.Size = New System.Drawing.Size(95, 20)
         Me.txtFollowUp2.TabIndex = 94
         '
+        'Label332
+        '
+        Me.Label332.Location = New System.Drawing.Point(6, 273)
+        Me.Label332.Name = "Label332"
+        Me.Label332.Size = New System.Drawing.Size(99, 18)
+        Me.Label332.TabIndex = 95
+        Me.Label332.Text = "Last Result 2"
+        '
         'Label333
         '
-        Me.Label333.Location = New System.Drawing.Point(6, 273)
+        Me.Label333.Location = New System.Drawing.Point(267, 273)
         Me.Label333.Name = "Label333"
-        Me.Label333.Size = New System.Drawing.Size(99, 18)
-        Me.Label333.TabIndex = 95
-        Me.Label333.Text = "Last Result 2"
+        Me.Label333.Size = New System.Drawing.Size(43, 18)
+        Me.Label333.TabIndex = 96
+        Me.Label333.Text = "Phone"
         '
         'Label334
         '
-        Me.Label334.Location = New System.Drawing.Point(267, 273)
+        Me.Label334.Location = New System.Drawing.Point(516, 273)
         Me.Label334.Name = "Label334"
-        Me.Label334.Size = New System.Drawing.Size(43, 18)
-        Me.Label334.TabIndex = 96
-        Me.Label334.Text = "Phone"
+        Me.Label334.Size = New System.Drawing.Size(120, 18)
+        Me.Label334.TabIndex = 97
+        Me.Label334.Text = "Debtor Remarks 2"
         '
         'Label335
         '
-        Me.Label335.Location = New System.Drawing.Point(516, 273)
+        Me.Label335.Location = New System.Drawing.Point(808, 273)
         Me.Label335.Name = "Label335"
-        Me.Label335.Size = New System.Drawing.Size(120, 18)
-        Me.Label335.TabIndex = 97
-        Me.Label335.Text = "Debtor Remarks 2"
-        '
-        'Label336
-        '
-        Me.Label336.Location = New System.Drawing.Point(808, 273)
-        Me.Label336.Name = "Label336"
-        Me.Label336.Size = New System.Drawing.Size(85, 18)
-        Me.Label336.TabIndex = 98
-        Me.Label336.Text = "Follow Up 2"
+        Me.Label335.Size = New System.Drawing.Size(85, 18)
+        Me.Label335.TabIndex = 98
+        Me.Label335.Text = "Follow Up 2"
         '
         'txtNewNotes2
         '
@@ -8403,21 +8393,21 @@ Partial Class frmRPAccount
         Me.txtUserDefinedD23.Size = New System.Drawing.Size(95, 20)
         Me.txtUserDefinedD23.TabIndex = 103
         '
+        'Label336
+        '
+        Me.Label336.Location = New System.Drawing.Point(6, 297)
+        Me.Label336.Name = "Label336"
+        Me.Label336.Size = New System.Drawing.Size(85, 18)
+        Me.Label336.TabIndex = 104
+        Me.Label336.Text = "New Notes 2"
+        '
         'Label338
         '
-        Me.Label338.Location = New System.Drawing.Point(6, 297)
+        Me.Label338.Location = New System.Drawing.Point(263, 297)
         Me.Label338.Name = "Label338"
-        Me.Label338.Size = New System.Drawing.Size(85, 18)
-        Me.Label338.TabIndex = 104
-        Me.Label338.Text = "New Notes 2"
-        '
-        'Label339
-        '
-        Me.Label339.Location = New System.Drawing.Point(263, 297)
-        Me.Label339.Name = "Label339"
-        Me.Label339.Size = New System.Drawing.Size(57, 18)
-        Me.Label339.TabIndex = 105
-        Me.Label339.Text = "Notes 2"
+        Me.Label338.Size = New System.Drawing.Size(57, 18)
+        Me.Label338.TabIndex = 105
+        Me.Label338.Text = "Notes 2"
         '
         'lblUserDefinedD21
         '
@@ -8696,7 +8686,7 @@ Partial Class frmRPAccount
         Me.tbcControl2.Controls.Add(Me.TabSearches2)
         Me.tbcControl2.Location = New System.Drawing.Point(6, 418)
         Me.tbcControl2.Name = "tbcControl2"
-        Me.tbcControl2.Size = New System.Drawing.Size(470, 670)
+        Me.tbcControl2.Size = New System.Drawing.Size(454, 670)
         Me.tbcControl2.TabIndex = 139
         '
         'TabSearches2
@@ -8704,25 +8694,25 @@ Partial Class frmRPAccount
         Me.TabSearches2.AutoScroll = True
         Me.TabSearches2.Controls.Add(Me.txtSubSearchDate12)
         Me.TabSearches2.Controls.Add(Me.txtSubSearchDate22)
-        Me.TabSearches2.Controls.Add(Me.Label343)
+        Me.TabSearches2.Controls.Add(Me.Label339)
         Me.TabSearches2.Controls.Add(Me.txtSubPrimeDate12)
         Me.TabSearches2.Controls.Add(Me.txtSubPrimeDate22)
-        Me.TabSearches2.Controls.Add(Me.Label344)
+        Me.TabSearches2.Controls.Add(Me.Label343)
         Me.TabSearches2.Controls.Add(Me.txtScore12)
         Me.TabSearches2.Controls.Add(Me.txtScore22)
-        Me.TabSearches2.Controls.Add(Me.Label366)
+        Me.TabSearches2.Controls.Add(Me.Label344)
         Me.TabSearches2.Controls.Add(Me.txtSkiptrace_Date2)
-        Me.TabSearches2.Controls.Add(Me.Label367)
+        Me.TabSearches2.Controls.Add(Me.Label366)
         Me.TabSearches2.Controls.Add(Me.txtEResultsDate12)
         Me.TabSearches2.Controls.Add(Me.txtEResultsDate22)
         Me.TabSearches2.Controls.Add(Me.txtEResultsDate32)
         Me.TabSearches2.Controls.Add(Me.txtEResultsDate42)
-        Me.TabSearches2.Controls.Add(Me.Label369)
+        Me.TabSearches2.Controls.Add(Me.Label367)
         Me.TabSearches2.Controls.Add(Me.txtESearchDate12)
         Me.TabSearches2.Controls.Add(Me.txtESearchDate22)
         Me.TabSearches2.Controls.Add(Me.txtESearchDate32)
         Me.TabSearches2.Controls.Add(Me.txtESearchDate42)
-        Me.TabSearches2.Controls.Add(Me.Label371)
+        Me.TabSearches2.Controls.Add(Me.Label369)
         Me.TabSearches2.Controls.Add(Me.chkDoEmployment12)
         Me.TabSearches2.Controls.Add(Me.chkDoEmployment22)
         Me.TabSearches2.Controls.Add(Me.chkDoEmployment32)
@@ -8734,7 +8724,7 @@ Partial Class frmRPAccount
         Me.TabSearches2.Controls.Add(Me.chkSkiptrace_Needed2)
         Me.TabSearches2.Controls.Add(Me.cmdSend2)
         Me.TabSearches2.Controls.Add(Me.lblAdmin2)
-        Me.TabSearches2.Controls.Add(Me.Label373)
+        Me.TabSearches2.Controls.Add(Me.Label371)
         Me.TabSearches2.Controls.Add(Me.Pick1_2)
         Me.TabSearches2.Controls.Add(Me.chkSearch02_Needed2)
         Me.TabSearches2.Controls.Add(Me.Pick2_2)
@@ -8788,45 +8778,45 @@ Partial Class frmRPAccount
         '
         Me.txtSubSearchDate12.Location = New System.Drawing.Point(128, 6)
         Me.txtSubSearchDate12.Name = "txtSubSearchDate12"
-        Me.txtSubSearchDate12.Size = New System.Drawing.Size(80, 20)
+        Me.txtSubSearchDate12.Size = New System.Drawing.Size(76, 20)
         Me.txtSubSearchDate12.TabIndex = 0
         '
         'txtSubSearchDate22
         '
-        Me.txtSubSearchDate22.Location = New System.Drawing.Point(212, 6)
+        Me.txtSubSearchDate22.Location = New System.Drawing.Point(208, 6)
         Me.txtSubSearchDate22.Name = "txtSubSearchDate22"
-        Me.txtSubSearchDate22.Size = New System.Drawing.Size(80, 20)
+        Me.txtSubSearchDate22.Size = New System.Drawing.Size(76, 20)
         Me.txtSubSearchDate22.TabIndex = 1
         '
-        'Label343
+        'Label339
         '
-        Me.Label343.Location = New System.Drawing.Point(6, 9)
-        Me.Label343.Name = "Label343"
-        Me.Label343.Size = New System.Drawing.Size(120, 18)
-        Me.Label343.TabIndex = 2
-        Me.Label343.Text = "Sub search dates"
+        Me.Label339.Location = New System.Drawing.Point(6, 9)
+        Me.Label339.Name = "Label339"
+        Me.Label339.Size = New System.Drawing.Size(120, 18)
+        Me.Label339.TabIndex = 2
+        Me.Label339.Text = "Sub search dates"
         '
         'txtSubPrimeDate12
         '
         Me.txtSubPrimeDate12.Location = New System.Drawing.Point(121, 30)
         Me.txtSubPrimeDate12.Name = "txtSubPrimeDate12"
-        Me.txtSubPrimeDate12.Size = New System.Drawing.Size(80, 20)
+        Me.txtSubPrimeDate12.Size = New System.Drawing.Size(76, 20)
         Me.txtSubPrimeDate12.TabIndex = 3
         '
         'txtSubPrimeDate22
         '
-        Me.txtSubPrimeDate22.Location = New System.Drawing.Point(205, 30)
+        Me.txtSubPrimeDate22.Location = New System.Drawing.Point(201, 30)
         Me.txtSubPrimeDate22.Name = "txtSubPrimeDate22"
-        Me.txtSubPrimeDate22.Size = New System.Drawing.Size(80, 20)
+        Me.txtSubPrimeDate22.Size = New System.Drawing.Size(76, 20)
         Me.txtSubPrimeDate22.TabIndex = 4
         '
-        'Label344
+        'Label343
         '
-        Me.Label344.Location = New System.Drawing.Point(6, 33)
-        Me.Label344.Name = "Label344"
-        Me.Label344.Size = New System.Drawing.Size(113, 18)
-        Me.Label344.TabIndex = 5
-        Me.Label344.Text = "Sub prime dates"
+        Me.Label343.Location = New System.Drawing.Point(6, 33)
+        Me.Label343.Name = "Label343"
+        Me.Label343.Size = New System.Drawing.Size(113, 18)
+        Me.Label343.TabIndex = 5
+        Me.Label343.Text = "Sub prime dates"
         '
         'txtScore12
         '
@@ -8842,100 +8832,100 @@ Partial Class frmRPAccount
         Me.txtScore22.Size = New System.Drawing.Size(95, 20)
         Me.txtScore22.TabIndex = 7
         '
-        'Label366
+        'Label344
         '
-        Me.Label366.Location = New System.Drawing.Point(6, 57)
-        Me.Label366.Name = "Label366"
-        Me.Label366.Size = New System.Drawing.Size(50, 18)
-        Me.Label366.TabIndex = 8
-        Me.Label366.Text = "Scores"
+        Me.Label344.Location = New System.Drawing.Point(6, 57)
+        Me.Label344.Name = "Label344"
+        Me.Label344.Size = New System.Drawing.Size(50, 18)
+        Me.Label344.TabIndex = 8
+        Me.Label344.Text = "Scores"
         '
         'txtSkiptrace_Date2
         '
         Me.txtSkiptrace_Date2.Location = New System.Drawing.Point(114, 78)
         Me.txtSkiptrace_Date2.Name = "txtSkiptrace_Date2"
-        Me.txtSkiptrace_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtSkiptrace_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtSkiptrace_Date2.TabIndex = 9
         '
-        'Label367
+        'Label366
         '
-        Me.Label367.Location = New System.Drawing.Point(6, 81)
-        Me.Label367.Name = "Label367"
-        Me.Label367.Size = New System.Drawing.Size(106, 18)
-        Me.Label367.TabIndex = 10
-        Me.Label367.Text = "Skiptrace date"
+        Me.Label366.Location = New System.Drawing.Point(6, 81)
+        Me.Label366.Name = "Label366"
+        Me.Label366.Size = New System.Drawing.Size(106, 18)
+        Me.Label366.TabIndex = 10
+        Me.Label366.Text = "Skiptrace date"
         '
         'txtEResultsDate12
         '
         Me.txtEResultsDate12.Location = New System.Drawing.Point(114, 102)
         Me.txtEResultsDate12.Name = "txtEResultsDate12"
-        Me.txtEResultsDate12.Size = New System.Drawing.Size(80, 20)
+        Me.txtEResultsDate12.Size = New System.Drawing.Size(76, 20)
         Me.txtEResultsDate12.TabIndex = 11
         '
         'txtEResultsDate22
         '
-        Me.txtEResultsDate22.Location = New System.Drawing.Point(198, 102)
+        Me.txtEResultsDate22.Location = New System.Drawing.Point(194, 102)
         Me.txtEResultsDate22.Name = "txtEResultsDate22"
-        Me.txtEResultsDate22.Size = New System.Drawing.Size(80, 20)
+        Me.txtEResultsDate22.Size = New System.Drawing.Size(76, 20)
         Me.txtEResultsDate22.TabIndex = 12
         '
         'txtEResultsDate32
         '
-        Me.txtEResultsDate32.Location = New System.Drawing.Point(282, 102)
+        Me.txtEResultsDate32.Location = New System.Drawing.Point(274, 102)
         Me.txtEResultsDate32.Name = "txtEResultsDate32"
-        Me.txtEResultsDate32.Size = New System.Drawing.Size(80, 20)
+        Me.txtEResultsDate32.Size = New System.Drawing.Size(76, 20)
         Me.txtEResultsDate32.TabIndex = 13
         '
         'txtEResultsDate42
         '
-        Me.txtEResultsDate42.Location = New System.Drawing.Point(366, 102)
+        Me.txtEResultsDate42.Location = New System.Drawing.Point(354, 102)
         Me.txtEResultsDate42.Name = "txtEResultsDate42"
-        Me.txtEResultsDate42.Size = New System.Drawing.Size(80, 20)
+        Me.txtEResultsDate42.Size = New System.Drawing.Size(76, 20)
         Me.txtEResultsDate42.TabIndex = 14
         '
-        'Label369
+        'Label367
         '
-        Me.Label369.Location = New System.Drawing.Point(6, 105)
-        Me.Label369.Name = "Label369"
-        Me.Label369.Size = New System.Drawing.Size(106, 18)
-        Me.Label369.TabIndex = 15
-        Me.Label369.Text = "E Results Date"
+        Me.Label367.Location = New System.Drawing.Point(6, 105)
+        Me.Label367.Name = "Label367"
+        Me.Label367.Size = New System.Drawing.Size(106, 18)
+        Me.Label367.TabIndex = 15
+        Me.Label367.Text = "E Results Date"
         '
         'txtESearchDate12
         '
         Me.txtESearchDate12.Location = New System.Drawing.Point(107, 126)
         Me.txtESearchDate12.Name = "txtESearchDate12"
-        Me.txtESearchDate12.Size = New System.Drawing.Size(80, 20)
+        Me.txtESearchDate12.Size = New System.Drawing.Size(76, 20)
         Me.txtESearchDate12.TabIndex = 16
         '
         'txtESearchDate22
         '
-        Me.txtESearchDate22.Location = New System.Drawing.Point(191, 126)
+        Me.txtESearchDate22.Location = New System.Drawing.Point(187, 126)
         Me.txtESearchDate22.Name = "txtESearchDate22"
-        Me.txtESearchDate22.Size = New System.Drawing.Size(80, 20)
+        Me.txtESearchDate22.Size = New System.Drawing.Size(76, 20)
         Me.txtESearchDate22.TabIndex = 17
         '
         'txtESearchDate32
         '
-        Me.txtESearchDate32.Location = New System.Drawing.Point(275, 126)
+        Me.txtESearchDate32.Location = New System.Drawing.Point(267, 126)
         Me.txtESearchDate32.Name = "txtESearchDate32"
-        Me.txtESearchDate32.Size = New System.Drawing.Size(80, 20)
+        Me.txtESearchDate32.Size = New System.Drawing.Size(76, 20)
         Me.txtESearchDate32.TabIndex = 18
         '
         'txtESearchDate42
         '
-        Me.txtESearchDate42.Location = New System.Drawing.Point(359, 126)
+        Me.txtESearchDate42.Location = New System.Drawing.Point(347, 126)
         Me.txtESearchDate42.Name = "txtESearchDate42"
-        Me.txtESearchDate42.Size = New System.Drawing.Size(80, 20)
+        Me.txtESearchDate42.Size = New System.Drawing.Size(76, 20)
         Me.txtESearchDate42.TabIndex = 19
         '
-        'Label371
+        'Label369
         '
-        Me.Label371.Location = New System.Drawing.Point(6, 129)
-        Me.Label371.Name = "Label371"
-        Me.Label371.Size = New System.Drawing.Size(99, 18)
-        Me.Label371.TabIndex = 20
-        Me.Label371.Text = "E Search Date"
+        Me.Label369.Location = New System.Drawing.Point(6, 129)
+        Me.Label369.Name = "Label369"
+        Me.Label369.Size = New System.Drawing.Size(99, 18)
+        Me.Label369.TabIndex = 20
+        Me.Label369.Text = "E Search Date"
         '
         'chkDoEmployment12
         '
@@ -9035,13 +9025,13 @@ Partial Class frmRPAccount
         Me.lblAdmin2.Size = New System.Drawing.Size(60, 20)
         Me.lblAdmin2.TabIndex = 31
         '
-        'Label373
+        'Label371
         '
-        Me.Label373.Location = New System.Drawing.Point(270, 278)
-        Me.Label373.Name = "Label373"
-        Me.Label373.Size = New System.Drawing.Size(101, 18)
-        Me.Label373.TabIndex = 32
-        Me.Label373.Text = "Search Date 2"
+        Me.Label371.Location = New System.Drawing.Point(270, 278)
+        Me.Label371.Name = "Label371"
+        Me.Label371.Size = New System.Drawing.Size(95, 18)
+        Me.Label371.TabIndex = 32
+        Me.Label371.Text = "Search Date 2"
         '
         'Pick1_2
         '
@@ -9072,7 +9062,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch02_Date2.Location = New System.Drawing.Point(270, 318)
         Me.txtSearch02_Date2.Name = "txtSearch02_Date2"
-        Me.txtSearch02_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch02_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch02_Date2.TabIndex = 36
         '
         'chkSearch03_Needed2
@@ -9096,7 +9086,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch03_Date2.Location = New System.Drawing.Point(270, 340)
         Me.txtSearch03_Date2.Name = "txtSearch03_Date2"
-        Me.txtSearch03_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch03_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch03_Date2.TabIndex = 39
         '
         'chkSearch04_Needed2
@@ -9120,7 +9110,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch04_Date2.Location = New System.Drawing.Point(270, 362)
         Me.txtSearch04_Date2.Name = "txtSearch04_Date2"
-        Me.txtSearch04_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch04_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch04_Date2.TabIndex = 42
         '
         'chkSearch05_Needed2
@@ -9144,7 +9134,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch05_Date2.Location = New System.Drawing.Point(270, 384)
         Me.txtSearch05_Date2.Name = "txtSearch05_Date2"
-        Me.txtSearch05_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch05_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch05_Date2.TabIndex = 45
         '
         'chkSearch06_Needed2
@@ -9168,7 +9158,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch06_Date2.Location = New System.Drawing.Point(270, 406)
         Me.txtSearch06_Date2.Name = "txtSearch06_Date2"
-        Me.txtSearch06_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch06_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch06_Date2.TabIndex = 48
         '
         'chkSearch07_Needed2
@@ -9192,7 +9182,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch07_Date2.Location = New System.Drawing.Point(270, 428)
         Me.txtSearch07_Date2.Name = "txtSearch07_Date2"
-        Me.txtSearch07_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch07_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch07_Date2.TabIndex = 51
         '
         'chkSearch08_Needed2
@@ -9216,7 +9206,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch08_Date2.Location = New System.Drawing.Point(270, 450)
         Me.txtSearch08_Date2.Name = "txtSearch08_Date2"
-        Me.txtSearch08_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch08_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch08_Date2.TabIndex = 54
         '
         'chkSearch09_Needed2
@@ -9240,7 +9230,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch09_Date2.Location = New System.Drawing.Point(270, 472)
         Me.txtSearch09_Date2.Name = "txtSearch09_Date2"
-        Me.txtSearch09_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch09_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch09_Date2.TabIndex = 57
         '
         'chkSearch10_Needed2
@@ -9264,7 +9254,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch10_Date2.Location = New System.Drawing.Point(270, 494)
         Me.txtSearch10_Date2.Name = "txtSearch10_Date2"
-        Me.txtSearch10_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch10_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch10_Date2.TabIndex = 60
         '
         'chkSearch11_Needed2
@@ -9288,7 +9278,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch11_Date2.Location = New System.Drawing.Point(270, 516)
         Me.txtSearch11_Date2.Name = "txtSearch11_Date2"
-        Me.txtSearch11_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch11_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch11_Date2.TabIndex = 63
         '
         'chkSearch12_Needed2
@@ -9312,7 +9302,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch12_Date2.Location = New System.Drawing.Point(270, 538)
         Me.txtSearch12_Date2.Name = "txtSearch12_Date2"
-        Me.txtSearch12_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch12_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch12_Date2.TabIndex = 66
         '
         'chkSearch13_Needed2
@@ -9336,7 +9326,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch13_Date2.Location = New System.Drawing.Point(270, 560)
         Me.txtSearch13_Date2.Name = "txtSearch13_Date2"
-        Me.txtSearch13_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch13_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch13_Date2.TabIndex = 69
         '
         'chkSearch14_Needed2
@@ -9360,7 +9350,7 @@ Partial Class frmRPAccount
         '
         Me.txtSearch14_Date2.Location = New System.Drawing.Point(270, 582)
         Me.txtSearch14_Date2.Name = "txtSearch14_Date2"
-        Me.txtSearch14_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch14_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch14_Date2.TabIndex = 72
         '
         'chkSearch15_Needed2
@@ -9384,33 +9374,34 @@ Partial Class frmRPAccount
         '
         Me.txtSearch15_Date2.Location = New System.Drawing.Point(270, 604)
         Me.txtSearch15_Date2.Name = "txtSearch15_Date2"
-        Me.txtSearch15_Date2.Size = New System.Drawing.Size(80, 20)
+        Me.txtSearch15_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtSearch15_Date2.TabIndex = 75
         '
         'Panel11
         '
-        Me.Panel11.Controls.Add(Me.Label374)
+        Me.Panel11.Controls.Add(Me.Label373)
         Me.Panel11.Controls.Add(Me.txtAccountNumber2Letters)
         Me.Panel11.Controls.Add(Me.txtIDNumber2Letters)
         Me.Panel11.Controls.Add(Me.txtLetterSettle2)
         Me.Panel11.Controls.Add(Me.txtLetterSettlePer2)
+        Me.Panel11.Controls.Add(Me.Label374)
         Me.Panel11.Controls.Add(Me.Label376)
-        Me.Panel11.Controls.Add(Me.Label377)
         Me.Panel11.Controls.Add(Me.txtPaymentStartDate2)
         Me.Panel11.Controls.Add(Me.txtNumberofDays2)
         Me.Panel11.Controls.Add(Me.txtPaymentAmount2)
-        Me.Panel11.Controls.Add(Me.Label378)
+        Me.Panel11.Controls.Add(Me.Label377)
         Me.Panel11.Controls.Add(Me.txtLetterReviewDate2)
         Me.Panel11.Controls.Add(Me.txtLastDueDate2)
         Me.Panel11.Controls.Add(Me.PickerLetters1_2)
         Me.Panel11.Controls.Add(Me.PickerLetters2_2)
         Me.Panel11.Controls.Add(Me.chkDeleteD2Review)
-        Me.Panel11.Controls.Add(Me.Label379)
+        Me.Panel11.Controls.Add(Me.Label378)
         Me.Panel11.Controls.Add(Me.cmdNote2Debtor2)
         Me.Panel11.Controls.Add(Me.cmdResetDates2)
         Me.Panel11.Controls.Add(Me.rdoDays2)
         Me.Panel11.Controls.Add(Me.rdoMonthly2)
         Me.Panel11.Controls.Add(Me.Panel6)
+        Me.Panel11.Controls.Add(Me.Label380)
         Me.Panel11.Controls.Add(Me.Label381)
         Me.Panel11.Controls.Add(Me.Label382)
         Me.Panel11.Controls.Add(Me.Label383)
@@ -9424,6 +9415,7 @@ Partial Class frmRPAccount
         Me.Panel11.Controls.Add(Me.txtDueDate012)
         Me.Panel11.Controls.Add(Me.txtPayrollDue012)
         Me.Panel11.Controls.Add(Me.txtPayrollPrint012)
+        Me.Panel11.Controls.Add(Me.txtToPrintDate012)
         Me.Panel11.Controls.Add(Me.chkLetter022)
         Me.Panel11.Controls.Add(Me.chkNeedLetter022)
         Me.Panel11.Controls.Add(Me.chkPayroll022)
@@ -9431,6 +9423,7 @@ Partial Class frmRPAccount
         Me.Panel11.Controls.Add(Me.txtDueDate022)
         Me.Panel11.Controls.Add(Me.txtPayrollDue022)
         Me.Panel11.Controls.Add(Me.txtPayrollPrint022)
+        Me.Panel11.Controls.Add(Me.txtToPrintDate022)
         Me.Panel11.Controls.Add(Me.chkLetter032)
         Me.Panel11.Controls.Add(Me.chkNeedLetter032)
         Me.Panel11.Controls.Add(Me.chkPayroll032)
@@ -9438,6 +9431,7 @@ Partial Class frmRPAccount
         Me.Panel11.Controls.Add(Me.txtDueDate032)
         Me.Panel11.Controls.Add(Me.txtPayrollDue032)
         Me.Panel11.Controls.Add(Me.txtPayrollPrint032)
+        Me.Panel11.Controls.Add(Me.txtToPrintDate032)
         Me.Panel11.Controls.Add(Me.chkLetter042)
         Me.Panel11.Controls.Add(Me.chkNeedLetter042)
         Me.Panel11.Controls.Add(Me.chkPayroll042)
@@ -9445,6 +9439,7 @@ Partial Class frmRPAccount
         Me.Panel11.Controls.Add(Me.txtDueDate042)
         Me.Panel11.Controls.Add(Me.txtPayrollDue042)
         Me.Panel11.Controls.Add(Me.txtPayrollPrint042)
+        Me.Panel11.Controls.Add(Me.txtToPrintDate042)
         Me.Panel11.Controls.Add(Me.chkLetter052)
         Me.Panel11.Controls.Add(Me.chkNeedLetter052)
         Me.Panel11.Controls.Add(Me.chkPayroll052)
@@ -9452,6 +9447,7 @@ Partial Class frmRPAccount
         Me.Panel11.Controls.Add(Me.txtDueDate052)
         Me.Panel11.Controls.Add(Me.txtPayrollDue052)
         Me.Panel11.Controls.Add(Me.txtPayrollPrint052)
+        Me.Panel11.Controls.Add(Me.txtToPrintDate052)
         Me.Panel11.Controls.Add(Me.chkLetter062)
         Me.Panel11.Controls.Add(Me.chkNeedLetter062)
         Me.Panel11.Controls.Add(Me.chkPayroll062)
@@ -9459,6 +9455,7 @@ Partial Class frmRPAccount
         Me.Panel11.Controls.Add(Me.txtDueDate062)
         Me.Panel11.Controls.Add(Me.txtPayrollDue062)
         Me.Panel11.Controls.Add(Me.txtPayrollPrint062)
+        Me.Panel11.Controls.Add(Me.txtToPrintDate062)
         Me.Panel11.Controls.Add(Me.chkLetter072)
         Me.Panel11.Controls.Add(Me.chkNeedLetter072)
         Me.Panel11.Controls.Add(Me.chkPayroll072)
@@ -9466,6 +9463,7 @@ Partial Class frmRPAccount
         Me.Panel11.Controls.Add(Me.txtDueDate072)
         Me.Panel11.Controls.Add(Me.txtPayrollDue072)
         Me.Panel11.Controls.Add(Me.txtPayrollPrint072)
+        Me.Panel11.Controls.Add(Me.txtToPrintDate072)
         Me.Panel11.Controls.Add(Me.chkLetter082)
         Me.Panel11.Controls.Add(Me.chkNeedLetter082)
         Me.Panel11.Controls.Add(Me.chkPayroll082)
@@ -9473,6 +9471,7 @@ Partial Class frmRPAccount
         Me.Panel11.Controls.Add(Me.txtDueDate082)
         Me.Panel11.Controls.Add(Me.txtPayrollDue082)
         Me.Panel11.Controls.Add(Me.txtPayrollPrint082)
+        Me.Panel11.Controls.Add(Me.txtToPrintDate082)
         Me.Panel11.Controls.Add(Me.chkLetter092)
         Me.Panel11.Controls.Add(Me.chkNeedLetter092)
         Me.Panel11.Controls.Add(Me.chkPayroll092)
@@ -9480,6 +9479,7 @@ Partial Class frmRPAccount
         Me.Panel11.Controls.Add(Me.txtDueDate092)
         Me.Panel11.Controls.Add(Me.txtPayrollDue092)
         Me.Panel11.Controls.Add(Me.txtPayrollPrint092)
+        Me.Panel11.Controls.Add(Me.txtToPrintDate092)
         Me.Panel11.Controls.Add(Me.chkLetter102)
         Me.Panel11.Controls.Add(Me.chkNeedLetter102)
         Me.Panel11.Controls.Add(Me.chkPayroll102)
@@ -9487,6 +9487,7 @@ Partial Class frmRPAccount
         Me.Panel11.Controls.Add(Me.txtDueDate102)
         Me.Panel11.Controls.Add(Me.txtPayrollDue102)
         Me.Panel11.Controls.Add(Me.txtPayrollPrint102)
+        Me.Panel11.Controls.Add(Me.txtToPrintDate102)
         Me.Panel11.Controls.Add(Me.chkLetter112)
         Me.Panel11.Controls.Add(Me.chkNeedLetter112)
         Me.Panel11.Controls.Add(Me.chkPayroll112)
@@ -9494,6 +9495,7 @@ Partial Class frmRPAccount
         Me.Panel11.Controls.Add(Me.txtDueDate112)
         Me.Panel11.Controls.Add(Me.txtPayrollDue112)
         Me.Panel11.Controls.Add(Me.txtPayrollPrint112)
+        Me.Panel11.Controls.Add(Me.txtToPrintDate112)
         Me.Panel11.Controls.Add(Me.chkLetter122)
         Me.Panel11.Controls.Add(Me.chkNeedLetter122)
         Me.Panel11.Controls.Add(Me.chkPayroll122)
@@ -9501,31 +9503,19 @@ Partial Class frmRPAccount
         Me.Panel11.Controls.Add(Me.txtDueDate122)
         Me.Panel11.Controls.Add(Me.txtPayrollDue122)
         Me.Panel11.Controls.Add(Me.txtPayrollPrint122)
-        Me.Panel11.Controls.Add(Me.Label396)
-        Me.Panel11.Controls.Add(Me.txtToPrintDate012)
-        Me.Panel11.Controls.Add(Me.txtToPrintDate022)
-        Me.Panel11.Controls.Add(Me.txtToPrintDate032)
-        Me.Panel11.Controls.Add(Me.txtToPrintDate042)
-        Me.Panel11.Controls.Add(Me.txtToPrintDate052)
-        Me.Panel11.Controls.Add(Me.txtToPrintDate062)
-        Me.Panel11.Controls.Add(Me.txtToPrintDate072)
-        Me.Panel11.Controls.Add(Me.txtToPrintDate082)
-        Me.Panel11.Controls.Add(Me.txtToPrintDate092)
-        Me.Panel11.Controls.Add(Me.txtToPrintDate102)
-        Me.Panel11.Controls.Add(Me.txtToPrintDate112)
         Me.Panel11.Controls.Add(Me.txtToPrintDate122)
-        Me.Panel11.Location = New System.Drawing.Point(488, 418)
+        Me.Panel11.Location = New System.Drawing.Point(472, 418)
         Me.Panel11.Name = "Panel11"
-        Me.Panel11.Size = New System.Drawing.Size(712, 790)
+        Me.Panel11.Size = New System.Drawing.Size(739, 490)
         Me.Panel11.TabIndex = 140
         '
-        'Label374
+        'Label373
         '
-        Me.Label374.Location = New System.Drawing.Point(6, 4)
-        Me.Label374.Name = "Label374"
-        Me.Label374.Size = New System.Drawing.Size(132, 18)
-        Me.Label374.TabIndex = 0
-        Me.Label374.Text = "Debtor 2 letters"
+        Me.Label373.Location = New System.Drawing.Point(6, 4)
+        Me.Label373.Name = "Label373"
+        Me.Label373.Size = New System.Drawing.Size(132, 18)
+        Me.Label373.TabIndex = 0
+        Me.Label373.Text = "Debtor 2 letters"
         '
         'txtAccountNumber2Letters
         '
@@ -9552,72 +9542,72 @@ Partial Class frmRPAccount
         '
         Me.txtLetterSettlePer2.Location = New System.Drawing.Point(560, 24)
         Me.txtLetterSettlePer2.Name = "txtLetterSettlePer2"
-        Me.txtLetterSettlePer2.Size = New System.Drawing.Size(80, 20)
+        Me.txtLetterSettlePer2.Size = New System.Drawing.Size(76, 20)
         Me.txtLetterSettlePer2.TabIndex = 4
+        '
+        'Label374
+        '
+        Me.Label374.Location = New System.Drawing.Point(6, 27)
+        Me.Label374.Name = "Label374"
+        Me.Label374.Size = New System.Drawing.Size(162, 18)
+        Me.Label374.TabIndex = 5
+        Me.Label374.Text = "Account / ID (letters)"
         '
         'Label376
         '
-        Me.Label376.Location = New System.Drawing.Point(6, 27)
+        Me.Label376.Location = New System.Drawing.Point(374, 27)
         Me.Label376.Name = "Label376"
-        Me.Label376.Size = New System.Drawing.Size(162, 18)
-        Me.Label376.TabIndex = 5
-        Me.Label376.Text = "Account / ID (letters)"
-        '
-        'Label377
-        '
-        Me.Label377.Location = New System.Drawing.Point(374, 27)
-        Me.Label377.Name = "Label377"
-        Me.Label377.Size = New System.Drawing.Size(85, 18)
-        Me.Label377.TabIndex = 6
-        Me.Label377.Text = "Settle $, %"
+        Me.Label376.Size = New System.Drawing.Size(85, 18)
+        Me.Label376.TabIndex = 6
+        Me.Label376.Text = "Settle $, %"
         '
         'txtPaymentStartDate2
         '
         Me.txtPaymentStartDate2.Location = New System.Drawing.Point(176, 48)
         Me.txtPaymentStartDate2.Name = "txtPaymentStartDate2"
-        Me.txtPaymentStartDate2.Size = New System.Drawing.Size(80, 20)
+        Me.txtPaymentStartDate2.Size = New System.Drawing.Size(76, 20)
         Me.txtPaymentStartDate2.TabIndex = 7
         '
         'txtNumberofDays2
         '
-        Me.txtNumberofDays2.Location = New System.Drawing.Point(260, 48)
+        Me.txtNumberofDays2.Location = New System.Drawing.Point(256, 48)
         Me.txtNumberofDays2.Name = "txtNumberofDays2"
-        Me.txtNumberofDays2.Size = New System.Drawing.Size(80, 20)
+        Me.txtNumberofDays2.Size = New System.Drawing.Size(76, 20)
         Me.txtNumberofDays2.TabIndex = 8
         '
         'txtPaymentAmount2
         '
-        Me.txtPaymentAmount2.Location = New System.Drawing.Point(344, 48)
+        Me.txtPaymentAmount2.Location = New System.Drawing.Point(336, 48)
         Me.txtPaymentAmount2.Name = "txtPaymentAmount2"
         Me.txtPaymentAmount2.Size = New System.Drawing.Size(95, 20)
         Me.txtPaymentAmount2.TabIndex = 9
         '
-        'Label378
+        'Label377
         '
-        Me.Label378.Location = New System.Drawing.Point(6, 51)
-        Me.Label378.Name = "Label378"
-        Me.Label378.Size = New System.Drawing.Size(168, 18)
-        Me.Label378.TabIndex = 10
-        Me.Label378.Text = "Start date, days, amount"
+        Me.Label377.Location = New System.Drawing.Point(6, 51)
+        Me.Label377.Name = "Label377"
+        Me.Label377.Size = New System.Drawing.Size(168, 18)
+        Me.Label377.TabIndex = 10
+        Me.Label377.Text = "Start date, days, amount"
         '
         'txtLetterReviewDate2
         '
         Me.txtLetterReviewDate2.Location = New System.Drawing.Point(163, 72)
         Me.txtLetterReviewDate2.Name = "txtLetterReviewDate2"
-        Me.txtLetterReviewDate2.Size = New System.Drawing.Size(80, 20)
+        Me.txtLetterReviewDate2.Size = New System.Drawing.Size(76, 20)
         Me.txtLetterReviewDate2.TabIndex = 11
         '
         'txtLastDueDate2
         '
-        Me.txtLastDueDate2.Location = New System.Drawing.Point(247, 72)
+        Me.txtLastDueDate2.Location = New System.Drawing.Point(243, 72)
         Me.txtLastDueDate2.Name = "txtLastDueDate2"
-        Me.txtLastDueDate2.Size = New System.Drawing.Size(80, 20)
+        Me.txtLastDueDate2.Size = New System.Drawing.Size(76, 20)
         Me.txtLastDueDate2.TabIndex = 12
         '
         'PickerLetters1_2
         '
         Me.PickerLetters1_2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerLetters1_2.Location = New System.Drawing.Point(331, 72)
+        Me.PickerLetters1_2.Location = New System.Drawing.Point(323, 72)
         Me.PickerLetters1_2.Name = "PickerLetters1_2"
         Me.PickerLetters1_2.Size = New System.Drawing.Size(100, 20)
         Me.PickerLetters1_2.TabIndex = 13
@@ -9625,27 +9615,27 @@ Partial Class frmRPAccount
         'PickerLetters2_2
         '
         Me.PickerLetters2_2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerLetters2_2.Location = New System.Drawing.Point(435, 72)
+        Me.PickerLetters2_2.Location = New System.Drawing.Point(427, 72)
         Me.PickerLetters2_2.Name = "PickerLetters2_2"
         Me.PickerLetters2_2.Size = New System.Drawing.Size(100, 20)
         Me.PickerLetters2_2.TabIndex = 14
         '
         'chkDeleteD2Review
         '
-        Me.chkDeleteD2Review.Location = New System.Drawing.Point(545, 72)
+        Me.chkDeleteD2Review.Location = New System.Drawing.Point(537, 72)
         Me.chkDeleteD2Review.Name = "chkDeleteD2Review"
         Me.chkDeleteD2Review.Size = New System.Drawing.Size(149, 20)
         Me.chkDeleteD2Review.TabIndex = 15
         Me.chkDeleteD2Review.Text = "Delete D 2 Review"
         Me.chkDeleteD2Review.UseVisualStyleBackColor = True
         '
-        'Label379
+        'Label378
         '
-        Me.Label379.Location = New System.Drawing.Point(6, 75)
-        Me.Label379.Name = "Label379"
-        Me.Label379.Size = New System.Drawing.Size(155, 18)
-        Me.Label379.TabIndex = 16
-        Me.Label379.Text = "Review, last due date"
+        Me.Label378.Location = New System.Drawing.Point(6, 75)
+        Me.Label378.Name = "Label378"
+        Me.Label378.Size = New System.Drawing.Size(155, 18)
+        Me.Label378.TabIndex = 16
+        Me.Label378.Text = "Review, last due date"
         '
         'cmdNote2Debtor2
         '
@@ -9685,7 +9675,7 @@ Partial Class frmRPAccount
         '
         'Panel6
         '
-        Me.Panel6.Controls.Add(Me.Label380)
+        Me.Panel6.Controls.Add(Me.Label379)
         Me.Panel6.Controls.Add(Me.rdoSettleDollar2)
         Me.Panel6.Controls.Add(Me.rdoSettlePer2)
         Me.Panel6.Location = New System.Drawing.Point(6, 124)
@@ -9693,13 +9683,13 @@ Partial Class frmRPAccount
         Me.Panel6.Size = New System.Drawing.Size(283, 56)
         Me.Panel6.TabIndex = 21
         '
-        'Label380
+        'Label379
         '
-        Me.Label380.Location = New System.Drawing.Point(6, 4)
-        Me.Label380.Name = "Label380"
-        Me.Label380.Size = New System.Drawing.Size(83, 18)
-        Me.Label380.TabIndex = 0
-        Me.Label380.Text = "Settle by"
+        Me.Label379.Location = New System.Drawing.Point(6, 4)
+        Me.Label379.Name = "Label379"
+        Me.Label379.Size = New System.Drawing.Size(83, 18)
+        Me.Label379.TabIndex = 0
+        Me.Label379.Text = "Settle by"
         '
         'rdoSettleDollar2
         '
@@ -9719,60 +9709,68 @@ Partial Class frmRPAccount
         Me.rdoSettlePer2.Text = "Settle Per 2"
         Me.rdoSettlePer2.UseVisualStyleBackColor = True
         '
+        'Label380
+        '
+        Me.Label380.Location = New System.Drawing.Point(110, 192)
+        Me.Label380.Name = "Label380"
+        Me.Label380.Size = New System.Drawing.Size(83, 18)
+        Me.Label380.TabIndex = 22
+        Me.Label380.Text = "Need Letter"
+        '
         'Label381
         '
-        Me.Label381.Location = New System.Drawing.Point(110, 192)
+        Me.Label381.Location = New System.Drawing.Point(197, 192)
         Me.Label381.Name = "Label381"
-        Me.Label381.Size = New System.Drawing.Size(83, 18)
-        Me.Label381.TabIndex = 22
-        Me.Label381.Text = "Need Letter"
+        Me.Label381.Size = New System.Drawing.Size(55, 18)
+        Me.Label381.TabIndex = 23
+        Me.Label381.Text = "Payroll"
         '
         'Label382
         '
-        Me.Label382.Location = New System.Drawing.Point(197, 192)
+        Me.Label382.Location = New System.Drawing.Point(256, 192)
         Me.Label382.Name = "Label382"
-        Me.Label382.Size = New System.Drawing.Size(55, 18)
-        Me.Label382.TabIndex = 23
-        Me.Label382.Text = "Payroll"
+        Me.Label382.Size = New System.Drawing.Size(88, 18)
+        Me.Label382.TabIndex = 24
+        Me.Label382.Text = "Printed Date"
         '
         'Label383
         '
-        Me.Label383.Location = New System.Drawing.Point(256, 192)
+        Me.Label383.Location = New System.Drawing.Point(348, 192)
         Me.Label383.Name = "Label383"
-        Me.Label383.Size = New System.Drawing.Size(122, 18)
-        Me.Label383.TabIndex = 24
-        Me.Label383.Text = "Printed Date"
+        Me.Label383.Size = New System.Drawing.Size(76, 18)
+        Me.Label383.TabIndex = 25
+        Me.Label383.Text = "Due Date"
         '
         'Label384
         '
-        Me.Label384.Location = New System.Drawing.Point(382, 192)
+        Me.Label384.Location = New System.Drawing.Point(428, 192)
         Me.Label384.Name = "Label384"
-        Me.Label384.Size = New System.Drawing.Size(80, 18)
-        Me.Label384.TabIndex = 25
-        Me.Label384.Text = "Due Date"
+        Me.Label384.Size = New System.Drawing.Size(81, 18)
+        Me.Label384.TabIndex = 26
+        Me.Label384.Text = "Payroll Due"
         '
         'Label386
         '
-        Me.Label386.Location = New System.Drawing.Point(466, 192)
+        Me.Label386.Location = New System.Drawing.Point(513, 192)
         Me.Label386.Name = "Label386"
         Me.Label386.Size = New System.Drawing.Size(95, 18)
-        Me.Label386.TabIndex = 26
-        Me.Label386.Text = "Payroll Due"
+        Me.Label386.TabIndex = 27
+        Me.Label386.Text = "Payroll Print"
         '
         'Label395
         '
-        Me.Label395.Location = New System.Drawing.Point(565, 192)
+        Me.Label395.Location = New System.Drawing.Point(612, 192)
         Me.Label395.Name = "Label395"
-        Me.Label395.Size = New System.Drawing.Size(101, 18)
-        Me.Label395.TabIndex = 27
-        Me.Label395.Text = "Payroll Print"
+        Me.Label395.Size = New System.Drawing.Size(95, 18)
+        Me.Label395.TabIndex = 28
+        Me.Label395.Text = "To Print Date"
         '
         'chkLetter012
         '
         Me.chkLetter012.Location = New System.Drawing.Point(6, 210)
         Me.chkLetter012.Name = "chkLetter012"
         Me.chkLetter012.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter012.TabIndex = 28
+        Me.chkLetter012.TabIndex = 29
         Me.chkLetter012.Text = "Letter 012"
         Me.chkLetter012.UseVisualStyleBackColor = True
         '
@@ -9781,7 +9779,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter012.Location = New System.Drawing.Point(110, 210)
         Me.chkNeedLetter012.Name = "chkNeedLetter012"
         Me.chkNeedLetter012.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter012.TabIndex = 29
+        Me.chkNeedLetter012.TabIndex = 30
         Me.chkNeedLetter012.UseVisualStyleBackColor = True
         '
         'chkPayroll012
@@ -9789,7 +9787,7 @@ Partial Class frmRPAccount
         Me.chkPayroll012.Location = New System.Drawing.Point(197, 210)
         Me.chkPayroll012.Name = "chkPayroll012"
         Me.chkPayroll012.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll012.TabIndex = 30
+        Me.chkPayroll012.TabIndex = 31
         Me.chkPayroll012.UseVisualStyleBackColor = True
         '
         'lblPrintedDate012
@@ -9797,36 +9795,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate012.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate012.Location = New System.Drawing.Point(256, 210)
         Me.lblPrintedDate012.Name = "lblPrintedDate012"
-        Me.lblPrintedDate012.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate012.TabIndex = 31
+        Me.lblPrintedDate012.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate012.TabIndex = 32
         '
         'txtDueDate012
         '
-        Me.txtDueDate012.Location = New System.Drawing.Point(382, 210)
+        Me.txtDueDate012.Location = New System.Drawing.Point(348, 210)
         Me.txtDueDate012.Name = "txtDueDate012"
-        Me.txtDueDate012.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate012.TabIndex = 32
+        Me.txtDueDate012.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate012.TabIndex = 33
         '
         'txtPayrollDue012
         '
-        Me.txtPayrollDue012.Location = New System.Drawing.Point(466, 210)
+        Me.txtPayrollDue012.Location = New System.Drawing.Point(428, 210)
         Me.txtPayrollDue012.Name = "txtPayrollDue012"
-        Me.txtPayrollDue012.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue012.TabIndex = 33
+        Me.txtPayrollDue012.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue012.TabIndex = 34
         '
         'txtPayrollPrint012
         '
-        Me.txtPayrollPrint012.Location = New System.Drawing.Point(565, 210)
+        Me.txtPayrollPrint012.Location = New System.Drawing.Point(513, 210)
         Me.txtPayrollPrint012.Name = "txtPayrollPrint012"
-        Me.txtPayrollPrint012.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint012.TabIndex = 34
+        Me.txtPayrollPrint012.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint012.TabIndex = 35
+        '
+        'txtToPrintDate012
+        '
+        Me.txtToPrintDate012.Location = New System.Drawing.Point(612, 210)
+        Me.txtToPrintDate012.Name = "txtToPrintDate012"
+        Me.txtToPrintDate012.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate012.TabIndex = 36
         '
         'chkLetter022
         '
         Me.chkLetter022.Location = New System.Drawing.Point(6, 232)
         Me.chkLetter022.Name = "chkLetter022"
         Me.chkLetter022.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter022.TabIndex = 35
+        Me.chkLetter022.TabIndex = 37
         Me.chkLetter022.Text = "Letter 022"
         Me.chkLetter022.UseVisualStyleBackColor = True
         '
@@ -9835,7 +9840,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter022.Location = New System.Drawing.Point(110, 232)
         Me.chkNeedLetter022.Name = "chkNeedLetter022"
         Me.chkNeedLetter022.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter022.TabIndex = 36
+        Me.chkNeedLetter022.TabIndex = 38
         Me.chkNeedLetter022.UseVisualStyleBackColor = True
         '
         'chkPayroll022
@@ -9843,7 +9848,7 @@ Partial Class frmRPAccount
         Me.chkPayroll022.Location = New System.Drawing.Point(197, 232)
         Me.chkPayroll022.Name = "chkPayroll022"
         Me.chkPayroll022.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll022.TabIndex = 37
+        Me.chkPayroll022.TabIndex = 39
         Me.chkPayroll022.UseVisualStyleBackColor = True
         '
         'lblPrintedDate022
@@ -9851,36 +9856,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate022.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate022.Location = New System.Drawing.Point(256, 232)
         Me.lblPrintedDate022.Name = "lblPrintedDate022"
-        Me.lblPrintedDate022.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate022.TabIndex = 38
+        Me.lblPrintedDate022.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate022.TabIndex = 40
         '
         'txtDueDate022
         '
-        Me.txtDueDate022.Location = New System.Drawing.Point(382, 232)
+        Me.txtDueDate022.Location = New System.Drawing.Point(348, 232)
         Me.txtDueDate022.Name = "txtDueDate022"
-        Me.txtDueDate022.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate022.TabIndex = 39
+        Me.txtDueDate022.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate022.TabIndex = 41
         '
         'txtPayrollDue022
         '
-        Me.txtPayrollDue022.Location = New System.Drawing.Point(466, 232)
+        Me.txtPayrollDue022.Location = New System.Drawing.Point(428, 232)
         Me.txtPayrollDue022.Name = "txtPayrollDue022"
-        Me.txtPayrollDue022.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue022.TabIndex = 40
+        Me.txtPayrollDue022.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue022.TabIndex = 42
         '
         'txtPayrollPrint022
         '
-        Me.txtPayrollPrint022.Location = New System.Drawing.Point(565, 232)
+        Me.txtPayrollPrint022.Location = New System.Drawing.Point(513, 232)
         Me.txtPayrollPrint022.Name = "txtPayrollPrint022"
-        Me.txtPayrollPrint022.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint022.TabIndex = 41
+        Me.txtPayrollPrint022.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint022.TabIndex = 43
+        '
+        'txtToPrintDate022
+        '
+        Me.txtToPrintDate022.Location = New System.Drawing.Point(612, 232)
+        Me.txtToPrintDate022.Name = "txtToPrintDate022"
+        Me.txtToPrintDate022.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate022.TabIndex = 44
         '
         'chkLetter032
         '
         Me.chkLetter032.Location = New System.Drawing.Point(6, 254)
         Me.chkLetter032.Name = "chkLetter032"
         Me.chkLetter032.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter032.TabIndex = 42
+        Me.chkLetter032.TabIndex = 45
         Me.chkLetter032.Text = "Letter 032"
         Me.chkLetter032.UseVisualStyleBackColor = True
         '
@@ -9889,7 +9901,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter032.Location = New System.Drawing.Point(110, 254)
         Me.chkNeedLetter032.Name = "chkNeedLetter032"
         Me.chkNeedLetter032.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter032.TabIndex = 43
+        Me.chkNeedLetter032.TabIndex = 46
         Me.chkNeedLetter032.UseVisualStyleBackColor = True
         '
         'chkPayroll032
@@ -9897,7 +9909,7 @@ Partial Class frmRPAccount
         Me.chkPayroll032.Location = New System.Drawing.Point(197, 254)
         Me.chkPayroll032.Name = "chkPayroll032"
         Me.chkPayroll032.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll032.TabIndex = 44
+        Me.chkPayroll032.TabIndex = 47
         Me.chkPayroll032.UseVisualStyleBackColor = True
         '
         'lblPrintedDate032
@@ -9905,36 +9917,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate032.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate032.Location = New System.Drawing.Point(256, 254)
         Me.lblPrintedDate032.Name = "lblPrintedDate032"
-        Me.lblPrintedDate032.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate032.TabIndex = 45
+        Me.lblPrintedDate032.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate032.TabIndex = 48
         '
         'txtDueDate032
         '
-        Me.txtDueDate032.Location = New System.Drawing.Point(382, 254)
+        Me.txtDueDate032.Location = New System.Drawing.Point(348, 254)
         Me.txtDueDate032.Name = "txtDueDate032"
-        Me.txtDueDate032.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate032.TabIndex = 46
+        Me.txtDueDate032.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate032.TabIndex = 49
         '
         'txtPayrollDue032
         '
-        Me.txtPayrollDue032.Location = New System.Drawing.Point(466, 254)
+        Me.txtPayrollDue032.Location = New System.Drawing.Point(428, 254)
         Me.txtPayrollDue032.Name = "txtPayrollDue032"
-        Me.txtPayrollDue032.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue032.TabIndex = 47
+        Me.txtPayrollDue032.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue032.TabIndex = 50
         '
         'txtPayrollPrint032
         '
-        Me.txtPayrollPrint032.Location = New System.Drawing.Point(565, 254)
+        Me.txtPayrollPrint032.Location = New System.Drawing.Point(513, 254)
         Me.txtPayrollPrint032.Name = "txtPayrollPrint032"
-        Me.txtPayrollPrint032.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint032.TabIndex = 48
+        Me.txtPayrollPrint032.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint032.TabIndex = 51
+        '
+        'txtToPrintDate032
+        '
+        Me.txtToPrintDate032.Location = New System.Drawing.Point(612, 254)
+        Me.txtToPrintDate032.Name = "txtToPrintDate032"
+        Me.txtToPrintDate032.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate032.TabIndex = 52
         '
         'chkLetter042
         '
         Me.chkLetter042.Location = New System.Drawing.Point(6, 276)
         Me.chkLetter042.Name = "chkLetter042"
         Me.chkLetter042.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter042.TabIndex = 49
+        Me.chkLetter042.TabIndex = 53
         Me.chkLetter042.Text = "Letter 042"
         Me.chkLetter042.UseVisualStyleBackColor = True
         '
@@ -9943,7 +9962,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter042.Location = New System.Drawing.Point(110, 276)
         Me.chkNeedLetter042.Name = "chkNeedLetter042"
         Me.chkNeedLetter042.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter042.TabIndex = 50
+        Me.chkNeedLetter042.TabIndex = 54
         Me.chkNeedLetter042.UseVisualStyleBackColor = True
         '
         'chkPayroll042
@@ -9951,7 +9970,7 @@ Partial Class frmRPAccount
         Me.chkPayroll042.Location = New System.Drawing.Point(197, 276)
         Me.chkPayroll042.Name = "chkPayroll042"
         Me.chkPayroll042.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll042.TabIndex = 51
+        Me.chkPayroll042.TabIndex = 55
         Me.chkPayroll042.UseVisualStyleBackColor = True
         '
         'lblPrintedDate042
@@ -9959,36 +9978,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate042.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate042.Location = New System.Drawing.Point(256, 276)
         Me.lblPrintedDate042.Name = "lblPrintedDate042"
-        Me.lblPrintedDate042.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate042.TabIndex = 52
+        Me.lblPrintedDate042.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate042.TabIndex = 56
         '
         'txtDueDate042
         '
-        Me.txtDueDate042.Location = New System.Drawing.Point(382, 276)
+        Me.txtDueDate042.Location = New System.Drawing.Point(348, 276)
         Me.txtDueDate042.Name = "txtDueDate042"
-        Me.txtDueDate042.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate042.TabIndex = 53
+        Me.txtDueDate042.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate042.TabIndex = 57
         '
         'txtPayrollDue042
         '
-        Me.txtPayrollDue042.Location = New System.Drawing.Point(466, 276)
+        Me.txtPayrollDue042.Location = New System.Drawing.Point(428, 276)
         Me.txtPayrollDue042.Name = "txtPayrollDue042"
-        Me.txtPayrollDue042.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue042.TabIndex = 54
+        Me.txtPayrollDue042.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue042.TabIndex = 58
         '
         'txtPayrollPrint042
         '
-        Me.txtPayrollPrint042.Location = New System.Drawing.Point(565, 276)
+        Me.txtPayrollPrint042.Location = New System.Drawing.Point(513, 276)
         Me.txtPayrollPrint042.Name = "txtPayrollPrint042"
-        Me.txtPayrollPrint042.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint042.TabIndex = 55
+        Me.txtPayrollPrint042.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint042.TabIndex = 59
+        '
+        'txtToPrintDate042
+        '
+        Me.txtToPrintDate042.Location = New System.Drawing.Point(612, 276)
+        Me.txtToPrintDate042.Name = "txtToPrintDate042"
+        Me.txtToPrintDate042.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate042.TabIndex = 60
         '
         'chkLetter052
         '
         Me.chkLetter052.Location = New System.Drawing.Point(6, 298)
         Me.chkLetter052.Name = "chkLetter052"
         Me.chkLetter052.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter052.TabIndex = 56
+        Me.chkLetter052.TabIndex = 61
         Me.chkLetter052.Text = "Letter 052"
         Me.chkLetter052.UseVisualStyleBackColor = True
         '
@@ -9997,7 +10023,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter052.Location = New System.Drawing.Point(110, 298)
         Me.chkNeedLetter052.Name = "chkNeedLetter052"
         Me.chkNeedLetter052.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter052.TabIndex = 57
+        Me.chkNeedLetter052.TabIndex = 62
         Me.chkNeedLetter052.UseVisualStyleBackColor = True
         '
         'chkPayroll052
@@ -10005,7 +10031,7 @@ Partial Class frmRPAccount
         Me.chkPayroll052.Location = New System.Drawing.Point(197, 298)
         Me.chkPayroll052.Name = "chkPayroll052"
         Me.chkPayroll052.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll052.TabIndex = 58
+        Me.chkPayroll052.TabIndex = 63
         Me.chkPayroll052.UseVisualStyleBackColor = True
         '
         'lblPrintedDate052
@@ -10013,36 +10039,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate052.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate052.Location = New System.Drawing.Point(256, 298)
         Me.lblPrintedDate052.Name = "lblPrintedDate052"
-        Me.lblPrintedDate052.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate052.TabIndex = 59
+        Me.lblPrintedDate052.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate052.TabIndex = 64
         '
         'txtDueDate052
         '
-        Me.txtDueDate052.Location = New System.Drawing.Point(382, 298)
+        Me.txtDueDate052.Location = New System.Drawing.Point(348, 298)
         Me.txtDueDate052.Name = "txtDueDate052"
-        Me.txtDueDate052.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate052.TabIndex = 60
+        Me.txtDueDate052.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate052.TabIndex = 65
         '
         'txtPayrollDue052
         '
-        Me.txtPayrollDue052.Location = New System.Drawing.Point(466, 298)
+        Me.txtPayrollDue052.Location = New System.Drawing.Point(428, 298)
         Me.txtPayrollDue052.Name = "txtPayrollDue052"
-        Me.txtPayrollDue052.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue052.TabIndex = 61
+        Me.txtPayrollDue052.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue052.TabIndex = 66
         '
         'txtPayrollPrint052
         '
-        Me.txtPayrollPrint052.Location = New System.Drawing.Point(565, 298)
+        Me.txtPayrollPrint052.Location = New System.Drawing.Point(513, 298)
         Me.txtPayrollPrint052.Name = "txtPayrollPrint052"
-        Me.txtPayrollPrint052.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint052.TabIndex = 62
+        Me.txtPayrollPrint052.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint052.TabIndex = 67
+        '
+        'txtToPrintDate052
+        '
+        Me.txtToPrintDate052.Location = New System.Drawing.Point(612, 298)
+        Me.txtToPrintDate052.Name = "txtToPrintDate052"
+        Me.txtToPrintDate052.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate052.TabIndex = 68
         '
         'chkLetter062
         '
         Me.chkLetter062.Location = New System.Drawing.Point(6, 320)
         Me.chkLetter062.Name = "chkLetter062"
         Me.chkLetter062.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter062.TabIndex = 63
+        Me.chkLetter062.TabIndex = 69
         Me.chkLetter062.Text = "Letter 062"
         Me.chkLetter062.UseVisualStyleBackColor = True
         '
@@ -10051,7 +10084,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter062.Location = New System.Drawing.Point(110, 320)
         Me.chkNeedLetter062.Name = "chkNeedLetter062"
         Me.chkNeedLetter062.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter062.TabIndex = 64
+        Me.chkNeedLetter062.TabIndex = 70
         Me.chkNeedLetter062.UseVisualStyleBackColor = True
         '
         'chkPayroll062
@@ -10059,7 +10092,7 @@ Partial Class frmRPAccount
         Me.chkPayroll062.Location = New System.Drawing.Point(197, 320)
         Me.chkPayroll062.Name = "chkPayroll062"
         Me.chkPayroll062.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll062.TabIndex = 65
+        Me.chkPayroll062.TabIndex = 71
         Me.chkPayroll062.UseVisualStyleBackColor = True
         '
         'lblPrintedDate062
@@ -10067,36 +10100,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate062.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate062.Location = New System.Drawing.Point(256, 320)
         Me.lblPrintedDate062.Name = "lblPrintedDate062"
-        Me.lblPrintedDate062.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate062.TabIndex = 66
+        Me.lblPrintedDate062.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate062.TabIndex = 72
         '
         'txtDueDate062
         '
-        Me.txtDueDate062.Location = New System.Drawing.Point(382, 320)
+        Me.txtDueDate062.Location = New System.Drawing.Point(348, 320)
         Me.txtDueDate062.Name = "txtDueDate062"
-        Me.txtDueDate062.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate062.TabIndex = 67
+        Me.txtDueDate062.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate062.TabIndex = 73
         '
         'txtPayrollDue062
         '
-        Me.txtPayrollDue062.Location = New System.Drawing.Point(466, 320)
+        Me.txtPayrollDue062.Location = New System.Drawing.Point(428, 320)
         Me.txtPayrollDue062.Name = "txtPayrollDue062"
-        Me.txtPayrollDue062.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue062.TabIndex = 68
+        Me.txtPayrollDue062.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue062.TabIndex = 74
         '
         'txtPayrollPrint062
         '
-        Me.txtPayrollPrint062.Location = New System.Drawing.Point(565, 320)
+        Me.txtPayrollPrint062.Location = New System.Drawing.Point(513, 320)
         Me.txtPayrollPrint062.Name = "txtPayrollPrint062"
-        Me.txtPayrollPrint062.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint062.TabIndex = 69
+        Me.txtPayrollPrint062.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint062.TabIndex = 75
+        '
+        'txtToPrintDate062
+        '
+        Me.txtToPrintDate062.Location = New System.Drawing.Point(612, 320)
+        Me.txtToPrintDate062.Name = "txtToPrintDate062"
+        Me.txtToPrintDate062.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate062.TabIndex = 76
         '
         'chkLetter072
         '
         Me.chkLetter072.Location = New System.Drawing.Point(6, 342)
         Me.chkLetter072.Name = "chkLetter072"
         Me.chkLetter072.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter072.TabIndex = 70
+        Me.chkLetter072.TabIndex = 77
         Me.chkLetter072.Text = "Letter 072"
         Me.chkLetter072.UseVisualStyleBackColor = True
         '
@@ -10105,7 +10145,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter072.Location = New System.Drawing.Point(110, 342)
         Me.chkNeedLetter072.Name = "chkNeedLetter072"
         Me.chkNeedLetter072.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter072.TabIndex = 71
+        Me.chkNeedLetter072.TabIndex = 78
         Me.chkNeedLetter072.UseVisualStyleBackColor = True
         '
         'chkPayroll072
@@ -10113,7 +10153,7 @@ Partial Class frmRPAccount
         Me.chkPayroll072.Location = New System.Drawing.Point(197, 342)
         Me.chkPayroll072.Name = "chkPayroll072"
         Me.chkPayroll072.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll072.TabIndex = 72
+        Me.chkPayroll072.TabIndex = 79
         Me.chkPayroll072.UseVisualStyleBackColor = True
         '
         'lblPrintedDate072
@@ -10121,36 +10161,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate072.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate072.Location = New System.Drawing.Point(256, 342)
         Me.lblPrintedDate072.Name = "lblPrintedDate072"
-        Me.lblPrintedDate072.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate072.TabIndex = 73
+        Me.lblPrintedDate072.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate072.TabIndex = 80
         '
         'txtDueDate072
         '
-        Me.txtDueDate072.Location = New System.Drawing.Point(382, 342)
+        Me.txtDueDate072.Location = New System.Drawing.Point(348, 342)
         Me.txtDueDate072.Name = "txtDueDate072"
-        Me.txtDueDate072.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate072.TabIndex = 74
+        Me.txtDueDate072.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate072.TabIndex = 81
         '
         'txtPayrollDue072
         '
-        Me.txtPayrollDue072.Location = New System.Drawing.Point(466, 342)
+        Me.txtPayrollDue072.Location = New System.Drawing.Point(428, 342)
         Me.txtPayrollDue072.Name = "txtPayrollDue072"
-        Me.txtPayrollDue072.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue072.TabIndex = 75
+        Me.txtPayrollDue072.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue072.TabIndex = 82
         '
         'txtPayrollPrint072
         '
-        Me.txtPayrollPrint072.Location = New System.Drawing.Point(565, 342)
+        Me.txtPayrollPrint072.Location = New System.Drawing.Point(513, 342)
         Me.txtPayrollPrint072.Name = "txtPayrollPrint072"
-        Me.txtPayrollPrint072.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint072.TabIndex = 76
+        Me.txtPayrollPrint072.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint072.TabIndex = 83
+        '
+        'txtToPrintDate072
+        '
+        Me.txtToPrintDate072.Location = New System.Drawing.Point(612, 342)
+        Me.txtToPrintDate072.Name = "txtToPrintDate072"
+        Me.txtToPrintDate072.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate072.TabIndex = 84
         '
         'chkLetter082
         '
         Me.chkLetter082.Location = New System.Drawing.Point(6, 364)
         Me.chkLetter082.Name = "chkLetter082"
         Me.chkLetter082.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter082.TabIndex = 77
+        Me.chkLetter082.TabIndex = 85
         Me.chkLetter082.Text = "Letter 082"
         Me.chkLetter082.UseVisualStyleBackColor = True
         '
@@ -10159,7 +10206,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter082.Location = New System.Drawing.Point(110, 364)
         Me.chkNeedLetter082.Name = "chkNeedLetter082"
         Me.chkNeedLetter082.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter082.TabIndex = 78
+        Me.chkNeedLetter082.TabIndex = 86
         Me.chkNeedLetter082.UseVisualStyleBackColor = True
         '
         'chkPayroll082
@@ -10167,7 +10214,7 @@ Partial Class frmRPAccount
         Me.chkPayroll082.Location = New System.Drawing.Point(197, 364)
         Me.chkPayroll082.Name = "chkPayroll082"
         Me.chkPayroll082.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll082.TabIndex = 79
+        Me.chkPayroll082.TabIndex = 87
         Me.chkPayroll082.UseVisualStyleBackColor = True
         '
         'lblPrintedDate082
@@ -10175,36 +10222,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate082.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate082.Location = New System.Drawing.Point(256, 364)
         Me.lblPrintedDate082.Name = "lblPrintedDate082"
-        Me.lblPrintedDate082.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate082.TabIndex = 80
+        Me.lblPrintedDate082.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate082.TabIndex = 88
         '
         'txtDueDate082
         '
-        Me.txtDueDate082.Location = New System.Drawing.Point(382, 364)
+        Me.txtDueDate082.Location = New System.Drawing.Point(348, 364)
         Me.txtDueDate082.Name = "txtDueDate082"
-        Me.txtDueDate082.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate082.TabIndex = 81
+        Me.txtDueDate082.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate082.TabIndex = 89
         '
         'txtPayrollDue082
         '
-        Me.txtPayrollDue082.Location = New System.Drawing.Point(466, 364)
+        Me.txtPayrollDue082.Location = New System.Drawing.Point(428, 364)
         Me.txtPayrollDue082.Name = "txtPayrollDue082"
-        Me.txtPayrollDue082.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue082.TabIndex = 82
+        Me.txtPayrollDue082.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue082.TabIndex = 90
         '
         'txtPayrollPrint082
         '
-        Me.txtPayrollPrint082.Location = New System.Drawing.Point(565, 364)
+        Me.txtPayrollPrint082.Location = New System.Drawing.Point(513, 364)
         Me.txtPayrollPrint082.Name = "txtPayrollPrint082"
-        Me.txtPayrollPrint082.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint082.TabIndex = 83
+        Me.txtPayrollPrint082.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint082.TabIndex = 91
+        '
+        'txtToPrintDate082
+        '
+        Me.txtToPrintDate082.Location = New System.Drawing.Point(612, 364)
+        Me.txtToPrintDate082.Name = "txtToPrintDate082"
+        Me.txtToPrintDate082.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate082.TabIndex = 92
         '
         'chkLetter092
         '
         Me.chkLetter092.Location = New System.Drawing.Point(6, 386)
         Me.chkLetter092.Name = "chkLetter092"
         Me.chkLetter092.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter092.TabIndex = 84
+        Me.chkLetter092.TabIndex = 93
         Me.chkLetter092.Text = "Letter 092"
         Me.chkLetter092.UseVisualStyleBackColor = True
         '
@@ -10213,7 +10267,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter092.Location = New System.Drawing.Point(110, 386)
         Me.chkNeedLetter092.Name = "chkNeedLetter092"
         Me.chkNeedLetter092.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter092.TabIndex = 85
+        Me.chkNeedLetter092.TabIndex = 94
         Me.chkNeedLetter092.UseVisualStyleBackColor = True
         '
         'chkPayroll092
@@ -10221,7 +10275,7 @@ Partial Class frmRPAccount
         Me.chkPayroll092.Location = New System.Drawing.Point(197, 386)
         Me.chkPayroll092.Name = "chkPayroll092"
         Me.chkPayroll092.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll092.TabIndex = 86
+        Me.chkPayroll092.TabIndex = 95
         Me.chkPayroll092.UseVisualStyleBackColor = True
         '
         'lblPrintedDate092
@@ -10229,36 +10283,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate092.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate092.Location = New System.Drawing.Point(256, 386)
         Me.lblPrintedDate092.Name = "lblPrintedDate092"
-        Me.lblPrintedDate092.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate092.TabIndex = 87
+        Me.lblPrintedDate092.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate092.TabIndex = 96
         '
         'txtDueDate092
         '
-        Me.txtDueDate092.Location = New System.Drawing.Point(382, 386)
+        Me.txtDueDate092.Location = New System.Drawing.Point(348, 386)
         Me.txtDueDate092.Name = "txtDueDate092"
-        Me.txtDueDate092.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate092.TabIndex = 88
+        Me.txtDueDate092.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate092.TabIndex = 97
         '
         'txtPayrollDue092
         '
-        Me.txtPayrollDue092.Location = New System.Drawing.Point(466, 386)
+        Me.txtPayrollDue092.Location = New System.Drawing.Point(428, 386)
         Me.txtPayrollDue092.Name = "txtPayrollDue092"
-        Me.txtPayrollDue092.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue092.TabIndex = 89
+        Me.txtPayrollDue092.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue092.TabIndex = 98
         '
         'txtPayrollPrint092
         '
-        Me.txtPayrollPrint092.Location = New System.Drawing.Point(565, 386)
+        Me.txtPayrollPrint092.Location = New System.Drawing.Point(513, 386)
         Me.txtPayrollPrint092.Name = "txtPayrollPrint092"
-        Me.txtPayrollPrint092.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint092.TabIndex = 90
+        Me.txtPayrollPrint092.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint092.TabIndex = 99
+        '
+        'txtToPrintDate092
+        '
+        Me.txtToPrintDate092.Location = New System.Drawing.Point(612, 386)
+        Me.txtToPrintDate092.Name = "txtToPrintDate092"
+        Me.txtToPrintDate092.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate092.TabIndex = 100
         '
         'chkLetter102
         '
         Me.chkLetter102.Location = New System.Drawing.Point(6, 408)
         Me.chkLetter102.Name = "chkLetter102"
         Me.chkLetter102.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter102.TabIndex = 91
+        Me.chkLetter102.TabIndex = 101
         Me.chkLetter102.Text = "Letter 102"
         Me.chkLetter102.UseVisualStyleBackColor = True
         '
@@ -10267,7 +10328,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter102.Location = New System.Drawing.Point(110, 408)
         Me.chkNeedLetter102.Name = "chkNeedLetter102"
         Me.chkNeedLetter102.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter102.TabIndex = 92
+        Me.chkNeedLetter102.TabIndex = 102
         Me.chkNeedLetter102.UseVisualStyleBackColor = True
         '
         'chkPayroll102
@@ -10275,7 +10336,7 @@ Partial Class frmRPAccount
         Me.chkPayroll102.Location = New System.Drawing.Point(197, 408)
         Me.chkPayroll102.Name = "chkPayroll102"
         Me.chkPayroll102.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll102.TabIndex = 93
+        Me.chkPayroll102.TabIndex = 103
         Me.chkPayroll102.UseVisualStyleBackColor = True
         '
         'lblPrintedDate102
@@ -10283,36 +10344,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate102.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate102.Location = New System.Drawing.Point(256, 408)
         Me.lblPrintedDate102.Name = "lblPrintedDate102"
-        Me.lblPrintedDate102.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate102.TabIndex = 94
+        Me.lblPrintedDate102.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate102.TabIndex = 104
         '
         'txtDueDate102
         '
-        Me.txtDueDate102.Location = New System.Drawing.Point(382, 408)
+        Me.txtDueDate102.Location = New System.Drawing.Point(348, 408)
         Me.txtDueDate102.Name = "txtDueDate102"
-        Me.txtDueDate102.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate102.TabIndex = 95
+        Me.txtDueDate102.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate102.TabIndex = 105
         '
         'txtPayrollDue102
         '
-        Me.txtPayrollDue102.Location = New System.Drawing.Point(466, 408)
+        Me.txtPayrollDue102.Location = New System.Drawing.Point(428, 408)
         Me.txtPayrollDue102.Name = "txtPayrollDue102"
-        Me.txtPayrollDue102.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue102.TabIndex = 96
+        Me.txtPayrollDue102.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue102.TabIndex = 106
         '
         'txtPayrollPrint102
         '
-        Me.txtPayrollPrint102.Location = New System.Drawing.Point(565, 408)
+        Me.txtPayrollPrint102.Location = New System.Drawing.Point(513, 408)
         Me.txtPayrollPrint102.Name = "txtPayrollPrint102"
-        Me.txtPayrollPrint102.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint102.TabIndex = 97
+        Me.txtPayrollPrint102.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint102.TabIndex = 107
+        '
+        'txtToPrintDate102
+        '
+        Me.txtToPrintDate102.Location = New System.Drawing.Point(612, 408)
+        Me.txtToPrintDate102.Name = "txtToPrintDate102"
+        Me.txtToPrintDate102.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate102.TabIndex = 108
         '
         'chkLetter112
         '
         Me.chkLetter112.Location = New System.Drawing.Point(6, 430)
         Me.chkLetter112.Name = "chkLetter112"
         Me.chkLetter112.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter112.TabIndex = 98
+        Me.chkLetter112.TabIndex = 109
         Me.chkLetter112.Text = "Letter 112"
         Me.chkLetter112.UseVisualStyleBackColor = True
         '
@@ -10321,7 +10389,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter112.Location = New System.Drawing.Point(110, 430)
         Me.chkNeedLetter112.Name = "chkNeedLetter112"
         Me.chkNeedLetter112.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter112.TabIndex = 99
+        Me.chkNeedLetter112.TabIndex = 110
         Me.chkNeedLetter112.UseVisualStyleBackColor = True
         '
         'chkPayroll112
@@ -10329,7 +10397,7 @@ Partial Class frmRPAccount
         Me.chkPayroll112.Location = New System.Drawing.Point(197, 430)
         Me.chkPayroll112.Name = "chkPayroll112"
         Me.chkPayroll112.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll112.TabIndex = 100
+        Me.chkPayroll112.TabIndex = 111
         Me.chkPayroll112.UseVisualStyleBackColor = True
         '
         'lblPrintedDate112
@@ -10337,36 +10405,43 @@ Partial Class frmRPAccount
         Me.lblPrintedDate112.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate112.Location = New System.Drawing.Point(256, 430)
         Me.lblPrintedDate112.Name = "lblPrintedDate112"
-        Me.lblPrintedDate112.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate112.TabIndex = 101
+        Me.lblPrintedDate112.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate112.TabIndex = 112
         '
         'txtDueDate112
         '
-        Me.txtDueDate112.Location = New System.Drawing.Point(382, 430)
+        Me.txtDueDate112.Location = New System.Drawing.Point(348, 430)
         Me.txtDueDate112.Name = "txtDueDate112"
-        Me.txtDueDate112.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate112.TabIndex = 102
+        Me.txtDueDate112.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate112.TabIndex = 113
         '
         'txtPayrollDue112
         '
-        Me.txtPayrollDue112.Location = New System.Drawing.Point(466, 430)
+        Me.txtPayrollDue112.Location = New System.Drawing.Point(428, 430)
         Me.txtPayrollDue112.Name = "txtPayrollDue112"
-        Me.txtPayrollDue112.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue112.TabIndex = 103
+        Me.txtPayrollDue112.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue112.TabIndex = 114
         '
         'txtPayrollPrint112
         '
-        Me.txtPayrollPrint112.Location = New System.Drawing.Point(565, 430)
+        Me.txtPayrollPrint112.Location = New System.Drawing.Point(513, 430)
         Me.txtPayrollPrint112.Name = "txtPayrollPrint112"
-        Me.txtPayrollPrint112.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint112.TabIndex = 104
+        Me.txtPayrollPrint112.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint112.TabIndex = 115
+        '
+        'txtToPrintDate112
+        '
+        Me.txtToPrintDate112.Location = New System.Drawing.Point(612, 430)
+        Me.txtToPrintDate112.Name = "txtToPrintDate112"
+        Me.txtToPrintDate112.Size = New System.Drawing.Size(76, 20)
+        Me.txtToPrintDate112.TabIndex = 116
         '
         'chkLetter122
         '
         Me.chkLetter122.Location = New System.Drawing.Point(6, 452)
         Me.chkLetter122.Name = "chkLetter122"
         Me.chkLetter122.Size = New System.Drawing.Size(100, 20)
-        Me.chkLetter122.TabIndex = 105
+        Me.chkLetter122.TabIndex = 117
         Me.chkLetter122.Text = "Letter 122"
         Me.chkLetter122.UseVisualStyleBackColor = True
         '
@@ -10375,7 +10450,7 @@ Partial Class frmRPAccount
         Me.chkNeedLetter122.Location = New System.Drawing.Point(110, 452)
         Me.chkNeedLetter122.Name = "chkNeedLetter122"
         Me.chkNeedLetter122.Size = New System.Drawing.Size(22, 20)
-        Me.chkNeedLetter122.TabIndex = 106
+        Me.chkNeedLetter122.TabIndex = 118
         Me.chkNeedLetter122.UseVisualStyleBackColor = True
         '
         'chkPayroll122
@@ -10383,7 +10458,7 @@ Partial Class frmRPAccount
         Me.chkPayroll122.Location = New System.Drawing.Point(197, 452)
         Me.chkPayroll122.Name = "chkPayroll122"
         Me.chkPayroll122.Size = New System.Drawing.Size(22, 20)
-        Me.chkPayroll122.TabIndex = 107
+        Me.chkPayroll122.TabIndex = 119
         Me.chkPayroll122.UseVisualStyleBackColor = True
         '
         'lblPrintedDate122
@@ -10391,120 +10466,35 @@ Partial Class frmRPAccount
         Me.lblPrintedDate122.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblPrintedDate122.Location = New System.Drawing.Point(256, 452)
         Me.lblPrintedDate122.Name = "lblPrintedDate122"
-        Me.lblPrintedDate122.Size = New System.Drawing.Size(122, 20)
-        Me.lblPrintedDate122.TabIndex = 108
+        Me.lblPrintedDate122.Size = New System.Drawing.Size(80, 20)
+        Me.lblPrintedDate122.TabIndex = 120
         '
         'txtDueDate122
         '
-        Me.txtDueDate122.Location = New System.Drawing.Point(382, 452)
+        Me.txtDueDate122.Location = New System.Drawing.Point(348, 452)
         Me.txtDueDate122.Name = "txtDueDate122"
-        Me.txtDueDate122.Size = New System.Drawing.Size(80, 20)
-        Me.txtDueDate122.TabIndex = 109
+        Me.txtDueDate122.Size = New System.Drawing.Size(76, 20)
+        Me.txtDueDate122.TabIndex = 121
         '
         'txtPayrollDue122
         '
-        Me.txtPayrollDue122.Location = New System.Drawing.Point(466, 452)
+        Me.txtPayrollDue122.Location = New System.Drawing.Point(428, 452)
         Me.txtPayrollDue122.Name = "txtPayrollDue122"
-        Me.txtPayrollDue122.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollDue122.TabIndex = 110
+        Me.txtPayrollDue122.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollDue122.TabIndex = 122
         '
         'txtPayrollPrint122
         '
-        Me.txtPayrollPrint122.Location = New System.Drawing.Point(565, 452)
+        Me.txtPayrollPrint122.Location = New System.Drawing.Point(513, 452)
         Me.txtPayrollPrint122.Name = "txtPayrollPrint122"
-        Me.txtPayrollPrint122.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayrollPrint122.TabIndex = 111
-        '
-        'Label396
-        '
-        Me.Label396.Location = New System.Drawing.Point(6, 492)
-        Me.Label396.Name = "Label396"
-        Me.Label396.Size = New System.Drawing.Size(101, 18)
-        Me.Label396.TabIndex = 112
-        Me.Label396.Text = "To Print Date"
-        '
-        'txtToPrintDate012
-        '
-        Me.txtToPrintDate012.Location = New System.Drawing.Point(6, 510)
-        Me.txtToPrintDate012.Name = "txtToPrintDate012"
-        Me.txtToPrintDate012.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate012.TabIndex = 113
-        '
-        'txtToPrintDate022
-        '
-        Me.txtToPrintDate022.Location = New System.Drawing.Point(6, 532)
-        Me.txtToPrintDate022.Name = "txtToPrintDate022"
-        Me.txtToPrintDate022.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate022.TabIndex = 114
-        '
-        'txtToPrintDate032
-        '
-        Me.txtToPrintDate032.Location = New System.Drawing.Point(6, 554)
-        Me.txtToPrintDate032.Name = "txtToPrintDate032"
-        Me.txtToPrintDate032.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate032.TabIndex = 115
-        '
-        'txtToPrintDate042
-        '
-        Me.txtToPrintDate042.Location = New System.Drawing.Point(6, 576)
-        Me.txtToPrintDate042.Name = "txtToPrintDate042"
-        Me.txtToPrintDate042.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate042.TabIndex = 116
-        '
-        'txtToPrintDate052
-        '
-        Me.txtToPrintDate052.Location = New System.Drawing.Point(6, 598)
-        Me.txtToPrintDate052.Name = "txtToPrintDate052"
-        Me.txtToPrintDate052.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate052.TabIndex = 117
-        '
-        'txtToPrintDate062
-        '
-        Me.txtToPrintDate062.Location = New System.Drawing.Point(6, 620)
-        Me.txtToPrintDate062.Name = "txtToPrintDate062"
-        Me.txtToPrintDate062.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate062.TabIndex = 118
-        '
-        'txtToPrintDate072
-        '
-        Me.txtToPrintDate072.Location = New System.Drawing.Point(6, 642)
-        Me.txtToPrintDate072.Name = "txtToPrintDate072"
-        Me.txtToPrintDate072.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate072.TabIndex = 119
-        '
-        'txtToPrintDate082
-        '
-        Me.txtToPrintDate082.Location = New System.Drawing.Point(6, 664)
-        Me.txtToPrintDate082.Name = "txtToPrintDate082"
-        Me.txtToPrintDate082.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate082.TabIndex = 120
-        '
-        'txtToPrintDate092
-        '
-        Me.txtToPrintDate092.Location = New System.Drawing.Point(6, 686)
-        Me.txtToPrintDate092.Name = "txtToPrintDate092"
-        Me.txtToPrintDate092.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate092.TabIndex = 121
-        '
-        'txtToPrintDate102
-        '
-        Me.txtToPrintDate102.Location = New System.Drawing.Point(6, 708)
-        Me.txtToPrintDate102.Name = "txtToPrintDate102"
-        Me.txtToPrintDate102.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate102.TabIndex = 122
-        '
-        'txtToPrintDate112
-        '
-        Me.txtToPrintDate112.Location = New System.Drawing.Point(6, 730)
-        Me.txtToPrintDate112.Name = "txtToPrintDate112"
-        Me.txtToPrintDate112.Size = New System.Drawing.Size(80, 20)
-        Me.txtToPrintDate112.TabIndex = 123
+        Me.txtPayrollPrint122.Size = New System.Drawing.Size(76, 20)
+        Me.txtPayrollPrint122.TabIndex = 123
         '
         'txtToPrintDate122
         '
-        Me.txtToPrintDate122.Location = New System.Drawing.Point(6, 752)
+        Me.txtToPrintDate122.Location = New System.Drawing.Point(612, 452)
         Me.txtToPrintDate122.Name = "txtToPrintDate122"
-        Me.txtToPrintDate122.Size = New System.Drawing.Size(80, 20)
+        Me.txtToPrintDate122.Size = New System.Drawing.Size(76, 20)
         Me.txtToPrintDate122.TabIndex = 124
         '
         'TabCreditor
@@ -10514,7 +10504,7 @@ Partial Class frmRPAccount
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryFirstName1)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryLastName2)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryFirstName2)
-        Me.TabCreditor.Controls.Add(Me.Label397)
+        Me.TabCreditor.Controls.Add(Me.Label396)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryCity1)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryState1)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryZip1)
@@ -10525,8 +10515,8 @@ Partial Class frmRPAccount
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryDOB1)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimarySSN2)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryDOB2)
+        Me.TabCreditor.Controls.Add(Me.Label397)
         Me.TabCreditor.Controls.Add(Me.Label398)
-        Me.TabCreditor.Controls.Add(Me.Label399)
         Me.TabCreditor.Controls.Add(Me.txtPrincipalPerC1)
         Me.TabCreditor.Controls.Add(Me.txtCostsPerC1)
         Me.TabCreditor.Controls.Add(Me.txtOJCFeesPerC1)
@@ -10535,25 +10525,25 @@ Partial Class frmRPAccount
         Me.TabCreditor.Controls.Add(Me.txtOJCFeesPerC2)
         Me.TabCreditor.Controls.Add(Me.txtJudgmentCreditor1ID)
         Me.TabCreditor.Controls.Add(Me.txtJudgmentCreditor2ID)
+        Me.TabCreditor.Controls.Add(Me.Label399)
         Me.TabCreditor.Controls.Add(Me.Label400)
-        Me.TabCreditor.Controls.Add(Me.Label401)
         Me.TabCreditor.Controls.Add(Me.cboActiveCreditor1)
         Me.TabCreditor.Controls.Add(Me.cboActiveCreditor2)
         Me.TabCreditor.Controls.Add(Me.cboInActiveCreditor1)
         Me.TabCreditor.Controls.Add(Me.cboInActiveCreditor2)
+        Me.TabCreditor.Controls.Add(Me.Label401)
         Me.TabCreditor.Controls.Add(Me.Label402)
-        Me.TabCreditor.Controls.Add(Me.Label403)
         Me.TabCreditor.Controls.Add(Me.txtC_CreditorsIDName1)
         Me.TabCreditor.Controls.Add(Me.txtC_CreditorsIDName2)
-        Me.TabCreditor.Controls.Add(Me.Label404)
+        Me.TabCreditor.Controls.Add(Me.Label403)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryAddress11)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryAddress12)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryAddress21)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryAddress22)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryEmail1)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryEmail2)
+        Me.TabCreditor.Controls.Add(Me.Label404)
         Me.TabCreditor.Controls.Add(Me.Label405)
-        Me.TabCreditor.Controls.Add(Me.Label406)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryMailname11)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryMailname12)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryMailname21)
@@ -10562,17 +10552,17 @@ Partial Class frmRPAccount
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryPhone12)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryPhone21)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryPhone22)
+        Me.TabCreditor.Controls.Add(Me.Label406)
         Me.TabCreditor.Controls.Add(Me.Label564)
-        Me.TabCreditor.Controls.Add(Me.Label576)
         Me.TabCreditor.Controls.Add(Me.txtCreditorID1)
         Me.TabCreditor.Controls.Add(Me.txtCreditorID2)
         Me.TabCreditor.Controls.Add(Me.txtCreditorOther1)
         Me.TabCreditor.Controls.Add(Me.txtCreditorOther2)
         Me.TabCreditor.Controls.Add(Me.txtCreditorsIDName1)
         Me.TabCreditor.Controls.Add(Me.txtCreditorsIDName2)
+        Me.TabCreditor.Controls.Add(Me.Label576)
         Me.TabCreditor.Controls.Add(Me.Label577)
         Me.TabCreditor.Controls.Add(Me.Label590)
-        Me.TabCreditor.Controls.Add(Me.Label592)
         Me.TabCreditor.Controls.Add(Me.txtMaxPayC1)
         Me.TabCreditor.Controls.Add(Me.txtMaxPayC2)
         Me.TabCreditor.Controls.Add(Me.chkActiveCreditor1)
@@ -10581,7 +10571,7 @@ Partial Class frmRPAccount
         Me.TabCreditor.Controls.Add(Me.chkCreditorMarked2)
         Me.TabCreditor.Controls.Add(Me.chkUpLowC1)
         Me.TabCreditor.Controls.Add(Me.chkUpLowC2)
-        Me.TabCreditor.Controls.Add(Me.Label594)
+        Me.TabCreditor.Controls.Add(Me.Label592)
         Me.TabCreditor.Controls.Add(Me.cmdAddNewCreditor1)
         Me.TabCreditor.Controls.Add(Me.cmdAddNewCreditor2)
         Me.TabCreditor.Controls.Add(Me.cmdLockUnlockCreditor1)
@@ -10626,13 +10616,13 @@ Partial Class frmRPAccount
         Me.txtC_PrimaryFirstName2.Size = New System.Drawing.Size(160, 20)
         Me.txtC_PrimaryFirstName2.TabIndex = 3
         '
-        'Label397
+        'Label396
         '
-        Me.Label397.Location = New System.Drawing.Point(6, 9)
-        Me.Label397.Name = "Label397"
-        Me.Label397.Size = New System.Drawing.Size(168, 18)
-        Me.Label397.TabIndex = 4
-        Me.Label397.Text = "Primary name (last, first)"
+        Me.Label396.Location = New System.Drawing.Point(6, 9)
+        Me.Label396.Name = "Label396"
+        Me.Label396.Size = New System.Drawing.Size(168, 18)
+        Me.Label396.TabIndex = 4
+        Me.Label396.Text = "Primary name (last, first)"
         '
         'txtC_PrimaryCity1
         '
@@ -10645,80 +10635,80 @@ Partial Class frmRPAccount
         '
         Me.txtC_PrimaryState1.Location = New System.Drawing.Point(227, 30)
         Me.txtC_PrimaryState1.Name = "txtC_PrimaryState1"
-        Me.txtC_PrimaryState1.Size = New System.Drawing.Size(80, 20)
+        Me.txtC_PrimaryState1.Size = New System.Drawing.Size(76, 20)
         Me.txtC_PrimaryState1.TabIndex = 6
         '
         'txtC_PrimaryZip1
         '
-        Me.txtC_PrimaryZip1.Location = New System.Drawing.Point(311, 30)
+        Me.txtC_PrimaryZip1.Location = New System.Drawing.Point(307, 30)
         Me.txtC_PrimaryZip1.Name = "txtC_PrimaryZip1"
-        Me.txtC_PrimaryZip1.Size = New System.Drawing.Size(80, 20)
+        Me.txtC_PrimaryZip1.Size = New System.Drawing.Size(76, 20)
         Me.txtC_PrimaryZip1.TabIndex = 7
         '
         'txtC_PrimaryCity2
         '
-        Me.txtC_PrimaryCity2.Location = New System.Drawing.Point(395, 30)
+        Me.txtC_PrimaryCity2.Location = New System.Drawing.Point(387, 30)
         Me.txtC_PrimaryCity2.Name = "txtC_PrimaryCity2"
         Me.txtC_PrimaryCity2.Size = New System.Drawing.Size(95, 20)
         Me.txtC_PrimaryCity2.TabIndex = 8
         '
         'txtC_PrimaryState2
         '
-        Me.txtC_PrimaryState2.Location = New System.Drawing.Point(494, 30)
+        Me.txtC_PrimaryState2.Location = New System.Drawing.Point(486, 30)
         Me.txtC_PrimaryState2.Name = "txtC_PrimaryState2"
-        Me.txtC_PrimaryState2.Size = New System.Drawing.Size(80, 20)
+        Me.txtC_PrimaryState2.Size = New System.Drawing.Size(76, 20)
         Me.txtC_PrimaryState2.TabIndex = 9
         '
         'txtC_PrimaryZip2
         '
-        Me.txtC_PrimaryZip2.Location = New System.Drawing.Point(578, 30)
+        Me.txtC_PrimaryZip2.Location = New System.Drawing.Point(566, 30)
         Me.txtC_PrimaryZip2.Name = "txtC_PrimaryZip2"
-        Me.txtC_PrimaryZip2.Size = New System.Drawing.Size(80, 20)
+        Me.txtC_PrimaryZip2.Size = New System.Drawing.Size(76, 20)
         Me.txtC_PrimaryZip2.TabIndex = 10
         '
         'txtC_PrimarySSN1
         '
-        Me.txtC_PrimarySSN1.Location = New System.Drawing.Point(734, 30)
+        Me.txtC_PrimarySSN1.Location = New System.Drawing.Point(718, 30)
         Me.txtC_PrimarySSN1.Name = "txtC_PrimarySSN1"
         Me.txtC_PrimarySSN1.Size = New System.Drawing.Size(95, 20)
         Me.txtC_PrimarySSN1.TabIndex = 11
         '
         'txtC_PrimaryDOB1
         '
-        Me.txtC_PrimaryDOB1.Location = New System.Drawing.Point(833, 30)
+        Me.txtC_PrimaryDOB1.Location = New System.Drawing.Point(817, 30)
         Me.txtC_PrimaryDOB1.Name = "txtC_PrimaryDOB1"
-        Me.txtC_PrimaryDOB1.Size = New System.Drawing.Size(80, 20)
+        Me.txtC_PrimaryDOB1.Size = New System.Drawing.Size(76, 20)
         Me.txtC_PrimaryDOB1.TabIndex = 12
         '
         'txtC_PrimarySSN2
         '
-        Me.txtC_PrimarySSN2.Location = New System.Drawing.Point(917, 30)
+        Me.txtC_PrimarySSN2.Location = New System.Drawing.Point(897, 30)
         Me.txtC_PrimarySSN2.Name = "txtC_PrimarySSN2"
         Me.txtC_PrimarySSN2.Size = New System.Drawing.Size(95, 20)
         Me.txtC_PrimarySSN2.TabIndex = 13
         '
         'txtC_PrimaryDOB2
         '
-        Me.txtC_PrimaryDOB2.Location = New System.Drawing.Point(1016, 30)
+        Me.txtC_PrimaryDOB2.Location = New System.Drawing.Point(996, 30)
         Me.txtC_PrimaryDOB2.Name = "txtC_PrimaryDOB2"
-        Me.txtC_PrimaryDOB2.Size = New System.Drawing.Size(80, 20)
+        Me.txtC_PrimaryDOB2.Size = New System.Drawing.Size(76, 20)
         Me.txtC_PrimaryDOB2.TabIndex = 14
+        '
+        'Label397
+        '
+        Me.Label397.Location = New System.Drawing.Point(6, 33)
+        Me.Label397.Name = "Label397"
+        Me.Label397.Size = New System.Drawing.Size(120, 18)
+        Me.Label397.TabIndex = 15
+        Me.Label397.Text = "City, state, zip"
         '
         'Label398
         '
-        Me.Label398.Location = New System.Drawing.Point(6, 33)
+        Me.Label398.Location = New System.Drawing.Point(652, 33)
         Me.Label398.Name = "Label398"
-        Me.Label398.Size = New System.Drawing.Size(120, 18)
-        Me.Label398.TabIndex = 15
-        Me.Label398.Text = "City, state, zip"
-        '
-        'Label399
-        '
-        Me.Label399.Location = New System.Drawing.Point(668, 33)
-        Me.Label399.Name = "Label399"
-        Me.Label399.Size = New System.Drawing.Size(64, 18)
-        Me.Label399.TabIndex = 16
-        Me.Label399.Text = "SSN, DOB"
+        Me.Label398.Size = New System.Drawing.Size(64, 18)
+        Me.Label398.TabIndex = 16
+        Me.Label398.Text = "SSN, DOB"
         '
         'txtPrincipalPerC1
         '
@@ -10776,21 +10766,21 @@ Partial Class frmRPAccount
         Me.txtJudgmentCreditor2ID.Size = New System.Drawing.Size(95, 20)
         Me.txtJudgmentCreditor2ID.TabIndex = 24
         '
+        'Label399
+        '
+        Me.Label399.Location = New System.Drawing.Point(6, 57)
+        Me.Label399.Name = "Label399"
+        Me.Label399.Size = New System.Drawing.Size(168, 18)
+        Me.Label399.TabIndex = 25
+        Me.Label399.Text = "Principal, costs, OJC %"
+        '
         'Label400
         '
-        Me.Label400.Location = New System.Drawing.Point(6, 57)
+        Me.Label400.Location = New System.Drawing.Point(776, 57)
         Me.Label400.Name = "Label400"
-        Me.Label400.Size = New System.Drawing.Size(168, 18)
-        Me.Label400.TabIndex = 25
-        Me.Label400.Text = "Principal, costs, OJC %"
-        '
-        'Label401
-        '
-        Me.Label401.Location = New System.Drawing.Point(776, 57)
-        Me.Label401.Name = "Label401"
-        Me.Label401.Size = New System.Drawing.Size(155, 18)
-        Me.Label401.TabIndex = 26
-        Me.Label401.Text = "Judgment creditor IDs"
+        Me.Label400.Size = New System.Drawing.Size(155, 18)
+        Me.Label400.TabIndex = 26
+        Me.Label400.Text = "Judgment creditor IDs"
         '
         'cboActiveCreditor1
         '
@@ -10824,21 +10814,21 @@ Partial Class frmRPAccount
         Me.cboInActiveCreditor2.Size = New System.Drawing.Size(150, 20)
         Me.cboInActiveCreditor2.TabIndex = 30
         '
+        'Label401
+        '
+        Me.Label401.Location = New System.Drawing.Point(6, 81)
+        Me.Label401.Name = "Label401"
+        Me.Label401.Size = New System.Drawing.Size(113, 18)
+        Me.Label401.TabIndex = 31
+        Me.Label401.Text = "Active Creditor"
+        '
         'Label402
         '
-        Me.Label402.Location = New System.Drawing.Point(6, 81)
+        Me.Label402.Location = New System.Drawing.Point(435, 81)
         Me.Label402.Name = "Label402"
-        Me.Label402.Size = New System.Drawing.Size(113, 18)
-        Me.Label402.TabIndex = 31
-        Me.Label402.Text = "Active Creditor"
-        '
-        'Label403
-        '
-        Me.Label403.Location = New System.Drawing.Point(435, 81)
-        Me.Label403.Name = "Label403"
-        Me.Label403.Size = New System.Drawing.Size(134, 18)
-        Me.Label403.TabIndex = 32
-        Me.Label403.Text = "In Active Creditor"
+        Me.Label402.Size = New System.Drawing.Size(134, 18)
+        Me.Label402.TabIndex = 32
+        Me.Label402.Text = "In Active Creditor"
         '
         'txtC_CreditorsIDName1
         '
@@ -10854,13 +10844,13 @@ Partial Class frmRPAccount
         Me.txtC_CreditorsIDName2.Size = New System.Drawing.Size(160, 20)
         Me.txtC_CreditorsIDName2.TabIndex = 34
         '
-        'Label404
+        'Label403
         '
-        Me.Label404.Location = New System.Drawing.Point(6, 105)
-        Me.Label404.Name = "Label404"
-        Me.Label404.Size = New System.Drawing.Size(127, 18)
-        Me.Label404.TabIndex = 35
-        Me.Label404.Text = "Creditors ID Name"
+        Me.Label403.Location = New System.Drawing.Point(6, 105)
+        Me.Label403.Name = "Label403"
+        Me.Label403.Size = New System.Drawing.Size(127, 18)
+        Me.Label403.TabIndex = 35
+        Me.Label403.Text = "Creditors ID Name"
         '
         'txtC_PrimaryAddress11
         '
@@ -10904,21 +10894,21 @@ Partial Class frmRPAccount
         Me.txtC_PrimaryEmail2.Size = New System.Drawing.Size(160, 20)
         Me.txtC_PrimaryEmail2.TabIndex = 41
         '
+        'Label404
+        '
+        Me.Label404.Location = New System.Drawing.Point(6, 129)
+        Me.Label404.Name = "Label404"
+        Me.Label404.Size = New System.Drawing.Size(113, 18)
+        Me.Label404.TabIndex = 42
+        Me.Label404.Text = "Primary Address"
+        '
         'Label405
         '
-        Me.Label405.Location = New System.Drawing.Point(6, 129)
+        Me.Label405.Location = New System.Drawing.Point(783, 129)
         Me.Label405.Name = "Label405"
-        Me.Label405.Size = New System.Drawing.Size(113, 18)
-        Me.Label405.TabIndex = 42
-        Me.Label405.Text = "Primary Address"
-        '
-        'Label406
-        '
-        Me.Label406.Location = New System.Drawing.Point(783, 129)
-        Me.Label406.Name = "Label406"
-        Me.Label406.Size = New System.Drawing.Size(99, 18)
-        Me.Label406.TabIndex = 43
-        Me.Label406.Text = "Primary Email"
+        Me.Label405.Size = New System.Drawing.Size(99, 18)
+        Me.Label405.TabIndex = 43
+        Me.Label405.Text = "Primary Email"
         '
         'txtC_PrimaryMailname11
         '
@@ -10976,21 +10966,21 @@ Partial Class frmRPAccount
         Me.txtC_PrimaryPhone22.Size = New System.Drawing.Size(95, 20)
         Me.txtC_PrimaryPhone22.TabIndex = 51
         '
+        'Label406
+        '
+        Me.Label406.Location = New System.Drawing.Point(6, 153)
+        Me.Label406.Name = "Label406"
+        Me.Label406.Size = New System.Drawing.Size(120, 18)
+        Me.Label406.TabIndex = 52
+        Me.Label406.Text = "Primary Mailname"
+        '
         'Label564
         '
-        Me.Label564.Location = New System.Drawing.Point(6, 153)
+        Me.Label564.Location = New System.Drawing.Point(530, 153)
         Me.Label564.Name = "Label564"
-        Me.Label564.Size = New System.Drawing.Size(120, 18)
-        Me.Label564.TabIndex = 52
-        Me.Label564.Text = "Primary Mailname"
-        '
-        'Label576
-        '
-        Me.Label576.Location = New System.Drawing.Point(530, 153)
-        Me.Label576.Name = "Label576"
-        Me.Label576.Size = New System.Drawing.Size(99, 18)
-        Me.Label576.TabIndex = 53
-        Me.Label576.Text = "Primary Phone"
+        Me.Label564.Size = New System.Drawing.Size(99, 18)
+        Me.Label564.TabIndex = 53
+        Me.Label564.Text = "Primary Phone"
         '
         'txtCreditorID1
         '
@@ -11034,29 +11024,29 @@ Partial Class frmRPAccount
         Me.txtCreditorsIDName2.Size = New System.Drawing.Size(160, 20)
         Me.txtCreditorsIDName2.TabIndex = 59
         '
+        'Label576
+        '
+        Me.Label576.Location = New System.Drawing.Point(6, 177)
+        Me.Label576.Name = "Label576"
+        Me.Label576.Size = New System.Drawing.Size(85, 18)
+        Me.Label576.TabIndex = 60
+        Me.Label576.Text = "Creditor ID"
+        '
         'Label577
         '
-        Me.Label577.Location = New System.Drawing.Point(6, 177)
+        Me.Label577.Location = New System.Drawing.Point(297, 177)
         Me.Label577.Name = "Label577"
-        Me.Label577.Size = New System.Drawing.Size(85, 18)
-        Me.Label577.TabIndex = 60
-        Me.Label577.Text = "Creditor ID"
+        Me.Label577.Size = New System.Drawing.Size(106, 18)
+        Me.Label577.TabIndex = 61
+        Me.Label577.Text = "Creditor Other"
         '
         'Label590
         '
-        Me.Label590.Location = New System.Drawing.Point(297, 177)
+        Me.Label590.Location = New System.Drawing.Point(739, 177)
         Me.Label590.Name = "Label590"
-        Me.Label590.Size = New System.Drawing.Size(106, 18)
-        Me.Label590.TabIndex = 61
-        Me.Label590.Text = "Creditor Other"
-        '
-        'Label592
-        '
-        Me.Label592.Location = New System.Drawing.Point(739, 177)
-        Me.Label592.Name = "Label592"
-        Me.Label592.Size = New System.Drawing.Size(127, 18)
-        Me.Label592.TabIndex = 62
-        Me.Label592.Text = "Creditors ID Name"
+        Me.Label590.Size = New System.Drawing.Size(127, 18)
+        Me.Label590.TabIndex = 62
+        Me.Label590.Text = "Creditors ID Name"
         '
         'txtMaxPayC1
         '
@@ -11126,13 +11116,13 @@ Partial Class frmRPAccount
         Me.chkUpLowC2.Text = "Up Low C 2"
         Me.chkUpLowC2.UseVisualStyleBackColor = True
         '
-        'Label594
+        'Label592
         '
-        Me.Label594.Location = New System.Drawing.Point(6, 201)
-        Me.Label594.Name = "Label594"
-        Me.Label594.Size = New System.Drawing.Size(71, 18)
-        Me.Label594.TabIndex = 71
-        Me.Label594.Text = "Max Pay C"
+        Me.Label592.Location = New System.Drawing.Point(6, 201)
+        Me.Label592.Name = "Label592"
+        Me.Label592.Size = New System.Drawing.Size(71, 18)
+        Me.Label592.TabIndex = 71
+        Me.Label592.Text = "Max Pay C"
         '
         'cmdAddNewCreditor1
         '
@@ -11332,9 +11322,9 @@ Partial Class frmRPAccount
         Me.TabDebtorList.Controls.Add(Me.lstDebtorList)
         Me.TabDebtorList.Controls.Add(Me.Line4)
         Me.TabDebtorList.Controls.Add(Me.Line6)
+        Me.TabDebtorList.Controls.Add(Me.Label594)
         Me.TabDebtorList.Controls.Add(Me.Label596)
         Me.TabDebtorList.Controls.Add(Me.Label606)
-        Me.TabDebtorList.Controls.Add(Me.Label607)
         Me.TabDebtorList.Controls.Add(Me.Panel1)
         Me.TabDebtorList.Controls.Add(Me.tbcControl3)
         Me.TabDebtorList.Controls.Add(Me.tbcControl4)
@@ -11383,74 +11373,65 @@ Partial Class frmRPAccount
         Me.Line6.Size = New System.Drawing.Size(200, 2)
         Me.Line6.TabIndex = 4
         '
+        'Label594
+        '
+        Me.Label594.Location = New System.Drawing.Point(6, 9)
+        Me.Label594.Name = "Label594"
+        Me.Label594.Size = New System.Drawing.Size(99, 18)
+        Me.Label594.TabIndex = 5
+        Me.Label594.Text = "Active Debtor"
+        '
         'Label596
         '
-        Me.Label596.Location = New System.Drawing.Point(6, 9)
+        Me.Label596.Location = New System.Drawing.Point(267, 9)
         Me.Label596.Name = "Label596"
-        Me.Label596.Size = New System.Drawing.Size(99, 18)
-        Me.Label596.TabIndex = 5
-        Me.Label596.Text = "Active Debtor"
+        Me.Label596.Size = New System.Drawing.Size(120, 18)
+        Me.Label596.TabIndex = 6
+        Me.Label596.Text = "In Active Debtor"
         '
         'Label606
         '
-        Me.Label606.Location = New System.Drawing.Point(267, 9)
+        Me.Label606.Location = New System.Drawing.Point(549, 9)
         Me.Label606.Name = "Label606"
-        Me.Label606.Size = New System.Drawing.Size(120, 18)
-        Me.Label606.TabIndex = 6
-        Me.Label606.Text = "In Active Debtor"
-        '
-        'Label607
-        '
-        Me.Label607.Location = New System.Drawing.Point(549, 9)
-        Me.Label607.Name = "Label607"
-        Me.Label607.Size = New System.Drawing.Size(85, 18)
-        Me.Label607.TabIndex = 7
-        Me.Label607.Text = "Debtor List"
+        Me.Label606.Size = New System.Drawing.Size(85, 18)
+        Me.Label606.TabIndex = 7
+        Me.Label606.Text = "Debtor List"
         '
         'Panel1
         '
-        Me.Panel1.Controls.Add(Me.Label610)
         Me.Panel1.Controls.Add(Me.cmdAddNew)
         Me.Panel1.Controls.Add(Me.cmdLockUnlockDebtor)
         Me.Panel1.Controls.Add(Me.cmdRemove)
         Me.Panel1.Location = New System.Drawing.Point(6, 174)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(262, 80)
+        Me.Panel1.Size = New System.Drawing.Size(262, 62)
         Me.Panel1.TabIndex = 8
-        '
-        'Label610
-        '
-        Me.Label610.Location = New System.Drawing.Point(6, 4)
-        Me.Label610.Name = "Label610"
-        Me.Label610.Size = New System.Drawing.Size(69, 18)
-        Me.Label610.TabIndex = 0
-        Me.Label610.Text = "Debtors"
         '
         'cmdAddNew
         '
         Me.cmdAddNew.Enabled = False
-        Me.cmdAddNew.Location = New System.Drawing.Point(6, 23)
+        Me.cmdAddNew.Location = New System.Drawing.Point(6, 5)
         Me.cmdAddNew.Name = "cmdAddNew"
         Me.cmdAddNew.Size = New System.Drawing.Size(80, 23)
-        Me.cmdAddNew.TabIndex = 1
+        Me.cmdAddNew.TabIndex = 0
         Me.cmdAddNew.Text = "Add New"
         Me.cmdAddNew.UseVisualStyleBackColor = True
         '
         'cmdLockUnlockDebtor
         '
-        Me.cmdLockUnlockDebtor.Location = New System.Drawing.Point(96, 23)
+        Me.cmdLockUnlockDebtor.Location = New System.Drawing.Point(96, 5)
         Me.cmdLockUnlockDebtor.Name = "cmdLockUnlockDebtor"
         Me.cmdLockUnlockDebtor.Size = New System.Drawing.Size(148, 23)
-        Me.cmdLockUnlockDebtor.TabIndex = 2
+        Me.cmdLockUnlockDebtor.TabIndex = 1
         Me.cmdLockUnlockDebtor.Text = "Lock Unlock Debtor"
         Me.cmdLockUnlockDebtor.UseVisualStyleBackColor = True
         '
         'cmdRemove
         '
-        Me.cmdRemove.Location = New System.Drawing.Point(6, 47)
+        Me.cmdRemove.Location = New System.Drawing.Point(6, 29)
         Me.cmdRemove.Name = "cmdRemove"
         Me.cmdRemove.Size = New System.Drawing.Size(80, 23)
-        Me.cmdRemove.TabIndex = 3
+        Me.cmdRemove.TabIndex = 2
         Me.cmdRemove.Text = "Remove"
         Me.cmdRemove.UseVisualStyleBackColor = True
         '
@@ -11459,7 +11440,7 @@ Partial Class frmRPAccount
         Me.tbcControl3.Controls.Add(Me.TabStyle)
         Me.tbcControl3.Controls.Add(Me.TabDebtorExams)
         Me.tbcControl3.Controls.Add(Me.TabSolicitationLetters)
-        Me.tbcControl3.Location = New System.Drawing.Point(6, 262)
+        Me.tbcControl3.Location = New System.Drawing.Point(6, 244)
         Me.tbcControl3.Name = "tbcControl3"
         Me.tbcControl3.Size = New System.Drawing.Size(1139, 342)
         Me.tbcControl3.TabIndex = 9
@@ -11473,8 +11454,8 @@ Partial Class frmRPAccount
         Me.TabStyle.Controls.Add(Me.lstLetters)
         Me.TabStyle.Controls.Add(Me.txtCopies)
         Me.TabStyle.Controls.Add(Me.chkMarkedPrint)
-        Me.TabStyle.Controls.Add(Me.Label612)
-        Me.TabStyle.Controls.Add(Me.Label613)
+        Me.TabStyle.Controls.Add(Me.Label607)
+        Me.TabStyle.Controls.Add(Me.Label610)
         Me.TabStyle.Controls.Add(Me.cmdOpenLetter3)
         Me.TabStyle.Controls.Add(Me.cmdPayAsYouGo)
         Me.TabStyle.Controls.Add(Me.cmdPayAsYouGo1)
@@ -11540,21 +11521,21 @@ Partial Class frmRPAccount
         Me.chkMarkedPrint.Text = "Marked Print"
         Me.chkMarkedPrint.UseVisualStyleBackColor = True
         '
-        'Label612
+        'Label607
         '
-        Me.Label612.Location = New System.Drawing.Point(6, 9)
-        Me.Label612.Name = "Label612"
-        Me.Label612.Size = New System.Drawing.Size(57, 18)
-        Me.Label612.TabIndex = 6
-        Me.Label612.Text = "Letters"
+        Me.Label607.Location = New System.Drawing.Point(6, 9)
+        Me.Label607.Name = "Label607"
+        Me.Label607.Size = New System.Drawing.Size(57, 18)
+        Me.Label607.TabIndex = 6
+        Me.Label607.Text = "Letters"
         '
-        'Label613
+        'Label610
         '
-        Me.Label613.Location = New System.Drawing.Point(335, 9)
-        Me.Label613.Name = "Label613"
-        Me.Label613.Size = New System.Drawing.Size(50, 18)
-        Me.Label613.TabIndex = 7
-        Me.Label613.Text = "Copies"
+        Me.Label610.Location = New System.Drawing.Point(335, 9)
+        Me.Label610.Name = "Label610"
+        Me.Label610.Size = New System.Drawing.Size(50, 18)
+        Me.Label610.TabIndex = 7
+        Me.Label610.Text = "Copies"
         '
         'cmdOpenLetter3
         '
@@ -11628,7 +11609,7 @@ Partial Class frmRPAccount
         '
         'Panel3
         '
-        Me.Panel3.Controls.Add(Me.Label614)
+        Me.Panel3.Controls.Add(Me.Label612)
         Me.Panel3.Controls.Add(Me.rdoDebtor1)
         Me.Panel3.Controls.Add(Me.rdoDebtor2)
         Me.Panel3.Location = New System.Drawing.Point(6, 198)
@@ -11636,13 +11617,13 @@ Partial Class frmRPAccount
         Me.Panel3.Size = New System.Drawing.Size(206, 56)
         Me.Panel3.TabIndex = 16
         '
-        'Label614
+        'Label612
         '
-        Me.Label614.Location = New System.Drawing.Point(6, 4)
-        Me.Label614.Name = "Label614"
-        Me.Label614.Size = New System.Drawing.Size(83, 18)
-        Me.Label614.TabIndex = 0
-        Me.Label614.Text = "Print for"
+        Me.Label612.Location = New System.Drawing.Point(6, 4)
+        Me.Label612.Name = "Label612"
+        Me.Label612.Size = New System.Drawing.Size(83, 18)
+        Me.Label612.TabIndex = 0
+        Me.Label612.Text = "Print for"
         '
         'rdoDebtor1
         '
@@ -11667,9 +11648,14 @@ Partial Class frmRPAccount
         Me.TabDebtorExams.AutoScroll = True
         Me.TabDebtorExams.Controls.Add(Me.cmdSubmit1)
         Me.TabDebtorExams.Controls.Add(Me.cmdSubmit2)
+        Me.TabDebtorExams.Controls.Add(Me.txtFileDate)
+        Me.TabDebtorExams.Controls.Add(Me.txtServedDate)
+        Me.TabDebtorExams.Controls.Add(Me.txtExamDate)
+        Me.TabDebtorExams.Controls.Add(Me.txtExamTime)
         Me.TabDebtorExams.Controls.Add(Me.chkActiveDebtorExam)
         Me.TabDebtorExams.Controls.Add(Me.chkExamDone)
         Me.TabDebtorExams.Controls.Add(Me.chkPossDebtorExam)
+        Me.TabDebtorExams.Controls.Add(Me.Label613)
         Me.TabDebtorExams.Name = "TabDebtorExams"
         Me.TabDebtorExams.Padding = New System.Windows.Forms.Padding(3)
         Me.TabDebtorExams.TabIndex = 1
@@ -11678,7 +11664,7 @@ Partial Class frmRPAccount
         '
         'cmdSubmit1
         '
-        Me.cmdSubmit1.Location = New System.Drawing.Point(427, 5)
+        Me.cmdSubmit1.Location = New System.Drawing.Point(942, 5)
         Me.cmdSubmit1.Name = "cmdSubmit1"
         Me.cmdSubmit1.Size = New System.Drawing.Size(80, 23)
         Me.cmdSubmit1.TabIndex = 0
@@ -11687,39 +11673,75 @@ Partial Class frmRPAccount
         '
         'cmdSubmit2
         '
-        Me.cmdSubmit2.Location = New System.Drawing.Point(517, 5)
+        Me.cmdSubmit2.Location = New System.Drawing.Point(1032, 5)
         Me.cmdSubmit2.Name = "cmdSubmit2"
         Me.cmdSubmit2.Size = New System.Drawing.Size(80, 23)
         Me.cmdSubmit2.TabIndex = 1
         Me.cmdSubmit2.Text = "Submit 2"
         Me.cmdSubmit2.UseVisualStyleBackColor = True
         '
+        'txtFileDate
+        '
+        Me.txtFileDate.Location = New System.Drawing.Point(176, 6)
+        Me.txtFileDate.Name = "txtFileDate"
+        Me.txtFileDate.Size = New System.Drawing.Size(76, 20)
+        Me.txtFileDate.TabIndex = 2
+        '
+        'txtServedDate
+        '
+        Me.txtServedDate.Location = New System.Drawing.Point(256, 6)
+        Me.txtServedDate.Name = "txtServedDate"
+        Me.txtServedDate.Size = New System.Drawing.Size(76, 20)
+        Me.txtServedDate.TabIndex = 3
+        '
+        'txtExamDate
+        '
+        Me.txtExamDate.Location = New System.Drawing.Point(336, 6)
+        Me.txtExamDate.Name = "txtExamDate"
+        Me.txtExamDate.Size = New System.Drawing.Size(76, 20)
+        Me.txtExamDate.TabIndex = 4
+        '
+        'txtExamTime
+        '
+        Me.txtExamTime.Location = New System.Drawing.Point(416, 6)
+        Me.txtExamTime.Name = "txtExamTime"
+        Me.txtExamTime.Size = New System.Drawing.Size(95, 20)
+        Me.txtExamTime.TabIndex = 5
+        '
         'chkActiveDebtorExam
         '
-        Me.chkActiveDebtorExam.Location = New System.Drawing.Point(6, 6)
+        Me.chkActiveDebtorExam.Location = New System.Drawing.Point(521, 6)
         Me.chkActiveDebtorExam.Name = "chkActiveDebtorExam"
         Me.chkActiveDebtorExam.Size = New System.Drawing.Size(156, 20)
-        Me.chkActiveDebtorExam.TabIndex = 2
+        Me.chkActiveDebtorExam.TabIndex = 6
         Me.chkActiveDebtorExam.Text = "Active Debtor Exam"
         Me.chkActiveDebtorExam.UseVisualStyleBackColor = True
         '
         'chkExamDone
         '
-        Me.chkExamDone.Location = New System.Drawing.Point(172, 6)
+        Me.chkExamDone.Location = New System.Drawing.Point(687, 6)
         Me.chkExamDone.Name = "chkExamDone"
         Me.chkExamDone.Size = New System.Drawing.Size(93, 20)
-        Me.chkExamDone.TabIndex = 3
+        Me.chkExamDone.TabIndex = 7
         Me.chkExamDone.Text = "Exam Done"
         Me.chkExamDone.UseVisualStyleBackColor = True
         '
         'chkPossDebtorExam
         '
-        Me.chkPossDebtorExam.Location = New System.Drawing.Point(275, 6)
+        Me.chkPossDebtorExam.Location = New System.Drawing.Point(790, 6)
         Me.chkPossDebtorExam.Name = "chkPossDebtorExam"
         Me.chkPossDebtorExam.Size = New System.Drawing.Size(142, 20)
-        Me.chkPossDebtorExam.TabIndex = 4
+        Me.chkPossDebtorExam.TabIndex = 8
         Me.chkPossDebtorExam.Text = "Poss Debtor Exam"
         Me.chkPossDebtorExam.UseVisualStyleBackColor = True
+        '
+        'Label613
+        '
+        Me.Label613.Location = New System.Drawing.Point(6, 9)
+        Me.Label613.Name = "Label613"
+        Me.Label613.Size = New System.Drawing.Size(168, 18)
+        Me.Label613.TabIndex = 9
+        Me.Label613.Text = "Exam filed, served, date, time"
         '
         'TabSolicitationLetters
         '
@@ -11730,12 +11752,12 @@ Partial Class frmRPAccount
         Me.TabSolicitationLetters.Controls.Add(Me.PickerLettersS)
         Me.TabSolicitationLetters.Controls.Add(Me.txtIDNumberSolicit)
         Me.TabSolicitationLetters.Controls.Add(Me.chkDeleteSReview)
+        Me.TabSolicitationLetters.Controls.Add(Me.Label614)
         Me.TabSolicitationLetters.Controls.Add(Me.Label615)
-        Me.TabSolicitationLetters.Controls.Add(Me.Label616)
         Me.TabSolicitationLetters.Controls.Add(Me.Panel12)
+        Me.TabSolicitationLetters.Controls.Add(Me.Label617)
         Me.TabSolicitationLetters.Controls.Add(Me.Label618)
         Me.TabSolicitationLetters.Controls.Add(Me.Label619)
-        Me.TabSolicitationLetters.Controls.Add(Me.Label621)
         Me.TabSolicitationLetters.Controls.Add(Me.DateTimePicker1)
         Me.TabSolicitationLetters.Controls.Add(Me.chkLetter02)
         Me.TabSolicitationLetters.Controls.Add(Me.chkNeedLetter02)
@@ -11794,7 +11816,7 @@ Partial Class frmRPAccount
         '
         'cmdResetDates
         '
-        Me.cmdResetDates.Location = New System.Drawing.Point(785, 5)
+        Me.cmdResetDates.Location = New System.Drawing.Point(777, 5)
         Me.cmdResetDates.Name = "cmdResetDates"
         Me.cmdResetDates.Size = New System.Drawing.Size(99, 23)
         Me.cmdResetDates.TabIndex = 0
@@ -11805,59 +11827,59 @@ Partial Class frmRPAccount
         '
         Me.txtPaymentStartDate.Location = New System.Drawing.Point(128, 6)
         Me.txtPaymentStartDate.Name = "txtPaymentStartDate"
-        Me.txtPaymentStartDate.Size = New System.Drawing.Size(80, 20)
+        Me.txtPaymentStartDate.Size = New System.Drawing.Size(76, 20)
         Me.txtPaymentStartDate.TabIndex = 1
         '
         'txtNumberofDays
         '
-        Me.txtNumberofDays.Location = New System.Drawing.Point(212, 6)
+        Me.txtNumberofDays.Location = New System.Drawing.Point(208, 6)
         Me.txtNumberofDays.Name = "txtNumberofDays"
-        Me.txtNumberofDays.Size = New System.Drawing.Size(80, 20)
+        Me.txtNumberofDays.Size = New System.Drawing.Size(76, 20)
         Me.txtNumberofDays.TabIndex = 2
         '
         'PickerLettersS
         '
         Me.PickerLettersS.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickerLettersS.Location = New System.Drawing.Point(296, 6)
+        Me.PickerLettersS.Location = New System.Drawing.Point(288, 6)
         Me.PickerLettersS.Name = "PickerLettersS"
         Me.PickerLettersS.Size = New System.Drawing.Size(100, 20)
         Me.PickerLettersS.TabIndex = 3
         '
         'txtIDNumberSolicit
         '
-        Me.txtIDNumberSolicit.Location = New System.Drawing.Point(535, 6)
+        Me.txtIDNumberSolicit.Location = New System.Drawing.Point(527, 6)
         Me.txtIDNumberSolicit.Name = "txtIDNumberSolicit"
         Me.txtIDNumberSolicit.Size = New System.Drawing.Size(95, 20)
         Me.txtIDNumberSolicit.TabIndex = 4
         '
         'chkDeleteSReview
         '
-        Me.chkDeleteSReview.Location = New System.Drawing.Point(640, 6)
+        Me.chkDeleteSReview.Location = New System.Drawing.Point(632, 6)
         Me.chkDeleteSReview.Name = "chkDeleteSReview"
         Me.chkDeleteSReview.Size = New System.Drawing.Size(135, 20)
         Me.chkDeleteSReview.TabIndex = 5
         Me.chkDeleteSReview.Text = "Delete S Review"
         Me.chkDeleteSReview.UseVisualStyleBackColor = True
         '
+        'Label614
+        '
+        Me.Label614.Location = New System.Drawing.Point(6, 9)
+        Me.Label614.Name = "Label614"
+        Me.Label614.Size = New System.Drawing.Size(120, 18)
+        Me.Label614.TabIndex = 6
+        Me.Label614.Text = "Start date, days"
+        '
         'Label615
         '
-        Me.Label615.Location = New System.Drawing.Point(6, 9)
+        Me.Label615.Location = New System.Drawing.Point(398, 9)
         Me.Label615.Name = "Label615"
-        Me.Label615.Size = New System.Drawing.Size(120, 18)
-        Me.Label615.TabIndex = 6
-        Me.Label615.Text = "Start date, days"
-        '
-        'Label616
-        '
-        Me.Label616.Location = New System.Drawing.Point(406, 9)
-        Me.Label616.Name = "Label616"
-        Me.Label616.Size = New System.Drawing.Size(127, 18)
-        Me.Label616.TabIndex = 7
-        Me.Label616.Text = "ID Number Solicit"
+        Me.Label615.Size = New System.Drawing.Size(127, 18)
+        Me.Label615.TabIndex = 7
+        Me.Label615.Text = "ID Number Solicit"
         '
         'Panel12
         '
-        Me.Panel12.Controls.Add(Me.Label617)
+        Me.Panel12.Controls.Add(Me.Label616)
         Me.Panel12.Controls.Add(Me.rdoDays)
         Me.Panel12.Controls.Add(Me.rdoMonthly)
         Me.Panel12.Location = New System.Drawing.Point(6, 34)
@@ -11865,13 +11887,13 @@ Partial Class frmRPAccount
         Me.Panel12.Size = New System.Drawing.Size(171, 56)
         Me.Panel12.TabIndex = 8
         '
-        'Label617
+        'Label616
         '
-        Me.Label617.Location = New System.Drawing.Point(6, 4)
-        Me.Label617.Name = "Label617"
-        Me.Label617.Size = New System.Drawing.Size(76, 18)
-        Me.Label617.TabIndex = 0
-        Me.Label617.Text = "Schedule"
+        Me.Label616.Location = New System.Drawing.Point(6, 4)
+        Me.Label616.Name = "Label616"
+        Me.Label616.Size = New System.Drawing.Size(76, 18)
+        Me.Label616.TabIndex = 0
+        Me.Label616.Text = "Schedule"
         '
         'rdoDays
         '
@@ -11891,29 +11913,29 @@ Partial Class frmRPAccount
         Me.rdoMonthly.Text = "Monthly"
         Me.rdoMonthly.UseVisualStyleBackColor = True
         '
+        'Label617
+        '
+        Me.Label617.Location = New System.Drawing.Point(286, 38)
+        Me.Label617.Name = "Label617"
+        Me.Label617.Size = New System.Drawing.Size(83, 18)
+        Me.Label617.TabIndex = 9
+        Me.Label617.Text = "Need Letter"
+        '
         'Label618
         '
-        Me.Label618.Location = New System.Drawing.Point(286, 38)
+        Me.Label618.Location = New System.Drawing.Point(493, 38)
         Me.Label618.Name = "Label618"
-        Me.Label618.Size = New System.Drawing.Size(83, 18)
-        Me.Label618.TabIndex = 9
-        Me.Label618.Text = "Need Letter"
+        Me.Label618.Size = New System.Drawing.Size(88, 18)
+        Me.Label618.TabIndex = 10
+        Me.Label618.Text = "Printed Date"
         '
         'Label619
         '
-        Me.Label619.Location = New System.Drawing.Point(499, 38)
+        Me.Label619.Location = New System.Drawing.Point(585, 38)
         Me.Label619.Name = "Label619"
-        Me.Label619.Size = New System.Drawing.Size(115, 18)
-        Me.Label619.TabIndex = 10
-        Me.Label619.Text = "Printed Date"
-        '
-        'Label621
-        '
-        Me.Label621.Location = New System.Drawing.Point(618, 38)
-        Me.Label621.Name = "Label621"
-        Me.Label621.Size = New System.Drawing.Size(101, 18)
-        Me.Label621.TabIndex = 11
-        Me.Label621.Text = "To Print Date"
+        Me.Label619.Size = New System.Drawing.Size(95, 18)
+        Me.Label619.TabIndex = 11
+        Me.Label619.Text = "To Print Date"
         '
         'DateTimePicker1
         '
@@ -11951,16 +11973,16 @@ Partial Class frmRPAccount
         'lblPrintedDate02
         '
         Me.lblPrintedDate02.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblPrintedDate02.Location = New System.Drawing.Point(499, 78)
+        Me.lblPrintedDate02.Location = New System.Drawing.Point(493, 78)
         Me.lblPrintedDate02.Name = "lblPrintedDate02"
-        Me.lblPrintedDate02.Size = New System.Drawing.Size(115, 20)
+        Me.lblPrintedDate02.Size = New System.Drawing.Size(80, 20)
         Me.lblPrintedDate02.TabIndex = 16
         '
         'txtToPrintDate02
         '
-        Me.txtToPrintDate02.Location = New System.Drawing.Point(618, 78)
+        Me.txtToPrintDate02.Location = New System.Drawing.Point(585, 78)
         Me.txtToPrintDate02.Name = "txtToPrintDate02"
-        Me.txtToPrintDate02.Size = New System.Drawing.Size(80, 20)
+        Me.txtToPrintDate02.Size = New System.Drawing.Size(76, 20)
         Me.txtToPrintDate02.TabIndex = 17
         '
         'chkLetter03
@@ -11991,16 +12013,16 @@ Partial Class frmRPAccount
         'lblPrintedDate03
         '
         Me.lblPrintedDate03.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblPrintedDate03.Location = New System.Drawing.Point(499, 100)
+        Me.lblPrintedDate03.Location = New System.Drawing.Point(493, 100)
         Me.lblPrintedDate03.Name = "lblPrintedDate03"
-        Me.lblPrintedDate03.Size = New System.Drawing.Size(115, 20)
+        Me.lblPrintedDate03.Size = New System.Drawing.Size(80, 20)
         Me.lblPrintedDate03.TabIndex = 21
         '
         'txtToPrintDate03
         '
-        Me.txtToPrintDate03.Location = New System.Drawing.Point(618, 100)
+        Me.txtToPrintDate03.Location = New System.Drawing.Point(585, 100)
         Me.txtToPrintDate03.Name = "txtToPrintDate03"
-        Me.txtToPrintDate03.Size = New System.Drawing.Size(80, 20)
+        Me.txtToPrintDate03.Size = New System.Drawing.Size(76, 20)
         Me.txtToPrintDate03.TabIndex = 22
         '
         'chkLetter04
@@ -12031,16 +12053,16 @@ Partial Class frmRPAccount
         'lblPrintedDate04
         '
         Me.lblPrintedDate04.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblPrintedDate04.Location = New System.Drawing.Point(499, 122)
+        Me.lblPrintedDate04.Location = New System.Drawing.Point(493, 122)
         Me.lblPrintedDate04.Name = "lblPrintedDate04"
-        Me.lblPrintedDate04.Size = New System.Drawing.Size(115, 20)
+        Me.lblPrintedDate04.Size = New System.Drawing.Size(80, 20)
         Me.lblPrintedDate04.TabIndex = 26
         '
         'txtToPrintDate04
         '
-        Me.txtToPrintDate04.Location = New System.Drawing.Point(618, 122)
+        Me.txtToPrintDate04.Location = New System.Drawing.Point(585, 122)
         Me.txtToPrintDate04.Name = "txtToPrintDate04"
-        Me.txtToPrintDate04.Size = New System.Drawing.Size(80, 20)
+        Me.txtToPrintDate04.Size = New System.Drawing.Size(76, 20)
         Me.txtToPrintDate04.TabIndex = 27
         '
         'chkLetter05
@@ -12071,16 +12093,16 @@ Partial Class frmRPAccount
         'lblPrintedDate05
         '
         Me.lblPrintedDate05.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblPrintedDate05.Location = New System.Drawing.Point(499, 144)
+        Me.lblPrintedDate05.Location = New System.Drawing.Point(493, 144)
         Me.lblPrintedDate05.Name = "lblPrintedDate05"
-        Me.lblPrintedDate05.Size = New System.Drawing.Size(115, 20)
+        Me.lblPrintedDate05.Size = New System.Drawing.Size(80, 20)
         Me.lblPrintedDate05.TabIndex = 31
         '
         'txtToPrintDate05
         '
-        Me.txtToPrintDate05.Location = New System.Drawing.Point(618, 144)
+        Me.txtToPrintDate05.Location = New System.Drawing.Point(585, 144)
         Me.txtToPrintDate05.Name = "txtToPrintDate05"
-        Me.txtToPrintDate05.Size = New System.Drawing.Size(80, 20)
+        Me.txtToPrintDate05.Size = New System.Drawing.Size(76, 20)
         Me.txtToPrintDate05.TabIndex = 32
         '
         'chkLetter06
@@ -12111,16 +12133,16 @@ Partial Class frmRPAccount
         'lblPrintedDate06
         '
         Me.lblPrintedDate06.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblPrintedDate06.Location = New System.Drawing.Point(499, 166)
+        Me.lblPrintedDate06.Location = New System.Drawing.Point(493, 166)
         Me.lblPrintedDate06.Name = "lblPrintedDate06"
-        Me.lblPrintedDate06.Size = New System.Drawing.Size(115, 20)
+        Me.lblPrintedDate06.Size = New System.Drawing.Size(80, 20)
         Me.lblPrintedDate06.TabIndex = 36
         '
         'txtToPrintDate06
         '
-        Me.txtToPrintDate06.Location = New System.Drawing.Point(618, 166)
+        Me.txtToPrintDate06.Location = New System.Drawing.Point(585, 166)
         Me.txtToPrintDate06.Name = "txtToPrintDate06"
-        Me.txtToPrintDate06.Size = New System.Drawing.Size(80, 20)
+        Me.txtToPrintDate06.Size = New System.Drawing.Size(76, 20)
         Me.txtToPrintDate06.TabIndex = 37
         '
         'chkLetter07
@@ -12151,16 +12173,16 @@ Partial Class frmRPAccount
         'lblPrintedDate07
         '
         Me.lblPrintedDate07.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblPrintedDate07.Location = New System.Drawing.Point(499, 188)
+        Me.lblPrintedDate07.Location = New System.Drawing.Point(493, 188)
         Me.lblPrintedDate07.Name = "lblPrintedDate07"
-        Me.lblPrintedDate07.Size = New System.Drawing.Size(115, 20)
+        Me.lblPrintedDate07.Size = New System.Drawing.Size(80, 20)
         Me.lblPrintedDate07.TabIndex = 41
         '
         'txtToPrintDate07
         '
-        Me.txtToPrintDate07.Location = New System.Drawing.Point(618, 188)
+        Me.txtToPrintDate07.Location = New System.Drawing.Point(585, 188)
         Me.txtToPrintDate07.Name = "txtToPrintDate07"
-        Me.txtToPrintDate07.Size = New System.Drawing.Size(80, 20)
+        Me.txtToPrintDate07.Size = New System.Drawing.Size(76, 20)
         Me.txtToPrintDate07.TabIndex = 42
         '
         'chkLetter08
@@ -12191,16 +12213,16 @@ Partial Class frmRPAccount
         'lblPrintedDate08
         '
         Me.lblPrintedDate08.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblPrintedDate08.Location = New System.Drawing.Point(499, 210)
+        Me.lblPrintedDate08.Location = New System.Drawing.Point(493, 210)
         Me.lblPrintedDate08.Name = "lblPrintedDate08"
-        Me.lblPrintedDate08.Size = New System.Drawing.Size(115, 20)
+        Me.lblPrintedDate08.Size = New System.Drawing.Size(80, 20)
         Me.lblPrintedDate08.TabIndex = 46
         '
         'txtToPrintDate08
         '
-        Me.txtToPrintDate08.Location = New System.Drawing.Point(618, 210)
+        Me.txtToPrintDate08.Location = New System.Drawing.Point(585, 210)
         Me.txtToPrintDate08.Name = "txtToPrintDate08"
-        Me.txtToPrintDate08.Size = New System.Drawing.Size(80, 20)
+        Me.txtToPrintDate08.Size = New System.Drawing.Size(76, 20)
         Me.txtToPrintDate08.TabIndex = 47
         '
         'chkLetter09
@@ -12231,16 +12253,16 @@ Partial Class frmRPAccount
         'lblPrintedDate09
         '
         Me.lblPrintedDate09.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblPrintedDate09.Location = New System.Drawing.Point(499, 232)
+        Me.lblPrintedDate09.Location = New System.Drawing.Point(493, 232)
         Me.lblPrintedDate09.Name = "lblPrintedDate09"
-        Me.lblPrintedDate09.Size = New System.Drawing.Size(115, 20)
+        Me.lblPrintedDate09.Size = New System.Drawing.Size(80, 20)
         Me.lblPrintedDate09.TabIndex = 51
         '
         'txtToPrintDate09
         '
-        Me.txtToPrintDate09.Location = New System.Drawing.Point(618, 232)
+        Me.txtToPrintDate09.Location = New System.Drawing.Point(585, 232)
         Me.txtToPrintDate09.Name = "txtToPrintDate09"
-        Me.txtToPrintDate09.Size = New System.Drawing.Size(80, 20)
+        Me.txtToPrintDate09.Size = New System.Drawing.Size(76, 20)
         Me.txtToPrintDate09.TabIndex = 52
         '
         'chkLetter10
@@ -12271,16 +12293,16 @@ Partial Class frmRPAccount
         'lblPrintedDate10
         '
         Me.lblPrintedDate10.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblPrintedDate10.Location = New System.Drawing.Point(499, 254)
+        Me.lblPrintedDate10.Location = New System.Drawing.Point(493, 254)
         Me.lblPrintedDate10.Name = "lblPrintedDate10"
-        Me.lblPrintedDate10.Size = New System.Drawing.Size(115, 20)
+        Me.lblPrintedDate10.Size = New System.Drawing.Size(80, 20)
         Me.lblPrintedDate10.TabIndex = 56
         '
         'txtToPrintDate10
         '
-        Me.txtToPrintDate10.Location = New System.Drawing.Point(618, 254)
+        Me.txtToPrintDate10.Location = New System.Drawing.Point(585, 254)
         Me.txtToPrintDate10.Name = "txtToPrintDate10"
-        Me.txtToPrintDate10.Size = New System.Drawing.Size(80, 20)
+        Me.txtToPrintDate10.Size = New System.Drawing.Size(76, 20)
         Me.txtToPrintDate10.TabIndex = 57
         '
         'chkLetter11
@@ -12303,24 +12325,24 @@ Partial Class frmRPAccount
         'lblPrintedDate11
         '
         Me.lblPrintedDate11.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblPrintedDate11.Location = New System.Drawing.Point(499, 276)
+        Me.lblPrintedDate11.Location = New System.Drawing.Point(493, 276)
         Me.lblPrintedDate11.Name = "lblPrintedDate11"
-        Me.lblPrintedDate11.Size = New System.Drawing.Size(115, 20)
+        Me.lblPrintedDate11.Size = New System.Drawing.Size(80, 20)
         Me.lblPrintedDate11.TabIndex = 60
         '
         'txtToPrintDate11
         '
-        Me.txtToPrintDate11.Location = New System.Drawing.Point(618, 276)
+        Me.txtToPrintDate11.Location = New System.Drawing.Point(585, 276)
         Me.txtToPrintDate11.Name = "txtToPrintDate11"
-        Me.txtToPrintDate11.Size = New System.Drawing.Size(80, 20)
+        Me.txtToPrintDate11.Size = New System.Drawing.Size(76, 20)
         Me.txtToPrintDate11.TabIndex = 61
         '
         'tbcControl4
         '
         Me.tbcControl4.Controls.Add(Me.TabCurrentGarnishments)
-        Me.tbcControl4.Location = New System.Drawing.Point(6, 612)
+        Me.tbcControl4.Location = New System.Drawing.Point(6, 594)
         Me.tbcControl4.Name = "tbcControl4"
-        Me.tbcControl4.Size = New System.Drawing.Size(1134, 600)
+        Me.tbcControl4.Size = New System.Drawing.Size(1218, 576)
         Me.tbcControl4.TabIndex = 10
         '
         'TabCurrentGarnishments
@@ -12330,35 +12352,35 @@ Partial Class frmRPAccount
         Me.TabCurrentGarnishments.Controls.Add(Me.PickStartDate)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtEndDate)
         Me.TabCurrentGarnishments.Controls.Add(Me.PickEndDate)
-        Me.TabCurrentGarnishments.Controls.Add(Me.Label622)
         Me.TabCurrentGarnishments.Controls.Add(Me.cboDebtorName1)
         Me.TabCurrentGarnishments.Controls.Add(Me.cboDebtorName2)
         Me.TabCurrentGarnishments.Controls.Add(Me.cboDebtorName3)
         Me.TabCurrentGarnishments.Controls.Add(Me.cboDebtorName4)
-        Me.TabCurrentGarnishments.Controls.Add(Me.Label624)
+        Me.TabCurrentGarnishments.Controls.Add(Me.Label621)
+        Me.TabCurrentGarnishments.Controls.Add(Me.Label622)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtDebtorAddress1)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtDebtorAddress2)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtDebtorAddress3)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtDebtorAddress4)
-        Me.TabCurrentGarnishments.Controls.Add(Me.Label629)
+        Me.TabCurrentGarnishments.Controls.Add(Me.Label624)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtDebtorSSN1)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtDebtorSSN2)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtDebtorSSN3)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtDebtorSSN4)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtGarnishDays)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtGarnishmentCounty)
+        Me.TabCurrentGarnishments.Controls.Add(Me.Label629)
         Me.TabCurrentGarnishments.Controls.Add(Me.Label630)
         Me.TabCurrentGarnishments.Controls.Add(Me.Label631)
-        Me.TabCurrentGarnishments.Controls.Add(Me.Label632)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtGarnishmentDescription)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtGarnishmentNote)
         Me.TabCurrentGarnishments.Controls.Add(Me.chkActiveGarnishment)
         Me.TabCurrentGarnishments.Controls.Add(Me.chkGarnishmentMarked)
+        Me.TabCurrentGarnishments.Controls.Add(Me.Label632)
         Me.TabCurrentGarnishments.Controls.Add(Me.Label633)
-        Me.TabCurrentGarnishments.Controls.Add(Me.Label634)
         Me.TabCurrentGarnishments.Controls.Add(Me.Panel13)
         Me.TabCurrentGarnishments.Controls.Add(Me.Panel9)
-        Me.TabCurrentGarnishments.Controls.Add(Me.lbl76)
+        Me.TabCurrentGarnishments.Controls.Add(Me.lbl75)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtGarnOther1)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtGarnOther2)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtGarnOther3)
@@ -12377,195 +12399,195 @@ Partial Class frmRPAccount
         '
         Me.txtStartDate.Location = New System.Drawing.Point(121, 6)
         Me.txtStartDate.Name = "txtStartDate"
-        Me.txtStartDate.Size = New System.Drawing.Size(80, 20)
+        Me.txtStartDate.Size = New System.Drawing.Size(76, 20)
         Me.txtStartDate.TabIndex = 0
         '
         'PickStartDate
         '
         Me.PickStartDate.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickStartDate.Location = New System.Drawing.Point(205, 6)
+        Me.PickStartDate.Location = New System.Drawing.Point(201, 6)
         Me.PickStartDate.Name = "PickStartDate"
         Me.PickStartDate.Size = New System.Drawing.Size(100, 20)
         Me.PickStartDate.TabIndex = 1
         '
         'txtEndDate
         '
-        Me.txtEndDate.Location = New System.Drawing.Point(309, 6)
+        Me.txtEndDate.Location = New System.Drawing.Point(305, 6)
         Me.txtEndDate.Name = "txtEndDate"
-        Me.txtEndDate.Size = New System.Drawing.Size(80, 20)
+        Me.txtEndDate.Size = New System.Drawing.Size(76, 20)
         Me.txtEndDate.TabIndex = 2
         '
         'PickEndDate
         '
         Me.PickEndDate.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickEndDate.Location = New System.Drawing.Point(393, 6)
+        Me.PickEndDate.Location = New System.Drawing.Point(385, 6)
         Me.PickEndDate.Name = "PickEndDate"
         Me.PickEndDate.Size = New System.Drawing.Size(100, 20)
         Me.PickEndDate.TabIndex = 3
         '
-        'Label622
-        '
-        Me.Label622.Location = New System.Drawing.Point(6, 9)
-        Me.Label622.Name = "Label622"
-        Me.Label622.Size = New System.Drawing.Size(113, 18)
-        Me.Label622.TabIndex = 4
-        Me.Label622.Text = "Start, end date"
-        '
         'cboDebtorName1
         '
-        Me.cboDebtorName1.Location = New System.Drawing.Point(93, 30)
+        Me.cboDebtorName1.Location = New System.Drawing.Point(582, 6)
         Me.cboDebtorName1.Name = "cboDebtorName1"
         Me.cboDebtorName1.Size = New System.Drawing.Size(150, 20)
-        Me.cboDebtorName1.TabIndex = 5
+        Me.cboDebtorName1.TabIndex = 4
         '
         'cboDebtorName2
         '
-        Me.cboDebtorName2.Location = New System.Drawing.Point(247, 30)
+        Me.cboDebtorName2.Location = New System.Drawing.Point(736, 6)
         Me.cboDebtorName2.Name = "cboDebtorName2"
         Me.cboDebtorName2.Size = New System.Drawing.Size(150, 20)
-        Me.cboDebtorName2.TabIndex = 6
+        Me.cboDebtorName2.TabIndex = 5
         '
         'cboDebtorName3
         '
-        Me.cboDebtorName3.Location = New System.Drawing.Point(401, 30)
+        Me.cboDebtorName3.Location = New System.Drawing.Point(890, 6)
         Me.cboDebtorName3.Name = "cboDebtorName3"
         Me.cboDebtorName3.Size = New System.Drawing.Size(150, 20)
-        Me.cboDebtorName3.TabIndex = 7
+        Me.cboDebtorName3.TabIndex = 6
         '
         'cboDebtorName4
         '
-        Me.cboDebtorName4.Location = New System.Drawing.Point(555, 30)
+        Me.cboDebtorName4.Location = New System.Drawing.Point(1044, 6)
         Me.cboDebtorName4.Name = "cboDebtorName4"
         Me.cboDebtorName4.Size = New System.Drawing.Size(150, 20)
-        Me.cboDebtorName4.TabIndex = 8
+        Me.cboDebtorName4.TabIndex = 7
         '
-        'Label624
+        'Label621
         '
-        Me.Label624.Location = New System.Drawing.Point(6, 33)
-        Me.Label624.Name = "Label624"
-        Me.Label624.Size = New System.Drawing.Size(85, 18)
-        Me.Label624.TabIndex = 9
-        Me.Label624.Text = "Debtor Name"
+        Me.Label621.Location = New System.Drawing.Point(6, 9)
+        Me.Label621.Name = "Label621"
+        Me.Label621.Size = New System.Drawing.Size(113, 18)
+        Me.Label621.TabIndex = 8
+        Me.Label621.Text = "Start, end date"
+        '
+        'Label622
+        '
+        Me.Label622.Location = New System.Drawing.Point(495, 9)
+        Me.Label622.Name = "Label622"
+        Me.Label622.Size = New System.Drawing.Size(85, 18)
+        Me.Label622.TabIndex = 9
+        Me.Label622.Text = "Debtor Name"
         '
         'txtDebtorAddress1
         '
-        Me.txtDebtorAddress1.Location = New System.Drawing.Point(114, 54)
+        Me.txtDebtorAddress1.Location = New System.Drawing.Point(114, 30)
         Me.txtDebtorAddress1.Name = "txtDebtorAddress1"
         Me.txtDebtorAddress1.Size = New System.Drawing.Size(160, 20)
         Me.txtDebtorAddress1.TabIndex = 10
         '
         'txtDebtorAddress2
         '
-        Me.txtDebtorAddress2.Location = New System.Drawing.Point(278, 54)
+        Me.txtDebtorAddress2.Location = New System.Drawing.Point(278, 30)
         Me.txtDebtorAddress2.Name = "txtDebtorAddress2"
         Me.txtDebtorAddress2.Size = New System.Drawing.Size(160, 20)
         Me.txtDebtorAddress2.TabIndex = 11
         '
         'txtDebtorAddress3
         '
-        Me.txtDebtorAddress3.Location = New System.Drawing.Point(442, 54)
+        Me.txtDebtorAddress3.Location = New System.Drawing.Point(442, 30)
         Me.txtDebtorAddress3.Name = "txtDebtorAddress3"
         Me.txtDebtorAddress3.Size = New System.Drawing.Size(160, 20)
         Me.txtDebtorAddress3.TabIndex = 12
         '
         'txtDebtorAddress4
         '
-        Me.txtDebtorAddress4.Location = New System.Drawing.Point(606, 54)
+        Me.txtDebtorAddress4.Location = New System.Drawing.Point(606, 30)
         Me.txtDebtorAddress4.Name = "txtDebtorAddress4"
         Me.txtDebtorAddress4.Size = New System.Drawing.Size(160, 20)
         Me.txtDebtorAddress4.TabIndex = 13
         '
-        'Label629
+        'Label624
         '
-        Me.Label629.Location = New System.Drawing.Point(6, 57)
-        Me.Label629.Name = "Label629"
-        Me.Label629.Size = New System.Drawing.Size(106, 18)
-        Me.Label629.TabIndex = 14
-        Me.Label629.Text = "Debtor Address"
+        Me.Label624.Location = New System.Drawing.Point(6, 33)
+        Me.Label624.Name = "Label624"
+        Me.Label624.Size = New System.Drawing.Size(106, 18)
+        Me.Label624.TabIndex = 14
+        Me.Label624.Text = "Debtor Address"
         '
         'txtDebtorSSN1
         '
-        Me.txtDebtorSSN1.Location = New System.Drawing.Point(86, 78)
+        Me.txtDebtorSSN1.Location = New System.Drawing.Point(86, 54)
         Me.txtDebtorSSN1.Name = "txtDebtorSSN1"
         Me.txtDebtorSSN1.Size = New System.Drawing.Size(95, 20)
         Me.txtDebtorSSN1.TabIndex = 15
         '
         'txtDebtorSSN2
         '
-        Me.txtDebtorSSN2.Location = New System.Drawing.Point(185, 78)
+        Me.txtDebtorSSN2.Location = New System.Drawing.Point(185, 54)
         Me.txtDebtorSSN2.Name = "txtDebtorSSN2"
         Me.txtDebtorSSN2.Size = New System.Drawing.Size(95, 20)
         Me.txtDebtorSSN2.TabIndex = 16
         '
         'txtDebtorSSN3
         '
-        Me.txtDebtorSSN3.Location = New System.Drawing.Point(284, 78)
+        Me.txtDebtorSSN3.Location = New System.Drawing.Point(284, 54)
         Me.txtDebtorSSN3.Name = "txtDebtorSSN3"
         Me.txtDebtorSSN3.Size = New System.Drawing.Size(95, 20)
         Me.txtDebtorSSN3.TabIndex = 17
         '
         'txtDebtorSSN4
         '
-        Me.txtDebtorSSN4.Location = New System.Drawing.Point(383, 78)
+        Me.txtDebtorSSN4.Location = New System.Drawing.Point(383, 54)
         Me.txtDebtorSSN4.Name = "txtDebtorSSN4"
         Me.txtDebtorSSN4.Size = New System.Drawing.Size(95, 20)
         Me.txtDebtorSSN4.TabIndex = 18
         '
         'txtGarnishDays
         '
-        Me.txtGarnishDays.Location = New System.Drawing.Point(582, 78)
+        Me.txtGarnishDays.Location = New System.Drawing.Point(582, 54)
         Me.txtGarnishDays.Name = "txtGarnishDays"
-        Me.txtGarnishDays.Size = New System.Drawing.Size(80, 20)
+        Me.txtGarnishDays.Size = New System.Drawing.Size(76, 20)
         Me.txtGarnishDays.TabIndex = 19
         '
         'txtGarnishmentCounty
         '
-        Me.txtGarnishmentCounty.Location = New System.Drawing.Point(808, 78)
+        Me.txtGarnishmentCounty.Location = New System.Drawing.Point(804, 54)
         Me.txtGarnishmentCounty.Name = "txtGarnishmentCounty"
         Me.txtGarnishmentCounty.Size = New System.Drawing.Size(95, 20)
         Me.txtGarnishmentCounty.TabIndex = 20
         '
+        'Label629
+        '
+        Me.Label629.Location = New System.Drawing.Point(6, 57)
+        Me.Label629.Name = "Label629"
+        Me.Label629.Size = New System.Drawing.Size(78, 18)
+        Me.Label629.TabIndex = 21
+        Me.Label629.Text = "Debtor SSN"
+        '
         'Label630
         '
-        Me.Label630.Location = New System.Drawing.Point(6, 81)
+        Me.Label630.Location = New System.Drawing.Point(488, 57)
         Me.Label630.Name = "Label630"
-        Me.Label630.Size = New System.Drawing.Size(78, 18)
-        Me.Label630.TabIndex = 21
-        Me.Label630.Text = "Debtor SSN"
+        Me.Label630.Size = New System.Drawing.Size(92, 18)
+        Me.Label630.TabIndex = 22
+        Me.Label630.Text = "Garnish Days"
         '
         'Label631
         '
-        Me.Label631.Location = New System.Drawing.Point(488, 81)
+        Me.Label631.Location = New System.Drawing.Point(668, 57)
         Me.Label631.Name = "Label631"
-        Me.Label631.Size = New System.Drawing.Size(92, 18)
-        Me.Label631.TabIndex = 22
-        Me.Label631.Text = "Garnish Days"
-        '
-        'Label632
-        '
-        Me.Label632.Location = New System.Drawing.Point(672, 81)
-        Me.Label632.Name = "Label632"
-        Me.Label632.Size = New System.Drawing.Size(134, 18)
-        Me.Label632.TabIndex = 23
-        Me.Label632.Text = "Garnishment County"
+        Me.Label631.Size = New System.Drawing.Size(134, 18)
+        Me.Label631.TabIndex = 23
+        Me.Label631.Text = "Garnishment County"
         '
         'txtGarnishmentDescription
         '
-        Me.txtGarnishmentDescription.Location = New System.Drawing.Point(176, 102)
+        Me.txtGarnishmentDescription.Location = New System.Drawing.Point(176, 78)
         Me.txtGarnishmentDescription.Name = "txtGarnishmentDescription"
         Me.txtGarnishmentDescription.Size = New System.Drawing.Size(160, 20)
         Me.txtGarnishmentDescription.TabIndex = 24
         '
         'txtGarnishmentNote
         '
-        Me.txtGarnishmentNote.Location = New System.Drawing.Point(468, 102)
+        Me.txtGarnishmentNote.Location = New System.Drawing.Point(468, 78)
         Me.txtGarnishmentNote.Name = "txtGarnishmentNote"
         Me.txtGarnishmentNote.Size = New System.Drawing.Size(160, 20)
         Me.txtGarnishmentNote.TabIndex = 25
         '
         'chkActiveGarnishment
         '
-        Me.chkActiveGarnishment.Location = New System.Drawing.Point(638, 102)
+        Me.chkActiveGarnishment.Location = New System.Drawing.Point(638, 78)
         Me.chkActiveGarnishment.Name = "chkActiveGarnishment"
         Me.chkActiveGarnishment.Size = New System.Drawing.Size(156, 20)
         Me.chkActiveGarnishment.TabIndex = 26
@@ -12574,50 +12596,50 @@ Partial Class frmRPAccount
         '
         'chkGarnishmentMarked
         '
-        Me.chkGarnishmentMarked.Location = New System.Drawing.Point(804, 102)
+        Me.chkGarnishmentMarked.Location = New System.Drawing.Point(804, 78)
         Me.chkGarnishmentMarked.Name = "chkGarnishmentMarked"
         Me.chkGarnishmentMarked.Size = New System.Drawing.Size(156, 20)
         Me.chkGarnishmentMarked.TabIndex = 27
         Me.chkGarnishmentMarked.Text = "Garnishment Marked"
         Me.chkGarnishmentMarked.UseVisualStyleBackColor = True
         '
+        'Label632
+        '
+        Me.Label632.Location = New System.Drawing.Point(6, 81)
+        Me.Label632.Name = "Label632"
+        Me.Label632.Size = New System.Drawing.Size(168, 18)
+        Me.Label632.TabIndex = 28
+        Me.Label632.Text = "Garnishment Description"
+        '
         'Label633
         '
-        Me.Label633.Location = New System.Drawing.Point(6, 105)
+        Me.Label633.Location = New System.Drawing.Point(346, 81)
         Me.Label633.Name = "Label633"
-        Me.Label633.Size = New System.Drawing.Size(168, 18)
-        Me.Label633.TabIndex = 28
-        Me.Label633.Text = "Garnishment Description"
-        '
-        'Label634
-        '
-        Me.Label634.Location = New System.Drawing.Point(346, 105)
-        Me.Label634.Name = "Label634"
-        Me.Label634.Size = New System.Drawing.Size(120, 18)
-        Me.Label634.TabIndex = 29
-        Me.Label634.Text = "Garnishment Note"
+        Me.Label633.Size = New System.Drawing.Size(120, 18)
+        Me.Label633.TabIndex = 29
+        Me.Label633.Text = "Garnishment Note"
         '
         'Panel13
         '
-        Me.Panel13.Controls.Add(Me.Label635)
+        Me.Panel13.Controls.Add(Me.Label634)
         Me.Panel13.Controls.Add(Me.lstGarnishmentList)
-        Me.Panel13.Controls.Add(Me.Label636)
+        Me.Panel13.Controls.Add(Me.Label635)
         Me.Panel13.Controls.Add(Me.cmdAddGarnishment)
         Me.Panel13.Controls.Add(Me.cmdDeleteGarn)
         Me.Panel13.Controls.Add(Me.txtGarnishmentID)
-        Me.Panel13.Controls.Add(Me.Label637)
-        Me.Panel13.Location = New System.Drawing.Point(6, 130)
+        Me.Panel13.Controls.Add(Me.Label636)
+        Me.Panel13.Location = New System.Drawing.Point(6, 106)
         Me.Panel13.Name = "Panel13"
         Me.Panel13.Size = New System.Drawing.Size(473, 220)
         Me.Panel13.TabIndex = 30
         '
-        'Label635
+        'Label634
         '
-        Me.Label635.Location = New System.Drawing.Point(6, 4)
-        Me.Label635.Name = "Label635"
-        Me.Label635.Size = New System.Drawing.Size(104, 18)
-        Me.Label635.TabIndex = 0
-        Me.Label635.Text = "Garnishments"
+        Me.Label634.Location = New System.Drawing.Point(6, 4)
+        Me.Label634.Name = "Label634"
+        Me.Label634.Size = New System.Drawing.Size(104, 18)
+        Me.Label634.TabIndex = 0
+        Me.Label634.Text = "Garnishments"
         '
         'lstGarnishmentList
         '
@@ -12626,13 +12648,13 @@ Partial Class frmRPAccount
         Me.lstGarnishmentList.Size = New System.Drawing.Size(260, 160)
         Me.lstGarnishmentList.TabIndex = 1
         '
-        'Label636
+        'Label635
         '
-        Me.Label636.Location = New System.Drawing.Point(6, 27)
-        Me.Label636.Name = "Label636"
-        Me.Label636.Size = New System.Drawing.Size(120, 18)
-        Me.Label636.TabIndex = 2
-        Me.Label636.Text = "Garnishment List"
+        Me.Label635.Location = New System.Drawing.Point(6, 27)
+        Me.Label635.Name = "Label635"
+        Me.Label635.Size = New System.Drawing.Size(120, 18)
+        Me.Label635.TabIndex = 2
+        Me.Label635.Text = "Garnishment List"
         '
         'cmdAddGarnishment
         '
@@ -12659,30 +12681,30 @@ Partial Class frmRPAccount
         Me.txtGarnishmentID.Size = New System.Drawing.Size(95, 20)
         Me.txtGarnishmentID.TabIndex = 5
         '
-        'Label637
+        'Label636
         '
-        Me.Label637.Location = New System.Drawing.Point(6, 191)
-        Me.Label637.Name = "Label637"
-        Me.Label637.Size = New System.Drawing.Size(106, 18)
-        Me.Label637.TabIndex = 6
-        Me.Label637.Text = "Garnishment ID"
+        Me.Label636.Location = New System.Drawing.Point(6, 191)
+        Me.Label636.Name = "Label636"
+        Me.Label636.Size = New System.Drawing.Size(106, 18)
+        Me.Label636.TabIndex = 6
+        Me.Label636.Text = "Garnishment ID"
         '
         'Panel9
         '
         Me.Panel9.Controls.Add(Me.txtGarnisheeName)
         Me.Panel9.Controls.Add(Me.txtGarnisheeContact)
         Me.Panel9.Controls.Add(Me.txtGarnisheePhone)
-        Me.Panel9.Controls.Add(Me.lbl17)
+        Me.Panel9.Controls.Add(Me.Label637)
         Me.Panel9.Controls.Add(Me.txtGarnisheeAddress1)
         Me.Panel9.Controls.Add(Me.txtGarnisheeAddress2)
-        Me.Panel9.Controls.Add(Me.lbl73)
+        Me.Panel9.Controls.Add(Me.lbl17)
         Me.Panel9.Controls.Add(Me.txtGarnishee)
         Me.Panel9.Controls.Add(Me.txtGarnisheeID)
         Me.Panel9.Controls.Add(Me.cboGarnishees)
+        Me.Panel9.Controls.Add(Me.lbl73)
         Me.Panel9.Controls.Add(Me.lbl74)
-        Me.Panel9.Controls.Add(Me.lbl75)
         Me.Panel9.Controls.Add(Me.cmdNewGarnishees)
-        Me.Panel9.Location = New System.Drawing.Point(491, 130)
+        Me.Panel9.Location = New System.Drawing.Point(491, 106)
         Me.Panel9.Name = "Panel9"
         Me.Panel9.Size = New System.Drawing.Size(617, 110)
         Me.Panel9.TabIndex = 31
@@ -12708,13 +12730,13 @@ Partial Class frmRPAccount
         Me.txtGarnisheePhone.Size = New System.Drawing.Size(95, 20)
         Me.txtGarnisheePhone.TabIndex = 2
         '
-        'lbl17
+        'Label637
         '
-        Me.lbl17.Location = New System.Drawing.Point(6, 9)
-        Me.lbl17.Name = "lbl17"
-        Me.lbl17.Size = New System.Drawing.Size(168, 18)
-        Me.lbl17.TabIndex = 3
-        Me.lbl17.Text = "Garnishee name, contact"
+        Me.Label637.Location = New System.Drawing.Point(6, 9)
+        Me.Label637.Name = "Label637"
+        Me.Label637.Size = New System.Drawing.Size(168, 18)
+        Me.Label637.TabIndex = 3
+        Me.Label637.Text = "Garnishee name, contact"
         '
         'txtGarnisheeAddress1
         '
@@ -12730,13 +12752,13 @@ Partial Class frmRPAccount
         Me.txtGarnisheeAddress2.Size = New System.Drawing.Size(160, 20)
         Me.txtGarnisheeAddress2.TabIndex = 5
         '
-        'lbl73
+        'lbl17
         '
-        Me.lbl73.Location = New System.Drawing.Point(6, 33)
-        Me.lbl73.Name = "lbl73"
-        Me.lbl73.Size = New System.Drawing.Size(127, 18)
-        Me.lbl73.TabIndex = 6
-        Me.lbl73.Text = "Garnishee address"
+        Me.lbl17.Location = New System.Drawing.Point(6, 33)
+        Me.lbl17.Name = "lbl17"
+        Me.lbl17.Size = New System.Drawing.Size(127, 18)
+        Me.lbl17.TabIndex = 6
+        Me.lbl17.Text = "Garnishee address"
         '
         'txtGarnishee
         '
@@ -12759,21 +12781,21 @@ Partial Class frmRPAccount
         Me.cboGarnishees.Size = New System.Drawing.Size(150, 20)
         Me.cboGarnishees.TabIndex = 9
         '
+        'lbl73
+        '
+        Me.lbl73.Location = New System.Drawing.Point(6, 57)
+        Me.lbl73.Name = "lbl73"
+        Me.lbl73.Size = New System.Drawing.Size(99, 18)
+        Me.lbl73.TabIndex = 10
+        Me.lbl73.Text = "Garnishee, ID"
+        '
         'lbl74
         '
-        Me.lbl74.Location = New System.Drawing.Point(6, 57)
+        Me.lbl74.Location = New System.Drawing.Point(311, 57)
         Me.lbl74.Name = "lbl74"
-        Me.lbl74.Size = New System.Drawing.Size(99, 18)
-        Me.lbl74.TabIndex = 10
-        Me.lbl74.Text = "Garnishee, ID"
-        '
-        'lbl75
-        '
-        Me.lbl75.Location = New System.Drawing.Point(311, 57)
-        Me.lbl75.Name = "lbl75"
-        Me.lbl75.Size = New System.Drawing.Size(78, 18)
-        Me.lbl75.TabIndex = 11
-        Me.lbl75.Text = "Garnishees"
+        Me.lbl74.Size = New System.Drawing.Size(78, 18)
+        Me.lbl74.TabIndex = 11
+        Me.lbl74.Text = "Garnishees"
         '
         'cmdNewGarnishees
         '
@@ -12784,66 +12806,66 @@ Partial Class frmRPAccount
         Me.cmdNewGarnishees.Text = "New Garnishees"
         Me.cmdNewGarnishees.UseVisualStyleBackColor = True
         '
-        'lbl76
+        'lbl75
         '
-        Me.lbl76.Location = New System.Drawing.Point(6, 362)
-        Me.lbl76.Name = "lbl76"
-        Me.lbl76.Size = New System.Drawing.Size(160, 18)
-        Me.lbl76.TabIndex = 32
-        Me.lbl76.Text = "Garn Other"
+        Me.lbl75.Location = New System.Drawing.Point(6, 338)
+        Me.lbl75.Name = "lbl75"
+        Me.lbl75.Size = New System.Drawing.Size(160, 18)
+        Me.lbl75.TabIndex = 32
+        Me.lbl75.Text = "Garn Other"
         '
         'txtGarnOther1
         '
-        Me.txtGarnOther1.Location = New System.Drawing.Point(6, 380)
+        Me.txtGarnOther1.Location = New System.Drawing.Point(6, 356)
         Me.txtGarnOther1.Name = "txtGarnOther1"
         Me.txtGarnOther1.Size = New System.Drawing.Size(160, 20)
         Me.txtGarnOther1.TabIndex = 33
         '
         'txtGarnOther2
         '
-        Me.txtGarnOther2.Location = New System.Drawing.Point(6, 402)
+        Me.txtGarnOther2.Location = New System.Drawing.Point(6, 378)
         Me.txtGarnOther2.Name = "txtGarnOther2"
         Me.txtGarnOther2.Size = New System.Drawing.Size(160, 20)
         Me.txtGarnOther2.TabIndex = 34
         '
         'txtGarnOther3
         '
-        Me.txtGarnOther3.Location = New System.Drawing.Point(6, 424)
+        Me.txtGarnOther3.Location = New System.Drawing.Point(6, 400)
         Me.txtGarnOther3.Name = "txtGarnOther3"
         Me.txtGarnOther3.Size = New System.Drawing.Size(160, 20)
         Me.txtGarnOther3.TabIndex = 35
         '
         'txtGarnOther4
         '
-        Me.txtGarnOther4.Location = New System.Drawing.Point(6, 446)
+        Me.txtGarnOther4.Location = New System.Drawing.Point(6, 422)
         Me.txtGarnOther4.Name = "txtGarnOther4"
         Me.txtGarnOther4.Size = New System.Drawing.Size(160, 20)
         Me.txtGarnOther4.TabIndex = 36
         '
         'txtGarnOther5
         '
-        Me.txtGarnOther5.Location = New System.Drawing.Point(6, 468)
+        Me.txtGarnOther5.Location = New System.Drawing.Point(6, 444)
         Me.txtGarnOther5.Name = "txtGarnOther5"
         Me.txtGarnOther5.Size = New System.Drawing.Size(160, 20)
         Me.txtGarnOther5.TabIndex = 37
         '
         'txtGarnOther6
         '
-        Me.txtGarnOther6.Location = New System.Drawing.Point(6, 490)
+        Me.txtGarnOther6.Location = New System.Drawing.Point(6, 466)
         Me.txtGarnOther6.Name = "txtGarnOther6"
         Me.txtGarnOther6.Size = New System.Drawing.Size(160, 20)
         Me.txtGarnOther6.TabIndex = 38
         '
         'txtGarnOther7
         '
-        Me.txtGarnOther7.Location = New System.Drawing.Point(6, 512)
+        Me.txtGarnOther7.Location = New System.Drawing.Point(6, 488)
         Me.txtGarnOther7.Name = "txtGarnOther7"
         Me.txtGarnOther7.Size = New System.Drawing.Size(160, 20)
         Me.txtGarnOther7.TabIndex = 39
         '
         'txtGarnOther8
         '
-        Me.txtGarnOther8.Location = New System.Drawing.Point(6, 534)
+        Me.txtGarnOther8.Location = New System.Drawing.Point(6, 510)
         Me.txtGarnOther8.Name = "txtGarnOther8"
         Me.txtGarnOther8.Size = New System.Drawing.Size(160, 20)
         Me.txtGarnOther8.TabIndex = 40
@@ -12863,18 +12885,18 @@ Partial Class frmRPAccount
         Me.TabPayments.Controls.Add(Me.lblCostsFeesExpenses)
         Me.TabPayments.Controls.Add(Me.lblPaidCostsExpenses)
         Me.TabPayments.Controls.Add(Me.lblPaidCostsFeesExpenses)
-        Me.TabPayments.Controls.Add(Me.Label6)
-        Me.TabPayments.Controls.Add(Me.Label7)
         Me.TabPayments.Controls.Add(Me.lblOwedCostsExpenses)
         Me.TabPayments.Controls.Add(Me.lblOwedCostsFeesExpenses)
+        Me.TabPayments.Controls.Add(Me.Label6)
+        Me.TabPayments.Controls.Add(Me.Label7)
+        Me.TabPayments.Controls.Add(Me.Label8)
         Me.TabPayments.Controls.Add(Me.lblAdjCostsExpenses)
         Me.TabPayments.Controls.Add(Me.lblAdjCostsFeesExpenses)
-        Me.TabPayments.Controls.Add(Me.Label8)
-        Me.TabPayments.Controls.Add(Me.Label9)
         Me.TabPayments.Controls.Add(Me.lblAdjPaidCostsExpenses)
         Me.TabPayments.Controls.Add(Me.lblAdjPaidCostsFeesExpenses)
         Me.TabPayments.Controls.Add(Me.lblAdjOwedCostsExpenses)
         Me.TabPayments.Controls.Add(Me.lblAdjOwedCostsFeesExpenses)
+        Me.TabPayments.Controls.Add(Me.Label9)
         Me.TabPayments.Controls.Add(Me.Label10)
         Me.TabPayments.Controls.Add(Me.Label11)
         Me.TabPayments.Controls.Add(Me.lblAmountJ)
@@ -12890,52 +12912,53 @@ Partial Class frmRPAccount
         Me.TabPayments.Controls.Add(Me.lblTotalAppPrincipal)
         Me.TabPayments.Controls.Add(Me.lblTotalAppCreditorFees)
         Me.TabPayments.Controls.Add(Me.lblTotalAppCourtCosts)
-        Me.TabPayments.Controls.Add(Me.Label15)
         Me.TabPayments.Controls.Add(Me.lblInterestOwed)
         Me.TabPayments.Controls.Add(Me.lblInterestPaid2Date)
         Me.TabPayments.Controls.Add(Me.lblInterestPaidThrough)
+        Me.TabPayments.Controls.Add(Me.Label15)
+        Me.TabPayments.Controls.Add(Me.Label16)
         Me.TabPayments.Controls.Add(Me.lblTotalPayments)
         Me.TabPayments.Controls.Add(Me.lblTotalRebates)
         Me.TabPayments.Controls.Add(Me.lblTotalPrior)
-        Me.TabPayments.Controls.Add(Me.Label16)
-        Me.TabPayments.Controls.Add(Me.Label17)
         Me.TabPayments.Controls.Add(Me.cboPaidID)
         Me.TabPayments.Controls.Add(Me.lblAdjustedOwed)
         Me.TabPayments.Controls.Add(Me.lblBalance)
+        Me.TabPayments.Controls.Add(Me.Label17)
+        Me.TabPayments.Controls.Add(Me.Label18)
+        Me.TabPayments.Controls.Add(Me.Label21)
+        Me.TabPayments.Controls.Add(Me.Label22)
         Me.TabPayments.Controls.Add(Me.lblCreditorTotals1)
         Me.TabPayments.Controls.Add(Me.lblCreditorTotals2)
         Me.TabPayments.Controls.Add(Me.lblCreditorTotals3)
         Me.TabPayments.Controls.Add(Me.lblCreditorTotals4)
-        Me.TabPayments.Controls.Add(Me.Label18)
-        Me.TabPayments.Controls.Add(Me.Label21)
-        Me.TabPayments.Controls.Add(Me.Label22)
-        Me.TabPayments.Controls.Add(Me.Label23)
         Me.TabPayments.Controls.Add(Me.lblMaxPayment)
         Me.TabPayments.Controls.Add(Me.lblOwedCourtCosts1)
         Me.TabPayments.Controls.Add(Me.lblOwedCourtCosts2)
-        Me.TabPayments.Controls.Add(Me.lblOwedCreditorFees1)
-        Me.TabPayments.Controls.Add(Me.lblOwedCreditorFees2)
+        Me.TabPayments.Controls.Add(Me.Label23)
         Me.TabPayments.Controls.Add(Me.Label24)
         Me.TabPayments.Controls.Add(Me.Label25)
-        Me.TabPayments.Controls.Add(Me.Label26)
+        Me.TabPayments.Controls.Add(Me.lblOwedCreditorFees1)
+        Me.TabPayments.Controls.Add(Me.lblOwedCreditorFees2)
         Me.TabPayments.Controls.Add(Me.lblOwedRecoveryFees1)
         Me.TabPayments.Controls.Add(Me.lblOwedRecoveryFees2)
         Me.TabPayments.Controls.Add(Me.lblPerDiem)
         Me.TabPayments.Controls.Add(Me.lblPrincipalOwed)
-        Me.TabPayments.Controls.Add(Me.lblStillOwedRecoveryFees)
+        Me.TabPayments.Controls.Add(Me.Label26)
         Me.TabPayments.Controls.Add(Me.Label27)
         Me.TabPayments.Controls.Add(Me.Label28)
         Me.TabPayments.Controls.Add(Me.Label29)
-        Me.TabPayments.Controls.Add(Me.Label30)
+        Me.TabPayments.Controls.Add(Me.lblStillOwedRecoveryFees)
         Me.TabPayments.Controls.Add(Me.lblTotalCourtCosts)
         Me.TabPayments.Controls.Add(Me.lblTotalInterest)
         Me.TabPayments.Controls.Add(Me.lblTotalIntPrin1)
         Me.TabPayments.Controls.Add(Me.lblTotalIntPrin2)
         Me.TabPayments.Controls.Add(Me.lblTotalIntPrin3)
         Me.TabPayments.Controls.Add(Me.lblTotalIntPrin4)
+        Me.TabPayments.Controls.Add(Me.Label30)
         Me.TabPayments.Controls.Add(Me.Label31)
         Me.TabPayments.Controls.Add(Me.Label32)
         Me.TabPayments.Controls.Add(Me.Label33)
+        Me.TabPayments.Controls.Add(Me.cmdMoveJC1)
         Me.TabPayments.Controls.Add(Me.lblTotalJCFees)
         Me.TabPayments.Controls.Add(Me.lblTotalPaidOJC)
         Me.TabPayments.Controls.Add(Me.lblTotalPrinInt)
@@ -12946,7 +12969,6 @@ Partial Class frmRPAccount
         Me.TabPayments.Controls.Add(Me.Label36)
         Me.TabPayments.Controls.Add(Me.Label37)
         Me.TabPayments.Controls.Add(Me.Label38)
-        Me.TabPayments.Controls.Add(Me.cmdMoveJC1)
         Me.TabPayments.Controls.Add(Me.cmdRecordPayment)
         Me.TabPayments.Controls.Add(Me.cmdViewAllPayments)
         Me.TabPayments.Controls.Add(Me.GroupBox2)
@@ -12956,67 +12978,57 @@ Partial Class frmRPAccount
         Me.TabPayments.Controls.Add(Me.Label51)
         Me.TabPayments.Controls.Add(Me.Label60)
         Me.TabPayments.Controls.Add(Me.Label63)
-        Me.TabPayments.Controls.Add(Me.Label64)
         Me.TabPayments.Controls.Add(Me.txtAppCourtCosts1)
         Me.TabPayments.Controls.Add(Me.txtAppCreditorFees1)
         Me.TabPayments.Controls.Add(Me.txtAppPrincipal1)
-        Me.TabPayments.Controls.Add(Me.lblOwedCreditor11)
         Me.TabPayments.Controls.Add(Me.txtAppCourtCosts2)
         Me.TabPayments.Controls.Add(Me.txtAppCreditorFees2)
         Me.TabPayments.Controls.Add(Me.txtAppPrincipal2)
         Me.TabPayments.Controls.Add(Me.cboCPaidTo2)
         Me.TabPayments.Controls.Add(Me.txtAppDescription2)
         Me.TabPayments.Controls.Add(Me.txtCreditorDate2)
-        Me.TabPayments.Controls.Add(Me.lblOwedCreditor12)
         Me.TabPayments.Controls.Add(Me.txtAppCourtCosts3)
         Me.TabPayments.Controls.Add(Me.txtAppCreditorFees3)
         Me.TabPayments.Controls.Add(Me.txtAppPrincipal3)
         Me.TabPayments.Controls.Add(Me.cboCPaidTo3)
         Me.TabPayments.Controls.Add(Me.txtAppDescription3)
         Me.TabPayments.Controls.Add(Me.txtCreditorDate3)
-        Me.TabPayments.Controls.Add(Me.lblOwedCreditor13)
         Me.TabPayments.Controls.Add(Me.txtAppCourtCosts4)
         Me.TabPayments.Controls.Add(Me.txtAppCreditorFees4)
         Me.TabPayments.Controls.Add(Me.txtAppPrincipal4)
         Me.TabPayments.Controls.Add(Me.cboCPaidTo4)
         Me.TabPayments.Controls.Add(Me.txtAppDescription4)
         Me.TabPayments.Controls.Add(Me.txtCreditorDate4)
-        Me.TabPayments.Controls.Add(Me.lblOwedCreditor14)
         Me.TabPayments.Controls.Add(Me.txtAppCourtCosts5)
         Me.TabPayments.Controls.Add(Me.txtAppCreditorFees5)
         Me.TabPayments.Controls.Add(Me.txtAppPrincipal5)
         Me.TabPayments.Controls.Add(Me.cboCPaidTo5)
         Me.TabPayments.Controls.Add(Me.txtAppDescription5)
         Me.TabPayments.Controls.Add(Me.txtCreditorDate5)
-        Me.TabPayments.Controls.Add(Me.lblOwedCreditor21)
         Me.TabPayments.Controls.Add(Me.txtAppCourtCosts6)
         Me.TabPayments.Controls.Add(Me.txtAppCreditorFees6)
         Me.TabPayments.Controls.Add(Me.txtAppPrincipal6)
         Me.TabPayments.Controls.Add(Me.cboCPaidTo6)
         Me.TabPayments.Controls.Add(Me.txtAppDescription6)
         Me.TabPayments.Controls.Add(Me.txtCreditorDate6)
-        Me.TabPayments.Controls.Add(Me.lblOwedCreditor22)
         Me.TabPayments.Controls.Add(Me.txtAppCourtCosts7)
         Me.TabPayments.Controls.Add(Me.txtAppCreditorFees7)
         Me.TabPayments.Controls.Add(Me.txtAppPrincipal7)
         Me.TabPayments.Controls.Add(Me.cboCPaidTo7)
         Me.TabPayments.Controls.Add(Me.txtAppDescription7)
         Me.TabPayments.Controls.Add(Me.txtCreditorDate7)
-        Me.TabPayments.Controls.Add(Me.lblOwedCreditor23)
         Me.TabPayments.Controls.Add(Me.txtAppCourtCosts8)
         Me.TabPayments.Controls.Add(Me.txtAppCreditorFees8)
         Me.TabPayments.Controls.Add(Me.txtAppPrincipal8)
         Me.TabPayments.Controls.Add(Me.cboCPaidTo8)
         Me.TabPayments.Controls.Add(Me.txtAppDescription8)
         Me.TabPayments.Controls.Add(Me.txtCreditorDate8)
-        Me.TabPayments.Controls.Add(Me.lblOwedCreditor24)
         Me.TabPayments.Controls.Add(Me.txtAppCourtCosts9)
         Me.TabPayments.Controls.Add(Me.txtAppCreditorFees9)
         Me.TabPayments.Controls.Add(Me.txtAppPrincipal9)
         Me.TabPayments.Controls.Add(Me.cboCPaidTo9)
         Me.TabPayments.Controls.Add(Me.txtAppDescription9)
         Me.TabPayments.Controls.Add(Me.txtCreditorDate9)
-        Me.TabPayments.Controls.Add(Me.lblOwedCreditor25)
         Me.TabPayments.Controls.Add(Me.txtAppCourtCosts10)
         Me.TabPayments.Controls.Add(Me.txtAppCreditorFees10)
         Me.TabPayments.Controls.Add(Me.txtAppPrincipal10)
@@ -13035,6 +13047,7 @@ Partial Class frmRPAccount
         Me.TabPayments.Controls.Add(Me.cboCPaidTo12)
         Me.TabPayments.Controls.Add(Me.txtAppDescription12)
         Me.TabPayments.Controls.Add(Me.txtCreditorDate12)
+        Me.TabPayments.Controls.Add(Me.Label64)
         Me.TabPayments.Controls.Add(Me.Label65)
         Me.TabPayments.Controls.Add(Me.Label66)
         Me.TabPayments.Controls.Add(Me.Label72)
@@ -13043,6 +13056,7 @@ Partial Class frmRPAccount
         Me.TabPayments.Controls.Add(Me.Label75)
         Me.TabPayments.Controls.Add(Me.Label76)
         Me.TabPayments.Controls.Add(Me.Label77)
+        Me.TabPayments.Controls.Add(Me.lblOwedCreditor11)
         Me.TabPayments.Controls.Add(Me.cboDebtorPay1)
         Me.TabPayments.Controls.Add(Me.txtCourtCosts1)
         Me.TabPayments.Controls.Add(Me.txtCreditorFees1)
@@ -13051,6 +13065,7 @@ Partial Class frmRPAccount
         Me.TabPayments.Controls.Add(Me.txtPayment1)
         Me.TabPayments.Controls.Add(Me.txtRebate1)
         Me.TabPayments.Controls.Add(Me.txtRecoveryFees1)
+        Me.TabPayments.Controls.Add(Me.lblOwedCreditor12)
         Me.TabPayments.Controls.Add(Me.cboDebtorPay2)
         Me.TabPayments.Controls.Add(Me.txtCourtCosts2)
         Me.TabPayments.Controls.Add(Me.txtCreditorFees2)
@@ -13059,6 +13074,7 @@ Partial Class frmRPAccount
         Me.TabPayments.Controls.Add(Me.txtPayment2)
         Me.TabPayments.Controls.Add(Me.txtRebate2)
         Me.TabPayments.Controls.Add(Me.txtRecoveryFees2)
+        Me.TabPayments.Controls.Add(Me.lblOwedCreditor13)
         Me.TabPayments.Controls.Add(Me.cboDebtorPay3)
         Me.TabPayments.Controls.Add(Me.txtCourtCosts3)
         Me.TabPayments.Controls.Add(Me.txtCreditorFees3)
@@ -13067,6 +13083,7 @@ Partial Class frmRPAccount
         Me.TabPayments.Controls.Add(Me.txtPayment3)
         Me.TabPayments.Controls.Add(Me.txtRebate3)
         Me.TabPayments.Controls.Add(Me.txtRecoveryFees3)
+        Me.TabPayments.Controls.Add(Me.lblOwedCreditor14)
         Me.TabPayments.Controls.Add(Me.cboDebtorPay4)
         Me.TabPayments.Controls.Add(Me.txtCourtCosts4)
         Me.TabPayments.Controls.Add(Me.txtCreditorFees4)
@@ -13075,6 +13092,7 @@ Partial Class frmRPAccount
         Me.TabPayments.Controls.Add(Me.txtPayment4)
         Me.TabPayments.Controls.Add(Me.txtRebate4)
         Me.TabPayments.Controls.Add(Me.txtRecoveryFees4)
+        Me.TabPayments.Controls.Add(Me.lblOwedCreditor21)
         Me.TabPayments.Controls.Add(Me.cboDebtorPay5)
         Me.TabPayments.Controls.Add(Me.txtCourtCosts5)
         Me.TabPayments.Controls.Add(Me.txtCreditorFees5)
@@ -13083,6 +13101,10 @@ Partial Class frmRPAccount
         Me.TabPayments.Controls.Add(Me.txtPayment5)
         Me.TabPayments.Controls.Add(Me.txtRebate5)
         Me.TabPayments.Controls.Add(Me.txtRecoveryFees5)
+        Me.TabPayments.Controls.Add(Me.lblOwedCreditor22)
+        Me.TabPayments.Controls.Add(Me.lblOwedCreditor23)
+        Me.TabPayments.Controls.Add(Me.lblOwedCreditor24)
+        Me.TabPayments.Controls.Add(Me.lblOwedCreditor25)
         Me.TabPayments.Name = "TabPayments"
         Me.TabPayments.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPayments.TabIndex = 5
@@ -13152,132 +13174,132 @@ Partial Class frmRPAccount
         Me.lblCostsExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblCostsExpenses.Location = New System.Drawing.Point(176, 30)
         Me.lblCostsExpenses.Name = "lblCostsExpenses"
-        Me.lblCostsExpenses.Size = New System.Drawing.Size(108, 20)
+        Me.lblCostsExpenses.Size = New System.Drawing.Size(90, 20)
         Me.lblCostsExpenses.TabIndex = 8
         '
         'lblCostsFeesExpenses
         '
         Me.lblCostsFeesExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblCostsFeesExpenses.Location = New System.Drawing.Point(288, 30)
+        Me.lblCostsFeesExpenses.Location = New System.Drawing.Point(270, 30)
         Me.lblCostsFeesExpenses.Name = "lblCostsFeesExpenses"
-        Me.lblCostsFeesExpenses.Size = New System.Drawing.Size(143, 20)
+        Me.lblCostsFeesExpenses.Size = New System.Drawing.Size(90, 20)
         Me.lblCostsFeesExpenses.TabIndex = 9
         '
         'lblPaidCostsExpenses
         '
         Me.lblPaidCostsExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblPaidCostsExpenses.Location = New System.Drawing.Point(611, 30)
+        Me.lblPaidCostsExpenses.Location = New System.Drawing.Point(540, 30)
         Me.lblPaidCostsExpenses.Name = "lblPaidCostsExpenses"
-        Me.lblPaidCostsExpenses.Size = New System.Drawing.Size(143, 20)
+        Me.lblPaidCostsExpenses.Size = New System.Drawing.Size(90, 20)
         Me.lblPaidCostsExpenses.TabIndex = 10
         '
         'lblPaidCostsFeesExpenses
         '
         Me.lblPaidCostsFeesExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblPaidCostsFeesExpenses.Location = New System.Drawing.Point(758, 30)
+        Me.lblPaidCostsFeesExpenses.Location = New System.Drawing.Point(634, 30)
         Me.lblPaidCostsFeesExpenses.Name = "lblPaidCostsFeesExpenses"
-        Me.lblPaidCostsFeesExpenses.Size = New System.Drawing.Size(178, 20)
+        Me.lblPaidCostsFeesExpenses.Size = New System.Drawing.Size(90, 20)
         Me.lblPaidCostsFeesExpenses.TabIndex = 11
+        '
+        'lblOwedCostsExpenses
+        '
+        Me.lblOwedCostsExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblOwedCostsExpenses.Location = New System.Drawing.Point(904, 30)
+        Me.lblOwedCostsExpenses.Name = "lblOwedCostsExpenses"
+        Me.lblOwedCostsExpenses.Size = New System.Drawing.Size(90, 20)
+        Me.lblOwedCostsExpenses.TabIndex = 12
+        '
+        'lblOwedCostsFeesExpenses
+        '
+        Me.lblOwedCostsFeesExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblOwedCostsFeesExpenses.Location = New System.Drawing.Point(998, 30)
+        Me.lblOwedCostsFeesExpenses.Name = "lblOwedCostsFeesExpenses"
+        Me.lblOwedCostsFeesExpenses.Size = New System.Drawing.Size(90, 20)
+        Me.lblOwedCostsFeesExpenses.TabIndex = 13
         '
         'Label6
         '
         Me.Label6.Location = New System.Drawing.Point(6, 33)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(168, 18)
-        Me.Label6.TabIndex = 12
+        Me.Label6.TabIndex = 14
         Me.Label6.Text = "Costs expenses, with fees"
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(441, 33)
+        Me.Label7.Location = New System.Drawing.Point(370, 33)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(168, 18)
-        Me.Label7.TabIndex = 13
+        Me.Label7.TabIndex = 15
         Me.Label7.Text = "Paid costs expenses, with fees"
         '
-        'lblOwedCostsExpenses
+        'Label8
         '
-        Me.lblOwedCostsExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOwedCostsExpenses.Location = New System.Drawing.Point(176, 54)
-        Me.lblOwedCostsExpenses.Name = "lblOwedCostsExpenses"
-        Me.lblOwedCostsExpenses.Size = New System.Drawing.Size(143, 20)
-        Me.lblOwedCostsExpenses.TabIndex = 14
-        '
-        'lblOwedCostsFeesExpenses
-        '
-        Me.lblOwedCostsFeesExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOwedCostsFeesExpenses.Location = New System.Drawing.Point(323, 54)
-        Me.lblOwedCostsFeesExpenses.Name = "lblOwedCostsFeesExpenses"
-        Me.lblOwedCostsFeesExpenses.Size = New System.Drawing.Size(178, 20)
-        Me.lblOwedCostsFeesExpenses.TabIndex = 15
+        Me.Label8.Location = New System.Drawing.Point(734, 33)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(168, 18)
+        Me.Label8.TabIndex = 16
+        Me.Label8.Text = "Owed costs expenses, with fees"
         '
         'lblAdjCostsExpenses
         '
         Me.lblAdjCostsExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblAdjCostsExpenses.Location = New System.Drawing.Point(681, 54)
+        Me.lblAdjCostsExpenses.Location = New System.Drawing.Point(176, 54)
         Me.lblAdjCostsExpenses.Name = "lblAdjCostsExpenses"
-        Me.lblAdjCostsExpenses.Size = New System.Drawing.Size(136, 20)
-        Me.lblAdjCostsExpenses.TabIndex = 16
+        Me.lblAdjCostsExpenses.Size = New System.Drawing.Size(90, 20)
+        Me.lblAdjCostsExpenses.TabIndex = 17
         '
         'lblAdjCostsFeesExpenses
         '
         Me.lblAdjCostsFeesExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblAdjCostsFeesExpenses.Location = New System.Drawing.Point(821, 54)
+        Me.lblAdjCostsFeesExpenses.Location = New System.Drawing.Point(270, 54)
         Me.lblAdjCostsFeesExpenses.Name = "lblAdjCostsFeesExpenses"
-        Me.lblAdjCostsFeesExpenses.Size = New System.Drawing.Size(171, 20)
-        Me.lblAdjCostsFeesExpenses.TabIndex = 17
-        '
-        'Label8
-        '
-        Me.Label8.Location = New System.Drawing.Point(6, 57)
-        Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(168, 18)
-        Me.Label8.TabIndex = 18
-        Me.Label8.Text = "Owed costs expenses, with fees"
-        '
-        'Label9
-        '
-        Me.Label9.Location = New System.Drawing.Point(511, 57)
-        Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(168, 18)
-        Me.Label9.TabIndex = 19
-        Me.Label9.Text = "Adj. costs expenses, with fees"
+        Me.lblAdjCostsFeesExpenses.Size = New System.Drawing.Size(90, 20)
+        Me.lblAdjCostsFeesExpenses.TabIndex = 18
         '
         'lblAdjPaidCostsExpenses
         '
         Me.lblAdjPaidCostsExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblAdjPaidCostsExpenses.Location = New System.Drawing.Point(176, 78)
+        Me.lblAdjPaidCostsExpenses.Location = New System.Drawing.Point(540, 54)
         Me.lblAdjPaidCostsExpenses.Name = "lblAdjPaidCostsExpenses"
-        Me.lblAdjPaidCostsExpenses.Size = New System.Drawing.Size(171, 20)
-        Me.lblAdjPaidCostsExpenses.TabIndex = 20
+        Me.lblAdjPaidCostsExpenses.Size = New System.Drawing.Size(90, 20)
+        Me.lblAdjPaidCostsExpenses.TabIndex = 19
         '
         'lblAdjPaidCostsFeesExpenses
         '
         Me.lblAdjPaidCostsFeesExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblAdjPaidCostsFeesExpenses.Location = New System.Drawing.Point(351, 78)
+        Me.lblAdjPaidCostsFeesExpenses.Location = New System.Drawing.Point(634, 54)
         Me.lblAdjPaidCostsFeesExpenses.Name = "lblAdjPaidCostsFeesExpenses"
-        Me.lblAdjPaidCostsFeesExpenses.Size = New System.Drawing.Size(206, 20)
-        Me.lblAdjPaidCostsFeesExpenses.TabIndex = 21
+        Me.lblAdjPaidCostsFeesExpenses.Size = New System.Drawing.Size(90, 20)
+        Me.lblAdjPaidCostsFeesExpenses.TabIndex = 20
         '
         'lblAdjOwedCostsExpenses
         '
         Me.lblAdjOwedCostsExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblAdjOwedCostsExpenses.Location = New System.Drawing.Point(737, 78)
+        Me.lblAdjOwedCostsExpenses.Location = New System.Drawing.Point(904, 54)
         Me.lblAdjOwedCostsExpenses.Name = "lblAdjOwedCostsExpenses"
-        Me.lblAdjOwedCostsExpenses.Size = New System.Drawing.Size(171, 20)
-        Me.lblAdjOwedCostsExpenses.TabIndex = 22
+        Me.lblAdjOwedCostsExpenses.Size = New System.Drawing.Size(90, 20)
+        Me.lblAdjOwedCostsExpenses.TabIndex = 21
         '
         'lblAdjOwedCostsFeesExpenses
         '
         Me.lblAdjOwedCostsFeesExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblAdjOwedCostsFeesExpenses.Location = New System.Drawing.Point(912, 78)
+        Me.lblAdjOwedCostsFeesExpenses.Location = New System.Drawing.Point(998, 54)
         Me.lblAdjOwedCostsFeesExpenses.Name = "lblAdjOwedCostsFeesExpenses"
-        Me.lblAdjOwedCostsFeesExpenses.Size = New System.Drawing.Size(206, 20)
-        Me.lblAdjOwedCostsFeesExpenses.TabIndex = 23
+        Me.lblAdjOwedCostsFeesExpenses.Size = New System.Drawing.Size(90, 20)
+        Me.lblAdjOwedCostsFeesExpenses.TabIndex = 22
+        '
+        'Label9
+        '
+        Me.Label9.Location = New System.Drawing.Point(6, 57)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(168, 18)
+        Me.Label9.TabIndex = 23
+        Me.Label9.Text = "Adj. costs expenses, with fees"
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(6, 81)
+        Me.Label10.Location = New System.Drawing.Point(370, 57)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(168, 18)
         Me.Label10.TabIndex = 24
@@ -13285,7 +13307,7 @@ Partial Class frmRPAccount
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(567, 81)
+        Me.Label11.Location = New System.Drawing.Point(734, 57)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(168, 18)
         Me.Label11.TabIndex = 25
@@ -13294,62 +13316,62 @@ Partial Class frmRPAccount
         'lblAmountJ
         '
         Me.lblAmountJ.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblAmountJ.Location = New System.Drawing.Point(163, 102)
+        Me.lblAmountJ.Location = New System.Drawing.Point(163, 78)
         Me.lblAmountJ.Name = "lblAmountJ"
-        Me.lblAmountJ.Size = New System.Drawing.Size(66, 20)
+        Me.lblAmountJ.Size = New System.Drawing.Size(90, 20)
         Me.lblAmountJ.TabIndex = 26
         '
         'lblDateJ
         '
         Me.lblDateJ.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblDateJ.Location = New System.Drawing.Point(233, 102)
+        Me.lblDateJ.Location = New System.Drawing.Point(257, 78)
         Me.lblDateJ.Name = "lblDateJ"
-        Me.lblDateJ.Size = New System.Drawing.Size(60, 20)
+        Me.lblDateJ.Size = New System.Drawing.Size(90, 20)
         Me.lblDateJ.TabIndex = 27
         '
         'lblAmountC
         '
         Me.lblAmountC.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblAmountC.Location = New System.Drawing.Point(460, 102)
+        Me.lblAmountC.Location = New System.Drawing.Point(514, 78)
         Me.lblAmountC.Name = "lblAmountC"
-        Me.lblAmountC.Size = New System.Drawing.Size(66, 20)
+        Me.lblAmountC.Size = New System.Drawing.Size(90, 20)
         Me.lblAmountC.TabIndex = 28
         '
         'lblDateC
         '
         Me.lblDateC.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblDateC.Location = New System.Drawing.Point(530, 102)
+        Me.lblDateC.Location = New System.Drawing.Point(608, 78)
         Me.lblDateC.Name = "lblDateC"
-        Me.lblDateC.Size = New System.Drawing.Size(60, 20)
+        Me.lblDateC.Size = New System.Drawing.Size(90, 20)
         Me.lblDateC.TabIndex = 29
         '
         'lblPercentPrincipal
         '
         Me.lblPercentPrincipal.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblPercentPrincipal.Location = New System.Drawing.Point(770, 102)
+        Me.lblPercentPrincipal.Location = New System.Drawing.Point(878, 78)
         Me.lblPercentPrincipal.Name = "lblPercentPrincipal"
-        Me.lblPercentPrincipal.Size = New System.Drawing.Size(129, 20)
+        Me.lblPercentPrincipal.Size = New System.Drawing.Size(90, 20)
         Me.lblPercentPrincipal.TabIndex = 30
         '
         'lblPercentCreditorFees
         '
         Me.lblPercentCreditorFees.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblPercentCreditorFees.Location = New System.Drawing.Point(903, 102)
+        Me.lblPercentCreditorFees.Location = New System.Drawing.Point(972, 78)
         Me.lblPercentCreditorFees.Name = "lblPercentCreditorFees"
-        Me.lblPercentCreditorFees.Size = New System.Drawing.Size(157, 20)
+        Me.lblPercentCreditorFees.Size = New System.Drawing.Size(90, 20)
         Me.lblPercentCreditorFees.TabIndex = 31
         '
         'lblPercentCourtCosts
         '
         Me.lblPercentCourtCosts.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblPercentCourtCosts.Location = New System.Drawing.Point(1064, 102)
+        Me.lblPercentCourtCosts.Location = New System.Drawing.Point(1066, 78)
         Me.lblPercentCourtCosts.Name = "lblPercentCourtCosts"
-        Me.lblPercentCourtCosts.Size = New System.Drawing.Size(143, 20)
+        Me.lblPercentCourtCosts.Size = New System.Drawing.Size(90, 20)
         Me.lblPercentCourtCosts.TabIndex = 32
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(6, 105)
+        Me.Label12.Location = New System.Drawing.Point(6, 81)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(155, 18)
         Me.Label12.TabIndex = 33
@@ -13357,7 +13379,7 @@ Partial Class frmRPAccount
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(303, 105)
+        Me.Label13.Location = New System.Drawing.Point(357, 81)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(155, 18)
         Me.Label13.TabIndex = 34
@@ -13365,7 +13387,7 @@ Partial Class frmRPAccount
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(600, 105)
+        Me.Label14.Location = New System.Drawing.Point(708, 81)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(168, 18)
         Me.Label14.TabIndex = 35
@@ -13374,373 +13396,373 @@ Partial Class frmRPAccount
         'lblTotalAppPrincipal
         '
         Me.lblTotalAppPrincipal.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalAppPrincipal.Location = New System.Drawing.Point(176, 126)
+        Me.lblTotalAppPrincipal.Location = New System.Drawing.Point(176, 102)
         Me.lblTotalAppPrincipal.Name = "lblTotalAppPrincipal"
-        Me.lblTotalAppPrincipal.Size = New System.Drawing.Size(143, 20)
+        Me.lblTotalAppPrincipal.Size = New System.Drawing.Size(90, 20)
         Me.lblTotalAppPrincipal.TabIndex = 36
         '
         'lblTotalAppCreditorFees
         '
         Me.lblTotalAppCreditorFees.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalAppCreditorFees.Location = New System.Drawing.Point(323, 126)
+        Me.lblTotalAppCreditorFees.Location = New System.Drawing.Point(270, 102)
         Me.lblTotalAppCreditorFees.Name = "lblTotalAppCreditorFees"
-        Me.lblTotalAppCreditorFees.Size = New System.Drawing.Size(171, 20)
+        Me.lblTotalAppCreditorFees.Size = New System.Drawing.Size(90, 20)
         Me.lblTotalAppCreditorFees.TabIndex = 37
         '
         'lblTotalAppCourtCosts
         '
         Me.lblTotalAppCourtCosts.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalAppCourtCosts.Location = New System.Drawing.Point(498, 126)
+        Me.lblTotalAppCourtCosts.Location = New System.Drawing.Point(364, 102)
         Me.lblTotalAppCourtCosts.Name = "lblTotalAppCourtCosts"
-        Me.lblTotalAppCourtCosts.Size = New System.Drawing.Size(157, 20)
+        Me.lblTotalAppCourtCosts.Size = New System.Drawing.Size(90, 20)
         Me.lblTotalAppCourtCosts.TabIndex = 38
-        '
-        'Label15
-        '
-        Me.Label15.Location = New System.Drawing.Point(6, 129)
-        Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(168, 18)
-        Me.Label15.TabIndex = 39
-        Me.Label15.Text = "Total app. principal, creditor fees, court costs"
         '
         'lblInterestOwed
         '
         Me.lblInterestOwed.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblInterestOwed.Location = New System.Drawing.Point(176, 150)
+        Me.lblInterestOwed.Location = New System.Drawing.Point(634, 102)
         Me.lblInterestOwed.Name = "lblInterestOwed"
-        Me.lblInterestOwed.Size = New System.Drawing.Size(101, 20)
-        Me.lblInterestOwed.TabIndex = 40
+        Me.lblInterestOwed.Size = New System.Drawing.Size(90, 20)
+        Me.lblInterestOwed.TabIndex = 39
         '
         'lblInterestPaid2Date
         '
         Me.lblInterestPaid2Date.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblInterestPaid2Date.Location = New System.Drawing.Point(281, 150)
+        Me.lblInterestPaid2Date.Location = New System.Drawing.Point(728, 102)
         Me.lblInterestPaid2Date.Name = "lblInterestPaid2Date"
-        Me.lblInterestPaid2Date.Size = New System.Drawing.Size(150, 20)
-        Me.lblInterestPaid2Date.TabIndex = 41
+        Me.lblInterestPaid2Date.Size = New System.Drawing.Size(90, 20)
+        Me.lblInterestPaid2Date.TabIndex = 40
         '
         'lblInterestPaidThrough
         '
         Me.lblInterestPaidThrough.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblInterestPaidThrough.Location = New System.Drawing.Point(435, 150)
+        Me.lblInterestPaidThrough.Location = New System.Drawing.Point(822, 102)
         Me.lblInterestPaidThrough.Name = "lblInterestPaidThrough"
-        Me.lblInterestPaidThrough.Size = New System.Drawing.Size(157, 20)
-        Me.lblInterestPaidThrough.TabIndex = 42
+        Me.lblInterestPaidThrough.Size = New System.Drawing.Size(90, 20)
+        Me.lblInterestPaidThrough.TabIndex = 41
+        '
+        'Label15
+        '
+        Me.Label15.Location = New System.Drawing.Point(6, 105)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(168, 18)
+        Me.Label15.TabIndex = 42
+        Me.Label15.Text = "Total app. principal, creditor fees, court costs"
+        '
+        'Label16
+        '
+        Me.Label16.Location = New System.Drawing.Point(464, 105)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(168, 18)
+        Me.Label16.TabIndex = 43
+        Me.Label16.Text = "Interest owed, paid to date, paid through"
         '
         'lblTotalPayments
         '
         Me.lblTotalPayments.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalPayments.Location = New System.Drawing.Point(772, 150)
+        Me.lblTotalPayments.Location = New System.Drawing.Point(176, 126)
         Me.lblTotalPayments.Name = "lblTotalPayments"
-        Me.lblTotalPayments.Size = New System.Drawing.Size(108, 20)
-        Me.lblTotalPayments.TabIndex = 43
+        Me.lblTotalPayments.Size = New System.Drawing.Size(90, 20)
+        Me.lblTotalPayments.TabIndex = 44
         '
         'lblTotalRebates
         '
         Me.lblTotalRebates.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalRebates.Location = New System.Drawing.Point(884, 150)
+        Me.lblTotalRebates.Location = New System.Drawing.Point(270, 126)
         Me.lblTotalRebates.Name = "lblTotalRebates"
-        Me.lblTotalRebates.Size = New System.Drawing.Size(101, 20)
-        Me.lblTotalRebates.TabIndex = 44
+        Me.lblTotalRebates.Size = New System.Drawing.Size(90, 20)
+        Me.lblTotalRebates.TabIndex = 45
         '
         'lblTotalPrior
         '
         Me.lblTotalPrior.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalPrior.Location = New System.Drawing.Point(989, 150)
+        Me.lblTotalPrior.Location = New System.Drawing.Point(364, 126)
         Me.lblTotalPrior.Name = "lblTotalPrior"
-        Me.lblTotalPrior.Size = New System.Drawing.Size(87, 20)
-        Me.lblTotalPrior.TabIndex = 45
-        '
-        'Label16
-        '
-        Me.Label16.Location = New System.Drawing.Point(6, 153)
-        Me.Label16.Name = "Label16"
-        Me.Label16.Size = New System.Drawing.Size(168, 18)
-        Me.Label16.TabIndex = 46
-        Me.Label16.Text = "Interest owed, paid to date, paid through"
-        '
-        'Label17
-        '
-        Me.Label17.Location = New System.Drawing.Point(602, 153)
-        Me.Label17.Name = "Label17"
-        Me.Label17.Size = New System.Drawing.Size(168, 18)
-        Me.Label17.TabIndex = 47
-        Me.Label17.Text = "Total payments, rebates, prior"
+        Me.lblTotalPrior.Size = New System.Drawing.Size(90, 20)
+        Me.lblTotalPrior.TabIndex = 46
         '
         'cboPaidID
         '
-        Me.cboPaidID.Location = New System.Drawing.Point(65, 174)
+        Me.cboPaidID.Location = New System.Drawing.Point(523, 126)
         Me.cboPaidID.Name = "cboPaidID"
         Me.cboPaidID.Size = New System.Drawing.Size(150, 20)
-        Me.cboPaidID.TabIndex = 48
+        Me.cboPaidID.TabIndex = 47
         '
         'lblAdjustedOwed
         '
         Me.lblAdjustedOwed.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblAdjustedOwed.Location = New System.Drawing.Point(326, 174)
+        Me.lblAdjustedOwed.Location = New System.Drawing.Point(784, 126)
         Me.lblAdjustedOwed.Name = "lblAdjustedOwed"
-        Me.lblAdjustedOwed.Size = New System.Drawing.Size(101, 20)
-        Me.lblAdjustedOwed.TabIndex = 49
+        Me.lblAdjustedOwed.Size = New System.Drawing.Size(90, 20)
+        Me.lblAdjustedOwed.TabIndex = 48
         '
         'lblBalance
         '
         Me.lblBalance.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblBalance.Location = New System.Drawing.Point(496, 174)
+        Me.lblBalance.Location = New System.Drawing.Point(943, 126)
         Me.lblBalance.Name = "lblBalance"
-        Me.lblBalance.Size = New System.Drawing.Size(60, 20)
-        Me.lblBalance.TabIndex = 50
+        Me.lblBalance.Size = New System.Drawing.Size(90, 20)
+        Me.lblBalance.TabIndex = 49
         '
-        'lblCreditorTotals1
+        'Label17
         '
-        Me.lblCreditorTotals1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblCreditorTotals1.Location = New System.Drawing.Point(681, 174)
-        Me.lblCreditorTotals1.Name = "lblCreditorTotals1"
-        Me.lblCreditorTotals1.Size = New System.Drawing.Size(129, 20)
-        Me.lblCreditorTotals1.TabIndex = 51
-        '
-        'lblCreditorTotals2
-        '
-        Me.lblCreditorTotals2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblCreditorTotals2.Location = New System.Drawing.Point(814, 174)
-        Me.lblCreditorTotals2.Name = "lblCreditorTotals2"
-        Me.lblCreditorTotals2.Size = New System.Drawing.Size(129, 20)
-        Me.lblCreditorTotals2.TabIndex = 52
-        '
-        'lblCreditorTotals3
-        '
-        Me.lblCreditorTotals3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblCreditorTotals3.Location = New System.Drawing.Point(947, 174)
-        Me.lblCreditorTotals3.Name = "lblCreditorTotals3"
-        Me.lblCreditorTotals3.Size = New System.Drawing.Size(129, 20)
-        Me.lblCreditorTotals3.TabIndex = 53
-        '
-        'lblCreditorTotals4
-        '
-        Me.lblCreditorTotals4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblCreditorTotals4.Location = New System.Drawing.Point(1080, 174)
-        Me.lblCreditorTotals4.Name = "lblCreditorTotals4"
-        Me.lblCreditorTotals4.Size = New System.Drawing.Size(129, 20)
-        Me.lblCreditorTotals4.TabIndex = 54
+        Me.Label17.Location = New System.Drawing.Point(6, 129)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Size = New System.Drawing.Size(168, 18)
+        Me.Label17.TabIndex = 50
+        Me.Label17.Text = "Total payments, rebates, prior"
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(6, 177)
+        Me.Label18.Location = New System.Drawing.Point(464, 129)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(57, 18)
-        Me.Label18.TabIndex = 55
+        Me.Label18.TabIndex = 51
         Me.Label18.Text = "Paid ID"
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(225, 177)
+        Me.Label21.Location = New System.Drawing.Point(683, 129)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(99, 18)
-        Me.Label21.TabIndex = 56
+        Me.Label21.TabIndex = 52
         Me.Label21.Text = "Adjusted Owed"
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(437, 177)
+        Me.Label22.Location = New System.Drawing.Point(884, 129)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(57, 18)
-        Me.Label22.TabIndex = 57
+        Me.Label22.TabIndex = 53
         Me.Label22.Text = "Balance"
         '
-        'Label23
+        'lblCreditorTotals1
         '
-        Me.Label23.Location = New System.Drawing.Point(566, 177)
-        Me.Label23.Name = "Label23"
-        Me.Label23.Size = New System.Drawing.Size(113, 18)
-        Me.Label23.TabIndex = 58
-        Me.Label23.Text = "Creditor Totals"
+        Me.lblCreditorTotals1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblCreditorTotals1.Location = New System.Drawing.Point(121, 150)
+        Me.lblCreditorTotals1.Name = "lblCreditorTotals1"
+        Me.lblCreditorTotals1.Size = New System.Drawing.Size(90, 20)
+        Me.lblCreditorTotals1.TabIndex = 54
+        '
+        'lblCreditorTotals2
+        '
+        Me.lblCreditorTotals2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblCreditorTotals2.Location = New System.Drawing.Point(215, 150)
+        Me.lblCreditorTotals2.Name = "lblCreditorTotals2"
+        Me.lblCreditorTotals2.Size = New System.Drawing.Size(90, 20)
+        Me.lblCreditorTotals2.TabIndex = 55
+        '
+        'lblCreditorTotals3
+        '
+        Me.lblCreditorTotals3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblCreditorTotals3.Location = New System.Drawing.Point(309, 150)
+        Me.lblCreditorTotals3.Name = "lblCreditorTotals3"
+        Me.lblCreditorTotals3.Size = New System.Drawing.Size(90, 20)
+        Me.lblCreditorTotals3.TabIndex = 56
+        '
+        'lblCreditorTotals4
+        '
+        Me.lblCreditorTotals4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblCreditorTotals4.Location = New System.Drawing.Point(403, 150)
+        Me.lblCreditorTotals4.Name = "lblCreditorTotals4"
+        Me.lblCreditorTotals4.Size = New System.Drawing.Size(90, 20)
+        Me.lblCreditorTotals4.TabIndex = 57
         '
         'lblMaxPayment
         '
         Me.lblMaxPayment.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblMaxPayment.Location = New System.Drawing.Point(93, 198)
+        Me.lblMaxPayment.Location = New System.Drawing.Point(590, 150)
         Me.lblMaxPayment.Name = "lblMaxPayment"
-        Me.lblMaxPayment.Size = New System.Drawing.Size(87, 20)
-        Me.lblMaxPayment.TabIndex = 59
+        Me.lblMaxPayment.Size = New System.Drawing.Size(90, 20)
+        Me.lblMaxPayment.TabIndex = 58
         '
         'lblOwedCourtCosts1
         '
         Me.lblOwedCourtCosts1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOwedCourtCosts1.Location = New System.Drawing.Point(312, 198)
+        Me.lblOwedCourtCosts1.Location = New System.Drawing.Point(812, 150)
         Me.lblOwedCourtCosts1.Name = "lblOwedCourtCosts1"
-        Me.lblOwedCourtCosts1.Size = New System.Drawing.Size(136, 20)
-        Me.lblOwedCourtCosts1.TabIndex = 60
+        Me.lblOwedCourtCosts1.Size = New System.Drawing.Size(90, 20)
+        Me.lblOwedCourtCosts1.TabIndex = 59
         '
         'lblOwedCourtCosts2
         '
         Me.lblOwedCourtCosts2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOwedCourtCosts2.Location = New System.Drawing.Point(452, 198)
+        Me.lblOwedCourtCosts2.Location = New System.Drawing.Point(906, 150)
         Me.lblOwedCourtCosts2.Name = "lblOwedCourtCosts2"
-        Me.lblOwedCourtCosts2.Size = New System.Drawing.Size(136, 20)
-        Me.lblOwedCourtCosts2.TabIndex = 61
+        Me.lblOwedCourtCosts2.Size = New System.Drawing.Size(90, 20)
+        Me.lblOwedCourtCosts2.TabIndex = 60
         '
-        'lblOwedCreditorFees1
+        'Label23
         '
-        Me.lblOwedCreditorFees1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOwedCreditorFees1.Location = New System.Drawing.Point(734, 198)
-        Me.lblOwedCreditorFees1.Name = "lblOwedCreditorFees1"
-        Me.lblOwedCreditorFees1.Size = New System.Drawing.Size(150, 20)
-        Me.lblOwedCreditorFees1.TabIndex = 62
-        '
-        'lblOwedCreditorFees2
-        '
-        Me.lblOwedCreditorFees2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOwedCreditorFees2.Location = New System.Drawing.Point(888, 198)
-        Me.lblOwedCreditorFees2.Name = "lblOwedCreditorFees2"
-        Me.lblOwedCreditorFees2.Size = New System.Drawing.Size(150, 20)
-        Me.lblOwedCreditorFees2.TabIndex = 63
+        Me.Label23.Location = New System.Drawing.Point(6, 153)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Size = New System.Drawing.Size(113, 18)
+        Me.Label23.TabIndex = 61
+        Me.Label23.Text = "Creditor Totals"
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(6, 201)
+        Me.Label24.Location = New System.Drawing.Point(503, 153)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(85, 18)
-        Me.Label24.TabIndex = 64
+        Me.Label24.TabIndex = 62
         Me.Label24.Text = "Max Payment"
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(190, 201)
+        Me.Label25.Location = New System.Drawing.Point(690, 153)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 18)
-        Me.Label25.TabIndex = 65
+        Me.Label25.TabIndex = 63
         Me.Label25.Text = "Owed Court Costs"
         '
-        'Label26
+        'lblOwedCreditorFees1
         '
-        Me.Label26.Location = New System.Drawing.Point(598, 201)
-        Me.Label26.Name = "Label26"
-        Me.Label26.Size = New System.Drawing.Size(134, 18)
-        Me.Label26.TabIndex = 66
-        Me.Label26.Text = "Owed Creditor Fees"
+        Me.lblOwedCreditorFees1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblOwedCreditorFees1.Location = New System.Drawing.Point(142, 174)
+        Me.lblOwedCreditorFees1.Name = "lblOwedCreditorFees1"
+        Me.lblOwedCreditorFees1.Size = New System.Drawing.Size(90, 20)
+        Me.lblOwedCreditorFees1.TabIndex = 64
+        '
+        'lblOwedCreditorFees2
+        '
+        Me.lblOwedCreditorFees2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblOwedCreditorFees2.Location = New System.Drawing.Point(236, 174)
+        Me.lblOwedCreditorFees2.Name = "lblOwedCreditorFees2"
+        Me.lblOwedCreditorFees2.Size = New System.Drawing.Size(90, 20)
+        Me.lblOwedCreditorFees2.TabIndex = 65
         '
         'lblOwedRecoveryFees1
         '
         Me.lblOwedRecoveryFees1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOwedRecoveryFees1.Location = New System.Drawing.Point(142, 222)
+        Me.lblOwedRecoveryFees1.Location = New System.Drawing.Point(472, 174)
         Me.lblOwedRecoveryFees1.Name = "lblOwedRecoveryFees1"
-        Me.lblOwedRecoveryFees1.Size = New System.Drawing.Size(150, 20)
-        Me.lblOwedRecoveryFees1.TabIndex = 67
+        Me.lblOwedRecoveryFees1.Size = New System.Drawing.Size(90, 20)
+        Me.lblOwedRecoveryFees1.TabIndex = 66
         '
         'lblOwedRecoveryFees2
         '
         Me.lblOwedRecoveryFees2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOwedRecoveryFees2.Location = New System.Drawing.Point(296, 222)
+        Me.lblOwedRecoveryFees2.Location = New System.Drawing.Point(566, 174)
         Me.lblOwedRecoveryFees2.Name = "lblOwedRecoveryFees2"
-        Me.lblOwedRecoveryFees2.Size = New System.Drawing.Size(150, 20)
-        Me.lblOwedRecoveryFees2.TabIndex = 68
+        Me.lblOwedRecoveryFees2.Size = New System.Drawing.Size(90, 20)
+        Me.lblOwedRecoveryFees2.TabIndex = 67
         '
         'lblPerDiem
         '
         Me.lblPerDiem.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblPerDiem.Location = New System.Drawing.Point(522, 222)
+        Me.lblPerDiem.Location = New System.Drawing.Point(732, 174)
         Me.lblPerDiem.Name = "lblPerDiem"
-        Me.lblPerDiem.Size = New System.Drawing.Size(66, 20)
-        Me.lblPerDiem.TabIndex = 69
+        Me.lblPerDiem.Size = New System.Drawing.Size(90, 20)
+        Me.lblPerDiem.TabIndex = 68
         '
         'lblPrincipalOwed
         '
         Me.lblPrincipalOwed.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblPrincipalOwed.Location = New System.Drawing.Point(706, 222)
+        Me.lblPrincipalOwed.Location = New System.Drawing.Point(940, 174)
         Me.lblPrincipalOwed.Name = "lblPrincipalOwed"
-        Me.lblPrincipalOwed.Size = New System.Drawing.Size(108, 20)
-        Me.lblPrincipalOwed.TabIndex = 70
+        Me.lblPrincipalOwed.Size = New System.Drawing.Size(90, 20)
+        Me.lblPrincipalOwed.TabIndex = 69
         '
-        'lblStillOwedRecoveryFees
+        'Label26
         '
-        Me.lblStillOwedRecoveryFees.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblStillOwedRecoveryFees.Location = New System.Drawing.Point(994, 222)
-        Me.lblStillOwedRecoveryFees.Name = "lblStillOwedRecoveryFees"
-        Me.lblStillOwedRecoveryFees.Size = New System.Drawing.Size(178, 20)
-        Me.lblStillOwedRecoveryFees.TabIndex = 71
+        Me.Label26.Location = New System.Drawing.Point(6, 177)
+        Me.Label26.Name = "Label26"
+        Me.Label26.Size = New System.Drawing.Size(134, 18)
+        Me.Label26.TabIndex = 70
+        Me.Label26.Text = "Owed Creditor Fees"
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(6, 225)
+        Me.Label27.Location = New System.Drawing.Point(336, 177)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(134, 18)
-        Me.Label27.TabIndex = 72
+        Me.Label27.TabIndex = 71
         Me.Label27.Text = "Owed Recovery Fees"
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(456, 225)
+        Me.Label28.Location = New System.Drawing.Point(666, 177)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(64, 18)
-        Me.Label28.TabIndex = 73
+        Me.Label28.TabIndex = 72
         Me.Label28.Text = "Per Diem"
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(598, 225)
+        Me.Label29.Location = New System.Drawing.Point(832, 177)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(106, 18)
-        Me.Label29.TabIndex = 74
+        Me.Label29.TabIndex = 73
         Me.Label29.Text = "Principal Owed"
         '
-        'Label30
+        'lblStillOwedRecoveryFees
         '
-        Me.Label30.Location = New System.Drawing.Point(824, 225)
-        Me.Label30.Name = "Label30"
-        Me.Label30.Size = New System.Drawing.Size(168, 18)
-        Me.Label30.TabIndex = 75
-        Me.Label30.Text = "Still Owed Recovery Fees"
+        Me.lblStillOwedRecoveryFees.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblStillOwedRecoveryFees.Location = New System.Drawing.Point(176, 198)
+        Me.lblStillOwedRecoveryFees.Name = "lblStillOwedRecoveryFees"
+        Me.lblStillOwedRecoveryFees.Size = New System.Drawing.Size(90, 20)
+        Me.lblStillOwedRecoveryFees.TabIndex = 74
         '
         'lblTotalCourtCosts
         '
         Me.lblTotalCourtCosts.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalCourtCosts.Location = New System.Drawing.Point(135, 246)
+        Me.lblTotalCourtCosts.Location = New System.Drawing.Point(405, 198)
         Me.lblTotalCourtCosts.Name = "lblTotalCourtCosts"
-        Me.lblTotalCourtCosts.Size = New System.Drawing.Size(129, 20)
-        Me.lblTotalCourtCosts.TabIndex = 76
+        Me.lblTotalCourtCosts.Size = New System.Drawing.Size(90, 20)
+        Me.lblTotalCourtCosts.TabIndex = 75
         '
         'lblTotalInterest
         '
         Me.lblTotalInterest.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalInterest.Location = New System.Drawing.Point(382, 246)
+        Me.lblTotalInterest.Location = New System.Drawing.Point(613, 198)
         Me.lblTotalInterest.Name = "lblTotalInterest"
-        Me.lblTotalInterest.Size = New System.Drawing.Size(108, 20)
-        Me.lblTotalInterest.TabIndex = 77
+        Me.lblTotalInterest.Size = New System.Drawing.Size(90, 20)
+        Me.lblTotalInterest.TabIndex = 76
         '
         'lblTotalIntPrin1
         '
         Me.lblTotalIntPrin1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalIntPrin1.Location = New System.Drawing.Point(608, 246)
+        Me.lblTotalIntPrin1.Location = New System.Drawing.Point(821, 198)
         Me.lblTotalIntPrin1.Name = "lblTotalIntPrin1"
-        Me.lblTotalIntPrin1.Size = New System.Drawing.Size(122, 20)
-        Me.lblTotalIntPrin1.TabIndex = 78
+        Me.lblTotalIntPrin1.Size = New System.Drawing.Size(90, 20)
+        Me.lblTotalIntPrin1.TabIndex = 77
         '
         'lblTotalIntPrin2
         '
         Me.lblTotalIntPrin2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalIntPrin2.Location = New System.Drawing.Point(734, 246)
+        Me.lblTotalIntPrin2.Location = New System.Drawing.Point(915, 198)
         Me.lblTotalIntPrin2.Name = "lblTotalIntPrin2"
-        Me.lblTotalIntPrin2.Size = New System.Drawing.Size(122, 20)
-        Me.lblTotalIntPrin2.TabIndex = 79
+        Me.lblTotalIntPrin2.Size = New System.Drawing.Size(90, 20)
+        Me.lblTotalIntPrin2.TabIndex = 78
         '
         'lblTotalIntPrin3
         '
         Me.lblTotalIntPrin3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalIntPrin3.Location = New System.Drawing.Point(860, 246)
+        Me.lblTotalIntPrin3.Location = New System.Drawing.Point(1009, 198)
         Me.lblTotalIntPrin3.Name = "lblTotalIntPrin3"
-        Me.lblTotalIntPrin3.Size = New System.Drawing.Size(122, 20)
-        Me.lblTotalIntPrin3.TabIndex = 80
+        Me.lblTotalIntPrin3.Size = New System.Drawing.Size(90, 20)
+        Me.lblTotalIntPrin3.TabIndex = 79
         '
         'lblTotalIntPrin4
         '
         Me.lblTotalIntPrin4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalIntPrin4.Location = New System.Drawing.Point(986, 246)
+        Me.lblTotalIntPrin4.Location = New System.Drawing.Point(1103, 198)
         Me.lblTotalIntPrin4.Name = "lblTotalIntPrin4"
-        Me.lblTotalIntPrin4.Size = New System.Drawing.Size(122, 20)
-        Me.lblTotalIntPrin4.TabIndex = 81
+        Me.lblTotalIntPrin4.Size = New System.Drawing.Size(90, 20)
+        Me.lblTotalIntPrin4.TabIndex = 80
+        '
+        'Label30
+        '
+        Me.Label30.Location = New System.Drawing.Point(6, 201)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Size = New System.Drawing.Size(168, 18)
+        Me.Label30.TabIndex = 81
+        Me.Label30.Text = "Still Owed Recovery Fees"
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(6, 249)
+        Me.Label31.Location = New System.Drawing.Point(276, 201)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(127, 18)
         Me.Label31.TabIndex = 82
@@ -13748,7 +13770,7 @@ Partial Class frmRPAccount
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(274, 249)
+        Me.Label32.Location = New System.Drawing.Point(505, 201)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(106, 18)
         Me.Label32.TabIndex = 83
@@ -13756,104 +13778,104 @@ Partial Class frmRPAccount
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(500, 249)
+        Me.Label33.Location = New System.Drawing.Point(713, 201)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(106, 18)
         Me.Label33.TabIndex = 84
         Me.Label33.Text = "Total Int Prin"
         '
-        'lblTotalJCFees
-        '
-        Me.lblTotalJCFees.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalJCFees.Location = New System.Drawing.Point(107, 270)
-        Me.lblTotalJCFees.Name = "lblTotalJCFees"
-        Me.lblTotalJCFees.Size = New System.Drawing.Size(101, 20)
-        Me.lblTotalJCFees.TabIndex = 85
-        '
-        'lblTotalPaidOJC
-        '
-        Me.lblTotalPaidOJC.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalPaidOJC.Location = New System.Drawing.Point(326, 270)
-        Me.lblTotalPaidOJC.Name = "lblTotalPaidOJC"
-        Me.lblTotalPaidOJC.Size = New System.Drawing.Size(108, 20)
-        Me.lblTotalPaidOJC.TabIndex = 86
-        '
-        'lblTotalPrinInt
-        '
-        Me.lblTotalPrinInt.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalPrinInt.Location = New System.Drawing.Point(552, 270)
-        Me.lblTotalPrinInt.Name = "lblTotalPrinInt"
-        Me.lblTotalPrinInt.Size = New System.Drawing.Size(108, 20)
-        Me.lblTotalPrinInt.TabIndex = 87
-        '
-        'lblTotalRecoveryFees
-        '
-        Me.lblTotalRecoveryFees.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalRecoveryFees.Location = New System.Drawing.Point(813, 270)
-        Me.lblTotalRecoveryFees.Name = "lblTotalRecoveryFees"
-        Me.lblTotalRecoveryFees.Size = New System.Drawing.Size(143, 20)
-        Me.lblTotalRecoveryFees.TabIndex = 88
-        '
-        'txtCollected
-        '
-        Me.txtCollected.Location = New System.Drawing.Point(1039, 270)
-        Me.txtCollected.Name = "txtCollected"
-        Me.txtCollected.Size = New System.Drawing.Size(95, 20)
-        Me.txtCollected.TabIndex = 89
-        '
-        'Label34
-        '
-        Me.Label34.Location = New System.Drawing.Point(6, 273)
-        Me.Label34.Name = "Label34"
-        Me.Label34.Size = New System.Drawing.Size(99, 18)
-        Me.Label34.TabIndex = 90
-        Me.Label34.Text = "Total JC Fees"
-        '
-        'Label35
-        '
-        Me.Label35.Location = New System.Drawing.Point(218, 273)
-        Me.Label35.Name = "Label35"
-        Me.Label35.Size = New System.Drawing.Size(106, 18)
-        Me.Label35.TabIndex = 91
-        Me.Label35.Text = "Total Paid OJC"
-        '
-        'Label36
-        '
-        Me.Label36.Location = New System.Drawing.Point(444, 273)
-        Me.Label36.Name = "Label36"
-        Me.Label36.Size = New System.Drawing.Size(106, 18)
-        Me.Label36.TabIndex = 92
-        Me.Label36.Text = "Total Prin Int"
-        '
-        'Label37
-        '
-        Me.Label37.Location = New System.Drawing.Point(670, 273)
-        Me.Label37.Name = "Label37"
-        Me.Label37.Size = New System.Drawing.Size(141, 18)
-        Me.Label37.TabIndex = 93
-        Me.Label37.Text = "Total Recovery Fees"
-        '
-        'Label38
-        '
-        Me.Label38.Location = New System.Drawing.Point(966, 273)
-        Me.Label38.Name = "Label38"
-        Me.Label38.Size = New System.Drawing.Size(71, 18)
-        Me.Label38.TabIndex = 94
-        Me.Label38.Text = "Collected"
-        '
         'cmdMoveJC1
         '
-        Me.cmdMoveJC1.Location = New System.Drawing.Point(6, 293)
+        Me.cmdMoveJC1.Location = New System.Drawing.Point(1044, 221)
         Me.cmdMoveJC1.Name = "cmdMoveJC1"
         Me.cmdMoveJC1.Size = New System.Drawing.Size(85, 23)
-        Me.cmdMoveJC1.TabIndex = 95
+        Me.cmdMoveJC1.TabIndex = 85
         Me.cmdMoveJC1.Text = "Move JC 1"
         Me.cmdMoveJC1.UseVisualStyleBackColor = True
         Me.cmdMoveJC1.Visible = False
         '
+        'lblTotalJCFees
+        '
+        Me.lblTotalJCFees.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblTotalJCFees.Location = New System.Drawing.Point(107, 222)
+        Me.lblTotalJCFees.Name = "lblTotalJCFees"
+        Me.lblTotalJCFees.Size = New System.Drawing.Size(90, 20)
+        Me.lblTotalJCFees.TabIndex = 86
+        '
+        'lblTotalPaidOJC
+        '
+        Me.lblTotalPaidOJC.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblTotalPaidOJC.Location = New System.Drawing.Point(315, 222)
+        Me.lblTotalPaidOJC.Name = "lblTotalPaidOJC"
+        Me.lblTotalPaidOJC.Size = New System.Drawing.Size(90, 20)
+        Me.lblTotalPaidOJC.TabIndex = 87
+        '
+        'lblTotalPrinInt
+        '
+        Me.lblTotalPrinInt.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblTotalPrinInt.Location = New System.Drawing.Point(523, 222)
+        Me.lblTotalPrinInt.Name = "lblTotalPrinInt"
+        Me.lblTotalPrinInt.Size = New System.Drawing.Size(90, 20)
+        Me.lblTotalPrinInt.TabIndex = 88
+        '
+        'lblTotalRecoveryFees
+        '
+        Me.lblTotalRecoveryFees.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblTotalRecoveryFees.Location = New System.Drawing.Point(766, 222)
+        Me.lblTotalRecoveryFees.Name = "lblTotalRecoveryFees"
+        Me.lblTotalRecoveryFees.Size = New System.Drawing.Size(90, 20)
+        Me.lblTotalRecoveryFees.TabIndex = 89
+        '
+        'txtCollected
+        '
+        Me.txtCollected.Location = New System.Drawing.Point(939, 222)
+        Me.txtCollected.Name = "txtCollected"
+        Me.txtCollected.Size = New System.Drawing.Size(95, 20)
+        Me.txtCollected.TabIndex = 90
+        '
+        'Label34
+        '
+        Me.Label34.Location = New System.Drawing.Point(6, 225)
+        Me.Label34.Name = "Label34"
+        Me.Label34.Size = New System.Drawing.Size(99, 18)
+        Me.Label34.TabIndex = 91
+        Me.Label34.Text = "Total JC Fees"
+        '
+        'Label35
+        '
+        Me.Label35.Location = New System.Drawing.Point(207, 225)
+        Me.Label35.Name = "Label35"
+        Me.Label35.Size = New System.Drawing.Size(106, 18)
+        Me.Label35.TabIndex = 92
+        Me.Label35.Text = "Total Paid OJC"
+        '
+        'Label36
+        '
+        Me.Label36.Location = New System.Drawing.Point(415, 225)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Size = New System.Drawing.Size(106, 18)
+        Me.Label36.TabIndex = 93
+        Me.Label36.Text = "Total Prin Int"
+        '
+        'Label37
+        '
+        Me.Label37.Location = New System.Drawing.Point(623, 225)
+        Me.Label37.Name = "Label37"
+        Me.Label37.Size = New System.Drawing.Size(141, 18)
+        Me.Label37.TabIndex = 94
+        Me.Label37.Text = "Total Recovery Fees"
+        '
+        'Label38
+        '
+        Me.Label38.Location = New System.Drawing.Point(866, 225)
+        Me.Label38.Name = "Label38"
+        Me.Label38.Size = New System.Drawing.Size(71, 18)
+        Me.Label38.TabIndex = 95
+        Me.Label38.Text = "Collected"
+        '
         'cmdRecordPayment
         '
-        Me.cmdRecordPayment.Location = New System.Drawing.Point(101, 293)
+        Me.cmdRecordPayment.Location = New System.Drawing.Point(6, 245)
         Me.cmdRecordPayment.Name = "cmdRecordPayment"
         Me.cmdRecordPayment.Size = New System.Drawing.Size(120, 23)
         Me.cmdRecordPayment.TabIndex = 96
@@ -13862,7 +13884,7 @@ Partial Class frmRPAccount
         '
         'cmdViewAllPayments
         '
-        Me.cmdViewAllPayments.Location = New System.Drawing.Point(231, 293)
+        Me.cmdViewAllPayments.Location = New System.Drawing.Point(136, 245)
         Me.cmdViewAllPayments.Name = "cmdViewAllPayments"
         Me.cmdViewAllPayments.Size = New System.Drawing.Size(141, 23)
         Me.cmdViewAllPayments.TabIndex = 97
@@ -13894,9 +13916,9 @@ Partial Class frmRPAccount
         Me.GroupBox2.Controls.Add(Me.lblInterestSince5)
         Me.GroupBox2.Controls.Add(Me.txtAPR5)
         Me.GroupBox2.Controls.Add(Me.txtTempDate5)
-        Me.GroupBox2.Location = New System.Drawing.Point(6, 322)
+        Me.GroupBox2.Location = New System.Drawing.Point(6, 274)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(453, 170)
+        Me.GroupBox2.Size = New System.Drawing.Size(445, 170)
         Me.GroupBox2.TabIndex = 98
         Me.GroupBox2.Text = "Interest Rates"
         '
@@ -13912,15 +13934,15 @@ Partial Class frmRPAccount
         '
         Me.Label40.Location = New System.Drawing.Point(257, 24)
         Me.Label40.Name = "Label40"
-        Me.Label40.Size = New System.Drawing.Size(80, 18)
+        Me.Label40.Size = New System.Drawing.Size(76, 18)
         Me.Label40.TabIndex = 1
         Me.Label40.Text = "APR"
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(341, 24)
+        Me.Label41.Location = New System.Drawing.Point(337, 24)
         Me.Label41.Name = "Label41"
-        Me.Label41.Size = New System.Drawing.Size(80, 18)
+        Me.Label41.Size = New System.Drawing.Size(76, 18)
         Me.Label41.TabIndex = 2
         Me.Label41.Text = "Temp Date"
         '
@@ -13945,14 +13967,14 @@ Partial Class frmRPAccount
         '
         Me.txtAPR1.Location = New System.Drawing.Point(257, 42)
         Me.txtAPR1.Name = "txtAPR1"
-        Me.txtAPR1.Size = New System.Drawing.Size(80, 20)
+        Me.txtAPR1.Size = New System.Drawing.Size(76, 20)
         Me.txtAPR1.TabIndex = 5
         '
         'txtTempDate1
         '
-        Me.txtTempDate1.Location = New System.Drawing.Point(341, 42)
+        Me.txtTempDate1.Location = New System.Drawing.Point(337, 42)
         Me.txtTempDate1.Name = "txtTempDate1"
-        Me.txtTempDate1.Size = New System.Drawing.Size(80, 20)
+        Me.txtTempDate1.Size = New System.Drawing.Size(76, 20)
         Me.txtTempDate1.TabIndex = 6
         '
         'chkChangeRate2
@@ -13976,14 +13998,14 @@ Partial Class frmRPAccount
         '
         Me.txtAPR2.Location = New System.Drawing.Point(257, 64)
         Me.txtAPR2.Name = "txtAPR2"
-        Me.txtAPR2.Size = New System.Drawing.Size(80, 20)
+        Me.txtAPR2.Size = New System.Drawing.Size(76, 20)
         Me.txtAPR2.TabIndex = 9
         '
         'txtTempDate2
         '
-        Me.txtTempDate2.Location = New System.Drawing.Point(341, 64)
+        Me.txtTempDate2.Location = New System.Drawing.Point(337, 64)
         Me.txtTempDate2.Name = "txtTempDate2"
-        Me.txtTempDate2.Size = New System.Drawing.Size(80, 20)
+        Me.txtTempDate2.Size = New System.Drawing.Size(76, 20)
         Me.txtTempDate2.TabIndex = 10
         '
         'chkChangeRate3
@@ -14007,14 +14029,14 @@ Partial Class frmRPAccount
         '
         Me.txtAPR3.Location = New System.Drawing.Point(257, 86)
         Me.txtAPR3.Name = "txtAPR3"
-        Me.txtAPR3.Size = New System.Drawing.Size(80, 20)
+        Me.txtAPR3.Size = New System.Drawing.Size(76, 20)
         Me.txtAPR3.TabIndex = 13
         '
         'txtTempDate3
         '
-        Me.txtTempDate3.Location = New System.Drawing.Point(341, 86)
+        Me.txtTempDate3.Location = New System.Drawing.Point(337, 86)
         Me.txtTempDate3.Name = "txtTempDate3"
-        Me.txtTempDate3.Size = New System.Drawing.Size(80, 20)
+        Me.txtTempDate3.Size = New System.Drawing.Size(76, 20)
         Me.txtTempDate3.TabIndex = 14
         '
         'chkChangeRate4
@@ -14038,14 +14060,14 @@ Partial Class frmRPAccount
         '
         Me.txtAPR4.Location = New System.Drawing.Point(257, 108)
         Me.txtAPR4.Name = "txtAPR4"
-        Me.txtAPR4.Size = New System.Drawing.Size(80, 20)
+        Me.txtAPR4.Size = New System.Drawing.Size(76, 20)
         Me.txtAPR4.TabIndex = 17
         '
         'txtTempDate4
         '
-        Me.txtTempDate4.Location = New System.Drawing.Point(341, 108)
+        Me.txtTempDate4.Location = New System.Drawing.Point(337, 108)
         Me.txtTempDate4.Name = "txtTempDate4"
-        Me.txtTempDate4.Size = New System.Drawing.Size(80, 20)
+        Me.txtTempDate4.Size = New System.Drawing.Size(76, 20)
         Me.txtTempDate4.TabIndex = 18
         '
         'chkChangeRate5
@@ -14069,43 +14091,43 @@ Partial Class frmRPAccount
         '
         Me.txtAPR5.Location = New System.Drawing.Point(257, 130)
         Me.txtAPR5.Name = "txtAPR5"
-        Me.txtAPR5.Size = New System.Drawing.Size(80, 20)
+        Me.txtAPR5.Size = New System.Drawing.Size(76, 20)
         Me.txtAPR5.TabIndex = 21
         '
         'txtTempDate5
         '
-        Me.txtTempDate5.Location = New System.Drawing.Point(341, 130)
+        Me.txtTempDate5.Location = New System.Drawing.Point(337, 130)
         Me.txtTempDate5.Name = "txtTempDate5"
-        Me.txtTempDate5.Size = New System.Drawing.Size(80, 20)
+        Me.txtTempDate5.Size = New System.Drawing.Size(76, 20)
         Me.txtTempDate5.TabIndex = 22
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(6, 504)
+        Me.Label43.Location = New System.Drawing.Point(463, 278)
         Me.Label43.Name = "Label43"
-        Me.Label43.Size = New System.Drawing.Size(115, 18)
+        Me.Label43.Size = New System.Drawing.Size(109, 18)
         Me.Label43.TabIndex = 99
         Me.Label43.Text = "App Court Costs"
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(125, 504)
+        Me.Label44.Location = New System.Drawing.Point(576, 278)
         Me.Label44.Name = "Label44"
-        Me.Label44.Size = New System.Drawing.Size(129, 18)
+        Me.Label44.Size = New System.Drawing.Size(117, 18)
         Me.Label44.TabIndex = 100
         Me.Label44.Text = "App Creditor Fees"
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(258, 504)
+        Me.Label45.Location = New System.Drawing.Point(697, 278)
         Me.Label45.Name = "Label45"
-        Me.Label45.Size = New System.Drawing.Size(101, 18)
+        Me.Label45.Size = New System.Drawing.Size(95, 18)
         Me.Label45.TabIndex = 101
         Me.Label45.Text = "App Principal"
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(363, 504)
+        Me.Label51.Location = New System.Drawing.Point(796, 278)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(150, 18)
         Me.Label51.TabIndex = 102
@@ -14113,7 +14135,7 @@ Partial Class frmRPAccount
         '
         'Label60
         '
-        Me.Label60.Location = New System.Drawing.Point(517, 504)
+        Me.Label60.Location = New System.Drawing.Point(950, 278)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(160, 18)
         Me.Label60.TabIndex = 103
@@ -14121,918 +14143,918 @@ Partial Class frmRPAccount
         '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(681, 504)
+        Me.Label63.Location = New System.Drawing.Point(1114, 278)
         Me.Label63.Name = "Label63"
-        Me.Label63.Size = New System.Drawing.Size(101, 18)
+        Me.Label63.Size = New System.Drawing.Size(95, 18)
         Me.Label63.TabIndex = 104
         Me.Label63.Text = "Creditor Date"
         '
-        'Label64
-        '
-        Me.Label64.Location = New System.Drawing.Point(806, 504)
-        Me.Label64.Name = "Label64"
-        Me.Label64.Size = New System.Drawing.Size(122, 18)
-        Me.Label64.TabIndex = 105
-        Me.Label64.Text = "Owed Creditor"
-        '
         'txtAppCourtCosts1
         '
-        Me.txtAppCourtCosts1.Location = New System.Drawing.Point(6, 522)
+        Me.txtAppCourtCosts1.Location = New System.Drawing.Point(463, 296)
         Me.txtAppCourtCosts1.Name = "txtAppCourtCosts1"
         Me.txtAppCourtCosts1.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCourtCosts1.TabIndex = 106
+        Me.txtAppCourtCosts1.TabIndex = 105
         '
         'txtAppCreditorFees1
         '
-        Me.txtAppCreditorFees1.Location = New System.Drawing.Point(125, 522)
+        Me.txtAppCreditorFees1.Location = New System.Drawing.Point(576, 296)
         Me.txtAppCreditorFees1.Name = "txtAppCreditorFees1"
         Me.txtAppCreditorFees1.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCreditorFees1.TabIndex = 107
+        Me.txtAppCreditorFees1.TabIndex = 106
         '
         'txtAppPrincipal1
         '
-        Me.txtAppPrincipal1.Location = New System.Drawing.Point(258, 522)
+        Me.txtAppPrincipal1.Location = New System.Drawing.Point(697, 296)
         Me.txtAppPrincipal1.Name = "txtAppPrincipal1"
         Me.txtAppPrincipal1.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppPrincipal1.TabIndex = 108
-        '
-        'lblOwedCreditor11
-        '
-        Me.lblOwedCreditor11.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOwedCreditor11.Location = New System.Drawing.Point(806, 522)
-        Me.lblOwedCreditor11.Name = "lblOwedCreditor11"
-        Me.lblOwedCreditor11.Size = New System.Drawing.Size(122, 20)
-        Me.lblOwedCreditor11.TabIndex = 109
+        Me.txtAppPrincipal1.TabIndex = 107
         '
         'txtAppCourtCosts2
         '
-        Me.txtAppCourtCosts2.Location = New System.Drawing.Point(6, 544)
+        Me.txtAppCourtCosts2.Location = New System.Drawing.Point(463, 318)
         Me.txtAppCourtCosts2.Name = "txtAppCourtCosts2"
         Me.txtAppCourtCosts2.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCourtCosts2.TabIndex = 110
+        Me.txtAppCourtCosts2.TabIndex = 108
         '
         'txtAppCreditorFees2
         '
-        Me.txtAppCreditorFees2.Location = New System.Drawing.Point(125, 544)
+        Me.txtAppCreditorFees2.Location = New System.Drawing.Point(576, 318)
         Me.txtAppCreditorFees2.Name = "txtAppCreditorFees2"
         Me.txtAppCreditorFees2.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCreditorFees2.TabIndex = 111
+        Me.txtAppCreditorFees2.TabIndex = 109
         '
         'txtAppPrincipal2
         '
-        Me.txtAppPrincipal2.Location = New System.Drawing.Point(258, 544)
+        Me.txtAppPrincipal2.Location = New System.Drawing.Point(697, 318)
         Me.txtAppPrincipal2.Name = "txtAppPrincipal2"
         Me.txtAppPrincipal2.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppPrincipal2.TabIndex = 112
+        Me.txtAppPrincipal2.TabIndex = 110
         '
         'cboCPaidTo2
         '
-        Me.cboCPaidTo2.Location = New System.Drawing.Point(363, 544)
+        Me.cboCPaidTo2.Location = New System.Drawing.Point(796, 318)
         Me.cboCPaidTo2.Name = "cboCPaidTo2"
         Me.cboCPaidTo2.Size = New System.Drawing.Size(150, 20)
-        Me.cboCPaidTo2.TabIndex = 113
+        Me.cboCPaidTo2.TabIndex = 111
         '
         'txtAppDescription2
         '
-        Me.txtAppDescription2.Location = New System.Drawing.Point(517, 544)
+        Me.txtAppDescription2.Location = New System.Drawing.Point(950, 318)
         Me.txtAppDescription2.Name = "txtAppDescription2"
         Me.txtAppDescription2.Size = New System.Drawing.Size(160, 20)
-        Me.txtAppDescription2.TabIndex = 114
+        Me.txtAppDescription2.TabIndex = 112
         '
         'txtCreditorDate2
         '
-        Me.txtCreditorDate2.Location = New System.Drawing.Point(681, 544)
+        Me.txtCreditorDate2.Location = New System.Drawing.Point(1114, 318)
         Me.txtCreditorDate2.Name = "txtCreditorDate2"
-        Me.txtCreditorDate2.Size = New System.Drawing.Size(80, 20)
-        Me.txtCreditorDate2.TabIndex = 115
-        '
-        'lblOwedCreditor12
-        '
-        Me.lblOwedCreditor12.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOwedCreditor12.Location = New System.Drawing.Point(806, 544)
-        Me.lblOwedCreditor12.Name = "lblOwedCreditor12"
-        Me.lblOwedCreditor12.Size = New System.Drawing.Size(122, 20)
-        Me.lblOwedCreditor12.TabIndex = 116
+        Me.txtCreditorDate2.Size = New System.Drawing.Size(76, 20)
+        Me.txtCreditorDate2.TabIndex = 113
         '
         'txtAppCourtCosts3
         '
-        Me.txtAppCourtCosts3.Location = New System.Drawing.Point(6, 566)
+        Me.txtAppCourtCosts3.Location = New System.Drawing.Point(463, 340)
         Me.txtAppCourtCosts3.Name = "txtAppCourtCosts3"
         Me.txtAppCourtCosts3.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCourtCosts3.TabIndex = 117
+        Me.txtAppCourtCosts3.TabIndex = 114
         '
         'txtAppCreditorFees3
         '
-        Me.txtAppCreditorFees3.Location = New System.Drawing.Point(125, 566)
+        Me.txtAppCreditorFees3.Location = New System.Drawing.Point(576, 340)
         Me.txtAppCreditorFees3.Name = "txtAppCreditorFees3"
         Me.txtAppCreditorFees3.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCreditorFees3.TabIndex = 118
+        Me.txtAppCreditorFees3.TabIndex = 115
         '
         'txtAppPrincipal3
         '
-        Me.txtAppPrincipal3.Location = New System.Drawing.Point(258, 566)
+        Me.txtAppPrincipal3.Location = New System.Drawing.Point(697, 340)
         Me.txtAppPrincipal3.Name = "txtAppPrincipal3"
         Me.txtAppPrincipal3.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppPrincipal3.TabIndex = 119
+        Me.txtAppPrincipal3.TabIndex = 116
         '
         'cboCPaidTo3
         '
-        Me.cboCPaidTo3.Location = New System.Drawing.Point(363, 566)
+        Me.cboCPaidTo3.Location = New System.Drawing.Point(796, 340)
         Me.cboCPaidTo3.Name = "cboCPaidTo3"
         Me.cboCPaidTo3.Size = New System.Drawing.Size(150, 20)
-        Me.cboCPaidTo3.TabIndex = 120
+        Me.cboCPaidTo3.TabIndex = 117
         '
         'txtAppDescription3
         '
-        Me.txtAppDescription3.Location = New System.Drawing.Point(517, 566)
+        Me.txtAppDescription3.Location = New System.Drawing.Point(950, 340)
         Me.txtAppDescription3.Name = "txtAppDescription3"
         Me.txtAppDescription3.Size = New System.Drawing.Size(160, 20)
-        Me.txtAppDescription3.TabIndex = 121
+        Me.txtAppDescription3.TabIndex = 118
         '
         'txtCreditorDate3
         '
-        Me.txtCreditorDate3.Location = New System.Drawing.Point(681, 566)
+        Me.txtCreditorDate3.Location = New System.Drawing.Point(1114, 340)
         Me.txtCreditorDate3.Name = "txtCreditorDate3"
-        Me.txtCreditorDate3.Size = New System.Drawing.Size(80, 20)
-        Me.txtCreditorDate3.TabIndex = 122
-        '
-        'lblOwedCreditor13
-        '
-        Me.lblOwedCreditor13.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOwedCreditor13.Location = New System.Drawing.Point(806, 566)
-        Me.lblOwedCreditor13.Name = "lblOwedCreditor13"
-        Me.lblOwedCreditor13.Size = New System.Drawing.Size(122, 20)
-        Me.lblOwedCreditor13.TabIndex = 123
+        Me.txtCreditorDate3.Size = New System.Drawing.Size(76, 20)
+        Me.txtCreditorDate3.TabIndex = 119
         '
         'txtAppCourtCosts4
         '
-        Me.txtAppCourtCosts4.Location = New System.Drawing.Point(6, 588)
+        Me.txtAppCourtCosts4.Location = New System.Drawing.Point(463, 362)
         Me.txtAppCourtCosts4.Name = "txtAppCourtCosts4"
         Me.txtAppCourtCosts4.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCourtCosts4.TabIndex = 124
+        Me.txtAppCourtCosts4.TabIndex = 120
         '
         'txtAppCreditorFees4
         '
-        Me.txtAppCreditorFees4.Location = New System.Drawing.Point(125, 588)
+        Me.txtAppCreditorFees4.Location = New System.Drawing.Point(576, 362)
         Me.txtAppCreditorFees4.Name = "txtAppCreditorFees4"
         Me.txtAppCreditorFees4.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCreditorFees4.TabIndex = 125
+        Me.txtAppCreditorFees4.TabIndex = 121
         '
         'txtAppPrincipal4
         '
-        Me.txtAppPrincipal4.Location = New System.Drawing.Point(258, 588)
+        Me.txtAppPrincipal4.Location = New System.Drawing.Point(697, 362)
         Me.txtAppPrincipal4.Name = "txtAppPrincipal4"
         Me.txtAppPrincipal4.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppPrincipal4.TabIndex = 126
+        Me.txtAppPrincipal4.TabIndex = 122
         '
         'cboCPaidTo4
         '
-        Me.cboCPaidTo4.Location = New System.Drawing.Point(363, 588)
+        Me.cboCPaidTo4.Location = New System.Drawing.Point(796, 362)
         Me.cboCPaidTo4.Name = "cboCPaidTo4"
         Me.cboCPaidTo4.Size = New System.Drawing.Size(150, 20)
-        Me.cboCPaidTo4.TabIndex = 127
+        Me.cboCPaidTo4.TabIndex = 123
         '
         'txtAppDescription4
         '
-        Me.txtAppDescription4.Location = New System.Drawing.Point(517, 588)
+        Me.txtAppDescription4.Location = New System.Drawing.Point(950, 362)
         Me.txtAppDescription4.Name = "txtAppDescription4"
         Me.txtAppDescription4.Size = New System.Drawing.Size(160, 20)
-        Me.txtAppDescription4.TabIndex = 128
+        Me.txtAppDescription4.TabIndex = 124
         '
         'txtCreditorDate4
         '
-        Me.txtCreditorDate4.Location = New System.Drawing.Point(681, 588)
+        Me.txtCreditorDate4.Location = New System.Drawing.Point(1114, 362)
         Me.txtCreditorDate4.Name = "txtCreditorDate4"
-        Me.txtCreditorDate4.Size = New System.Drawing.Size(80, 20)
-        Me.txtCreditorDate4.TabIndex = 129
-        '
-        'lblOwedCreditor14
-        '
-        Me.lblOwedCreditor14.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOwedCreditor14.Location = New System.Drawing.Point(806, 588)
-        Me.lblOwedCreditor14.Name = "lblOwedCreditor14"
-        Me.lblOwedCreditor14.Size = New System.Drawing.Size(122, 20)
-        Me.lblOwedCreditor14.TabIndex = 130
+        Me.txtCreditorDate4.Size = New System.Drawing.Size(76, 20)
+        Me.txtCreditorDate4.TabIndex = 125
         '
         'txtAppCourtCosts5
         '
-        Me.txtAppCourtCosts5.Location = New System.Drawing.Point(6, 610)
+        Me.txtAppCourtCosts5.Location = New System.Drawing.Point(463, 384)
         Me.txtAppCourtCosts5.Name = "txtAppCourtCosts5"
         Me.txtAppCourtCosts5.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCourtCosts5.TabIndex = 131
+        Me.txtAppCourtCosts5.TabIndex = 126
         '
         'txtAppCreditorFees5
         '
-        Me.txtAppCreditorFees5.Location = New System.Drawing.Point(125, 610)
+        Me.txtAppCreditorFees5.Location = New System.Drawing.Point(576, 384)
         Me.txtAppCreditorFees5.Name = "txtAppCreditorFees5"
         Me.txtAppCreditorFees5.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCreditorFees5.TabIndex = 132
+        Me.txtAppCreditorFees5.TabIndex = 127
         '
         'txtAppPrincipal5
         '
-        Me.txtAppPrincipal5.Location = New System.Drawing.Point(258, 610)
+        Me.txtAppPrincipal5.Location = New System.Drawing.Point(697, 384)
         Me.txtAppPrincipal5.Name = "txtAppPrincipal5"
         Me.txtAppPrincipal5.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppPrincipal5.TabIndex = 133
+        Me.txtAppPrincipal5.TabIndex = 128
         '
         'cboCPaidTo5
         '
-        Me.cboCPaidTo5.Location = New System.Drawing.Point(363, 610)
+        Me.cboCPaidTo5.Location = New System.Drawing.Point(796, 384)
         Me.cboCPaidTo5.Name = "cboCPaidTo5"
         Me.cboCPaidTo5.Size = New System.Drawing.Size(150, 20)
-        Me.cboCPaidTo5.TabIndex = 134
+        Me.cboCPaidTo5.TabIndex = 129
         '
         'txtAppDescription5
         '
-        Me.txtAppDescription5.Location = New System.Drawing.Point(517, 610)
+        Me.txtAppDescription5.Location = New System.Drawing.Point(950, 384)
         Me.txtAppDescription5.Name = "txtAppDescription5"
         Me.txtAppDescription5.Size = New System.Drawing.Size(160, 20)
-        Me.txtAppDescription5.TabIndex = 135
+        Me.txtAppDescription5.TabIndex = 130
         '
         'txtCreditorDate5
         '
-        Me.txtCreditorDate5.Location = New System.Drawing.Point(681, 610)
+        Me.txtCreditorDate5.Location = New System.Drawing.Point(1114, 384)
         Me.txtCreditorDate5.Name = "txtCreditorDate5"
-        Me.txtCreditorDate5.Size = New System.Drawing.Size(80, 20)
-        Me.txtCreditorDate5.TabIndex = 136
-        '
-        'lblOwedCreditor21
-        '
-        Me.lblOwedCreditor21.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOwedCreditor21.Location = New System.Drawing.Point(806, 610)
-        Me.lblOwedCreditor21.Name = "lblOwedCreditor21"
-        Me.lblOwedCreditor21.Size = New System.Drawing.Size(122, 20)
-        Me.lblOwedCreditor21.TabIndex = 137
+        Me.txtCreditorDate5.Size = New System.Drawing.Size(76, 20)
+        Me.txtCreditorDate5.TabIndex = 131
         '
         'txtAppCourtCosts6
         '
-        Me.txtAppCourtCosts6.Location = New System.Drawing.Point(6, 632)
+        Me.txtAppCourtCosts6.Location = New System.Drawing.Point(463, 406)
         Me.txtAppCourtCosts6.Name = "txtAppCourtCosts6"
         Me.txtAppCourtCosts6.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCourtCosts6.TabIndex = 138
+        Me.txtAppCourtCosts6.TabIndex = 132
         '
         'txtAppCreditorFees6
         '
-        Me.txtAppCreditorFees6.Location = New System.Drawing.Point(125, 632)
+        Me.txtAppCreditorFees6.Location = New System.Drawing.Point(576, 406)
         Me.txtAppCreditorFees6.Name = "txtAppCreditorFees6"
         Me.txtAppCreditorFees6.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCreditorFees6.TabIndex = 139
+        Me.txtAppCreditorFees6.TabIndex = 133
         '
         'txtAppPrincipal6
         '
-        Me.txtAppPrincipal6.Location = New System.Drawing.Point(258, 632)
+        Me.txtAppPrincipal6.Location = New System.Drawing.Point(697, 406)
         Me.txtAppPrincipal6.Name = "txtAppPrincipal6"
         Me.txtAppPrincipal6.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppPrincipal6.TabIndex = 140
+        Me.txtAppPrincipal6.TabIndex = 134
         '
         'cboCPaidTo6
         '
-        Me.cboCPaidTo6.Location = New System.Drawing.Point(363, 632)
+        Me.cboCPaidTo6.Location = New System.Drawing.Point(796, 406)
         Me.cboCPaidTo6.Name = "cboCPaidTo6"
         Me.cboCPaidTo6.Size = New System.Drawing.Size(150, 20)
-        Me.cboCPaidTo6.TabIndex = 141
+        Me.cboCPaidTo6.TabIndex = 135
         '
         'txtAppDescription6
         '
-        Me.txtAppDescription6.Location = New System.Drawing.Point(517, 632)
+        Me.txtAppDescription6.Location = New System.Drawing.Point(950, 406)
         Me.txtAppDescription6.Name = "txtAppDescription6"
         Me.txtAppDescription6.Size = New System.Drawing.Size(160, 20)
-        Me.txtAppDescription6.TabIndex = 142
+        Me.txtAppDescription6.TabIndex = 136
         '
         'txtCreditorDate6
         '
-        Me.txtCreditorDate6.Location = New System.Drawing.Point(681, 632)
+        Me.txtCreditorDate6.Location = New System.Drawing.Point(1114, 406)
         Me.txtCreditorDate6.Name = "txtCreditorDate6"
-        Me.txtCreditorDate6.Size = New System.Drawing.Size(80, 20)
-        Me.txtCreditorDate6.TabIndex = 143
-        '
-        'lblOwedCreditor22
-        '
-        Me.lblOwedCreditor22.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOwedCreditor22.Location = New System.Drawing.Point(806, 632)
-        Me.lblOwedCreditor22.Name = "lblOwedCreditor22"
-        Me.lblOwedCreditor22.Size = New System.Drawing.Size(122, 20)
-        Me.lblOwedCreditor22.TabIndex = 144
+        Me.txtCreditorDate6.Size = New System.Drawing.Size(76, 20)
+        Me.txtCreditorDate6.TabIndex = 137
         '
         'txtAppCourtCosts7
         '
-        Me.txtAppCourtCosts7.Location = New System.Drawing.Point(6, 654)
+        Me.txtAppCourtCosts7.Location = New System.Drawing.Point(463, 428)
         Me.txtAppCourtCosts7.Name = "txtAppCourtCosts7"
         Me.txtAppCourtCosts7.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCourtCosts7.TabIndex = 145
+        Me.txtAppCourtCosts7.TabIndex = 138
         '
         'txtAppCreditorFees7
         '
-        Me.txtAppCreditorFees7.Location = New System.Drawing.Point(125, 654)
+        Me.txtAppCreditorFees7.Location = New System.Drawing.Point(576, 428)
         Me.txtAppCreditorFees7.Name = "txtAppCreditorFees7"
         Me.txtAppCreditorFees7.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCreditorFees7.TabIndex = 146
+        Me.txtAppCreditorFees7.TabIndex = 139
         '
         'txtAppPrincipal7
         '
-        Me.txtAppPrincipal7.Location = New System.Drawing.Point(258, 654)
+        Me.txtAppPrincipal7.Location = New System.Drawing.Point(697, 428)
         Me.txtAppPrincipal7.Name = "txtAppPrincipal7"
         Me.txtAppPrincipal7.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppPrincipal7.TabIndex = 147
+        Me.txtAppPrincipal7.TabIndex = 140
         '
         'cboCPaidTo7
         '
-        Me.cboCPaidTo7.Location = New System.Drawing.Point(363, 654)
+        Me.cboCPaidTo7.Location = New System.Drawing.Point(796, 428)
         Me.cboCPaidTo7.Name = "cboCPaidTo7"
         Me.cboCPaidTo7.Size = New System.Drawing.Size(150, 20)
-        Me.cboCPaidTo7.TabIndex = 148
+        Me.cboCPaidTo7.TabIndex = 141
         '
         'txtAppDescription7
         '
-        Me.txtAppDescription7.Location = New System.Drawing.Point(517, 654)
+        Me.txtAppDescription7.Location = New System.Drawing.Point(950, 428)
         Me.txtAppDescription7.Name = "txtAppDescription7"
         Me.txtAppDescription7.Size = New System.Drawing.Size(160, 20)
-        Me.txtAppDescription7.TabIndex = 149
+        Me.txtAppDescription7.TabIndex = 142
         '
         'txtCreditorDate7
         '
-        Me.txtCreditorDate7.Location = New System.Drawing.Point(681, 654)
+        Me.txtCreditorDate7.Location = New System.Drawing.Point(1114, 428)
         Me.txtCreditorDate7.Name = "txtCreditorDate7"
-        Me.txtCreditorDate7.Size = New System.Drawing.Size(80, 20)
-        Me.txtCreditorDate7.TabIndex = 150
-        '
-        'lblOwedCreditor23
-        '
-        Me.lblOwedCreditor23.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOwedCreditor23.Location = New System.Drawing.Point(806, 654)
-        Me.lblOwedCreditor23.Name = "lblOwedCreditor23"
-        Me.lblOwedCreditor23.Size = New System.Drawing.Size(122, 20)
-        Me.lblOwedCreditor23.TabIndex = 151
+        Me.txtCreditorDate7.Size = New System.Drawing.Size(76, 20)
+        Me.txtCreditorDate7.TabIndex = 143
         '
         'txtAppCourtCosts8
         '
-        Me.txtAppCourtCosts8.Location = New System.Drawing.Point(6, 676)
+        Me.txtAppCourtCosts8.Location = New System.Drawing.Point(463, 450)
         Me.txtAppCourtCosts8.Name = "txtAppCourtCosts8"
         Me.txtAppCourtCosts8.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCourtCosts8.TabIndex = 152
+        Me.txtAppCourtCosts8.TabIndex = 144
         '
         'txtAppCreditorFees8
         '
-        Me.txtAppCreditorFees8.Location = New System.Drawing.Point(125, 676)
+        Me.txtAppCreditorFees8.Location = New System.Drawing.Point(576, 450)
         Me.txtAppCreditorFees8.Name = "txtAppCreditorFees8"
         Me.txtAppCreditorFees8.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCreditorFees8.TabIndex = 153
+        Me.txtAppCreditorFees8.TabIndex = 145
         '
         'txtAppPrincipal8
         '
-        Me.txtAppPrincipal8.Location = New System.Drawing.Point(258, 676)
+        Me.txtAppPrincipal8.Location = New System.Drawing.Point(697, 450)
         Me.txtAppPrincipal8.Name = "txtAppPrincipal8"
         Me.txtAppPrincipal8.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppPrincipal8.TabIndex = 154
+        Me.txtAppPrincipal8.TabIndex = 146
         '
         'cboCPaidTo8
         '
-        Me.cboCPaidTo8.Location = New System.Drawing.Point(363, 676)
+        Me.cboCPaidTo8.Location = New System.Drawing.Point(796, 450)
         Me.cboCPaidTo8.Name = "cboCPaidTo8"
         Me.cboCPaidTo8.Size = New System.Drawing.Size(150, 20)
-        Me.cboCPaidTo8.TabIndex = 155
+        Me.cboCPaidTo8.TabIndex = 147
         '
         'txtAppDescription8
         '
-        Me.txtAppDescription8.Location = New System.Drawing.Point(517, 676)
+        Me.txtAppDescription8.Location = New System.Drawing.Point(950, 450)
         Me.txtAppDescription8.Name = "txtAppDescription8"
         Me.txtAppDescription8.Size = New System.Drawing.Size(160, 20)
-        Me.txtAppDescription8.TabIndex = 156
+        Me.txtAppDescription8.TabIndex = 148
         '
         'txtCreditorDate8
         '
-        Me.txtCreditorDate8.Location = New System.Drawing.Point(681, 676)
+        Me.txtCreditorDate8.Location = New System.Drawing.Point(1114, 450)
         Me.txtCreditorDate8.Name = "txtCreditorDate8"
-        Me.txtCreditorDate8.Size = New System.Drawing.Size(80, 20)
-        Me.txtCreditorDate8.TabIndex = 157
-        '
-        'lblOwedCreditor24
-        '
-        Me.lblOwedCreditor24.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOwedCreditor24.Location = New System.Drawing.Point(806, 676)
-        Me.lblOwedCreditor24.Name = "lblOwedCreditor24"
-        Me.lblOwedCreditor24.Size = New System.Drawing.Size(122, 20)
-        Me.lblOwedCreditor24.TabIndex = 158
+        Me.txtCreditorDate8.Size = New System.Drawing.Size(76, 20)
+        Me.txtCreditorDate8.TabIndex = 149
         '
         'txtAppCourtCosts9
         '
-        Me.txtAppCourtCosts9.Location = New System.Drawing.Point(6, 698)
+        Me.txtAppCourtCosts9.Location = New System.Drawing.Point(463, 472)
         Me.txtAppCourtCosts9.Name = "txtAppCourtCosts9"
         Me.txtAppCourtCosts9.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCourtCosts9.TabIndex = 159
+        Me.txtAppCourtCosts9.TabIndex = 150
         '
         'txtAppCreditorFees9
         '
-        Me.txtAppCreditorFees9.Location = New System.Drawing.Point(125, 698)
+        Me.txtAppCreditorFees9.Location = New System.Drawing.Point(576, 472)
         Me.txtAppCreditorFees9.Name = "txtAppCreditorFees9"
         Me.txtAppCreditorFees9.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCreditorFees9.TabIndex = 160
+        Me.txtAppCreditorFees9.TabIndex = 151
         '
         'txtAppPrincipal9
         '
-        Me.txtAppPrincipal9.Location = New System.Drawing.Point(258, 698)
+        Me.txtAppPrincipal9.Location = New System.Drawing.Point(697, 472)
         Me.txtAppPrincipal9.Name = "txtAppPrincipal9"
         Me.txtAppPrincipal9.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppPrincipal9.TabIndex = 161
+        Me.txtAppPrincipal9.TabIndex = 152
         '
         'cboCPaidTo9
         '
-        Me.cboCPaidTo9.Location = New System.Drawing.Point(363, 698)
+        Me.cboCPaidTo9.Location = New System.Drawing.Point(796, 472)
         Me.cboCPaidTo9.Name = "cboCPaidTo9"
         Me.cboCPaidTo9.Size = New System.Drawing.Size(150, 20)
-        Me.cboCPaidTo9.TabIndex = 162
+        Me.cboCPaidTo9.TabIndex = 153
         '
         'txtAppDescription9
         '
-        Me.txtAppDescription9.Location = New System.Drawing.Point(517, 698)
+        Me.txtAppDescription9.Location = New System.Drawing.Point(950, 472)
         Me.txtAppDescription9.Name = "txtAppDescription9"
         Me.txtAppDescription9.Size = New System.Drawing.Size(160, 20)
-        Me.txtAppDescription9.TabIndex = 163
+        Me.txtAppDescription9.TabIndex = 154
         '
         'txtCreditorDate9
         '
-        Me.txtCreditorDate9.Location = New System.Drawing.Point(681, 698)
+        Me.txtCreditorDate9.Location = New System.Drawing.Point(1114, 472)
         Me.txtCreditorDate9.Name = "txtCreditorDate9"
-        Me.txtCreditorDate9.Size = New System.Drawing.Size(80, 20)
-        Me.txtCreditorDate9.TabIndex = 164
-        '
-        'lblOwedCreditor25
-        '
-        Me.lblOwedCreditor25.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOwedCreditor25.Location = New System.Drawing.Point(806, 698)
-        Me.lblOwedCreditor25.Name = "lblOwedCreditor25"
-        Me.lblOwedCreditor25.Size = New System.Drawing.Size(122, 20)
-        Me.lblOwedCreditor25.TabIndex = 165
+        Me.txtCreditorDate9.Size = New System.Drawing.Size(76, 20)
+        Me.txtCreditorDate9.TabIndex = 155
         '
         'txtAppCourtCosts10
         '
-        Me.txtAppCourtCosts10.Location = New System.Drawing.Point(6, 720)
+        Me.txtAppCourtCosts10.Location = New System.Drawing.Point(463, 494)
         Me.txtAppCourtCosts10.Name = "txtAppCourtCosts10"
         Me.txtAppCourtCosts10.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCourtCosts10.TabIndex = 166
+        Me.txtAppCourtCosts10.TabIndex = 156
         '
         'txtAppCreditorFees10
         '
-        Me.txtAppCreditorFees10.Location = New System.Drawing.Point(125, 720)
+        Me.txtAppCreditorFees10.Location = New System.Drawing.Point(576, 494)
         Me.txtAppCreditorFees10.Name = "txtAppCreditorFees10"
         Me.txtAppCreditorFees10.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCreditorFees10.TabIndex = 167
+        Me.txtAppCreditorFees10.TabIndex = 157
         '
         'txtAppPrincipal10
         '
-        Me.txtAppPrincipal10.Location = New System.Drawing.Point(258, 720)
+        Me.txtAppPrincipal10.Location = New System.Drawing.Point(697, 494)
         Me.txtAppPrincipal10.Name = "txtAppPrincipal10"
         Me.txtAppPrincipal10.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppPrincipal10.TabIndex = 168
+        Me.txtAppPrincipal10.TabIndex = 158
         '
         'cboCPaidTo10
         '
-        Me.cboCPaidTo10.Location = New System.Drawing.Point(363, 720)
+        Me.cboCPaidTo10.Location = New System.Drawing.Point(796, 494)
         Me.cboCPaidTo10.Name = "cboCPaidTo10"
         Me.cboCPaidTo10.Size = New System.Drawing.Size(150, 20)
-        Me.cboCPaidTo10.TabIndex = 169
+        Me.cboCPaidTo10.TabIndex = 159
         '
         'txtAppDescription10
         '
-        Me.txtAppDescription10.Location = New System.Drawing.Point(517, 720)
+        Me.txtAppDescription10.Location = New System.Drawing.Point(950, 494)
         Me.txtAppDescription10.Name = "txtAppDescription10"
         Me.txtAppDescription10.Size = New System.Drawing.Size(160, 20)
-        Me.txtAppDescription10.TabIndex = 170
+        Me.txtAppDescription10.TabIndex = 160
         '
         'txtCreditorDate10
         '
-        Me.txtCreditorDate10.Location = New System.Drawing.Point(681, 720)
+        Me.txtCreditorDate10.Location = New System.Drawing.Point(1114, 494)
         Me.txtCreditorDate10.Name = "txtCreditorDate10"
-        Me.txtCreditorDate10.Size = New System.Drawing.Size(80, 20)
-        Me.txtCreditorDate10.TabIndex = 171
+        Me.txtCreditorDate10.Size = New System.Drawing.Size(76, 20)
+        Me.txtCreditorDate10.TabIndex = 161
         '
         'txtAppCourtCosts11
         '
-        Me.txtAppCourtCosts11.Location = New System.Drawing.Point(6, 742)
+        Me.txtAppCourtCosts11.Location = New System.Drawing.Point(463, 516)
         Me.txtAppCourtCosts11.Name = "txtAppCourtCosts11"
         Me.txtAppCourtCosts11.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCourtCosts11.TabIndex = 172
+        Me.txtAppCourtCosts11.TabIndex = 162
         '
         'txtAppCreditorFees11
         '
-        Me.txtAppCreditorFees11.Location = New System.Drawing.Point(125, 742)
+        Me.txtAppCreditorFees11.Location = New System.Drawing.Point(576, 516)
         Me.txtAppCreditorFees11.Name = "txtAppCreditorFees11"
         Me.txtAppCreditorFees11.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCreditorFees11.TabIndex = 173
+        Me.txtAppCreditorFees11.TabIndex = 163
         '
         'txtAppPrincipal11
         '
-        Me.txtAppPrincipal11.Location = New System.Drawing.Point(258, 742)
+        Me.txtAppPrincipal11.Location = New System.Drawing.Point(697, 516)
         Me.txtAppPrincipal11.Name = "txtAppPrincipal11"
         Me.txtAppPrincipal11.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppPrincipal11.TabIndex = 174
+        Me.txtAppPrincipal11.TabIndex = 164
         '
         'cboCPaidTo11
         '
-        Me.cboCPaidTo11.Location = New System.Drawing.Point(363, 742)
+        Me.cboCPaidTo11.Location = New System.Drawing.Point(796, 516)
         Me.cboCPaidTo11.Name = "cboCPaidTo11"
         Me.cboCPaidTo11.Size = New System.Drawing.Size(150, 20)
-        Me.cboCPaidTo11.TabIndex = 175
+        Me.cboCPaidTo11.TabIndex = 165
         '
         'txtAppDescription11
         '
-        Me.txtAppDescription11.Location = New System.Drawing.Point(517, 742)
+        Me.txtAppDescription11.Location = New System.Drawing.Point(950, 516)
         Me.txtAppDescription11.Name = "txtAppDescription11"
         Me.txtAppDescription11.Size = New System.Drawing.Size(160, 20)
-        Me.txtAppDescription11.TabIndex = 176
+        Me.txtAppDescription11.TabIndex = 166
         '
         'txtCreditorDate11
         '
-        Me.txtCreditorDate11.Location = New System.Drawing.Point(681, 742)
+        Me.txtCreditorDate11.Location = New System.Drawing.Point(1114, 516)
         Me.txtCreditorDate11.Name = "txtCreditorDate11"
-        Me.txtCreditorDate11.Size = New System.Drawing.Size(80, 20)
-        Me.txtCreditorDate11.TabIndex = 177
+        Me.txtCreditorDate11.Size = New System.Drawing.Size(76, 20)
+        Me.txtCreditorDate11.TabIndex = 167
         '
         'txtAppCourtCosts12
         '
-        Me.txtAppCourtCosts12.Location = New System.Drawing.Point(6, 764)
+        Me.txtAppCourtCosts12.Location = New System.Drawing.Point(463, 538)
         Me.txtAppCourtCosts12.Name = "txtAppCourtCosts12"
         Me.txtAppCourtCosts12.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCourtCosts12.TabIndex = 178
+        Me.txtAppCourtCosts12.TabIndex = 168
         '
         'txtAppCreditorFees12
         '
-        Me.txtAppCreditorFees12.Location = New System.Drawing.Point(125, 764)
+        Me.txtAppCreditorFees12.Location = New System.Drawing.Point(576, 538)
         Me.txtAppCreditorFees12.Name = "txtAppCreditorFees12"
         Me.txtAppCreditorFees12.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppCreditorFees12.TabIndex = 179
+        Me.txtAppCreditorFees12.TabIndex = 169
         '
         'txtAppPrincipal12
         '
-        Me.txtAppPrincipal12.Location = New System.Drawing.Point(258, 764)
+        Me.txtAppPrincipal12.Location = New System.Drawing.Point(697, 538)
         Me.txtAppPrincipal12.Name = "txtAppPrincipal12"
         Me.txtAppPrincipal12.Size = New System.Drawing.Size(95, 20)
-        Me.txtAppPrincipal12.TabIndex = 180
+        Me.txtAppPrincipal12.TabIndex = 170
         '
         'cboCPaidTo12
         '
-        Me.cboCPaidTo12.Location = New System.Drawing.Point(363, 764)
+        Me.cboCPaidTo12.Location = New System.Drawing.Point(796, 538)
         Me.cboCPaidTo12.Name = "cboCPaidTo12"
         Me.cboCPaidTo12.Size = New System.Drawing.Size(150, 20)
-        Me.cboCPaidTo12.TabIndex = 181
+        Me.cboCPaidTo12.TabIndex = 171
         '
         'txtAppDescription12
         '
-        Me.txtAppDescription12.Location = New System.Drawing.Point(517, 764)
+        Me.txtAppDescription12.Location = New System.Drawing.Point(950, 538)
         Me.txtAppDescription12.Name = "txtAppDescription12"
         Me.txtAppDescription12.Size = New System.Drawing.Size(160, 20)
-        Me.txtAppDescription12.TabIndex = 182
+        Me.txtAppDescription12.TabIndex = 172
         '
         'txtCreditorDate12
         '
-        Me.txtCreditorDate12.Location = New System.Drawing.Point(681, 764)
+        Me.txtCreditorDate12.Location = New System.Drawing.Point(1114, 538)
         Me.txtCreditorDate12.Name = "txtCreditorDate12"
-        Me.txtCreditorDate12.Size = New System.Drawing.Size(80, 20)
-        Me.txtCreditorDate12.TabIndex = 183
+        Me.txtCreditorDate12.Size = New System.Drawing.Size(76, 20)
+        Me.txtCreditorDate12.TabIndex = 173
+        '
+        'Label64
+        '
+        Me.Label64.Location = New System.Drawing.Point(6, 578)
+        Me.Label64.Name = "Label64"
+        Me.Label64.Size = New System.Drawing.Size(95, 18)
+        Me.Label64.TabIndex = 174
+        Me.Label64.Text = "Owed Creditor"
         '
         'Label65
         '
-        Me.Label65.Location = New System.Drawing.Point(6, 804)
+        Me.Label65.Location = New System.Drawing.Point(125, 578)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(150, 18)
-        Me.Label65.TabIndex = 184
+        Me.Label65.TabIndex = 175
         Me.Label65.Text = "Debtor Pay"
         '
         'Label66
         '
-        Me.Label66.Location = New System.Drawing.Point(160, 804)
+        Me.Label66.Location = New System.Drawing.Point(279, 578)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(95, 18)
-        Me.Label66.TabIndex = 185
+        Me.Label66.TabIndex = 176
         Me.Label66.Text = "Court Costs"
         '
         'Label72
         '
-        Me.Label72.Location = New System.Drawing.Point(259, 804)
+        Me.Label72.Location = New System.Drawing.Point(378, 578)
         Me.Label72.Name = "Label72"
-        Me.Label72.Size = New System.Drawing.Size(101, 18)
-        Me.Label72.TabIndex = 186
+        Me.Label72.Size = New System.Drawing.Size(95, 18)
+        Me.Label72.TabIndex = 177
         Me.Label72.Text = "Creditor Fees"
         '
         'Label73
         '
-        Me.Label73.Location = New System.Drawing.Point(364, 804)
+        Me.Label73.Location = New System.Drawing.Point(477, 578)
         Me.Label73.Name = "Label73"
-        Me.Label73.Size = New System.Drawing.Size(80, 18)
-        Me.Label73.TabIndex = 187
+        Me.Label73.Size = New System.Drawing.Size(76, 18)
+        Me.Label73.TabIndex = 178
         Me.Label73.Text = "Date"
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(448, 804)
+        Me.Label74.Location = New System.Drawing.Point(557, 578)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(95, 18)
-        Me.Label74.TabIndex = 188
+        Me.Label74.TabIndex = 179
         Me.Label74.Text = "Paid By"
         '
         'Label75
         '
-        Me.Label75.Location = New System.Drawing.Point(547, 804)
+        Me.Label75.Location = New System.Drawing.Point(656, 578)
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(95, 18)
-        Me.Label75.TabIndex = 189
+        Me.Label75.TabIndex = 180
         Me.Label75.Text = "Payment"
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(646, 804)
+        Me.Label76.Location = New System.Drawing.Point(755, 578)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(95, 18)
-        Me.Label76.TabIndex = 190
+        Me.Label76.TabIndex = 181
         Me.Label76.Text = "Rebate"
         '
         'Label77
         '
-        Me.Label77.Location = New System.Drawing.Point(745, 804)
+        Me.Label77.Location = New System.Drawing.Point(854, 578)
         Me.Label77.Name = "Label77"
-        Me.Label77.Size = New System.Drawing.Size(101, 18)
-        Me.Label77.TabIndex = 191
+        Me.Label77.Size = New System.Drawing.Size(95, 18)
+        Me.Label77.TabIndex = 182
         Me.Label77.Text = "Recovery Fees"
+        '
+        'lblOwedCreditor11
+        '
+        Me.lblOwedCreditor11.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblOwedCreditor11.Location = New System.Drawing.Point(6, 596)
+        Me.lblOwedCreditor11.Name = "lblOwedCreditor11"
+        Me.lblOwedCreditor11.Size = New System.Drawing.Size(90, 20)
+        Me.lblOwedCreditor11.TabIndex = 183
         '
         'cboDebtorPay1
         '
-        Me.cboDebtorPay1.Location = New System.Drawing.Point(6, 822)
+        Me.cboDebtorPay1.Location = New System.Drawing.Point(125, 596)
         Me.cboDebtorPay1.Name = "cboDebtorPay1"
         Me.cboDebtorPay1.Size = New System.Drawing.Size(150, 20)
-        Me.cboDebtorPay1.TabIndex = 192
+        Me.cboDebtorPay1.TabIndex = 184
         '
         'txtCourtCosts1
         '
-        Me.txtCourtCosts1.Location = New System.Drawing.Point(160, 822)
+        Me.txtCourtCosts1.Location = New System.Drawing.Point(279, 596)
         Me.txtCourtCosts1.Name = "txtCourtCosts1"
         Me.txtCourtCosts1.Size = New System.Drawing.Size(95, 20)
-        Me.txtCourtCosts1.TabIndex = 193
+        Me.txtCourtCosts1.TabIndex = 185
         '
         'txtCreditorFees1
         '
-        Me.txtCreditorFees1.Location = New System.Drawing.Point(259, 822)
+        Me.txtCreditorFees1.Location = New System.Drawing.Point(378, 596)
         Me.txtCreditorFees1.Name = "txtCreditorFees1"
         Me.txtCreditorFees1.Size = New System.Drawing.Size(95, 20)
-        Me.txtCreditorFees1.TabIndex = 194
+        Me.txtCreditorFees1.TabIndex = 186
         '
         'txtDate1
         '
-        Me.txtDate1.Location = New System.Drawing.Point(364, 822)
+        Me.txtDate1.Location = New System.Drawing.Point(477, 596)
         Me.txtDate1.Name = "txtDate1"
-        Me.txtDate1.Size = New System.Drawing.Size(80, 20)
-        Me.txtDate1.TabIndex = 195
+        Me.txtDate1.Size = New System.Drawing.Size(76, 20)
+        Me.txtDate1.TabIndex = 187
         '
         'txtPaidBy1
         '
-        Me.txtPaidBy1.Location = New System.Drawing.Point(448, 822)
+        Me.txtPaidBy1.Location = New System.Drawing.Point(557, 596)
         Me.txtPaidBy1.Name = "txtPaidBy1"
         Me.txtPaidBy1.Size = New System.Drawing.Size(95, 20)
-        Me.txtPaidBy1.TabIndex = 196
+        Me.txtPaidBy1.TabIndex = 188
         '
         'txtPayment1
         '
-        Me.txtPayment1.Location = New System.Drawing.Point(547, 822)
+        Me.txtPayment1.Location = New System.Drawing.Point(656, 596)
         Me.txtPayment1.Name = "txtPayment1"
         Me.txtPayment1.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayment1.TabIndex = 197
+        Me.txtPayment1.TabIndex = 189
         '
         'txtRebate1
         '
-        Me.txtRebate1.Location = New System.Drawing.Point(646, 822)
+        Me.txtRebate1.Location = New System.Drawing.Point(755, 596)
         Me.txtRebate1.Name = "txtRebate1"
         Me.txtRebate1.Size = New System.Drawing.Size(95, 20)
-        Me.txtRebate1.TabIndex = 198
+        Me.txtRebate1.TabIndex = 190
         '
         'txtRecoveryFees1
         '
-        Me.txtRecoveryFees1.Location = New System.Drawing.Point(745, 822)
+        Me.txtRecoveryFees1.Location = New System.Drawing.Point(854, 596)
         Me.txtRecoveryFees1.Name = "txtRecoveryFees1"
         Me.txtRecoveryFees1.Size = New System.Drawing.Size(95, 20)
-        Me.txtRecoveryFees1.TabIndex = 199
+        Me.txtRecoveryFees1.TabIndex = 191
+        '
+        'lblOwedCreditor12
+        '
+        Me.lblOwedCreditor12.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblOwedCreditor12.Location = New System.Drawing.Point(6, 618)
+        Me.lblOwedCreditor12.Name = "lblOwedCreditor12"
+        Me.lblOwedCreditor12.Size = New System.Drawing.Size(90, 20)
+        Me.lblOwedCreditor12.TabIndex = 192
         '
         'cboDebtorPay2
         '
-        Me.cboDebtorPay2.Location = New System.Drawing.Point(6, 844)
+        Me.cboDebtorPay2.Location = New System.Drawing.Point(125, 618)
         Me.cboDebtorPay2.Name = "cboDebtorPay2"
         Me.cboDebtorPay2.Size = New System.Drawing.Size(150, 20)
-        Me.cboDebtorPay2.TabIndex = 200
+        Me.cboDebtorPay2.TabIndex = 193
         '
         'txtCourtCosts2
         '
-        Me.txtCourtCosts2.Location = New System.Drawing.Point(160, 844)
+        Me.txtCourtCosts2.Location = New System.Drawing.Point(279, 618)
         Me.txtCourtCosts2.Name = "txtCourtCosts2"
         Me.txtCourtCosts2.Size = New System.Drawing.Size(95, 20)
-        Me.txtCourtCosts2.TabIndex = 201
+        Me.txtCourtCosts2.TabIndex = 194
         '
         'txtCreditorFees2
         '
-        Me.txtCreditorFees2.Location = New System.Drawing.Point(259, 844)
+        Me.txtCreditorFees2.Location = New System.Drawing.Point(378, 618)
         Me.txtCreditorFees2.Name = "txtCreditorFees2"
         Me.txtCreditorFees2.Size = New System.Drawing.Size(95, 20)
-        Me.txtCreditorFees2.TabIndex = 202
+        Me.txtCreditorFees2.TabIndex = 195
         '
         'txtDate2
         '
-        Me.txtDate2.Location = New System.Drawing.Point(364, 844)
+        Me.txtDate2.Location = New System.Drawing.Point(477, 618)
         Me.txtDate2.Name = "txtDate2"
-        Me.txtDate2.Size = New System.Drawing.Size(80, 20)
-        Me.txtDate2.TabIndex = 203
+        Me.txtDate2.Size = New System.Drawing.Size(76, 20)
+        Me.txtDate2.TabIndex = 196
         '
         'txtPaidBy2
         '
-        Me.txtPaidBy2.Location = New System.Drawing.Point(448, 844)
+        Me.txtPaidBy2.Location = New System.Drawing.Point(557, 618)
         Me.txtPaidBy2.Name = "txtPaidBy2"
         Me.txtPaidBy2.Size = New System.Drawing.Size(95, 20)
-        Me.txtPaidBy2.TabIndex = 204
+        Me.txtPaidBy2.TabIndex = 197
         '
         'txtPayment2
         '
-        Me.txtPayment2.Location = New System.Drawing.Point(547, 844)
+        Me.txtPayment2.Location = New System.Drawing.Point(656, 618)
         Me.txtPayment2.Name = "txtPayment2"
         Me.txtPayment2.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayment2.TabIndex = 205
+        Me.txtPayment2.TabIndex = 198
         '
         'txtRebate2
         '
-        Me.txtRebate2.Location = New System.Drawing.Point(646, 844)
+        Me.txtRebate2.Location = New System.Drawing.Point(755, 618)
         Me.txtRebate2.Name = "txtRebate2"
         Me.txtRebate2.Size = New System.Drawing.Size(95, 20)
-        Me.txtRebate2.TabIndex = 206
+        Me.txtRebate2.TabIndex = 199
         '
         'txtRecoveryFees2
         '
-        Me.txtRecoveryFees2.Location = New System.Drawing.Point(745, 844)
+        Me.txtRecoveryFees2.Location = New System.Drawing.Point(854, 618)
         Me.txtRecoveryFees2.Name = "txtRecoveryFees2"
         Me.txtRecoveryFees2.Size = New System.Drawing.Size(95, 20)
-        Me.txtRecoveryFees2.TabIndex = 207
+        Me.txtRecoveryFees2.TabIndex = 200
+        '
+        'lblOwedCreditor13
+        '
+        Me.lblOwedCreditor13.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblOwedCreditor13.Location = New System.Drawing.Point(6, 640)
+        Me.lblOwedCreditor13.Name = "lblOwedCreditor13"
+        Me.lblOwedCreditor13.Size = New System.Drawing.Size(90, 20)
+        Me.lblOwedCreditor13.TabIndex = 201
         '
         'cboDebtorPay3
         '
-        Me.cboDebtorPay3.Location = New System.Drawing.Point(6, 866)
+        Me.cboDebtorPay3.Location = New System.Drawing.Point(125, 640)
         Me.cboDebtorPay3.Name = "cboDebtorPay3"
         Me.cboDebtorPay3.Size = New System.Drawing.Size(150, 20)
-        Me.cboDebtorPay3.TabIndex = 208
+        Me.cboDebtorPay3.TabIndex = 202
         '
         'txtCourtCosts3
         '
-        Me.txtCourtCosts3.Location = New System.Drawing.Point(160, 866)
+        Me.txtCourtCosts3.Location = New System.Drawing.Point(279, 640)
         Me.txtCourtCosts3.Name = "txtCourtCosts3"
         Me.txtCourtCosts3.Size = New System.Drawing.Size(95, 20)
-        Me.txtCourtCosts3.TabIndex = 209
+        Me.txtCourtCosts3.TabIndex = 203
         '
         'txtCreditorFees3
         '
-        Me.txtCreditorFees3.Location = New System.Drawing.Point(259, 866)
+        Me.txtCreditorFees3.Location = New System.Drawing.Point(378, 640)
         Me.txtCreditorFees3.Name = "txtCreditorFees3"
         Me.txtCreditorFees3.Size = New System.Drawing.Size(95, 20)
-        Me.txtCreditorFees3.TabIndex = 210
+        Me.txtCreditorFees3.TabIndex = 204
         '
         'txtDate3
         '
-        Me.txtDate3.Location = New System.Drawing.Point(364, 866)
+        Me.txtDate3.Location = New System.Drawing.Point(477, 640)
         Me.txtDate3.Name = "txtDate3"
-        Me.txtDate3.Size = New System.Drawing.Size(80, 20)
-        Me.txtDate3.TabIndex = 211
+        Me.txtDate3.Size = New System.Drawing.Size(76, 20)
+        Me.txtDate3.TabIndex = 205
         '
         'txtPaidBy3
         '
-        Me.txtPaidBy3.Location = New System.Drawing.Point(448, 866)
+        Me.txtPaidBy3.Location = New System.Drawing.Point(557, 640)
         Me.txtPaidBy3.Name = "txtPaidBy3"
         Me.txtPaidBy3.Size = New System.Drawing.Size(95, 20)
-        Me.txtPaidBy3.TabIndex = 212
+        Me.txtPaidBy3.TabIndex = 206
         '
         'txtPayment3
         '
-        Me.txtPayment3.Location = New System.Drawing.Point(547, 866)
+        Me.txtPayment3.Location = New System.Drawing.Point(656, 640)
         Me.txtPayment3.Name = "txtPayment3"
         Me.txtPayment3.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayment3.TabIndex = 213
+        Me.txtPayment3.TabIndex = 207
         '
         'txtRebate3
         '
-        Me.txtRebate3.Location = New System.Drawing.Point(646, 866)
+        Me.txtRebate3.Location = New System.Drawing.Point(755, 640)
         Me.txtRebate3.Name = "txtRebate3"
         Me.txtRebate3.Size = New System.Drawing.Size(95, 20)
-        Me.txtRebate3.TabIndex = 214
+        Me.txtRebate3.TabIndex = 208
         '
         'txtRecoveryFees3
         '
-        Me.txtRecoveryFees3.Location = New System.Drawing.Point(745, 866)
+        Me.txtRecoveryFees3.Location = New System.Drawing.Point(854, 640)
         Me.txtRecoveryFees3.Name = "txtRecoveryFees3"
         Me.txtRecoveryFees3.Size = New System.Drawing.Size(95, 20)
-        Me.txtRecoveryFees3.TabIndex = 215
+        Me.txtRecoveryFees3.TabIndex = 209
+        '
+        'lblOwedCreditor14
+        '
+        Me.lblOwedCreditor14.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblOwedCreditor14.Location = New System.Drawing.Point(6, 662)
+        Me.lblOwedCreditor14.Name = "lblOwedCreditor14"
+        Me.lblOwedCreditor14.Size = New System.Drawing.Size(90, 20)
+        Me.lblOwedCreditor14.TabIndex = 210
         '
         'cboDebtorPay4
         '
-        Me.cboDebtorPay4.Location = New System.Drawing.Point(6, 888)
+        Me.cboDebtorPay4.Location = New System.Drawing.Point(125, 662)
         Me.cboDebtorPay4.Name = "cboDebtorPay4"
         Me.cboDebtorPay4.Size = New System.Drawing.Size(150, 20)
-        Me.cboDebtorPay4.TabIndex = 216
+        Me.cboDebtorPay4.TabIndex = 211
         '
         'txtCourtCosts4
         '
-        Me.txtCourtCosts4.Location = New System.Drawing.Point(160, 888)
+        Me.txtCourtCosts4.Location = New System.Drawing.Point(279, 662)
         Me.txtCourtCosts4.Name = "txtCourtCosts4"
         Me.txtCourtCosts4.Size = New System.Drawing.Size(95, 20)
-        Me.txtCourtCosts4.TabIndex = 217
+        Me.txtCourtCosts4.TabIndex = 212
         '
         'txtCreditorFees4
         '
-        Me.txtCreditorFees4.Location = New System.Drawing.Point(259, 888)
+        Me.txtCreditorFees4.Location = New System.Drawing.Point(378, 662)
         Me.txtCreditorFees4.Name = "txtCreditorFees4"
         Me.txtCreditorFees4.Size = New System.Drawing.Size(95, 20)
-        Me.txtCreditorFees4.TabIndex = 218
+        Me.txtCreditorFees4.TabIndex = 213
         '
         'txtDate4
         '
-        Me.txtDate4.Location = New System.Drawing.Point(364, 888)
+        Me.txtDate4.Location = New System.Drawing.Point(477, 662)
         Me.txtDate4.Name = "txtDate4"
-        Me.txtDate4.Size = New System.Drawing.Size(80, 20)
-        Me.txtDate4.TabIndex = 219
+        Me.txtDate4.Size = New System.Drawing.Size(76, 20)
+        Me.txtDate4.TabIndex = 214
         '
         'txtPaidBy4
         '
-        Me.txtPaidBy4.Location = New System.Drawing.Point(448, 888)
+        Me.txtPaidBy4.Location = New System.Drawing.Point(557, 662)
         Me.txtPaidBy4.Name = "txtPaidBy4"
         Me.txtPaidBy4.Size = New System.Drawing.Size(95, 20)
-        Me.txtPaidBy4.TabIndex = 220
+        Me.txtPaidBy4.TabIndex = 215
         '
         'txtPayment4
         '
-        Me.txtPayment4.Location = New System.Drawing.Point(547, 888)
+        Me.txtPayment4.Location = New System.Drawing.Point(656, 662)
         Me.txtPayment4.Name = "txtPayment4"
         Me.txtPayment4.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayment4.TabIndex = 221
+        Me.txtPayment4.TabIndex = 216
         '
         'txtRebate4
         '
-        Me.txtRebate4.Location = New System.Drawing.Point(646, 888)
+        Me.txtRebate4.Location = New System.Drawing.Point(755, 662)
         Me.txtRebate4.Name = "txtRebate4"
         Me.txtRebate4.Size = New System.Drawing.Size(95, 20)
-        Me.txtRebate4.TabIndex = 222
+        Me.txtRebate4.TabIndex = 217
         '
         'txtRecoveryFees4
         '
-        Me.txtRecoveryFees4.Location = New System.Drawing.Point(745, 888)
+        Me.txtRecoveryFees4.Location = New System.Drawing.Point(854, 662)
         Me.txtRecoveryFees4.Name = "txtRecoveryFees4"
         Me.txtRecoveryFees4.Size = New System.Drawing.Size(95, 20)
-        Me.txtRecoveryFees4.TabIndex = 223
+        Me.txtRecoveryFees4.TabIndex = 218
+        '
+        'lblOwedCreditor21
+        '
+        Me.lblOwedCreditor21.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblOwedCreditor21.Location = New System.Drawing.Point(6, 684)
+        Me.lblOwedCreditor21.Name = "lblOwedCreditor21"
+        Me.lblOwedCreditor21.Size = New System.Drawing.Size(90, 20)
+        Me.lblOwedCreditor21.TabIndex = 219
         '
         'cboDebtorPay5
         '
-        Me.cboDebtorPay5.Location = New System.Drawing.Point(6, 910)
+        Me.cboDebtorPay5.Location = New System.Drawing.Point(125, 684)
         Me.cboDebtorPay5.Name = "cboDebtorPay5"
         Me.cboDebtorPay5.Size = New System.Drawing.Size(150, 20)
-        Me.cboDebtorPay5.TabIndex = 224
+        Me.cboDebtorPay5.TabIndex = 220
         '
         'txtCourtCosts5
         '
-        Me.txtCourtCosts5.Location = New System.Drawing.Point(160, 910)
+        Me.txtCourtCosts5.Location = New System.Drawing.Point(279, 684)
         Me.txtCourtCosts5.Name = "txtCourtCosts5"
         Me.txtCourtCosts5.Size = New System.Drawing.Size(95, 20)
-        Me.txtCourtCosts5.TabIndex = 225
+        Me.txtCourtCosts5.TabIndex = 221
         '
         'txtCreditorFees5
         '
-        Me.txtCreditorFees5.Location = New System.Drawing.Point(259, 910)
+        Me.txtCreditorFees5.Location = New System.Drawing.Point(378, 684)
         Me.txtCreditorFees5.Name = "txtCreditorFees5"
         Me.txtCreditorFees5.Size = New System.Drawing.Size(95, 20)
-        Me.txtCreditorFees5.TabIndex = 226
+        Me.txtCreditorFees5.TabIndex = 222
         '
         'txtDate5
         '
-        Me.txtDate5.Location = New System.Drawing.Point(364, 910)
+        Me.txtDate5.Location = New System.Drawing.Point(477, 684)
         Me.txtDate5.Name = "txtDate5"
-        Me.txtDate5.Size = New System.Drawing.Size(80, 20)
-        Me.txtDate5.TabIndex = 227
+        Me.txtDate5.Size = New System.Drawing.Size(76, 20)
+        Me.txtDate5.TabIndex = 223
         '
         'txtPaidBy5
         '
-        Me.txtPaidBy5.Location = New System.Drawing.Point(448, 910)
+        Me.txtPaidBy5.Location = New System.Drawing.Point(557, 684)
         Me.txtPaidBy5.Name = "txtPaidBy5"
         Me.txtPaidBy5.Size = New System.Drawing.Size(95, 20)
-        Me.txtPaidBy5.TabIndex = 228
+        Me.txtPaidBy5.TabIndex = 224
         '
         'txtPayment5
         '
-        Me.txtPayment5.Location = New System.Drawing.Point(547, 910)
+        Me.txtPayment5.Location = New System.Drawing.Point(656, 684)
         Me.txtPayment5.Name = "txtPayment5"
         Me.txtPayment5.Size = New System.Drawing.Size(95, 20)
-        Me.txtPayment5.TabIndex = 229
+        Me.txtPayment5.TabIndex = 225
         '
         'txtRebate5
         '
-        Me.txtRebate5.Location = New System.Drawing.Point(646, 910)
+        Me.txtRebate5.Location = New System.Drawing.Point(755, 684)
         Me.txtRebate5.Name = "txtRebate5"
         Me.txtRebate5.Size = New System.Drawing.Size(95, 20)
-        Me.txtRebate5.TabIndex = 230
+        Me.txtRebate5.TabIndex = 226
         '
         'txtRecoveryFees5
         '
-        Me.txtRecoveryFees5.Location = New System.Drawing.Point(745, 910)
+        Me.txtRecoveryFees5.Location = New System.Drawing.Point(854, 684)
         Me.txtRecoveryFees5.Name = "txtRecoveryFees5"
         Me.txtRecoveryFees5.Size = New System.Drawing.Size(95, 20)
-        Me.txtRecoveryFees5.TabIndex = 231
+        Me.txtRecoveryFees5.TabIndex = 227
+        '
+        'lblOwedCreditor22
+        '
+        Me.lblOwedCreditor22.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblOwedCreditor22.Location = New System.Drawing.Point(6, 706)
+        Me.lblOwedCreditor22.Name = "lblOwedCreditor22"
+        Me.lblOwedCreditor22.Size = New System.Drawing.Size(90, 20)
+        Me.lblOwedCreditor22.TabIndex = 228
+        '
+        'lblOwedCreditor23
+        '
+        Me.lblOwedCreditor23.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblOwedCreditor23.Location = New System.Drawing.Point(6, 728)
+        Me.lblOwedCreditor23.Name = "lblOwedCreditor23"
+        Me.lblOwedCreditor23.Size = New System.Drawing.Size(90, 20)
+        Me.lblOwedCreditor23.TabIndex = 229
+        '
+        'lblOwedCreditor24
+        '
+        Me.lblOwedCreditor24.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblOwedCreditor24.Location = New System.Drawing.Point(6, 750)
+        Me.lblOwedCreditor24.Name = "lblOwedCreditor24"
+        Me.lblOwedCreditor24.Size = New System.Drawing.Size(90, 20)
+        Me.lblOwedCreditor24.TabIndex = 230
+        '
+        'lblOwedCreditor25
+        '
+        Me.lblOwedCreditor25.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblOwedCreditor25.Location = New System.Drawing.Point(6, 772)
+        Me.lblOwedCreditor25.Name = "lblOwedCreditor25"
+        Me.lblOwedCreditor25.Size = New System.Drawing.Size(90, 20)
+        Me.lblOwedCreditor25.TabIndex = 231
         '
         'TabExpenses
         '
@@ -15040,6 +15062,7 @@ Partial Class frmRPAccount
         Me.TabExpenses.Controls.Add(Me.lblAdjustedTotalExpenses)
         Me.TabExpenses.Controls.Add(Me.lblTotalExpenses)
         Me.TabExpenses.Controls.Add(Me.lblTotalNonExpenses)
+        Me.TabExpenses.Controls.Add(Me.lbl76)
         Me.TabExpenses.Controls.Add(Me.lbl79)
         Me.TabExpenses.Controls.Add(Me.lbl80)
         Me.TabExpenses.Controls.Add(Me.lbl81)
@@ -15048,7 +15071,6 @@ Partial Class frmRPAccount
         Me.TabExpenses.Controls.Add(Me.lbl137)
         Me.TabExpenses.Controls.Add(Me.lbl140)
         Me.TabExpenses.Controls.Add(Me.lbl141)
-        Me.TabExpenses.Controls.Add(Me.lbl241)
         Me.TabExpenses.Controls.Add(Me.PickExpenseDate1)
         Me.TabExpenses.Controls.Add(Me.txtExpenseAmount1)
         Me.TabExpenses.Controls.Add(Me.txtExpenseDate1)
@@ -15188,96 +15210,96 @@ Partial Class frmRPAccount
         Me.lblAdjustedTotalExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblAdjustedTotalExpenses.Location = New System.Drawing.Point(176, 6)
         Me.lblAdjustedTotalExpenses.Name = "lblAdjustedTotalExpenses"
-        Me.lblAdjustedTotalExpenses.Size = New System.Drawing.Size(171, 20)
+        Me.lblAdjustedTotalExpenses.Size = New System.Drawing.Size(90, 20)
         Me.lblAdjustedTotalExpenses.TabIndex = 0
         '
         'lblTotalExpenses
         '
         Me.lblTotalExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalExpenses.Location = New System.Drawing.Point(465, 6)
+        Me.lblTotalExpenses.Location = New System.Drawing.Point(384, 6)
         Me.lblTotalExpenses.Name = "lblTotalExpenses"
-        Me.lblTotalExpenses.Size = New System.Drawing.Size(108, 20)
+        Me.lblTotalExpenses.Size = New System.Drawing.Size(90, 20)
         Me.lblTotalExpenses.TabIndex = 1
         '
         'lblTotalNonExpenses
         '
         Me.lblTotalNonExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblTotalNonExpenses.Location = New System.Drawing.Point(719, 6)
+        Me.lblTotalNonExpenses.Location = New System.Drawing.Point(620, 6)
         Me.lblTotalNonExpenses.Name = "lblTotalNonExpenses"
-        Me.lblTotalNonExpenses.Size = New System.Drawing.Size(136, 20)
+        Me.lblTotalNonExpenses.Size = New System.Drawing.Size(90, 20)
         Me.lblTotalNonExpenses.TabIndex = 2
+        '
+        'lbl76
+        '
+        Me.lbl76.Location = New System.Drawing.Point(6, 9)
+        Me.lbl76.Name = "lbl76"
+        Me.lbl76.Size = New System.Drawing.Size(168, 18)
+        Me.lbl76.TabIndex = 3
+        Me.lbl76.Text = "Adjusted Total Expenses"
         '
         'lbl79
         '
-        Me.lbl79.Location = New System.Drawing.Point(6, 9)
+        Me.lbl79.Location = New System.Drawing.Point(276, 9)
         Me.lbl79.Name = "lbl79"
-        Me.lbl79.Size = New System.Drawing.Size(168, 18)
-        Me.lbl79.TabIndex = 3
-        Me.lbl79.Text = "Adjusted Total Expenses"
+        Me.lbl79.Size = New System.Drawing.Size(106, 18)
+        Me.lbl79.TabIndex = 4
+        Me.lbl79.Text = "Total Expenses"
         '
         'lbl80
         '
-        Me.lbl80.Location = New System.Drawing.Point(357, 9)
+        Me.lbl80.Location = New System.Drawing.Point(484, 9)
         Me.lbl80.Name = "lbl80"
-        Me.lbl80.Size = New System.Drawing.Size(106, 18)
-        Me.lbl80.TabIndex = 4
-        Me.lbl80.Text = "Total Expenses"
+        Me.lbl80.Size = New System.Drawing.Size(134, 18)
+        Me.lbl80.TabIndex = 5
+        Me.lbl80.Text = "Total Non Expenses"
         '
         'lbl81
         '
-        Me.lbl81.Location = New System.Drawing.Point(583, 9)
+        Me.lbl81.Location = New System.Drawing.Point(110, 38)
         Me.lbl81.Name = "lbl81"
-        Me.lbl81.Size = New System.Drawing.Size(134, 18)
-        Me.lbl81.TabIndex = 5
-        Me.lbl81.Text = "Total Non Expenses"
+        Me.lbl81.Size = New System.Drawing.Size(102, 18)
+        Me.lbl81.TabIndex = 6
+        Me.lbl81.Text = "Expense Amount"
         '
         'lbl131
         '
-        Me.lbl131.Location = New System.Drawing.Point(110, 38)
+        Me.lbl131.Location = New System.Drawing.Point(216, 38)
         Me.lbl131.Name = "lbl131"
-        Me.lbl131.Size = New System.Drawing.Size(108, 18)
-        Me.lbl131.TabIndex = 6
-        Me.lbl131.Text = "Expense Amount"
+        Me.lbl131.Size = New System.Drawing.Size(88, 18)
+        Me.lbl131.TabIndex = 7
+        Me.lbl131.Text = "Expense Date"
         '
         'lbl136
         '
-        Me.lbl136.Location = New System.Drawing.Point(222, 38)
+        Me.lbl136.Location = New System.Drawing.Point(308, 38)
         Me.lbl136.Name = "lbl136"
-        Me.lbl136.Size = New System.Drawing.Size(94, 18)
-        Me.lbl136.TabIndex = 7
-        Me.lbl136.Text = "Expense Date"
+        Me.lbl136.Size = New System.Drawing.Size(160, 18)
+        Me.lbl136.TabIndex = 8
+        Me.lbl136.Text = "Expense Memo"
         '
         'lbl137
         '
-        Me.lbl137.Location = New System.Drawing.Point(320, 38)
+        Me.lbl137.Location = New System.Drawing.Point(592, 38)
         Me.lbl137.Name = "lbl137"
-        Me.lbl137.Size = New System.Drawing.Size(160, 18)
-        Me.lbl137.TabIndex = 8
-        Me.lbl137.Text = "Expense Memo"
+        Me.lbl137.Size = New System.Drawing.Size(117, 18)
+        Me.lbl137.TabIndex = 9
+        Me.lbl137.Text = "Non Expense Amount"
         '
         'lbl140
         '
-        Me.lbl140.Location = New System.Drawing.Point(610, 38)
+        Me.lbl140.Location = New System.Drawing.Point(713, 38)
         Me.lbl140.Name = "lbl140"
-        Me.lbl140.Size = New System.Drawing.Size(135, 18)
-        Me.lbl140.TabIndex = 9
-        Me.lbl140.Text = "Non Expense Amount"
+        Me.lbl140.Size = New System.Drawing.Size(98, 18)
+        Me.lbl140.TabIndex = 10
+        Me.lbl140.Text = "Non Expense Date"
         '
         'lbl141
         '
-        Me.lbl141.Location = New System.Drawing.Point(749, 38)
+        Me.lbl141.Location = New System.Drawing.Point(815, 38)
         Me.lbl141.Name = "lbl141"
-        Me.lbl141.Size = New System.Drawing.Size(120, 18)
-        Me.lbl141.TabIndex = 10
-        Me.lbl141.Text = "Non Expense Date"
-        '
-        'lbl241
-        '
-        Me.lbl241.Location = New System.Drawing.Point(873, 38)
-        Me.lbl241.Name = "lbl241"
-        Me.lbl241.Size = New System.Drawing.Size(160, 18)
-        Me.lbl241.TabIndex = 11
-        Me.lbl241.Text = "Non Expense Memo"
+        Me.lbl141.Size = New System.Drawing.Size(160, 18)
+        Me.lbl141.TabIndex = 11
+        Me.lbl141.Text = "Non Expense Memo"
         '
         'PickExpenseDate1
         '
@@ -15296,14 +15318,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate1
         '
-        Me.txtExpenseDate1.Location = New System.Drawing.Point(222, 56)
+        Me.txtExpenseDate1.Location = New System.Drawing.Point(216, 56)
         Me.txtExpenseDate1.Name = "txtExpenseDate1"
-        Me.txtExpenseDate1.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate1.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate1.TabIndex = 14
         '
         'txtExpenseMemo1
         '
-        Me.txtExpenseMemo1.Location = New System.Drawing.Point(320, 56)
+        Me.txtExpenseMemo1.Location = New System.Drawing.Point(308, 56)
         Me.txtExpenseMemo1.Name = "txtExpenseMemo1"
         Me.txtExpenseMemo1.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo1.TabIndex = 15
@@ -15311,28 +15333,28 @@ Partial Class frmRPAccount
         'PickNonExpenseDate1
         '
         Me.PickNonExpenseDate1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickNonExpenseDate1.Location = New System.Drawing.Point(484, 56)
+        Me.PickNonExpenseDate1.Location = New System.Drawing.Point(472, 56)
         Me.PickNonExpenseDate1.Name = "PickNonExpenseDate1"
         Me.PickNonExpenseDate1.Size = New System.Drawing.Size(100, 20)
         Me.PickNonExpenseDate1.TabIndex = 16
         '
         'txtNonExpenseAmount1
         '
-        Me.txtNonExpenseAmount1.Location = New System.Drawing.Point(610, 56)
+        Me.txtNonExpenseAmount1.Location = New System.Drawing.Point(592, 56)
         Me.txtNonExpenseAmount1.Name = "txtNonExpenseAmount1"
         Me.txtNonExpenseAmount1.Size = New System.Drawing.Size(95, 20)
         Me.txtNonExpenseAmount1.TabIndex = 17
         '
         'txtNonExpenseDate1
         '
-        Me.txtNonExpenseDate1.Location = New System.Drawing.Point(749, 56)
+        Me.txtNonExpenseDate1.Location = New System.Drawing.Point(713, 56)
         Me.txtNonExpenseDate1.Name = "txtNonExpenseDate1"
-        Me.txtNonExpenseDate1.Size = New System.Drawing.Size(80, 20)
+        Me.txtNonExpenseDate1.Size = New System.Drawing.Size(76, 20)
         Me.txtNonExpenseDate1.TabIndex = 18
         '
         'txtNonExpenseMemo1
         '
-        Me.txtNonExpenseMemo1.Location = New System.Drawing.Point(873, 56)
+        Me.txtNonExpenseMemo1.Location = New System.Drawing.Point(815, 56)
         Me.txtNonExpenseMemo1.Name = "txtNonExpenseMemo1"
         Me.txtNonExpenseMemo1.Size = New System.Drawing.Size(160, 20)
         Me.txtNonExpenseMemo1.TabIndex = 19
@@ -15354,14 +15376,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate2
         '
-        Me.txtExpenseDate2.Location = New System.Drawing.Point(222, 78)
+        Me.txtExpenseDate2.Location = New System.Drawing.Point(216, 78)
         Me.txtExpenseDate2.Name = "txtExpenseDate2"
-        Me.txtExpenseDate2.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate2.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate2.TabIndex = 22
         '
         'txtExpenseMemo2
         '
-        Me.txtExpenseMemo2.Location = New System.Drawing.Point(320, 78)
+        Me.txtExpenseMemo2.Location = New System.Drawing.Point(308, 78)
         Me.txtExpenseMemo2.Name = "txtExpenseMemo2"
         Me.txtExpenseMemo2.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo2.TabIndex = 23
@@ -15369,28 +15391,28 @@ Partial Class frmRPAccount
         'PickNonExpenseDate2
         '
         Me.PickNonExpenseDate2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickNonExpenseDate2.Location = New System.Drawing.Point(484, 78)
+        Me.PickNonExpenseDate2.Location = New System.Drawing.Point(472, 78)
         Me.PickNonExpenseDate2.Name = "PickNonExpenseDate2"
         Me.PickNonExpenseDate2.Size = New System.Drawing.Size(100, 20)
         Me.PickNonExpenseDate2.TabIndex = 24
         '
         'txtNonExpenseAmount2
         '
-        Me.txtNonExpenseAmount2.Location = New System.Drawing.Point(610, 78)
+        Me.txtNonExpenseAmount2.Location = New System.Drawing.Point(592, 78)
         Me.txtNonExpenseAmount2.Name = "txtNonExpenseAmount2"
         Me.txtNonExpenseAmount2.Size = New System.Drawing.Size(95, 20)
         Me.txtNonExpenseAmount2.TabIndex = 25
         '
         'txtNonExpenseDate2
         '
-        Me.txtNonExpenseDate2.Location = New System.Drawing.Point(749, 78)
+        Me.txtNonExpenseDate2.Location = New System.Drawing.Point(713, 78)
         Me.txtNonExpenseDate2.Name = "txtNonExpenseDate2"
-        Me.txtNonExpenseDate2.Size = New System.Drawing.Size(80, 20)
+        Me.txtNonExpenseDate2.Size = New System.Drawing.Size(76, 20)
         Me.txtNonExpenseDate2.TabIndex = 26
         '
         'txtNonExpenseMemo2
         '
-        Me.txtNonExpenseMemo2.Location = New System.Drawing.Point(873, 78)
+        Me.txtNonExpenseMemo2.Location = New System.Drawing.Point(815, 78)
         Me.txtNonExpenseMemo2.Name = "txtNonExpenseMemo2"
         Me.txtNonExpenseMemo2.Size = New System.Drawing.Size(160, 20)
         Me.txtNonExpenseMemo2.TabIndex = 27
@@ -15412,14 +15434,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate3
         '
-        Me.txtExpenseDate3.Location = New System.Drawing.Point(222, 100)
+        Me.txtExpenseDate3.Location = New System.Drawing.Point(216, 100)
         Me.txtExpenseDate3.Name = "txtExpenseDate3"
-        Me.txtExpenseDate3.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate3.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate3.TabIndex = 30
         '
         'txtExpenseMemo3
         '
-        Me.txtExpenseMemo3.Location = New System.Drawing.Point(320, 100)
+        Me.txtExpenseMemo3.Location = New System.Drawing.Point(308, 100)
         Me.txtExpenseMemo3.Name = "txtExpenseMemo3"
         Me.txtExpenseMemo3.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo3.TabIndex = 31
@@ -15427,28 +15449,28 @@ Partial Class frmRPAccount
         'PickNonExpenseDate3
         '
         Me.PickNonExpenseDate3.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickNonExpenseDate3.Location = New System.Drawing.Point(484, 100)
+        Me.PickNonExpenseDate3.Location = New System.Drawing.Point(472, 100)
         Me.PickNonExpenseDate3.Name = "PickNonExpenseDate3"
         Me.PickNonExpenseDate3.Size = New System.Drawing.Size(100, 20)
         Me.PickNonExpenseDate3.TabIndex = 32
         '
         'txtNonExpenseAmount3
         '
-        Me.txtNonExpenseAmount3.Location = New System.Drawing.Point(610, 100)
+        Me.txtNonExpenseAmount3.Location = New System.Drawing.Point(592, 100)
         Me.txtNonExpenseAmount3.Name = "txtNonExpenseAmount3"
         Me.txtNonExpenseAmount3.Size = New System.Drawing.Size(95, 20)
         Me.txtNonExpenseAmount3.TabIndex = 33
         '
         'txtNonExpenseDate3
         '
-        Me.txtNonExpenseDate3.Location = New System.Drawing.Point(749, 100)
+        Me.txtNonExpenseDate3.Location = New System.Drawing.Point(713, 100)
         Me.txtNonExpenseDate3.Name = "txtNonExpenseDate3"
-        Me.txtNonExpenseDate3.Size = New System.Drawing.Size(80, 20)
+        Me.txtNonExpenseDate3.Size = New System.Drawing.Size(76, 20)
         Me.txtNonExpenseDate3.TabIndex = 34
         '
         'txtNonExpenseMemo3
         '
-        Me.txtNonExpenseMemo3.Location = New System.Drawing.Point(873, 100)
+        Me.txtNonExpenseMemo3.Location = New System.Drawing.Point(815, 100)
         Me.txtNonExpenseMemo3.Name = "txtNonExpenseMemo3"
         Me.txtNonExpenseMemo3.Size = New System.Drawing.Size(160, 20)
         Me.txtNonExpenseMemo3.TabIndex = 35
@@ -15470,14 +15492,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate4
         '
-        Me.txtExpenseDate4.Location = New System.Drawing.Point(222, 122)
+        Me.txtExpenseDate4.Location = New System.Drawing.Point(216, 122)
         Me.txtExpenseDate4.Name = "txtExpenseDate4"
-        Me.txtExpenseDate4.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate4.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate4.TabIndex = 38
         '
         'txtExpenseMemo4
         '
-        Me.txtExpenseMemo4.Location = New System.Drawing.Point(320, 122)
+        Me.txtExpenseMemo4.Location = New System.Drawing.Point(308, 122)
         Me.txtExpenseMemo4.Name = "txtExpenseMemo4"
         Me.txtExpenseMemo4.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo4.TabIndex = 39
@@ -15485,28 +15507,28 @@ Partial Class frmRPAccount
         'PickNonExpenseDate4
         '
         Me.PickNonExpenseDate4.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickNonExpenseDate4.Location = New System.Drawing.Point(484, 122)
+        Me.PickNonExpenseDate4.Location = New System.Drawing.Point(472, 122)
         Me.PickNonExpenseDate4.Name = "PickNonExpenseDate4"
         Me.PickNonExpenseDate4.Size = New System.Drawing.Size(100, 20)
         Me.PickNonExpenseDate4.TabIndex = 40
         '
         'txtNonExpenseAmount4
         '
-        Me.txtNonExpenseAmount4.Location = New System.Drawing.Point(610, 122)
+        Me.txtNonExpenseAmount4.Location = New System.Drawing.Point(592, 122)
         Me.txtNonExpenseAmount4.Name = "txtNonExpenseAmount4"
         Me.txtNonExpenseAmount4.Size = New System.Drawing.Size(95, 20)
         Me.txtNonExpenseAmount4.TabIndex = 41
         '
         'txtNonExpenseDate4
         '
-        Me.txtNonExpenseDate4.Location = New System.Drawing.Point(749, 122)
+        Me.txtNonExpenseDate4.Location = New System.Drawing.Point(713, 122)
         Me.txtNonExpenseDate4.Name = "txtNonExpenseDate4"
-        Me.txtNonExpenseDate4.Size = New System.Drawing.Size(80, 20)
+        Me.txtNonExpenseDate4.Size = New System.Drawing.Size(76, 20)
         Me.txtNonExpenseDate4.TabIndex = 42
         '
         'txtNonExpenseMemo4
         '
-        Me.txtNonExpenseMemo4.Location = New System.Drawing.Point(873, 122)
+        Me.txtNonExpenseMemo4.Location = New System.Drawing.Point(815, 122)
         Me.txtNonExpenseMemo4.Name = "txtNonExpenseMemo4"
         Me.txtNonExpenseMemo4.Size = New System.Drawing.Size(160, 20)
         Me.txtNonExpenseMemo4.TabIndex = 43
@@ -15528,14 +15550,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate5
         '
-        Me.txtExpenseDate5.Location = New System.Drawing.Point(222, 144)
+        Me.txtExpenseDate5.Location = New System.Drawing.Point(216, 144)
         Me.txtExpenseDate5.Name = "txtExpenseDate5"
-        Me.txtExpenseDate5.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate5.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate5.TabIndex = 46
         '
         'txtExpenseMemo5
         '
-        Me.txtExpenseMemo5.Location = New System.Drawing.Point(320, 144)
+        Me.txtExpenseMemo5.Location = New System.Drawing.Point(308, 144)
         Me.txtExpenseMemo5.Name = "txtExpenseMemo5"
         Me.txtExpenseMemo5.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo5.TabIndex = 47
@@ -15543,28 +15565,28 @@ Partial Class frmRPAccount
         'PickNonExpenseDate5
         '
         Me.PickNonExpenseDate5.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickNonExpenseDate5.Location = New System.Drawing.Point(484, 144)
+        Me.PickNonExpenseDate5.Location = New System.Drawing.Point(472, 144)
         Me.PickNonExpenseDate5.Name = "PickNonExpenseDate5"
         Me.PickNonExpenseDate5.Size = New System.Drawing.Size(100, 20)
         Me.PickNonExpenseDate5.TabIndex = 48
         '
         'txtNonExpenseAmount5
         '
-        Me.txtNonExpenseAmount5.Location = New System.Drawing.Point(610, 144)
+        Me.txtNonExpenseAmount5.Location = New System.Drawing.Point(592, 144)
         Me.txtNonExpenseAmount5.Name = "txtNonExpenseAmount5"
         Me.txtNonExpenseAmount5.Size = New System.Drawing.Size(95, 20)
         Me.txtNonExpenseAmount5.TabIndex = 49
         '
         'txtNonExpenseDate5
         '
-        Me.txtNonExpenseDate5.Location = New System.Drawing.Point(749, 144)
+        Me.txtNonExpenseDate5.Location = New System.Drawing.Point(713, 144)
         Me.txtNonExpenseDate5.Name = "txtNonExpenseDate5"
-        Me.txtNonExpenseDate5.Size = New System.Drawing.Size(80, 20)
+        Me.txtNonExpenseDate5.Size = New System.Drawing.Size(76, 20)
         Me.txtNonExpenseDate5.TabIndex = 50
         '
         'txtNonExpenseMemo5
         '
-        Me.txtNonExpenseMemo5.Location = New System.Drawing.Point(873, 144)
+        Me.txtNonExpenseMemo5.Location = New System.Drawing.Point(815, 144)
         Me.txtNonExpenseMemo5.Name = "txtNonExpenseMemo5"
         Me.txtNonExpenseMemo5.Size = New System.Drawing.Size(160, 20)
         Me.txtNonExpenseMemo5.TabIndex = 51
@@ -15586,14 +15608,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate6
         '
-        Me.txtExpenseDate6.Location = New System.Drawing.Point(222, 166)
+        Me.txtExpenseDate6.Location = New System.Drawing.Point(216, 166)
         Me.txtExpenseDate6.Name = "txtExpenseDate6"
-        Me.txtExpenseDate6.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate6.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate6.TabIndex = 54
         '
         'txtExpenseMemo6
         '
-        Me.txtExpenseMemo6.Location = New System.Drawing.Point(320, 166)
+        Me.txtExpenseMemo6.Location = New System.Drawing.Point(308, 166)
         Me.txtExpenseMemo6.Name = "txtExpenseMemo6"
         Me.txtExpenseMemo6.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo6.TabIndex = 55
@@ -15601,28 +15623,28 @@ Partial Class frmRPAccount
         'PickNonExpenseDate6
         '
         Me.PickNonExpenseDate6.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickNonExpenseDate6.Location = New System.Drawing.Point(484, 166)
+        Me.PickNonExpenseDate6.Location = New System.Drawing.Point(472, 166)
         Me.PickNonExpenseDate6.Name = "PickNonExpenseDate6"
         Me.PickNonExpenseDate6.Size = New System.Drawing.Size(100, 20)
         Me.PickNonExpenseDate6.TabIndex = 56
         '
         'txtNonExpenseAmount6
         '
-        Me.txtNonExpenseAmount6.Location = New System.Drawing.Point(610, 166)
+        Me.txtNonExpenseAmount6.Location = New System.Drawing.Point(592, 166)
         Me.txtNonExpenseAmount6.Name = "txtNonExpenseAmount6"
         Me.txtNonExpenseAmount6.Size = New System.Drawing.Size(95, 20)
         Me.txtNonExpenseAmount6.TabIndex = 57
         '
         'txtNonExpenseDate6
         '
-        Me.txtNonExpenseDate6.Location = New System.Drawing.Point(749, 166)
+        Me.txtNonExpenseDate6.Location = New System.Drawing.Point(713, 166)
         Me.txtNonExpenseDate6.Name = "txtNonExpenseDate6"
-        Me.txtNonExpenseDate6.Size = New System.Drawing.Size(80, 20)
+        Me.txtNonExpenseDate6.Size = New System.Drawing.Size(76, 20)
         Me.txtNonExpenseDate6.TabIndex = 58
         '
         'txtNonExpenseMemo6
         '
-        Me.txtNonExpenseMemo6.Location = New System.Drawing.Point(873, 166)
+        Me.txtNonExpenseMemo6.Location = New System.Drawing.Point(815, 166)
         Me.txtNonExpenseMemo6.Name = "txtNonExpenseMemo6"
         Me.txtNonExpenseMemo6.Size = New System.Drawing.Size(160, 20)
         Me.txtNonExpenseMemo6.TabIndex = 59
@@ -15644,14 +15666,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate7
         '
-        Me.txtExpenseDate7.Location = New System.Drawing.Point(222, 188)
+        Me.txtExpenseDate7.Location = New System.Drawing.Point(216, 188)
         Me.txtExpenseDate7.Name = "txtExpenseDate7"
-        Me.txtExpenseDate7.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate7.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate7.TabIndex = 62
         '
         'txtExpenseMemo7
         '
-        Me.txtExpenseMemo7.Location = New System.Drawing.Point(320, 188)
+        Me.txtExpenseMemo7.Location = New System.Drawing.Point(308, 188)
         Me.txtExpenseMemo7.Name = "txtExpenseMemo7"
         Me.txtExpenseMemo7.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo7.TabIndex = 63
@@ -15659,28 +15681,28 @@ Partial Class frmRPAccount
         'PickNonExpenseDate7
         '
         Me.PickNonExpenseDate7.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickNonExpenseDate7.Location = New System.Drawing.Point(484, 188)
+        Me.PickNonExpenseDate7.Location = New System.Drawing.Point(472, 188)
         Me.PickNonExpenseDate7.Name = "PickNonExpenseDate7"
         Me.PickNonExpenseDate7.Size = New System.Drawing.Size(100, 20)
         Me.PickNonExpenseDate7.TabIndex = 64
         '
         'txtNonExpenseAmount7
         '
-        Me.txtNonExpenseAmount7.Location = New System.Drawing.Point(610, 188)
+        Me.txtNonExpenseAmount7.Location = New System.Drawing.Point(592, 188)
         Me.txtNonExpenseAmount7.Name = "txtNonExpenseAmount7"
         Me.txtNonExpenseAmount7.Size = New System.Drawing.Size(95, 20)
         Me.txtNonExpenseAmount7.TabIndex = 65
         '
         'txtNonExpenseDate7
         '
-        Me.txtNonExpenseDate7.Location = New System.Drawing.Point(749, 188)
+        Me.txtNonExpenseDate7.Location = New System.Drawing.Point(713, 188)
         Me.txtNonExpenseDate7.Name = "txtNonExpenseDate7"
-        Me.txtNonExpenseDate7.Size = New System.Drawing.Size(80, 20)
+        Me.txtNonExpenseDate7.Size = New System.Drawing.Size(76, 20)
         Me.txtNonExpenseDate7.TabIndex = 66
         '
         'txtNonExpenseMemo7
         '
-        Me.txtNonExpenseMemo7.Location = New System.Drawing.Point(873, 188)
+        Me.txtNonExpenseMemo7.Location = New System.Drawing.Point(815, 188)
         Me.txtNonExpenseMemo7.Name = "txtNonExpenseMemo7"
         Me.txtNonExpenseMemo7.Size = New System.Drawing.Size(160, 20)
         Me.txtNonExpenseMemo7.TabIndex = 67
@@ -15702,14 +15724,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate8
         '
-        Me.txtExpenseDate8.Location = New System.Drawing.Point(222, 210)
+        Me.txtExpenseDate8.Location = New System.Drawing.Point(216, 210)
         Me.txtExpenseDate8.Name = "txtExpenseDate8"
-        Me.txtExpenseDate8.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate8.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate8.TabIndex = 70
         '
         'txtExpenseMemo8
         '
-        Me.txtExpenseMemo8.Location = New System.Drawing.Point(320, 210)
+        Me.txtExpenseMemo8.Location = New System.Drawing.Point(308, 210)
         Me.txtExpenseMemo8.Name = "txtExpenseMemo8"
         Me.txtExpenseMemo8.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo8.TabIndex = 71
@@ -15717,28 +15739,28 @@ Partial Class frmRPAccount
         'PickNonExpenseDate8
         '
         Me.PickNonExpenseDate8.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickNonExpenseDate8.Location = New System.Drawing.Point(484, 210)
+        Me.PickNonExpenseDate8.Location = New System.Drawing.Point(472, 210)
         Me.PickNonExpenseDate8.Name = "PickNonExpenseDate8"
         Me.PickNonExpenseDate8.Size = New System.Drawing.Size(100, 20)
         Me.PickNonExpenseDate8.TabIndex = 72
         '
         'txtNonExpenseAmount8
         '
-        Me.txtNonExpenseAmount8.Location = New System.Drawing.Point(610, 210)
+        Me.txtNonExpenseAmount8.Location = New System.Drawing.Point(592, 210)
         Me.txtNonExpenseAmount8.Name = "txtNonExpenseAmount8"
         Me.txtNonExpenseAmount8.Size = New System.Drawing.Size(95, 20)
         Me.txtNonExpenseAmount8.TabIndex = 73
         '
         'txtNonExpenseDate8
         '
-        Me.txtNonExpenseDate8.Location = New System.Drawing.Point(749, 210)
+        Me.txtNonExpenseDate8.Location = New System.Drawing.Point(713, 210)
         Me.txtNonExpenseDate8.Name = "txtNonExpenseDate8"
-        Me.txtNonExpenseDate8.Size = New System.Drawing.Size(80, 20)
+        Me.txtNonExpenseDate8.Size = New System.Drawing.Size(76, 20)
         Me.txtNonExpenseDate8.TabIndex = 74
         '
         'txtNonExpenseMemo8
         '
-        Me.txtNonExpenseMemo8.Location = New System.Drawing.Point(873, 210)
+        Me.txtNonExpenseMemo8.Location = New System.Drawing.Point(815, 210)
         Me.txtNonExpenseMemo8.Name = "txtNonExpenseMemo8"
         Me.txtNonExpenseMemo8.Size = New System.Drawing.Size(160, 20)
         Me.txtNonExpenseMemo8.TabIndex = 75
@@ -15760,14 +15782,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate9
         '
-        Me.txtExpenseDate9.Location = New System.Drawing.Point(222, 232)
+        Me.txtExpenseDate9.Location = New System.Drawing.Point(216, 232)
         Me.txtExpenseDate9.Name = "txtExpenseDate9"
-        Me.txtExpenseDate9.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate9.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate9.TabIndex = 78
         '
         'txtExpenseMemo9
         '
-        Me.txtExpenseMemo9.Location = New System.Drawing.Point(320, 232)
+        Me.txtExpenseMemo9.Location = New System.Drawing.Point(308, 232)
         Me.txtExpenseMemo9.Name = "txtExpenseMemo9"
         Me.txtExpenseMemo9.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo9.TabIndex = 79
@@ -15775,28 +15797,28 @@ Partial Class frmRPAccount
         'PickNonExpenseDate9
         '
         Me.PickNonExpenseDate9.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickNonExpenseDate9.Location = New System.Drawing.Point(484, 232)
+        Me.PickNonExpenseDate9.Location = New System.Drawing.Point(472, 232)
         Me.PickNonExpenseDate9.Name = "PickNonExpenseDate9"
         Me.PickNonExpenseDate9.Size = New System.Drawing.Size(100, 20)
         Me.PickNonExpenseDate9.TabIndex = 80
         '
         'txtNonExpenseAmount9
         '
-        Me.txtNonExpenseAmount9.Location = New System.Drawing.Point(610, 232)
+        Me.txtNonExpenseAmount9.Location = New System.Drawing.Point(592, 232)
         Me.txtNonExpenseAmount9.Name = "txtNonExpenseAmount9"
         Me.txtNonExpenseAmount9.Size = New System.Drawing.Size(95, 20)
         Me.txtNonExpenseAmount9.TabIndex = 81
         '
         'txtNonExpenseDate9
         '
-        Me.txtNonExpenseDate9.Location = New System.Drawing.Point(749, 232)
+        Me.txtNonExpenseDate9.Location = New System.Drawing.Point(713, 232)
         Me.txtNonExpenseDate9.Name = "txtNonExpenseDate9"
-        Me.txtNonExpenseDate9.Size = New System.Drawing.Size(80, 20)
+        Me.txtNonExpenseDate9.Size = New System.Drawing.Size(76, 20)
         Me.txtNonExpenseDate9.TabIndex = 82
         '
         'txtNonExpenseMemo9
         '
-        Me.txtNonExpenseMemo9.Location = New System.Drawing.Point(873, 232)
+        Me.txtNonExpenseMemo9.Location = New System.Drawing.Point(815, 232)
         Me.txtNonExpenseMemo9.Name = "txtNonExpenseMemo9"
         Me.txtNonExpenseMemo9.Size = New System.Drawing.Size(160, 20)
         Me.txtNonExpenseMemo9.TabIndex = 83
@@ -15818,14 +15840,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate10
         '
-        Me.txtExpenseDate10.Location = New System.Drawing.Point(222, 254)
+        Me.txtExpenseDate10.Location = New System.Drawing.Point(216, 254)
         Me.txtExpenseDate10.Name = "txtExpenseDate10"
-        Me.txtExpenseDate10.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate10.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate10.TabIndex = 86
         '
         'txtExpenseMemo10
         '
-        Me.txtExpenseMemo10.Location = New System.Drawing.Point(320, 254)
+        Me.txtExpenseMemo10.Location = New System.Drawing.Point(308, 254)
         Me.txtExpenseMemo10.Name = "txtExpenseMemo10"
         Me.txtExpenseMemo10.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo10.TabIndex = 87
@@ -15833,28 +15855,28 @@ Partial Class frmRPAccount
         'PickNonExpenseDate10
         '
         Me.PickNonExpenseDate10.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickNonExpenseDate10.Location = New System.Drawing.Point(484, 254)
+        Me.PickNonExpenseDate10.Location = New System.Drawing.Point(472, 254)
         Me.PickNonExpenseDate10.Name = "PickNonExpenseDate10"
         Me.PickNonExpenseDate10.Size = New System.Drawing.Size(100, 20)
         Me.PickNonExpenseDate10.TabIndex = 88
         '
         'txtNonExpenseAmount10
         '
-        Me.txtNonExpenseAmount10.Location = New System.Drawing.Point(610, 254)
+        Me.txtNonExpenseAmount10.Location = New System.Drawing.Point(592, 254)
         Me.txtNonExpenseAmount10.Name = "txtNonExpenseAmount10"
         Me.txtNonExpenseAmount10.Size = New System.Drawing.Size(95, 20)
         Me.txtNonExpenseAmount10.TabIndex = 89
         '
         'txtNonExpenseDate10
         '
-        Me.txtNonExpenseDate10.Location = New System.Drawing.Point(749, 254)
+        Me.txtNonExpenseDate10.Location = New System.Drawing.Point(713, 254)
         Me.txtNonExpenseDate10.Name = "txtNonExpenseDate10"
-        Me.txtNonExpenseDate10.Size = New System.Drawing.Size(80, 20)
+        Me.txtNonExpenseDate10.Size = New System.Drawing.Size(76, 20)
         Me.txtNonExpenseDate10.TabIndex = 90
         '
         'txtNonExpenseMemo10
         '
-        Me.txtNonExpenseMemo10.Location = New System.Drawing.Point(873, 254)
+        Me.txtNonExpenseMemo10.Location = New System.Drawing.Point(815, 254)
         Me.txtNonExpenseMemo10.Name = "txtNonExpenseMemo10"
         Me.txtNonExpenseMemo10.Size = New System.Drawing.Size(160, 20)
         Me.txtNonExpenseMemo10.TabIndex = 91
@@ -15876,14 +15898,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate11
         '
-        Me.txtExpenseDate11.Location = New System.Drawing.Point(222, 276)
+        Me.txtExpenseDate11.Location = New System.Drawing.Point(216, 276)
         Me.txtExpenseDate11.Name = "txtExpenseDate11"
-        Me.txtExpenseDate11.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate11.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate11.TabIndex = 94
         '
         'txtExpenseMemo11
         '
-        Me.txtExpenseMemo11.Location = New System.Drawing.Point(320, 276)
+        Me.txtExpenseMemo11.Location = New System.Drawing.Point(308, 276)
         Me.txtExpenseMemo11.Name = "txtExpenseMemo11"
         Me.txtExpenseMemo11.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo11.TabIndex = 95
@@ -15891,28 +15913,28 @@ Partial Class frmRPAccount
         'PickNonExpenseDate11
         '
         Me.PickNonExpenseDate11.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickNonExpenseDate11.Location = New System.Drawing.Point(484, 276)
+        Me.PickNonExpenseDate11.Location = New System.Drawing.Point(472, 276)
         Me.PickNonExpenseDate11.Name = "PickNonExpenseDate11"
         Me.PickNonExpenseDate11.Size = New System.Drawing.Size(100, 20)
         Me.PickNonExpenseDate11.TabIndex = 96
         '
         'txtNonExpenseAmount11
         '
-        Me.txtNonExpenseAmount11.Location = New System.Drawing.Point(610, 276)
+        Me.txtNonExpenseAmount11.Location = New System.Drawing.Point(592, 276)
         Me.txtNonExpenseAmount11.Name = "txtNonExpenseAmount11"
         Me.txtNonExpenseAmount11.Size = New System.Drawing.Size(95, 20)
         Me.txtNonExpenseAmount11.TabIndex = 97
         '
         'txtNonExpenseDate11
         '
-        Me.txtNonExpenseDate11.Location = New System.Drawing.Point(749, 276)
+        Me.txtNonExpenseDate11.Location = New System.Drawing.Point(713, 276)
         Me.txtNonExpenseDate11.Name = "txtNonExpenseDate11"
-        Me.txtNonExpenseDate11.Size = New System.Drawing.Size(80, 20)
+        Me.txtNonExpenseDate11.Size = New System.Drawing.Size(76, 20)
         Me.txtNonExpenseDate11.TabIndex = 98
         '
         'txtNonExpenseMemo11
         '
-        Me.txtNonExpenseMemo11.Location = New System.Drawing.Point(873, 276)
+        Me.txtNonExpenseMemo11.Location = New System.Drawing.Point(815, 276)
         Me.txtNonExpenseMemo11.Name = "txtNonExpenseMemo11"
         Me.txtNonExpenseMemo11.Size = New System.Drawing.Size(160, 20)
         Me.txtNonExpenseMemo11.TabIndex = 99
@@ -15934,14 +15956,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate12
         '
-        Me.txtExpenseDate12.Location = New System.Drawing.Point(222, 298)
+        Me.txtExpenseDate12.Location = New System.Drawing.Point(216, 298)
         Me.txtExpenseDate12.Name = "txtExpenseDate12"
-        Me.txtExpenseDate12.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate12.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate12.TabIndex = 102
         '
         'txtExpenseMemo12
         '
-        Me.txtExpenseMemo12.Location = New System.Drawing.Point(320, 298)
+        Me.txtExpenseMemo12.Location = New System.Drawing.Point(308, 298)
         Me.txtExpenseMemo12.Name = "txtExpenseMemo12"
         Me.txtExpenseMemo12.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo12.TabIndex = 103
@@ -15949,28 +15971,28 @@ Partial Class frmRPAccount
         'PickNonExpenseDate12
         '
         Me.PickNonExpenseDate12.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickNonExpenseDate12.Location = New System.Drawing.Point(484, 298)
+        Me.PickNonExpenseDate12.Location = New System.Drawing.Point(472, 298)
         Me.PickNonExpenseDate12.Name = "PickNonExpenseDate12"
         Me.PickNonExpenseDate12.Size = New System.Drawing.Size(100, 20)
         Me.PickNonExpenseDate12.TabIndex = 104
         '
         'txtNonExpenseAmount12
         '
-        Me.txtNonExpenseAmount12.Location = New System.Drawing.Point(610, 298)
+        Me.txtNonExpenseAmount12.Location = New System.Drawing.Point(592, 298)
         Me.txtNonExpenseAmount12.Name = "txtNonExpenseAmount12"
         Me.txtNonExpenseAmount12.Size = New System.Drawing.Size(95, 20)
         Me.txtNonExpenseAmount12.TabIndex = 105
         '
         'txtNonExpenseDate12
         '
-        Me.txtNonExpenseDate12.Location = New System.Drawing.Point(749, 298)
+        Me.txtNonExpenseDate12.Location = New System.Drawing.Point(713, 298)
         Me.txtNonExpenseDate12.Name = "txtNonExpenseDate12"
-        Me.txtNonExpenseDate12.Size = New System.Drawing.Size(80, 20)
+        Me.txtNonExpenseDate12.Size = New System.Drawing.Size(76, 20)
         Me.txtNonExpenseDate12.TabIndex = 106
         '
         'txtNonExpenseMemo12
         '
-        Me.txtNonExpenseMemo12.Location = New System.Drawing.Point(873, 298)
+        Me.txtNonExpenseMemo12.Location = New System.Drawing.Point(815, 298)
         Me.txtNonExpenseMemo12.Name = "txtNonExpenseMemo12"
         Me.txtNonExpenseMemo12.Size = New System.Drawing.Size(160, 20)
         Me.txtNonExpenseMemo12.TabIndex = 107
@@ -15992,14 +16014,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate13
         '
-        Me.txtExpenseDate13.Location = New System.Drawing.Point(222, 320)
+        Me.txtExpenseDate13.Location = New System.Drawing.Point(216, 320)
         Me.txtExpenseDate13.Name = "txtExpenseDate13"
-        Me.txtExpenseDate13.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate13.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate13.TabIndex = 110
         '
         'txtExpenseMemo13
         '
-        Me.txtExpenseMemo13.Location = New System.Drawing.Point(320, 320)
+        Me.txtExpenseMemo13.Location = New System.Drawing.Point(308, 320)
         Me.txtExpenseMemo13.Name = "txtExpenseMemo13"
         Me.txtExpenseMemo13.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo13.TabIndex = 111
@@ -16007,28 +16029,28 @@ Partial Class frmRPAccount
         'PickNonExpenseDate13
         '
         Me.PickNonExpenseDate13.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickNonExpenseDate13.Location = New System.Drawing.Point(484, 320)
+        Me.PickNonExpenseDate13.Location = New System.Drawing.Point(472, 320)
         Me.PickNonExpenseDate13.Name = "PickNonExpenseDate13"
         Me.PickNonExpenseDate13.Size = New System.Drawing.Size(100, 20)
         Me.PickNonExpenseDate13.TabIndex = 112
         '
         'txtNonExpenseAmount13
         '
-        Me.txtNonExpenseAmount13.Location = New System.Drawing.Point(610, 320)
+        Me.txtNonExpenseAmount13.Location = New System.Drawing.Point(592, 320)
         Me.txtNonExpenseAmount13.Name = "txtNonExpenseAmount13"
         Me.txtNonExpenseAmount13.Size = New System.Drawing.Size(95, 20)
         Me.txtNonExpenseAmount13.TabIndex = 113
         '
         'txtNonExpenseDate13
         '
-        Me.txtNonExpenseDate13.Location = New System.Drawing.Point(749, 320)
+        Me.txtNonExpenseDate13.Location = New System.Drawing.Point(713, 320)
         Me.txtNonExpenseDate13.Name = "txtNonExpenseDate13"
-        Me.txtNonExpenseDate13.Size = New System.Drawing.Size(80, 20)
+        Me.txtNonExpenseDate13.Size = New System.Drawing.Size(76, 20)
         Me.txtNonExpenseDate13.TabIndex = 114
         '
         'txtNonExpenseMemo13
         '
-        Me.txtNonExpenseMemo13.Location = New System.Drawing.Point(873, 320)
+        Me.txtNonExpenseMemo13.Location = New System.Drawing.Point(815, 320)
         Me.txtNonExpenseMemo13.Name = "txtNonExpenseMemo13"
         Me.txtNonExpenseMemo13.Size = New System.Drawing.Size(160, 20)
         Me.txtNonExpenseMemo13.TabIndex = 115
@@ -16050,14 +16072,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate14
         '
-        Me.txtExpenseDate14.Location = New System.Drawing.Point(222, 342)
+        Me.txtExpenseDate14.Location = New System.Drawing.Point(216, 342)
         Me.txtExpenseDate14.Name = "txtExpenseDate14"
-        Me.txtExpenseDate14.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate14.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate14.TabIndex = 118
         '
         'txtExpenseMemo14
         '
-        Me.txtExpenseMemo14.Location = New System.Drawing.Point(320, 342)
+        Me.txtExpenseMemo14.Location = New System.Drawing.Point(308, 342)
         Me.txtExpenseMemo14.Name = "txtExpenseMemo14"
         Me.txtExpenseMemo14.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo14.TabIndex = 119
@@ -16065,28 +16087,28 @@ Partial Class frmRPAccount
         'PickNonExpenseDate14
         '
         Me.PickNonExpenseDate14.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.PickNonExpenseDate14.Location = New System.Drawing.Point(484, 342)
+        Me.PickNonExpenseDate14.Location = New System.Drawing.Point(472, 342)
         Me.PickNonExpenseDate14.Name = "PickNonExpenseDate14"
         Me.PickNonExpenseDate14.Size = New System.Drawing.Size(100, 20)
         Me.PickNonExpenseDate14.TabIndex = 120
         '
         'txtNonExpenseAmount14
         '
-        Me.txtNonExpenseAmount14.Location = New System.Drawing.Point(610, 342)
+        Me.txtNonExpenseAmount14.Location = New System.Drawing.Point(592, 342)
         Me.txtNonExpenseAmount14.Name = "txtNonExpenseAmount14"
         Me.txtNonExpenseAmount14.Size = New System.Drawing.Size(95, 20)
         Me.txtNonExpenseAmount14.TabIndex = 121
         '
         'txtNonExpenseDate14
         '
-        Me.txtNonExpenseDate14.Location = New System.Drawing.Point(749, 342)
+        Me.txtNonExpenseDate14.Location = New System.Drawing.Point(713, 342)
         Me.txtNonExpenseDate14.Name = "txtNonExpenseDate14"
-        Me.txtNonExpenseDate14.Size = New System.Drawing.Size(80, 20)
+        Me.txtNonExpenseDate14.Size = New System.Drawing.Size(76, 20)
         Me.txtNonExpenseDate14.TabIndex = 122
         '
         'txtNonExpenseMemo14
         '
-        Me.txtNonExpenseMemo14.Location = New System.Drawing.Point(873, 342)
+        Me.txtNonExpenseMemo14.Location = New System.Drawing.Point(815, 342)
         Me.txtNonExpenseMemo14.Name = "txtNonExpenseMemo14"
         Me.txtNonExpenseMemo14.Size = New System.Drawing.Size(160, 20)
         Me.txtNonExpenseMemo14.TabIndex = 123
@@ -16108,14 +16130,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate15
         '
-        Me.txtExpenseDate15.Location = New System.Drawing.Point(222, 364)
+        Me.txtExpenseDate15.Location = New System.Drawing.Point(216, 364)
         Me.txtExpenseDate15.Name = "txtExpenseDate15"
-        Me.txtExpenseDate15.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate15.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate15.TabIndex = 126
         '
         'txtExpenseMemo15
         '
-        Me.txtExpenseMemo15.Location = New System.Drawing.Point(320, 364)
+        Me.txtExpenseMemo15.Location = New System.Drawing.Point(308, 364)
         Me.txtExpenseMemo15.Name = "txtExpenseMemo15"
         Me.txtExpenseMemo15.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo15.TabIndex = 127
@@ -16137,14 +16159,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate16
         '
-        Me.txtExpenseDate16.Location = New System.Drawing.Point(222, 386)
+        Me.txtExpenseDate16.Location = New System.Drawing.Point(216, 386)
         Me.txtExpenseDate16.Name = "txtExpenseDate16"
-        Me.txtExpenseDate16.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate16.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate16.TabIndex = 130
         '
         'txtExpenseMemo16
         '
-        Me.txtExpenseMemo16.Location = New System.Drawing.Point(320, 386)
+        Me.txtExpenseMemo16.Location = New System.Drawing.Point(308, 386)
         Me.txtExpenseMemo16.Name = "txtExpenseMemo16"
         Me.txtExpenseMemo16.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo16.TabIndex = 131
@@ -16166,14 +16188,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate17
         '
-        Me.txtExpenseDate17.Location = New System.Drawing.Point(222, 408)
+        Me.txtExpenseDate17.Location = New System.Drawing.Point(216, 408)
         Me.txtExpenseDate17.Name = "txtExpenseDate17"
-        Me.txtExpenseDate17.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate17.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate17.TabIndex = 134
         '
         'txtExpenseMemo17
         '
-        Me.txtExpenseMemo17.Location = New System.Drawing.Point(320, 408)
+        Me.txtExpenseMemo17.Location = New System.Drawing.Point(308, 408)
         Me.txtExpenseMemo17.Name = "txtExpenseMemo17"
         Me.txtExpenseMemo17.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo17.TabIndex = 135
@@ -16195,14 +16217,14 @@ Partial Class frmRPAccount
         '
         'txtExpenseDate18
         '
-        Me.txtExpenseDate18.Location = New System.Drawing.Point(222, 430)
+        Me.txtExpenseDate18.Location = New System.Drawing.Point(216, 430)
         Me.txtExpenseDate18.Name = "txtExpenseDate18"
-        Me.txtExpenseDate18.Size = New System.Drawing.Size(80, 20)
+        Me.txtExpenseDate18.Size = New System.Drawing.Size(76, 20)
         Me.txtExpenseDate18.TabIndex = 138
         '
         'txtExpenseMemo18
         '
-        Me.txtExpenseMemo18.Location = New System.Drawing.Point(320, 430)
+        Me.txtExpenseMemo18.Location = New System.Drawing.Point(308, 430)
         Me.txtExpenseMemo18.Name = "txtExpenseMemo18"
         Me.txtExpenseMemo18.Size = New System.Drawing.Size(160, 20)
         Me.txtExpenseMemo18.TabIndex = 139
@@ -16270,7 +16292,7 @@ Partial Class frmRPAccount
         Me.TabUserDefined.Controls.Add(Me.lblUserDefined28)
         Me.TabUserDefined.Controls.Add(Me.lblUserDefined29)
         Me.TabUserDefined.Controls.Add(Me.lblUserDefined30)
-        Me.TabUserDefined.Controls.Add(Me.lbl620)
+        Me.TabUserDefined.Controls.Add(Me.lbl241)
         Me.TabUserDefined.Controls.Add(Me.lblUserDefinedG1)
         Me.TabUserDefined.Controls.Add(Me.lblUserDefinedG2)
         Me.TabUserDefined.Controls.Add(Me.lblUserDefinedG3)
@@ -16735,13 +16757,13 @@ Partial Class frmRPAccount
         Me.lblUserDefined30.TabIndex = 59
         Me.lblUserDefined30.Text = "User Defined 30"
         '
-        'lbl620
+        'lbl241
         '
-        Me.lbl620.Location = New System.Drawing.Point(6, 158)
-        Me.lbl620.Name = "lbl620"
-        Me.lbl620.Size = New System.Drawing.Size(122, 18)
-        Me.lbl620.TabIndex = 60
-        Me.lbl620.Text = "User Defined G"
+        Me.lbl241.Location = New System.Drawing.Point(6, 158)
+        Me.lbl241.Name = "lbl241"
+        Me.lbl241.Size = New System.Drawing.Size(122, 18)
+        Me.lbl241.TabIndex = 60
+        Me.lbl241.Text = "User Defined G"
         '
         'lblUserDefinedG1
         '
@@ -16811,16 +16833,16 @@ Partial Class frmRPAccount
         '
         Me.TabMemo.AutoScroll = True
         Me.TabMemo.Controls.Add(Me.txtClientNotes)
-        Me.TabMemo.Controls.Add(Me.lbl623)
+        Me.TabMemo.Controls.Add(Me.lbl620)
         Me.TabMemo.Controls.Add(Me.txtMemo)
-        Me.TabMemo.Controls.Add(Me.lbl625)
+        Me.TabMemo.Controls.Add(Me.lbl623)
         Me.TabMemo.Controls.Add(Me.txtNewNotes)
-        Me.TabMemo.Controls.Add(Me.lbl626)
+        Me.TabMemo.Controls.Add(Me.lbl625)
         Me.TabMemo.Controls.Add(Me.cmdSpellCheck3)
         Me.TabMemo.Controls.Add(Me.txtNoteToSelf)
         Me.TabMemo.Controls.Add(Me.lblLine02)
         Me.TabMemo.Controls.Add(Me.lblLine03)
-        Me.TabMemo.Controls.Add(Me.lbl627)
+        Me.TabMemo.Controls.Add(Me.lbl626)
         Me.TabMemo.Controls.Add(Me.Panel99)
         Me.TabMemo.Name = "TabMemo"
         Me.TabMemo.Padding = New System.Windows.Forms.Padding(3)
@@ -16837,13 +16859,13 @@ Partial Class frmRPAccount
         Me.txtClientNotes.Size = New System.Drawing.Size(560, 150)
         Me.txtClientNotes.TabIndex = 0
         '
-        'lbl623
+        'lbl620
         '
-        Me.lbl623.Location = New System.Drawing.Point(6, 9)
-        Me.lbl623.Name = "lbl623"
-        Me.lbl623.Size = New System.Drawing.Size(92, 18)
-        Me.lbl623.TabIndex = 1
-        Me.lbl623.Text = "Client Notes"
+        Me.lbl620.Location = New System.Drawing.Point(6, 9)
+        Me.lbl620.Name = "lbl620"
+        Me.lbl620.Size = New System.Drawing.Size(92, 18)
+        Me.lbl620.TabIndex = 1
+        Me.lbl620.Text = "Client Notes"
         '
         'txtMemo
         '
@@ -16854,13 +16876,13 @@ Partial Class frmRPAccount
         Me.txtMemo.Size = New System.Drawing.Size(560, 150)
         Me.txtMemo.TabIndex = 2
         '
-        'lbl625
+        'lbl623
         '
-        Me.lbl625.Location = New System.Drawing.Point(6, 163)
-        Me.lbl625.Name = "lbl625"
-        Me.lbl625.Size = New System.Drawing.Size(36, 18)
-        Me.lbl625.TabIndex = 3
-        Me.lbl625.Text = "Memo"
+        Me.lbl623.Location = New System.Drawing.Point(6, 163)
+        Me.lbl623.Name = "lbl623"
+        Me.lbl623.Size = New System.Drawing.Size(36, 18)
+        Me.lbl623.TabIndex = 3
+        Me.lbl623.Text = "Memo"
         '
         'txtNewNotes
         '
@@ -16871,13 +16893,13 @@ Partial Class frmRPAccount
         Me.txtNewNotes.Size = New System.Drawing.Size(560, 150)
         Me.txtNewNotes.TabIndex = 4
         '
-        'lbl626
+        'lbl625
         '
-        Me.lbl626.Location = New System.Drawing.Point(6, 317)
-        Me.lbl626.Name = "lbl626"
-        Me.lbl626.Size = New System.Drawing.Size(71, 18)
-        Me.lbl626.TabIndex = 5
-        Me.lbl626.Text = "New Notes"
+        Me.lbl625.Location = New System.Drawing.Point(6, 317)
+        Me.lbl625.Name = "lbl625"
+        Me.lbl625.Size = New System.Drawing.Size(71, 18)
+        Me.lbl625.TabIndex = 5
+        Me.lbl625.Text = "New Notes"
         '
         'cmdSpellCheck3
         '
@@ -16911,25 +16933,26 @@ Partial Class frmRPAccount
         Me.lblLine03.Size = New System.Drawing.Size(60, 20)
         Me.lblLine03.TabIndex = 9
         '
-        'lbl627
+        'lbl626
         '
-        Me.lbl627.Location = New System.Drawing.Point(6, 471)
-        Me.lbl627.Name = "lbl627"
-        Me.lbl627.Size = New System.Drawing.Size(92, 18)
-        Me.lbl627.TabIndex = 10
-        Me.lbl627.Text = "Note To Self"
+        Me.lbl626.Location = New System.Drawing.Point(6, 471)
+        Me.lbl626.Name = "lbl626"
+        Me.lbl626.Size = New System.Drawing.Size(92, 18)
+        Me.lbl626.TabIndex = 10
+        Me.lbl626.Text = "Note To Self"
         '
         'Panel99
         '
         Me.Panel99.Controls.Add(Me.lstDocList1)
         Me.Panel99.Controls.Add(Me.txtAttachedIDNumber1)
+        Me.Panel99.Controls.Add(Me.lbl627)
         Me.Panel99.Controls.Add(Me.lbl628)
-        Me.Panel99.Controls.Add(Me.lbl72A)
         Me.Panel99.Controls.Add(Me.cmdDelete1)
         Me.Panel99.Controls.Add(Me.cmdLetterSave1)
-        Me.Panel99.Controls.Add(Me.cmdNamePath1)
         Me.Panel99.Controls.Add(Me.txtLetterName1)
         Me.Panel99.Controls.Add(Me.chkRestrict1)
+        Me.Panel99.Controls.Add(Me.lbl72A)
+        Me.Panel99.Controls.Add(Me.cmdNamePath1)
         Me.Panel99.Controls.Add(Me.cmdNew1)
         Me.Panel99.Controls.Add(Me.cmdOpenLetter1)
         Me.Panel99.Controls.Add(Me.lblFTPPassword1)
@@ -16956,26 +16979,26 @@ Partial Class frmRPAccount
         Me.txtAttachedIDNumber1.Size = New System.Drawing.Size(95, 20)
         Me.txtAttachedIDNumber1.TabIndex = 1
         '
+        'lbl627
+        '
+        Me.lbl627.Location = New System.Drawing.Point(6, 9)
+        Me.lbl627.Name = "lbl627"
+        Me.lbl627.Size = New System.Drawing.Size(78, 18)
+        Me.lbl627.TabIndex = 2
+        Me.lbl627.Text = "Doc List 1"
+        '
         'lbl628
         '
-        Me.lbl628.Location = New System.Drawing.Point(6, 9)
+        Me.lbl628.Location = New System.Drawing.Point(356, 9)
         Me.lbl628.Name = "lbl628"
-        Me.lbl628.Size = New System.Drawing.Size(78, 18)
-        Me.lbl628.TabIndex = 2
-        Me.lbl628.Text = "Doc List 1"
-        '
-        'lbl72A
-        '
-        Me.lbl72A.Location = New System.Drawing.Point(356, 9)
-        Me.lbl72A.Name = "lbl72A"
-        Me.lbl72A.Size = New System.Drawing.Size(148, 18)
-        Me.lbl72A.TabIndex = 3
-        Me.lbl72A.Text = "Attached ID Number 1"
+        Me.lbl628.Size = New System.Drawing.Size(148, 18)
+        Me.lbl628.TabIndex = 3
+        Me.lbl628.Text = "Attached ID Number 1"
         '
         'cmdDelete1
         '
         Me.cmdDelete1.Enabled = False
-        Me.cmdDelete1.Location = New System.Drawing.Point(286, 169)
+        Me.cmdDelete1.Location = New System.Drawing.Point(387, 169)
         Me.cmdDelete1.Name = "cmdDelete1"
         Me.cmdDelete1.Size = New System.Drawing.Size(80, 23)
         Me.cmdDelete1.TabIndex = 4
@@ -16985,96 +17008,104 @@ Partial Class frmRPAccount
         'cmdLetterSave1
         '
         Me.cmdLetterSave1.Enabled = False
-        Me.cmdLetterSave1.Location = New System.Drawing.Point(376, 169)
+        Me.cmdLetterSave1.Location = New System.Drawing.Point(477, 169)
         Me.cmdLetterSave1.Name = "cmdLetterSave1"
         Me.cmdLetterSave1.Size = New System.Drawing.Size(113, 23)
         Me.cmdLetterSave1.TabIndex = 5
         Me.cmdLetterSave1.Text = "Letter Save 1"
         Me.cmdLetterSave1.UseVisualStyleBackColor = True
         '
-        'cmdNamePath1
-        '
-        Me.cmdNamePath1.Location = New System.Drawing.Point(499, 169)
-        Me.cmdNamePath1.Name = "cmdNamePath1"
-        Me.cmdNamePath1.Size = New System.Drawing.Size(99, 23)
-        Me.cmdNamePath1.TabIndex = 6
-        Me.cmdNamePath1.Text = "Name Path 1"
-        Me.cmdNamePath1.UseVisualStyleBackColor = True
-        '
         'txtLetterName1
         '
-        Me.txtLetterName1.Location = New System.Drawing.Point(6, 170)
+        Me.txtLetterName1.Location = New System.Drawing.Point(107, 170)
         Me.txtLetterName1.Name = "txtLetterName1"
         Me.txtLetterName1.Size = New System.Drawing.Size(160, 20)
-        Me.txtLetterName1.TabIndex = 7
+        Me.txtLetterName1.TabIndex = 6
         '
         'chkRestrict1
         '
         Me.chkRestrict1.Enabled = False
-        Me.chkRestrict1.Location = New System.Drawing.Point(176, 170)
+        Me.chkRestrict1.Location = New System.Drawing.Point(277, 170)
         Me.chkRestrict1.Name = "chkRestrict1"
         Me.chkRestrict1.Size = New System.Drawing.Size(100, 20)
-        Me.chkRestrict1.TabIndex = 8
+        Me.chkRestrict1.TabIndex = 7
         Me.chkRestrict1.Text = "Restrict 1"
         Me.chkRestrict1.UseVisualStyleBackColor = True
         '
+        'lbl72A
+        '
+        Me.lbl72A.Location = New System.Drawing.Point(6, 173)
+        Me.lbl72A.Name = "lbl72A"
+        Me.lbl72A.Size = New System.Drawing.Size(99, 18)
+        Me.lbl72A.TabIndex = 8
+        Me.lbl72A.Text = "Letter Name 1"
+        '
+        'cmdNamePath1
+        '
+        Me.cmdNamePath1.Location = New System.Drawing.Point(6, 193)
+        Me.cmdNamePath1.Name = "cmdNamePath1"
+        Me.cmdNamePath1.Size = New System.Drawing.Size(99, 23)
+        Me.cmdNamePath1.TabIndex = 9
+        Me.cmdNamePath1.Text = "Name Path 1"
+        Me.cmdNamePath1.UseVisualStyleBackColor = True
+        '
         'cmdNew1
         '
-        Me.cmdNew1.Location = New System.Drawing.Point(6, 193)
+        Me.cmdNew1.Location = New System.Drawing.Point(115, 193)
         Me.cmdNew1.Name = "cmdNew1"
         Me.cmdNew1.Size = New System.Drawing.Size(80, 23)
-        Me.cmdNew1.TabIndex = 9
+        Me.cmdNew1.TabIndex = 10
         Me.cmdNew1.Text = "New 1"
         Me.cmdNew1.UseVisualStyleBackColor = True
         '
         'cmdOpenLetter1
         '
-        Me.cmdOpenLetter1.Location = New System.Drawing.Point(96, 193)
+        Me.cmdOpenLetter1.Location = New System.Drawing.Point(205, 193)
         Me.cmdOpenLetter1.Name = "cmdOpenLetter1"
         Me.cmdOpenLetter1.Size = New System.Drawing.Size(113, 23)
-        Me.cmdOpenLetter1.TabIndex = 10
+        Me.cmdOpenLetter1.TabIndex = 11
         Me.cmdOpenLetter1.Text = "Open Letter 1"
         Me.cmdOpenLetter1.UseVisualStyleBackColor = True
         '
         'lblFTPPassword1
         '
         Me.lblFTPPassword1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblFTPPassword1.Location = New System.Drawing.Point(219, 194)
+        Me.lblFTPPassword1.Location = New System.Drawing.Point(328, 194)
         Me.lblFTPPassword1.Name = "lblFTPPassword1"
         Me.lblFTPPassword1.Size = New System.Drawing.Size(108, 20)
-        Me.lblFTPPassword1.TabIndex = 11
+        Me.lblFTPPassword1.TabIndex = 12
         '
         'lblFTPServer1
         '
         Me.lblFTPServer1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblFTPServer1.Location = New System.Drawing.Point(337, 194)
+        Me.lblFTPServer1.Location = New System.Drawing.Point(446, 194)
         Me.lblFTPServer1.Name = "lblFTPServer1"
         Me.lblFTPServer1.Size = New System.Drawing.Size(94, 20)
-        Me.lblFTPServer1.TabIndex = 12
+        Me.lblFTPServer1.TabIndex = 13
         '
         'lblFTPUserName1
         '
         Me.lblFTPUserName1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblFTPUserName1.Location = New System.Drawing.Point(441, 194)
+        Me.lblFTPUserName1.Location = New System.Drawing.Point(6, 218)
         Me.lblFTPUserName1.Name = "lblFTPUserName1"
         Me.lblFTPUserName1.Size = New System.Drawing.Size(115, 20)
-        Me.lblFTPUserName1.TabIndex = 13
+        Me.lblFTPUserName1.TabIndex = 14
         '
         'lblHttpServer1
         '
         Me.lblHttpServer1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblHttpServer1.Location = New System.Drawing.Point(6, 218)
+        Me.lblHttpServer1.Location = New System.Drawing.Point(131, 218)
         Me.lblHttpServer1.Name = "lblHttpServer1"
         Me.lblHttpServer1.Size = New System.Drawing.Size(101, 20)
-        Me.lblHttpServer1.TabIndex = 14
+        Me.lblHttpServer1.TabIndex = 15
         '
         'lblOnlineDocName1
         '
         Me.lblOnlineDocName1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOnlineDocName1.Location = New System.Drawing.Point(117, 218)
+        Me.lblOnlineDocName1.Location = New System.Drawing.Point(242, 218)
         Me.lblOnlineDocName1.Name = "lblOnlineDocName1"
         Me.lblOnlineDocName1.Size = New System.Drawing.Size(129, 20)
-        Me.lblOnlineDocName1.TabIndex = 15
+        Me.lblOnlineDocName1.TabIndex = 16
         '
         'Timer1
         '
