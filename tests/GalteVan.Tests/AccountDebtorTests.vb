@@ -26,6 +26,7 @@ Public Class AccountDebtorTests
              "INSERT INTO DebtorIndex (AccountNumber, IdNumber, OnlineID) VALUES ('A100', 'D2', 'CO1')",
              "INSERT INTO Judgment (AccountNumber, DebtPool, OnlineID) VALUES ('A200', 'Main', 'CO1')",
              "INSERT INTO DebtorIndex (AccountNumber, IdNumber, OnlineID) VALUES ('A200', 'D3', 'CO1')",
+             "INSERT INTO Payment1 (AccountNumber, OnlineID) VALUES ('A100', 'CO1')",
              "INSERT INTO DefinedFields (AccountNumber, UserDefinedDF3, OnlineID) VALUES ('A100', 'blue', 'CO1')")
         p_shoDataBase = 1
         p_strOnlineID(1) = "CO1"
@@ -34,6 +35,8 @@ Public Class AccountDebtorTests
         p_strAccountNumber = "A100"
         p_strTodaysDate(1) = Today
         p_strTodaysDate(2) = Today.AddDays(1)
+        p_shoTimer = 1
+        p_shoUseBK = 0
         Dim form As New frmRPAccount
         form.Show()
         Application.DoEvents()
@@ -103,7 +106,7 @@ Public Class AccountDebtorTests
         Assert.Equal("9 Oak Rd", Value("SELECT D_ADDRESS FROM Debtors WHERE IdNumber = 'D1'"))
         Assert.Equal("1/2/1980", Value("SELECT D_DOB FROM Debtors WHERE IdNumber = 'D2'"))
         Assert.Equal("True", Value("SELECT Search02_needed FROM Debtors WHERE IdNumber = 'D2'"))
-        Assert.StartsWith("2024-05-06", Value("SELECT Search02_date FROM Debtors WHERE IdNumber = 'D2'"))
+        Assert.Equal(#5/6/2024#, CDate(Value("SELECT Search02_date FROM Debtors WHERE IdNumber = 'D2'")))
         Assert.Equal("9 Oak Rd, Dover, DE, 19901", Value("SELECT Address FROM HistoryD WHERE IdNumber = 'D1'"))
         Assert.Equal(0, Flag(form, "m_shoDebtor1Changed"))
     End Sub
@@ -130,7 +133,7 @@ Public Class AccountDebtorTests
 
         cboActive.SelectedIndex = cboActive.FindString("Jones, Cy")
 
-        Assert.Equal("A100", Value("SELECT AccountNumber FROM DebtorIndex WHERE IdNumber = 'D3'"))
+        Assert.Equal("D3", Value("SELECT IdNumber FROM DebtorIndex WHERE AccountNumber = 'A100' AND IdNumber = 'D3'"))
         ' Slot 2 was filled last, so the new debtor opens in slot 1 and D1 is released.
         Assert.Equal("Jones", Field(form, "txtD_LAST_NAME1").Text)
         Assert.Equal("", Value("SELECT WhoOpened FROM Debtors WHERE IdNumber = 'D1'"))
