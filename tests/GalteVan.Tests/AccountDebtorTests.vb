@@ -145,19 +145,36 @@ Public Class AccountDebtorTests
     End Sub
 
     <Fact>
-    Public Sub RemovingADebtorTakesItOffTheAccount()
+    Public Sub RemovingDebtor1TakesItOffTheAccountAndLeavesDebtor2InItsSlot()
         Dim form = OpenAccount()
         Dim lstDebtors = DirectCast(Field(form, "lstDebtorList"), ListBox)
-        lstDebtors.SelectedIndex = 1
+        lstDebtors.SelectedIndex = 0
 
         Using answers As New MessageAnswers("Yes")
             CallPrivate(form, "cmdRemove_Click", Field(form, "cmdRemove"), EventArgs.Empty)
-            Assert.Equal("Do you want to remove Smith, Bob from this account?", answers.Messages(0))
+            Assert.Equal("Do you want to remove Smith, Ann from this account?", answers.Messages(0))
         End Using
 
-        Assert.Null(Value("SELECT IdNumber FROM DebtorIndex WHERE IdNumber = 'D2'"))
+        Assert.Null(Value("SELECT IdNumber FROM DebtorIndex WHERE IdNumber = 'D1'"))
         Assert.Equal(1, lstDebtors.Items.Count)
-        Assert.Equal("", Field(form, "txtD_LAST_NAME2").Text)
+        Assert.Equal("", Field(form, "txtD_LAST_NAME1").Text)
+        Assert.Equal("Bob", Field(form, "txtD_FIRST_NAME2").Text)
+    End Sub
+
+    <Fact>
+    Public Sub APickedEmployerFillsTheDebtorsEmployerAndIsSaved()
+        Dim form = OpenAccount()
+        Exec("INSERT INTO Garnishees (IdNumber, ListName, FullName, Address1, Address2, Phone1, Contact, OnlineID) VALUES ('G1', 'Acme', 'Acme Widgets Inc', '5 Mill Rd', 'Dover DE', '555-0100', 'Pat', 'CO1')")
+        Dim cboEmployer = DirectCast(Field(form, "cboEmployer1"), ComboBox)
+
+        CallPrivate(form, "EmployOrBank_DropDown", cboEmployer, EventArgs.Empty)
+        cboEmployer.SelectedIndex = 0
+        Save(form)
+
+        Assert.Equal("G1", Field(form, "txtEmployID1").Text)
+        Assert.Equal("Acme Widgets Inc", Value("SELECT ENAME FROM Debtors WHERE IdNumber = 'D1'"))
+        Assert.Equal("5 Mill Rd Dover DE", Value("SELECT EADDRESS FROM Debtors WHERE IdNumber = 'D1'"))
+        Assert.Equal("Pat", Value("SELECT EContact_Name FROM Debtors WHERE IdNumber = 'D1'"))
     End Sub
 
     <Fact>
