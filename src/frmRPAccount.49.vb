@@ -787,13 +787,13 @@ Partial Public Class frmRPAccount
         For Each rowSource As DataRow In recSource.Rows
             lstValues = New System.Collections.Generic.List(Of Object)
             For Each strColumn In lstColumns
+                strBase = Microsoft.VisualBasic.Left(strColumn, Math.Max(0, Len(strColumn) - 9))
                 If UCase(strColumn) = "ONLINEID" Then
                     lstValues.Add(p_strOnlineID(p_shoDataBase) & "")
-                ElseIf recSource.Columns.Contains(strColumn) Then
-                    lstValues.Add(rowSource(strColumn))
-                Else
-                    strBase = Microsoft.VisualBasic.Left(strColumn, Len(strColumn) - 9)
+                ElseIf UCase(Microsoft.VisualBasic.Right(strColumn, 9)) = "UPPERCASE" And recSource.Columns.Contains(strBase) Then
                     lstValues.Add(UCase(rowSource(strBase).ToString))
+                Else
+                    lstValues.Add(rowSource(strColumn))
                 End If
             Next
             strSQL = "INSERT INTO " & strTable & " (" & String.Join(", ", lstColumns.ToArray()) & ") VALUES (?"

@@ -14,10 +14,16 @@ Public Class AccountPaymentTests
         File.Copy(DataFile("DraraFenT1.mdb"), DataFile("DraraFenBK.mdb"))
         If strInterestDate Is Nothing Then strInterestDate = Today.AddDays(-365).ToString("yyyy-MM-dd")
         Execute("DraraFenData.mdb",
-            "INSERT INTO Judgment (AccountNumber, CaseNumber, Amount, APR, InterestDate, CourtCost, OJCFees, CreditorID, AccountType, DebtPool) " &
-            "VALUES ('A100', 'CASE-1', 1000, '10', '" & strInterestDate & "', 0, 0, 'C1', '1', 'Main');" &
+            "INSERT INTO Judgment (AccountNumber, CaseNumber, Amount, APR, InterestDate, CourtCost, OJCFees, CreditorID, AccountType, DebtPool, PercentPrincipal) " &
+            "VALUES ('A100', 'CASE-1', 1000, '10', '" & strInterestDate & "', 0, 0, 'C1', '1', 'Main', '60');" &
             "INSERT INTO Payment1 (AccountNumber) VALUES ('A100');" &
             "INSERT INTO Creditors (IDNumber, C_CreditorsIDName, C_PrimaryLastName) VALUES ('C1', 'First Bank', 'Bank');")
+    End Sub
+
+    Private Sub PaidAMonthAgo()
+        Execute("DraraFenData.mdb", "UPDATE Payment1 SET LastPayment2 = 100, LastDate2 = '" & Today.AddDays(-30).ToString("yyyy-MM-dd") & "';" &
+                "INSERT INTO Payment2 (AccountNumber, PaymentDate, Payment, AppInterest, Tagged, OnlineID) VALUES ('A100', '" &
+                Today.AddDays(-30).ToString("yyyy-MM-dd") & "', 100, 91.78, '', '');")
     End Sub
 
     Private Sub Execute(strFile As String, strSQL As String)
@@ -47,17 +53,26 @@ Public Class AccountPaymentTests
         Return frm
     End Function
 
+    ''' <summary>Clicks a button as the user would: the tab pages holding it are brought to the front first.</summary>
+    Private Sub Click(frm As frmRPAccount, strName As String)
+        Dim btn = CType(Box(frm, strName), Button)
+        Dim ctl As Control = btn
+        While ctl.Parent IsNot Nothing
+            If TypeOf ctl.Parent Is TabPage Then CType(ctl.Parent.Parent, TabControl).SelectedTab = CType(ctl.Parent, TabPage)
+            ctl = ctl.Parent
+        End While
+        btn.PerformClick()
+    End Sub
+
     Private Function Box(frm As frmRPAccount, strName As String) As Control
         Return CType(frm.GetType().GetProperty(strName, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(frm, Nothing), Control)
     End Function
 
     ''' <summary>Types a payment into the grid's newest row and clicks Record Payment.</summary>
     Private Sub RecordPayment(frm As frmRPAccount, datDate As Date, strAmount As String)
-        ' The Payments tab is shown, as the user would click it: a button on a hidden page takes no click.
-        CType(Box(frm, "tbcMain"), TabControl).SelectedIndex = 5
         Box(frm, "txtDate1").Text = CStr(datDate)
         Box(frm, "txtPayment1").Text = strAmount
-        CType(Box(frm, "cmdRecordPayment"), Button).PerformClick()
+        Click(frm, "cmdRecordPayment")
     End Sub
 
     ' J27: two payments, 73 days apart, on $1,000.00 at 10% simple interest from a year ago. Each takes the
@@ -82,7 +97,7 @@ Public Class AccountPaymentTests
         Assert.Equal("$941.70", Box(frm, "lblBalance").Text)
 
         Using answers As New MessageAnswers("OK")
-            CType(Box(frm, "cmdSave"), Button).PerformClick()
+            Click(frm, "cmdSave")
         End Using
         Dim ledger = Query("DraraFenData.mdb", "SELECT Payment, AppInterest FROM Payment2 WHERE AccountNumber = 'A100' ORDER BY PaymentDate")
         Assert.Equal(2, ledger.Rows.Count)
@@ -95,6 +110,155 @@ Public Class AccountPaymentTests
         Assert.Equal(100.0, CDbl(saved.Rows(0)("LastPayment3")))
         Assert.Equal(888.4, CDbl(saved.Rows(0)("CurrentPrincipal")))
         Assert.Equal(941.7, CDbl(saved.Rows(0)("CurrentBalance")))
+    End Sub
+
+    ''' <summary>
+    ''' Closes the print dialog the statements open (Mono shows it as a modal form), as the user's OK would;
+    ''' the program's message boxes are answered by MessageAnswers alongside.
+    ''' </summary>
+    Private Class PrintDialogCloser
+        Implements IDisposable
+        Private WithEvents m_Timer As New Timer With {.Interval = 50}
+        Public Sub New()
+            m_Timer.Start()
+        End Sub
+        Private Sub m_Timer_Tick(sender As Object, e As EventArgs) Handles m_Timer.Tick
+            For Each dlg In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.Modal AndAlso f.GetType().Name <> "MessageBoxForm").ToList()
+                dlg.DialogResult = DialogResult.OK
+            Next
+        End Sub
+        Public Sub Dispose() Implements IDisposable.Dispose
+            m_Timer.Stop()
+            m_Timer.Dispose()
+        End Sub
+    End Class
+
+    Private Function PrintLog() As String
+        If Not File.Exists("PrintLog.txt") Then Return ""
+        Return File.ReadAllText("PrintLog.txt")
+    End Function
+
+    ' J36: the monthly statement stages creditor 1's judgments and payments in the work database, prints the
+    ' report the preferences name and empties the work tables again.
+    <Fact>
+    Public Sub MonthlyStatementPrintsTheReportOfThePreferencesAndEmptiesTheWorkTables()
+        MakeAccount()
+        Execute("DraraFenData.mdb", "UPDATE PreferencesOther SET JCMonthlyStatement = 'C:\Reports\Monthly.rpt';")
+        ' A payment of 100 collected a month ago: creditor 1 is owed its 60% of it.
+        PaidAMonthAgo()
+        Dim frm = OpenAccount()
+        Using answers As New MessageAnswers("OK"), closer As New PrintDialogCloser
+            Click(frm, "cmdMonthlyStatement")
+        End Using
+        Assert.StartsWith("C:\Reports\Monthly.rpt" & vbTab & "1", PrintLog())
+        For Each strTable In {"Creditors", "Judgment", "Payment1", "Payment2"}
+            Assert.Equal(0, Query("W.mdb", "SELECT * FROM " & strTable).Rows.Count)
+        Next
+    End Sub
+
+    ''' <summary>Clicks a statement button with the save-and-print question answered OK and the print dialog closed.</summary>
+    Private Function PrintStatement(frm As frmRPAccount, strButton As String) As List(Of String)
+        Using answers As New MessageAnswers("OK"), closer As New PrintDialogCloser
+            Click(frm, strButton)
+            Return answers.Messages
+        End Using
+    End Function
+
+    Private Sub AssertWorkTablesEmpty(ParamArray strTables() As String)
+        For Each strTable In strTables
+            Assert.Equal(0, Query("W.mdb", "SELECT * FROM " & strTable).Rows.Count)
+        Next
+    End Sub
+
+    ' J37: the pay-as-you-go statement stages the creditor, the account and its payment records.
+    <Fact>
+    Public Sub PayAsYouGoStatementPrintsItsReport()
+        MakeAccount()
+        Execute("DraraFenData.mdb", "UPDATE PreferencesOther SET PayAsYouGo = 'C:\Reports\PayGo.rpt';")
+        PaidAMonthAgo()
+        Dim frm = OpenAccount()
+        PrintStatement(frm, "cmdPayAsYouGo")
+        Assert.StartsWith("C:\Reports\PayGo.rpt" & vbTab & "1", PrintLog())
+        AssertWorkTablesEmpty("Creditors", "Judgment", "Payment1", "Payment2")
+    End Sub
+
+    ' J38: the statement of account for creditor 1, and for creditor 2 from the report named with "2.rpt".
+    <Fact>
+    Public Sub StatementOfAccountPrintsForBothCreditors()
+        MakeAccount()
+        Execute("DraraFenData.mdb", "UPDATE PreferencesOther SET JCStatementOfAccount = 'C:\Reports\Account1.rpt';" &
+                "UPDATE Judgment SET CreditorID2 = 'C2', PercentPrincipal2 = '40';" &
+                "INSERT INTO Creditors (IDNumber, C_CreditorsIDName, C_PrimaryLastName) VALUES ('C2', 'Second Bank', 'Second');")
+        PaidAMonthAgo()
+        Dim frm = OpenAccount()
+        PrintStatement(frm, "cmdStatementOfAccount")
+        Assert.Contains("C:\Reports\Account1.rpt" & vbTab & "1", PrintLog())
+        Assert.Contains("C:\Reports\Account2.rpt" & vbTab & "1", PrintLog())
+        AssertWorkTablesEmpty("Creditors", "Judgment", "Payment1", "Payment2", "CreditorPayments")
+    End Sub
+
+    ' J39: the debtor's statement of account, for the debtor chosen on the Print Manual Forms tab.
+    <Fact>
+    Public Sub JDStatementOfAccountPrintsForTheChosenDebtor()
+        MakeAccount()
+        Execute("DraraFenData.mdb", "UPDATE PreferencesOther SET JDStatementOfAccount = 'C:\Reports\JD.rpt';" &
+                "INSERT INTO Debtors (IDNumber, D_LAST_NAME, D_FIRST_NAME, D_MAILNAME, D_ADDRESS, D_CITY, D_State, D_Zip, OnlineID) " &
+                "VALUES ('D1', 'Doe', 'John', 'John Doe', '1 Main St', 'Springfield', 'IL', '62701', '');" &
+                "INSERT INTO DebtorIndex (AccountNumber, IDNumber, OnlineID) VALUES ('A100', 'D1', '');")
+        PaidAMonthAgo()
+        Dim frm = OpenAccount()
+        CType(Box(frm, "rdoDebtor1"), RadioButton).Checked = True
+        PrintStatement(frm, "cmdJDStatementOfAccount")
+        Assert.StartsWith("C:\Reports\JD.rpt" & vbTab & "1", PrintLog())
+        AssertWorkTablesEmpty("Debtors", "Judgment", "Payment1", "Payment2")
+    End Sub
+
+    ' A statement whose report is not set in the preferences stops with the program's own message.
+    <Fact>
+    Public Sub StatementWithoutAReportPathSaysSo()
+        MakeAccount()
+        Dim frm = OpenAccount()
+        Dim messages = PrintStatement(frm, "cmdMonthlyStatement")
+        Assert.Contains("You do not have a statement letter set up for the Monthly Statement - Go to Preferences", messages)
+        Assert.Equal("", PrintLog())
+    End Sub
+
+    ' The debtor receipt and JD statement stage the debtor, its link to the account, the judgment (with the
+    ' upper-case court the reports print) and the payment row in the work database.
+    <Fact>
+    Public Sub DebtorStatementStagingCopiesTheAccountsRows()
+        MakeAccount()
+        Execute("DraraFenData.mdb", "UPDATE Judgment SET Court = 'Cook County Court';" &
+                "INSERT INTO Debtors (IDNumber, D_MAILNAME, D_ADDRESS, OnlineID) VALUES ('D1', 'John Doe', '1 Main St', '');" &
+                "INSERT INTO DebtorIndex (AccountNumber, IDNumber, OnlineID) VALUES ('A100', 'D1', '');")
+        Dim frm = OpenAccount()
+        frm.GetType().GetField("m_strCreditorID", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frm, "D1")
+        CallPrivate(frm, "Populate4Query5")
+        Assert.Equal("1 Main St", Query("W.mdb", "SELECT D_ADDRESS FROM Debtors WHERE IdNumber = 'D1'").Rows(0)(0))
+        Assert.Equal("A100", Query("W.mdb", "SELECT AccountNumber FROM DebtorIndex WHERE IDNumber = 'D1'").Rows(0)(0))
+        Assert.Equal("COOK COUNTY COURT", Query("W.mdb", "SELECT CourtUpperCase FROM Judgment WHERE AccountNumber = 'A100'").Rows(0)(0))
+        Assert.Equal(1, Query("W.mdb", "SELECT * FROM Payment1 WHERE AccountNumber = 'A100'").Rows.Count)
+    End Sub
+
+    ' The debt pool's letter header goes to the work database the statements print from, and the reset
+    ' after printing puts the Main header back.
+    <Fact>
+    Public Sub LetterHeaderOfThePoolIsStagedAndResetToMain()
+        MakeAccount()
+        Execute("DraraFenData.mdb", "UPDATE Judgment SET DebtPool = 'West';" &
+                "INSERT INTO DebtPools (DebtPool, HeaderName) VALUES ('West', 'West Office');" &
+                "INSERT INTO LetterHeaders (HeaderName, CoNameLH, PhoneLH) VALUES ('West Office', 'Galte West', '555-0101');" &
+                "INSERT INTO LetterHeaders (HeaderName, CoNameLH, PhoneLH) VALUES ('Main', 'Galte Recovery', '555-0100');")
+        Dim frm = OpenAccount()
+        CallPrivate(frm, "GetHeaderName")
+        CallPrivate(frm, "GetLetterHeader")
+        Assert.Equal("Galte West", Query("W.mdb", "SELECT CoNameLH FROM CompanyInfo").Rows(0)(0))
+        frm.GetType().GetField("m_strHeaderName", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frm, "'rpsresetmain'")
+        CallPrivate(frm, "GetLetterHeader")
+        Dim company = Query("W.mdb", "SELECT CoNameLH, PhoneLH FROM CompanyInfo")
+        Assert.Equal(1, company.Rows.Count)
+        Assert.Equal("Galte Recovery", company.Rows(0)("CoNameLH"))
+        Assert.Equal("555-0100", company.Rows(0)("PhoneLH"))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
