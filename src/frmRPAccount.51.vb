@@ -160,22 +160,39 @@ Partial Public Class frmRPAccount
         cboJudgeType.TextChanged, txtAccountValue.TextChanged, txtWorkDate.TextChanged, _
         txtAttorneyFees.TextChanged, txtCreditorFees.TextChanged, txtPreJudgmentInterest.TextChanged, _
         txtPrincipalPerC2.TextChanged, txtCostsPerC2.TextChanged, txtOJCFeesPerC2.TextChanged, _
-        txtReviewDate1.TextChanged, txtReviewDate2.TextChanged, txtReviewDate3.TextChanged, _
-        txtReviewDate4.TextChanged, txtReviewDate5.TextChanged, txtReviewDate6.TextChanged, _
-        txtReviewDate7.TextChanged, txtReviewDate8.TextChanged, txtReviewDate9.TextChanged, _
-        txtReviewDate10.TextChanged, txtPTPAmount1.TextChanged, txtPTPAmount2.TextChanged, _
-        txtPTPAmount3.TextChanged, txtPTPAmount4.TextChanged, txtPTPAmount5.TextChanged, _
-        txtPTPAmount6.TextChanged, txtPTPAmount7.TextChanged, txtPTPAmount8.TextChanged, _
-        txtPTPAmount9.TextChanged, txtPTPAmount10.TextChanged, txtReviewDescription1.TextChanged, _
-        txtReviewDescription2.TextChanged, txtReviewDescription3.TextChanged, _
-        txtReviewDescription4.TextChanged, txtReviewDescription5.TextChanged, _
-        txtReviewDescription6.TextChanged, txtReviewDescription7.TextChanged, _
-        txtReviewDescription8.TextChanged, txtReviewDescription9.TextChanged, _
-        txtReviewDescription10.TextChanged, cboReviewAssigned1.TextChanged, _
-        cboReviewAssigned2.TextChanged, cboReviewAssigned3.TextChanged, cboReviewAssigned4.TextChanged, _
-        cboReviewAssigned5.TextChanged, cboReviewAssigned6.TextChanged, cboReviewAssigned7.TextChanged, _
-        cboReviewAssigned8.TextChanged, cboReviewAssigned9.TextChanged, _
-        cboReviewAssigned10.TextChanged, chkDeleteReview1.CheckedChanged, _
+        cboAccountStatus.TextChanged, cboCollectionType.TextChanged, cboCourt.TextChanged, _
+        txtAPR.TextChanged, txtAgreementExpires.TextChanged, txtAgreementReceived.TextChanged, _
+        txtAgreementSent.TextChanged, txtAmount.TextChanged, txtAttorneyPhone.TextChanged, _
+        txtAwardDate.TextChanged, txtCaseNumber.TextChanged, txtClientNotes.TextChanged, _
+        txtClosedDate.TextChanged, txtCollected.TextChanged, txtCostsPerC1.TextChanged, _
+        txtCounty.TextChanged, txtCountyPostfix.TextChanged, txtCountyPrefix.TextChanged, _
+        txtCourtAddress.TextChanged, txtCourtCost.TextChanged, txtCourtOrderedPayment.TextChanged, _
+        txtFollowUp1.TextChanged, txtFollowUp2.TextChanged, txtInterestDate.TextChanged, _
+        txtJCAgreementName.TextChanged, txtJC_Fee.TextChanged, txtJDAgreementName.TextChanged, _
+        txtMaxPayC1.TextChanged, txtMaxPayC2.TextChanged, txtMemo.TextChanged, txtMy_Fee.TextChanged, _
+        txtNewNotes.TextChanged, txtOJCFees.TextChanged, txtOJCFeesPerC1.TextChanged, _
+        txtOriginalAccountStatus.TextChanged, txtPrincipalPerC1.TextChanged, _
+        txtReasonForClose.TextChanged, txtSOL.TextChanged, txtSOLDate.TextChanged, _
+        txtSOLStartDate.TextChanged, txtSatisfiedDate.TextChanged, txtSettlement.TextChanged, _
+        txtState.TextChanged, txtReviewDate1.TextChanged, txtReviewDate2.TextChanged, _
+        txtReviewDate3.TextChanged, txtReviewDate4.TextChanged, txtReviewDate5.TextChanged, _
+        txtReviewDate6.TextChanged, txtReviewDate7.TextChanged, txtReviewDate8.TextChanged, _
+        txtReviewDate9.TextChanged, txtReviewDate10.TextChanged, txtPTPAmount1.TextChanged, _
+        txtPTPAmount2.TextChanged, txtPTPAmount3.TextChanged, txtPTPAmount4.TextChanged, _
+        txtPTPAmount5.TextChanged, txtPTPAmount6.TextChanged, txtPTPAmount7.TextChanged, _
+        txtPTPAmount8.TextChanged, txtPTPAmount9.TextChanged, txtPTPAmount10.TextChanged, _
+        txtReviewDescription1.TextChanged, txtReviewDescription2.TextChanged, _
+        txtReviewDescription3.TextChanged, txtReviewDescription4.TextChanged, _
+        txtReviewDescription5.TextChanged, txtReviewDescription6.TextChanged, _
+        txtReviewDescription7.TextChanged, txtReviewDescription8.TextChanged, _
+        txtReviewDescription9.TextChanged, txtReviewDescription10.TextChanged, _
+        cboReviewAssigned1.TextChanged, cboReviewAssigned2.TextChanged, cboReviewAssigned3.TextChanged, _
+        cboReviewAssigned4.TextChanged, cboReviewAssigned5.TextChanged, cboReviewAssigned6.TextChanged, _
+        cboReviewAssigned7.TextChanged, cboReviewAssigned8.TextChanged, cboReviewAssigned9.TextChanged, _
+        cboReviewAssigned10.TextChanged, chkActiveDebtorExam.CheckedChanged, _
+        chkActiveExecution.CheckedChanged, chkActivePayments.CheckedChanged, _
+        chkCompoundAPR.CheckedChanged, chkCourtCostInterest.CheckedChanged, chkMarked.CheckedChanged, _
+        chkPossDebtorExam.CheckedChanged, chkDeleteReview1.CheckedChanged, _
         chkDeleteReview2.CheckedChanged, chkDeleteReview3.CheckedChanged, _
         chkDeleteReview4.CheckedChanged, chkDeleteReview5.CheckedChanged, _
         chkDeleteReview6.CheckedChanged, chkDeleteReview7.CheckedChanged, _
@@ -190,7 +207,10 @@ Partial Public Class frmRPAccount
     ''' </summary>
     Private Sub JudgmentAmounts_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles txtAttorneyFees.Leave, txtCreditorFees.Leave, txtPreJudgmentInterest.Leave, _
-        txtPrincipalPerC2.Leave, txtCostsPerC2.Leave, txtOJCFeesPerC2.Leave
+        txtPrincipalPerC2.Leave, txtCostsPerC2.Leave, txtOJCFeesPerC2.Leave, txtAmount.Leave, _
+        txtAPR.Leave, txtCourtCost.Leave, txtOJCFees.Leave, txtCollected.Leave, txtMaxPayC1.Leave, _
+        txtMaxPayC2.Leave, txtPrincipalPerC1.Leave, txtOJCFeesPerC1.Leave, txtCostsPerC1.Leave, _
+        txtSettlement.Leave
         If m_shoOnShow = 1 Then Exit Sub
         If Not AmountTextOK(sender) Then Exit Sub
         m_shoPaymentChanged = 1
@@ -198,11 +218,33 @@ Partial Public Class frmRPAccount
     End Sub
 
     Private Sub JudgmentDates_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-        Handles txtWorkDate.Leave, txtReviewDate1.Leave, txtReviewDate2.Leave, txtReviewDate3.Leave, _
-        txtReviewDate4.Leave, txtReviewDate5.Leave, txtReviewDate6.Leave, txtReviewDate7.Leave, _
-        txtReviewDate8.Leave, txtReviewDate9.Leave, txtReviewDate10.Leave
+        Handles txtWorkDate.Leave, txtAwardDate.Leave, txtClosedDate.Leave, txtSatisfiedDate.Leave, _
+        txtAgreementExpires.Leave, txtAgreementReceived.Leave, txtAgreementSent.Leave, _
+        txtSOLDate.Leave, txtSOLStartDate.Leave, txtReviewDate1.Leave, txtReviewDate2.Leave, _
+        txtReviewDate3.Leave, txtReviewDate4.Leave, txtReviewDate5.Leave, txtReviewDate6.Leave, _
+        txtReviewDate7.Leave, txtReviewDate8.Leave, txtReviewDate9.Leave, txtReviewDate10.Leave
         If m_shoOnShow = 1 Then Exit Sub
         DateTextOK(sender)
+    End Sub
+
+    ''' <summary>
+    ''' The interest date starts the first interest period: the payments are recalculated.
+    ''' </summary>
+    Private Sub txtInterestDate_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInterestDate.Leave
+        If m_shoOnShow = 1 Then Exit Sub
+        If Not DateTextOK(sender) Then Exit Sub
+        m_shoPaymentChanged = 1
+        UpdatePayments()
+    End Sub
+
+    ''' <summary>
+    ''' Compound interest and interest on court costs change how UpdatePayments accrues interest.
+    ''' </summary>
+    Private Sub InterestRules_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+        Handles chkCompoundAPR.CheckedChanged, chkCourtCostInterest.CheckedChanged
+        If m_shoOnShow = 1 Then Exit Sub
+        m_shoPaymentChanged = 1
+        UpdatePayments()
     End Sub
 
     Private Sub ReviewAmounts_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) _

@@ -7,7 +7,7 @@ Imports Mono.Data.Sqlite
 Public Class AccountPaymentTests
     Implements IDisposable
 
-    ''' <summary>A fresh data folder whose main database holds account A100 (judgment, payments row, creditor C1).</summary>
+    ''' <summary>A fresh data folder whose main database holds account A100 (judgment, payments and expenses rows, creditor C1).</summary>
     Private Sub MakeAccount(Optional strInterestDate As String = Nothing)
         TestData.Fresh()
         File.Copy(DataFile("DraraFenT1.mdb"), DataFile("DraraFenData.mdb"))
@@ -16,7 +16,7 @@ Public Class AccountPaymentTests
         Execute("DraraFenData.mdb",
             "INSERT INTO Judgment (AccountNumber, CaseNumber, Amount, APR, InterestDate, CourtCost, OJCFees, CreditorID, AccountType, DebtPool, PercentPrincipal) " &
             "VALUES ('A100', 'CASE-1', 1000, '10', '" & strInterestDate & "', 0, 0, 'C1', '1', 'Main', '60');" &
-            "INSERT INTO Payment1 (AccountNumber) VALUES ('A100');" &
+            "INSERT INTO Payment1 (AccountNumber) VALUES ('A100'); INSERT INTO Expenses (AccountNumber) VALUES ('A100');" &
             "INSERT INTO Creditors (IDNumber, C_CreditorsIDName, C_PrimaryLastName) VALUES ('C1', 'First Bank', 'Bank');")
     End Sub
 
@@ -137,6 +137,123 @@ Public Class AccountPaymentTests
         If Not File.Exists("PrintLog.txt") Then Return ""
         Return File.ReadAllText("PrintLog.txt")
     End Function
+
+    Private Sub Save(frm As frmRPAccount)
+        Using answers As New MessageAnswers("OK")
+            Click(frm, "cmdSave")
+        End Using
+    End Sub
+
+    ' J10: the judgment's case, court and party lines typed on the screen are in the judgment after Save.
+    <Fact>
+    Public Sub JudgmentCourtAndPartiesAreSaved()
+        MakeAccount()
+        Dim frm = OpenAccount()
+        Box(frm, "txtCaseNumber").Text = "CASE-77"
+        Box(frm, "cboCourt").Text = "Cook County Court"
+        Box(frm, "txtCourtAddress").Text = "50 W Washington St"
+        Box(frm, "cboPNameLine1").Text = "First Bank"
+        Box(frm, "cboDNameLine1").Text = "John Doe"
+        Save(frm)
+        Dim row = Query("DraraFenData.mdb", "SELECT CaseNumber, Court, CourtAddress, PNameLine1, DNameLine1 FROM Judgment WHERE AccountNumber = 'A100'").Rows(0)
+        Assert.Equal("CASE-77", row("CaseNumber"))
+        Assert.Equal("Cook County Court", row("Court"))
+        Assert.Equal("50 W Washington St", row("CourtAddress"))
+        Assert.Equal("First Bank", row("PNameLine1"))
+        Assert.Equal("John Doe", row("DNameLine1"))
+    End Sub
+
+    ' J11: a review row and its promise to pay are added, changed and deleted through Save.
+    <Fact>
+    Public Sub ReviewDiaryRowIsAddedChangedAndDeleted()
+        MakeAccount()
+        Dim frm = OpenAccount()
+        Box(frm, "txtReviewDate1").Text = CStr(Today.AddDays(7))
+        Box(frm, "txtReviewDescription1").Text = "Call about the promise"
+        Box(frm, "txtPTPAmount1").Text = "75"
+        Save(frm)
+        Dim row = Query("DraraFenData.mdb", "SELECT ReviewDate1, ReviewDescription1, PTPAmount1 FROM Judgment WHERE AccountNumber = 'A100'").Rows(0)
+        Assert.Equal(Today.AddDays(7), CDate(row("ReviewDate1")))
+        Assert.Equal("Call about the promise", row("ReviewDescription1"))
+
+        Box(frm, "txtReviewDescription1").Text = "Promise kept"
+        Save(frm)
+        Assert.Equal("Promise kept", Query("DraraFenData.mdb", "SELECT ReviewDescription1 FROM Judgment WHERE AccountNumber = 'A100'").Rows(0)(0))
+
+        CType(Box(frm, "chkDeleteReview1"), CheckBox).Checked = True
+        Save(frm)
+        row = Query("DraraFenData.mdb", "SELECT ReviewDate1, ReviewDescription1 FROM Judgment WHERE AccountNumber = 'A100'").Rows(0)
+        Assert.Equal("", row("ReviewDescription1").ToString)
+        Assert.Equal("", row("ReviewDate1").ToString)
+    End Sub
+
+    ' J12: a new note goes on top of the account notes with the date and the user.
+    <Fact>
+    Public Sub NewNoteIsStampedWithDateAndUser()
+        MakeAccount()
+        Dim frm = OpenAccount()
+        Box(frm, "txtNewNotes").Text = "Debtor called"
+        Save(frm)
+        Dim strNotes = Query("DraraFenData.mdb", "SELECT REMARKS FROM Judgment WHERE AccountNumber = 'A100'").Rows(0)(0).ToString
+        Assert.StartsWith(CStr(Today) & " ", strNotes)
+        Assert.Contains("TESTER:" & vbCrLf & "Debtor called", strNotes)
+    End Sub
+
+    ' J14: the user's share (100 less the creditors' 60%) is shown and blinks three times, then hides.
+    <Fact>
+    Public Sub YourPercentageNoticeBlinksAndHides()
+        MakeAccount()
+        Dim frm = OpenAccount()
+        Assert.Equal("Your Percentage:  40%", Box(frm, "lblYourPercent").Text)
+        Dim tmrNotice = CType(frm.GetType().GetField("_Timer1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), Timer)
+        Assert.True(tmrNotice.Enabled)
+        For intTick = 1 To 7
+            CallPrivate(frm, "Timer1_Tick", tmrNotice, EventArgs.Empty)
+        Next
+        Assert.False(tmrNotice.Enabled)
+        Assert.False(Box(frm, "pnlYourPercent").Visible)
+    End Sub
+
+    ' J28: an application row paid to creditor 2, a rate change from the newest period and the payer picked
+    ' for a payment row are saved with the payments.
+    <Fact>
+    Public Sub ApplicationRateAndPayerAreSaved()
+        MakeAccount()
+        Dim frm = OpenAccount()
+        Box(frm, "txtCreditorDate2").Text = CStr(Today)
+        Box(frm, "txtAppPrincipal2").Text = "30"
+        CType(Box(frm, "cboCPaidTo2"), ComboBox).Text = "2"
+        CType(Box(frm, "chkChangeRate1"), CheckBox).Checked = True
+        Box(frm, "txtAPR1").Text = "6"
+        CType(Box(frm, "cboDebtorPay2"), ComboBox).Text = "Doe, John" & Space(100) & "#D1"
+        Assert.Equal("D1", Box(frm, "txtPaidBy2").Text)
+        Save(frm)
+        Dim row = Query("DraraFenData.mdb", "SELECT AppPrincipal2, CPaidTo2, Lastchangerate1, LastAPR1, DebtorPay2 FROM Payment1 WHERE AccountNumber = 'A100'").Rows(0)
+        Assert.Equal(30.0, CDbl(row("AppPrincipal2")))
+        Assert.Equal("2", row("CPaidTo2"))
+        Assert.Equal("6", row("LastAPR1"))
+        Assert.Equal("D1", row("DebtorPay2"))
+        Assert.Equal("$30.00", Box(frm, "lblTotalAppPrincipal").Text)
+    End Sub
+
+    ' J29: an expense and a non-expense cost typed on the Expenses tab are totalled and saved.
+    <Fact>
+    Public Sub ExpensesAreTotalledAndSaved()
+        MakeAccount()
+        Dim frm = OpenAccount()
+        Box(frm, "txtExpenseDate1").Text = CStr(Today)
+        Box(frm, "txtExpenseAmount1").Text = "25"
+        Box(frm, "txtExpenseMemo1").Text = "Filing fee"
+        Box(frm, "txtNonExpenseAmount1").Text = "12.5"
+        CallPrivate(frm, "ExpenseAmounts_Leave", Box(frm, "txtExpenseAmount1"), EventArgs.Empty)
+        Assert.Equal("$25.00", Box(frm, "lblTotalExpenses").Text)
+        Assert.Equal("$12.50", Box(frm, "lblTotalNonExpenses").Text)
+        Save(frm)
+        Dim row = Query("DraraFenData.mdb", "SELECT ExpenseAmount1, ExpenseMemo1, NonExpenseAmount1 FROM Expenses WHERE AccountNumber = 'A100'").Rows(0)
+        Assert.Equal(25.0, CDbl(row("ExpenseAmount1")))
+        Assert.Equal("Filing fee", row("ExpenseMemo1"))
+        Assert.Equal(12.5, CDbl(row("NonExpenseAmount1")))
+    End Sub
 
     ' J36: the monthly statement stages creditor 1's judgments and payments in the work database, prints the
     ' report the preferences name and empties the work tables again.
