@@ -212,6 +212,24 @@ Public Class AccountDebtorTests
     End Sub
 
     <Fact>
+    Public Sub TheEmailLinkOpensMailOnlyForACreditorWithAnAddress()
+        Dim form = OpenAccount()
+        Dim lnkCreditor1 = DirectCast(Field(form, "LinkLabel5"), LinkLabel)
+        Dim lnkCreditor2 = DirectCast(Field(form, "LinkLabel6"), LinkLabel)
+
+        ' Opening mailto: may fail on this machine; the program's own message is then answered.
+        Using answers As New MessageAnswers("OK")
+            CallPrivate(form, "LinkLabel5_LinkClicked", lnkCreditor1, New LinkLabelLinkClickedEventArgs(Nothing))
+            CallPrivate(form, "LinkLabel6_LinkClicked", lnkCreditor2, New LinkLabelLinkClickedEventArgs(Nothing))
+            Application.DoEvents()
+            Assert.All(answers.Messages, Sub(m) Assert.Equal("Unable to open link that was clicked.", m))
+        End Using
+
+        Assert.True(lnkCreditor1.LinkVisited)
+        Assert.False(lnkCreditor2.LinkVisited)
+    End Sub
+
+    <Fact>
     Public Sub ADateThatIsNoDateIsRefusedAndANameIsRecased()
         Dim form = OpenAccount()
         Dim txtDOB = Field(form, "txtD_SPOUSE_DOB1")
