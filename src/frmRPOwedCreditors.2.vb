@@ -7,7 +7,7 @@ Imports System.Drawing.Printing
 Partial Public Class frmRPOwedCreditors
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmdStatement_Click(sender As Object, e As EventArgs)
+    Private Sub cmdStatement_Click(sender As Object, e As EventArgs) Handles cmdStatement.Click
         Dim strSQL As String
         Dim iCount As Short
         Dim iCount1 As Short

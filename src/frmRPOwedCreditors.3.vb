@@ -7,7 +7,7 @@ Imports CrystalDecisions.Shared
 Partial Public Class frmRPOwedCreditors
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmdSummary_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdSummary_Click(sender As System.Object, e As System.EventArgs) Handles cmdSummary.Click
         ' Reset to print mode so an earlier email choice can't send this click to the email panel.
         m_shoSendEmail = 0
         PrintSummary()

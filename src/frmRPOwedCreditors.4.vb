@@ -804,7 +804,7 @@ Partial Public Class frmRPOwedCreditors
                                 If m_shoSendEmail = 1 Then
 
                                     sqlCommand = "SELECT C_PrimaryEmail FROM Creditors WHERE"
-                                    sqlCommand = sqlCommand & " CreditorID = '" & strCreditorSQL & "'"
+                                    sqlCommand = sqlCommand & " IDNumber = '" & strCreditorSQL & "'"
                                     If p_shoDataBase > 1 Then
                                         sqlCommand = sqlCommand & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "'"
                                     End If

@@ -13,7 +13,7 @@ Partial Public Class frmRPOwedCreditors
     ''' 0..100 for a bar with the default range. After 100 the next tick sets 101, which is reset to
     ''' 0 before it reaches the bar.
     ''' </summary>
-    Private Sub Timer4_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer4_Tick(sender As Object, e As EventArgs) Handles Timer4.Tick
         m_shoStatusBar = m_shoStatusBar + 1
         If m_shoStatusBar > 100 Then m_shoStatusBar = 0
         ProgressBar1.Value = m_shoStatusBar
@@ -224,7 +224,7 @@ Partial Public Class frmRPOwedCreditors
 
     End Sub
 
-    Private Sub lstCreditorNames_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub lstCreditorNames_MouseClick(sender As Object, e As MouseEventArgs) Handles lstCreditorNames.MouseClick
 
         Dim strName As String
         Dim strValue As String

@@ -146,12 +146,12 @@ Partial Public Class frmRPOwedCreditors
     ''' Set to 1 before PrintSummary runs; only cmdCancel_Click puts it back to 0, so
     ''' cmdContinue_Click keeps whatever mode was chosen here.
     ''' </summary>
-    Private Sub cmdSummaryEmail_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdSummaryEmail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSummaryEmail.Click
 
         m_shoSendEmail = 1
         PrintSummary()
     End Sub
-    Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
 
         Panel1.Visible = False
         cmdExit.Enabled = True
@@ -169,7 +169,7 @@ Partial Public Class frmRPOwedCreditors
         End If
         lstCreditorList.Enabled = True
     End Sub
-    Private Sub cmdContinue_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdContinue_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdContinue.Click
 
         Panel1.Visible = False
         ' Panel1 is hidden before the summary prints. m_shoSendEmail is left as set by the button
@@ -483,7 +483,7 @@ Retry_Connection:
     Private Sub cmdReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         PopulateCreditorList()
     End Sub
-    Private Sub lstDB_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lstDB_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstDB.DoubleClick
         ' -1 means the double-click landed on no item.
         If sender.SelectedIndex > -1 Then
             ' Only the last character of the item text is read: "Database 3" gives 3, "Database
