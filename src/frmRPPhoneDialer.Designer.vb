@@ -1,6 +1,25 @@
 Partial Class frmRPPhoneDialer
     Inherits System.Windows.Forms.Form
 
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
@@ -693,4 +712,56 @@ Partial Class frmRPPhoneDialer
         Me.PerformLayout()
 
     End Sub
+
+    Friend WithEvents cmdExit As System.Windows.Forms.Button
+    Friend WithEvents cmdPowerDialer As System.Windows.Forms.Button
+    Friend WithEvents lstNameList As System.Windows.Forms.ListBox
+    Friend WithEvents lblCreditor As System.Windows.Forms.Label
+    Friend WithEvents txtIdNumber As System.Windows.Forms.TextBox
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents chkYear As System.Windows.Forms.CheckBox
+    Friend WithEvents txtYear As System.Windows.Forms.TextBox
+    Friend WithEvents chkAmountLow As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAmountHigh As System.Windows.Forms.CheckBox
+    Friend WithEvents chkState As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCreditor As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAllNumbers As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLastResults As System.Windows.Forms.CheckBox
+    Friend WithEvents txtValueLow As System.Windows.Forms.TextBox
+    Friend WithEvents lstLastResults As System.Windows.Forms.ListBox
+    Friend WithEvents lblLastResults As System.Windows.Forms.Label
+    Friend WithEvents txtValueHigh As System.Windows.Forms.TextBox
+    Friend WithEvents txtState As System.Windows.Forms.TextBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents rdoAllAccounts As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoMyAccounts As System.Windows.Forms.RadioButton
+    Friend WithEvents lstStates As System.Windows.Forms.ListBox
+    Friend WithEvents cmdSave As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblCreditorHeader As System.Windows.Forms.Label
+    Friend WithEvents cmdManualDialer As System.Windows.Forms.Button
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents ProgressBar2 As System.Windows.Forms.ProgressBar
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtDatabase As System.Windows.Forms.TextBox
+    Friend WithEvents txtOnlineID As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtDays As System.Windows.Forms.TextBox
+    Friend WithEvents rdoResetAll As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoUnWorked As System.Windows.Forms.RadioButton
+    Friend WithEvents lstAccounts As System.Windows.Forms.ListBox
+    Friend WithEvents cmdResetList As System.Windows.Forms.Button
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents lstDB As System.Windows.Forms.ListBox
+    Friend WithEvents TimerSync As System.Windows.Forms.Timer
+    Friend WithEvents TimerUser As System.Windows.Forms.Timer
 End Class

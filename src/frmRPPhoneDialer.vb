@@ -64,6 +64,7 @@ Partial Public Class frmRPPhoneDialer
         Dim strDebtorSSN As String
         Dim bytJudgment As Boolean
         Dim strJudgmentTemp As String
+        Dim strClientNotes As String
         Dim datTickDate1 As Date
         Dim shoOk4Date As Short
         Dim shoMonthsAgo As Short
@@ -683,15 +684,6 @@ Partial Public Class frmRPPhoneDialer
         strSQL = strSQL & " AND (Judgment.Solicitation = False OR Judgment.Solicitation IS NULL)"
         strSQL = strSQL & " AND (Judgment.ContractsOut = False OR Judgment.ContractsOut IS NULL)"
 
-        If m_strUserDefinedType1 = "3" Then
-            strSQL = strSQL & " AND (Judgment.UserDefined1 = False OR Judgment.UserDefined1 IS NULL)"
-        End If
-        If m_strUserDefinedType2 = "3" Then
-            strSQL = strSQL & " AND (Judgment.UserDefined2 = False OR Judgment.UserDefined2 IS NULL)"
-        End If
-        If m_strUserDefinedType3 = "3" Then
-            strSQL = strSQL & " AND (Judgment.UserDefined3 = False OR Judgment.UserDefined3 IS NULL)"
-        End If
         If shoFee = 1 Then
             strSQL = strSQL & " AND Judgment.WhoAssigned = '" & p_strUserID(shoDB) & "'"
         End If
@@ -845,7 +837,7 @@ Partial Public Class frmRPPhoneDialer
                     strSQL = strSQL & " Judgment.Settlement, Judgment.Remarks,"
                     strSQL = strSQL & " Judgment.CreditorsIDName, Judgment.AwardDate,"
                     strSQL = strSQL & " Judgment.SOLStartDate, Judgment.WhoAssigned, Judgment.Judgment,"
-                    strSQL = strSQL & " Judgment.JC_Agreement_Name, Payment1.CurrentBalance"
+                    strSQL = strSQL & " Judgment.JC_Agreement_Name, Payment1.CurrentBalance, Judgment.ClientNotes"
 
                     If strDebtorSSN = "1" Then
                         strSQL = strSQL & " FROM ((DebtorIndex INNER JOIN Debtors ON"
@@ -946,6 +938,7 @@ Partial Public Class frmRPPhoneDialer
                             strCurrentBalance = Trim(m_recSelect.Rows(i).Item("CurrentBalance").ToString)
                             strNarrativeDocType = Trim(m_recSelect.Rows(i).Item("CreditorsIDName").ToString)
                             strJudgLastModified = Trim(m_recSelect.Rows(i).Item("JC_Agreement_Name").ToString)
+                            strClientNotes = Trim(m_recSelect.Rows(i).Item("ClientNotes").ToString)
 
                             ' Default judgment to False
                             bytJudgment = False
@@ -1340,7 +1333,7 @@ InStr(strWork, ")") > 0 Then
                             strSQL = strSQL & " NOTES, USER1, USER2, USER3, USER4, USER5,"
                             strSQL = strSQL & " USER6, USER7, USER8, USER9, USER10, PHONE2,"
                             strSQL = strSQL & " LASTRESULT, RECNUM, IdNumber, Email, LastPop"
-                            If m_shoPowerDialer = 0 Then
+                            If m_shoPowerDialer = 1 Then
                                 strSQL = strSQL & ", IsJudgment, AccountRemarks, ClientNotes"
                             End If
                             strSQL = strSQL & ", strDatabase, OnlineID"
@@ -1375,7 +1368,8 @@ InStr(strWork, ")") > 0 Then
                             strSQL = strSQL & "'" & Replace(strRecNum, "'", "''") & "', "
                             strSQL = strSQL & "'" & Replace(strIdNumber, "'", "''") & "', "
                             strSQL = strSQL & "'" & strD_EMAIL & "', "
-                            strSQL = strSQL & "'" & strAcctFile & "', "
+                            strSQL = strSQL & "'" & Today & "', "
+                            If m_shoPowerDialer = 1 Then strSQL = strSQL & bytJudgment & ", '" & strRemarks & "', '" & Replace(strClientNotes, "'", "''") & "', "
                             strSQL = strSQL & "'" & strDebtorSSN & "', "
                             strSQL = strSQL & "'" & Replace(strOnlineID, "'", "''") & "'"
                             strSQL = strSQL & ");"
