@@ -78,6 +78,8 @@ Partial Public Class frmRPOwedCreditors
                 .Port = m_lngSMPTPort
                 .Send(MailMessage)
             End With
+            ' Releases the attached PDF, which the next statement for the same creditor writes again.
+            MailMessage.Attachments.Dispose()
 
 
         Catch ex As Exception

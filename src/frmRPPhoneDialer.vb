@@ -72,6 +72,7 @@ Partial Public Class frmRPPhoneDialer
 
         ' SET PROGRESS BAR
         If shoMaxBar < 1200 Then shoMaxBar = 1200
+        ProgressBar1.Maximum = shoMaxBar
 
         cmdPowerDialer.Enabled = False
         cmdSave.Enabled = False

@@ -165,7 +165,8 @@ Public Class OwedCreditorsTests
                 Assert.True(screen.Panel1.Visible)
                 Assert.Equal("Statement From Galte Recovery", screen.txtSubject.Text)
                 screen.cmdContinue.PerformClick()
-                Assert.Equal(2, answers.Messages.Count)
+                Assert.True(answers.Messages.Count = 2, String.Join(" | ", answers.Messages)) ' the e-mail notice and "Ready to Print?"
+                Assert.StartsWith("Since you choose to send email", answers.Messages(0))
             End Using
 
             ' C1 has an address: both its statements (as first and as second creditor) were sent, each with the PDF
