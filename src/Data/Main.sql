@@ -1177,7 +1177,7 @@ CREATE TABLE Payment1 (
     DebtorPay4 Char(25) COLLATE NOCASE,
     DebtorPay5 Char(25) COLLATE NOCASE,
     GrossInterest Currency,
-    InterestDate DateTime,
+    InterestDate Text COLLATE NOCASE,
     InterestPaid2Date Currency,
     InterestStartDate DateTime,
     LastAccountType1 Text COLLATE NOCASE,
