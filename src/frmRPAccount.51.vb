@@ -412,7 +412,7 @@ Partial Public Class frmRPAccount
             daSync = New OleDb.OleDbDataAdapter(strSQL, m_ConnectionW)
             m_recSelectSync99.Clear()
             daSync.Fill(m_recSelectSync99)
-            ExecuteCommandW("UPDATE SyncIDTable SET RPTime = ?;", CStr(Now))
+            ExecuteCommandW("UPDATE SyncIDTable SET RPTime = ?;", Now)
         Catch excError As Exception
             MsgBox("Unable to update RecoveryPro's Sync Time")
         End Try

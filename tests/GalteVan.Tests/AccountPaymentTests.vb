@@ -236,6 +236,18 @@ Public Class AccountPaymentTests
         Assert.Equal("$30.00", Box(frm, "lblTotalAppPrincipal").Text)
     End Sub
 
+    ' The sync heartbeat writes this program's time into the work database and runs on.
+    <Fact>
+    Public Sub SyncTimerWritesTheProgramsTime()
+        MakeAccount()
+        Dim frm = OpenAccount()
+        Dim tmrSync = CType(frm.GetType().GetField("_TimerSync", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), Timer)
+        CallPrivate(frm, "TimerSync_Tick", tmrSync, EventArgs.Empty)
+        Dim datTime = CDate(Query("W.mdb", "SELECT RPTime FROM SyncIDTable").Rows(0)(0))
+        Assert.True(Math.Abs((Now - datTime).TotalMinutes) < 2)
+        Assert.True(tmrSync.Enabled)
+    End Sub
+
     ' J29: an expense and a non-expense cost typed on the Expenses tab are totalled and saved.
     <Fact>
     Public Sub ExpensesAreTotalledAndSaved()
