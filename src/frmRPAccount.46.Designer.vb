@@ -4501,31 +4501,33 @@ Partial Class frmRPAccount
         Me.TabDebtor1.Controls.Add(Me.txtFollowUp1)
         Me.TabDebtor1.Controls.Add(Me.txtNewNotes1)
         Me.TabDebtor1.Controls.Add(Me.txtNotes1)
-        Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD11)
-        Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD12)
         Me.TabDebtor1.Controls.Add(Me.Label154)
         Me.TabDebtor1.Controls.Add(Me.Label155)
         Me.TabDebtor1.Controls.Add(Me.Label156)
+        Me.TabDebtor1.Controls.Add(Me.tbcControl1)
+        Me.TabDebtor1.Controls.Add(Me.Panel10)
+        Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD11)
+        Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD12)
+        Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD13)
         Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD11)
         Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD12)
-        Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD13)
+        Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD13)
         Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD14)
         Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD15)
         Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD16)
-        Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD17)
-        Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD13)
         Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD14)
         Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD15)
         Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD16)
-        Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD17)
+        Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD17)
         Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD18)
         Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD19)
+        Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD17)
+        Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD18)
+        Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD19)
         Me.TabDebtor1.Controls.Add(Me.txtUserDefinedD110)
         Me.TabDebtor1.Controls.Add(Me.chkActiveDebtor1)
         Me.TabDebtor1.Controls.Add(Me.chkActiveExecution1)
         Me.TabDebtor1.Controls.Add(Me.chkActivePayment1)
-        Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD18)
-        Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD19)
         Me.TabDebtor1.Controls.Add(Me.lblUserDefinedD110)
         Me.TabDebtor1.Controls.Add(Me.chkDead_End1)
         Me.TabDebtor1.Controls.Add(Me.chkDoNotCall1)
@@ -4536,12 +4538,10 @@ Partial Class frmRPAccount
         Me.TabDebtor1.Controls.Add(Me.chkPossExecution1)
         Me.TabDebtor1.Controls.Add(Me.chkSSI1)
         Me.TabDebtor1.Controls.Add(Me.chkUpLowD1)
+        Me.TabDebtor1.Controls.Add(Me.chkVerifiedAddress1)
         Me.TabDebtor1.Controls.Add(Me.cmdNewEmployOrBank1)
         Me.TabDebtor1.Controls.Add(Me.cmdSpellCheck1)
-        Me.TabDebtor1.Controls.Add(Me.chkVerifiedAddress1)
         Me.TabDebtor1.Controls.Add(Me.lblAge1)
-        Me.TabDebtor1.Controls.Add(Me.tbcControl1)
-        Me.TabDebtor1.Controls.Add(Me.Panel10)
         Me.TabDebtor1.Name = "TabDebtor1"
         Me.TabDebtor1.Padding = New System.Windows.Forms.Padding(3)
         Me.TabDebtor1.TabIndex = 1
@@ -5320,26 +5320,12 @@ Partial Class frmRPAccount
         Me.txtNotes1.Size = New System.Drawing.Size(160, 20)
         Me.txtNotes1.TabIndex = 103
         '
-        'txtUserDefinedD11
-        '
-        Me.txtUserDefinedD11.Location = New System.Drawing.Point(813, 294)
-        Me.txtUserDefinedD11.Name = "txtUserDefinedD11"
-        Me.txtUserDefinedD11.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD11.TabIndex = 104
-        '
-        'txtUserDefinedD12
-        '
-        Me.txtUserDefinedD12.Location = New System.Drawing.Point(1047, 294)
-        Me.txtUserDefinedD12.Name = "txtUserDefinedD12"
-        Me.txtUserDefinedD12.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD12.TabIndex = 105
-        '
         'Label154
         '
         Me.Label154.Location = New System.Drawing.Point(6, 297)
         Me.Label154.Name = "Label154"
         Me.Label154.Size = New System.Drawing.Size(85, 18)
-        Me.Label154.TabIndex = 106
+        Me.Label154.TabIndex = 104
         Me.Label154.Text = "Follow Up 1"
         '
         'Label155
@@ -5347,7 +5333,7 @@ Partial Class frmRPAccount
         Me.Label155.Location = New System.Drawing.Point(198, 297)
         Me.Label155.Name = "Label155"
         Me.Label155.Size = New System.Drawing.Size(85, 18)
-        Me.Label155.TabIndex = 107
+        Me.Label155.TabIndex = 105
         Me.Label155.Text = "New Notes 1"
         '
         'Label156
@@ -5355,295 +5341,16 @@ Partial Class frmRPAccount
         Me.Label156.Location = New System.Drawing.Point(455, 297)
         Me.Label156.Name = "Label156"
         Me.Label156.Size = New System.Drawing.Size(57, 18)
-        Me.Label156.TabIndex = 108
+        Me.Label156.TabIndex = 106
         Me.Label156.Text = "Notes 1"
-        '
-        'lblUserDefinedD11
-        '
-        Me.lblUserDefinedD11.Location = New System.Drawing.Point(684, 297)
-        Me.lblUserDefinedD11.Name = "lblUserDefinedD11"
-        Me.lblUserDefinedD11.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD11.TabIndex = 109
-        Me.lblUserDefinedD11.Text = "User Defined D 11"
-        '
-        'lblUserDefinedD12
-        '
-        Me.lblUserDefinedD12.Location = New System.Drawing.Point(918, 297)
-        Me.lblUserDefinedD12.Name = "lblUserDefinedD12"
-        Me.lblUserDefinedD12.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD12.TabIndex = 110
-        Me.lblUserDefinedD12.Text = "User Defined D 12"
-        '
-        'txtUserDefinedD13
-        '
-        Me.txtUserDefinedD13.Location = New System.Drawing.Point(135, 318)
-        Me.txtUserDefinedD13.Name = "txtUserDefinedD13"
-        Me.txtUserDefinedD13.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD13.TabIndex = 111
-        '
-        'txtUserDefinedD14
-        '
-        Me.txtUserDefinedD14.Location = New System.Drawing.Point(369, 318)
-        Me.txtUserDefinedD14.Name = "txtUserDefinedD14"
-        Me.txtUserDefinedD14.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD14.TabIndex = 112
-        '
-        'txtUserDefinedD15
-        '
-        Me.txtUserDefinedD15.Location = New System.Drawing.Point(603, 318)
-        Me.txtUserDefinedD15.Name = "txtUserDefinedD15"
-        Me.txtUserDefinedD15.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD15.TabIndex = 113
-        '
-        'txtUserDefinedD16
-        '
-        Me.txtUserDefinedD16.Location = New System.Drawing.Point(837, 318)
-        Me.txtUserDefinedD16.Name = "txtUserDefinedD16"
-        Me.txtUserDefinedD16.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD16.TabIndex = 114
-        '
-        'txtUserDefinedD17
-        '
-        Me.txtUserDefinedD17.Location = New System.Drawing.Point(1071, 318)
-        Me.txtUserDefinedD17.Name = "txtUserDefinedD17"
-        Me.txtUserDefinedD17.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD17.TabIndex = 115
-        '
-        'lblUserDefinedD13
-        '
-        Me.lblUserDefinedD13.Location = New System.Drawing.Point(6, 321)
-        Me.lblUserDefinedD13.Name = "lblUserDefinedD13"
-        Me.lblUserDefinedD13.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD13.TabIndex = 116
-        Me.lblUserDefinedD13.Text = "User Defined D 13"
-        '
-        'lblUserDefinedD14
-        '
-        Me.lblUserDefinedD14.Location = New System.Drawing.Point(240, 321)
-        Me.lblUserDefinedD14.Name = "lblUserDefinedD14"
-        Me.lblUserDefinedD14.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD14.TabIndex = 117
-        Me.lblUserDefinedD14.Text = "User Defined D 14"
-        '
-        'lblUserDefinedD15
-        '
-        Me.lblUserDefinedD15.Location = New System.Drawing.Point(474, 321)
-        Me.lblUserDefinedD15.Name = "lblUserDefinedD15"
-        Me.lblUserDefinedD15.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD15.TabIndex = 118
-        Me.lblUserDefinedD15.Text = "User Defined D 15"
-        '
-        'lblUserDefinedD16
-        '
-        Me.lblUserDefinedD16.Location = New System.Drawing.Point(708, 321)
-        Me.lblUserDefinedD16.Name = "lblUserDefinedD16"
-        Me.lblUserDefinedD16.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD16.TabIndex = 119
-        Me.lblUserDefinedD16.Text = "User Defined D 16"
-        '
-        'lblUserDefinedD17
-        '
-        Me.lblUserDefinedD17.Location = New System.Drawing.Point(942, 321)
-        Me.lblUserDefinedD17.Name = "lblUserDefinedD17"
-        Me.lblUserDefinedD17.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD17.TabIndex = 120
-        Me.lblUserDefinedD17.Text = "User Defined D 17"
-        '
-        'txtUserDefinedD18
-        '
-        Me.txtUserDefinedD18.Location = New System.Drawing.Point(135, 342)
-        Me.txtUserDefinedD18.Name = "txtUserDefinedD18"
-        Me.txtUserDefinedD18.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD18.TabIndex = 121
-        '
-        'txtUserDefinedD19
-        '
-        Me.txtUserDefinedD19.Location = New System.Drawing.Point(369, 342)
-        Me.txtUserDefinedD19.Name = "txtUserDefinedD19"
-        Me.txtUserDefinedD19.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD19.TabIndex = 122
-        '
-        'txtUserDefinedD110
-        '
-        Me.txtUserDefinedD110.Location = New System.Drawing.Point(610, 342)
-        Me.txtUserDefinedD110.Name = "txtUserDefinedD110"
-        Me.txtUserDefinedD110.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD110.TabIndex = 123
-        '
-        'chkActiveDebtor1
-        '
-        Me.chkActiveDebtor1.Location = New System.Drawing.Point(715, 342)
-        Me.chkActiveDebtor1.Name = "chkActiveDebtor1"
-        Me.chkActiveDebtor1.Size = New System.Drawing.Size(135, 20)
-        Me.chkActiveDebtor1.TabIndex = 124
-        Me.chkActiveDebtor1.Text = "Active Debtor 1"
-        Me.chkActiveDebtor1.UseVisualStyleBackColor = True
-        '
-        'chkActiveExecution1
-        '
-        Me.chkActiveExecution1.Location = New System.Drawing.Point(860, 342)
-        Me.chkActiveExecution1.Name = "chkActiveExecution1"
-        Me.chkActiveExecution1.Size = New System.Drawing.Size(156, 20)
-        Me.chkActiveExecution1.TabIndex = 125
-        Me.chkActiveExecution1.Text = "Active Execution 1"
-        Me.chkActiveExecution1.UseVisualStyleBackColor = True
-        '
-        'chkActivePayment1
-        '
-        Me.chkActivePayment1.Location = New System.Drawing.Point(1026, 342)
-        Me.chkActivePayment1.Name = "chkActivePayment1"
-        Me.chkActivePayment1.Size = New System.Drawing.Size(142, 20)
-        Me.chkActivePayment1.TabIndex = 126
-        Me.chkActivePayment1.Text = "Active Payment 1"
-        Me.chkActivePayment1.UseVisualStyleBackColor = True
-        '
-        'lblUserDefinedD18
-        '
-        Me.lblUserDefinedD18.Location = New System.Drawing.Point(6, 345)
-        Me.lblUserDefinedD18.Name = "lblUserDefinedD18"
-        Me.lblUserDefinedD18.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD18.TabIndex = 127
-        Me.lblUserDefinedD18.Text = "User Defined D 18"
-        '
-        'lblUserDefinedD19
-        '
-        Me.lblUserDefinedD19.Location = New System.Drawing.Point(240, 345)
-        Me.lblUserDefinedD19.Name = "lblUserDefinedD19"
-        Me.lblUserDefinedD19.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD19.TabIndex = 128
-        Me.lblUserDefinedD19.Text = "User Defined D 19"
-        '
-        'lblUserDefinedD110
-        '
-        Me.lblUserDefinedD110.Location = New System.Drawing.Point(474, 345)
-        Me.lblUserDefinedD110.Name = "lblUserDefinedD110"
-        Me.lblUserDefinedD110.Size = New System.Drawing.Size(134, 18)
-        Me.lblUserDefinedD110.TabIndex = 129
-        Me.lblUserDefinedD110.Text = "User Defined D 110"
-        '
-        'chkDead_End1
-        '
-        Me.chkDead_End1.Location = New System.Drawing.Point(6, 366)
-        Me.chkDead_End1.Name = "chkDead_End1"
-        Me.chkDead_End1.Size = New System.Drawing.Size(100, 20)
-        Me.chkDead_End1.TabIndex = 130
-        Me.chkDead_End1.Text = "Dead End 1"
-        Me.chkDead_End1.UseVisualStyleBackColor = True
-        '
-        'chkDoNotCall1
-        '
-        Me.chkDoNotCall1.Location = New System.Drawing.Point(116, 366)
-        Me.chkDoNotCall1.Name = "chkDoNotCall1"
-        Me.chkDoNotCall1.Size = New System.Drawing.Size(121, 20)
-        Me.chkDoNotCall1.TabIndex = 131
-        Me.chkDoNotCall1.Text = "Do Not Call 1"
-        Me.chkDoNotCall1.UseVisualStyleBackColor = True
-        '
-        'chkIsCollection1
-        '
-        Me.chkIsCollection1.Location = New System.Drawing.Point(247, 366)
-        Me.chkIsCollection1.Name = "chkIsCollection1"
-        Me.chkIsCollection1.Size = New System.Drawing.Size(135, 20)
-        Me.chkIsCollection1.TabIndex = 132
-        Me.chkIsCollection1.Text = "Is Collection 1"
-        Me.chkIsCollection1.UseVisualStyleBackColor = True
-        '
-        'chkIsJudgment1
-        '
-        Me.chkIsJudgment1.Location = New System.Drawing.Point(392, 366)
-        Me.chkIsJudgment1.Name = "chkIsJudgment1"
-        Me.chkIsJudgment1.Size = New System.Drawing.Size(121, 20)
-        Me.chkIsJudgment1.TabIndex = 133
-        Me.chkIsJudgment1.Text = "Is Judgment 1"
-        Me.chkIsJudgment1.UseVisualStyleBackColor = True
-        '
-        'chkMarkDebtor1
-        '
-        Me.chkMarkDebtor1.Location = New System.Drawing.Point(523, 366)
-        Me.chkMarkDebtor1.Name = "chkMarkDebtor1"
-        Me.chkMarkDebtor1.Size = New System.Drawing.Size(121, 20)
-        Me.chkMarkDebtor1.TabIndex = 134
-        Me.chkMarkDebtor1.Text = "Mark Debtor 1"
-        Me.chkMarkDebtor1.UseVisualStyleBackColor = True
-        '
-        'chkNeither1
-        '
-        Me.chkNeither1.Location = New System.Drawing.Point(654, 366)
-        Me.chkNeither1.Name = "chkNeither1"
-        Me.chkNeither1.Size = New System.Drawing.Size(93, 20)
-        Me.chkNeither1.TabIndex = 135
-        Me.chkNeither1.Text = "Neither 1"
-        Me.chkNeither1.UseVisualStyleBackColor = True
-        '
-        'chkPossExecution1
-        '
-        Me.chkPossExecution1.Location = New System.Drawing.Point(757, 366)
-        Me.chkPossExecution1.Name = "chkPossExecution1"
-        Me.chkPossExecution1.Size = New System.Drawing.Size(142, 20)
-        Me.chkPossExecution1.TabIndex = 136
-        Me.chkPossExecution1.Text = "Poss Execution 1"
-        Me.chkPossExecution1.UseVisualStyleBackColor = True
-        '
-        'chkSSI1
-        '
-        Me.chkSSI1.Location = New System.Drawing.Point(909, 366)
-        Me.chkSSI1.Name = "chkSSI1"
-        Me.chkSSI1.Size = New System.Drawing.Size(65, 20)
-        Me.chkSSI1.TabIndex = 137
-        Me.chkSSI1.Text = "SSI 1"
-        Me.chkSSI1.UseVisualStyleBackColor = True
-        '
-        'chkUpLowD1
-        '
-        Me.chkUpLowD1.Location = New System.Drawing.Point(984, 366)
-        Me.chkUpLowD1.Name = "chkUpLowD1"
-        Me.chkUpLowD1.Size = New System.Drawing.Size(100, 20)
-        Me.chkUpLowD1.TabIndex = 138
-        Me.chkUpLowD1.Text = "Up Low D 1"
-        Me.chkUpLowD1.UseVisualStyleBackColor = True
-        '
-        'cmdNewEmployOrBank1
-        '
-        Me.cmdNewEmployOrBank1.Location = New System.Drawing.Point(172, 389)
-        Me.cmdNewEmployOrBank1.Name = "cmdNewEmployOrBank1"
-        Me.cmdNewEmployOrBank1.Size = New System.Drawing.Size(162, 23)
-        Me.cmdNewEmployOrBank1.TabIndex = 139
-        Me.cmdNewEmployOrBank1.Text = "New Employ Or Bank 1"
-        Me.cmdNewEmployOrBank1.UseVisualStyleBackColor = True
-        '
-        'cmdSpellCheck1
-        '
-        Me.cmdSpellCheck1.Location = New System.Drawing.Point(344, 389)
-        Me.cmdSpellCheck1.Name = "cmdSpellCheck1"
-        Me.cmdSpellCheck1.Size = New System.Drawing.Size(113, 23)
-        Me.cmdSpellCheck1.TabIndex = 140
-        Me.cmdSpellCheck1.Text = "Spell Check 1"
-        Me.cmdSpellCheck1.UseVisualStyleBackColor = True
-        '
-        'chkVerifiedAddress1
-        '
-        Me.chkVerifiedAddress1.Location = New System.Drawing.Point(6, 390)
-        Me.chkVerifiedAddress1.Name = "chkVerifiedAddress1"
-        Me.chkVerifiedAddress1.Size = New System.Drawing.Size(156, 20)
-        Me.chkVerifiedAddress1.TabIndex = 141
-        Me.chkVerifiedAddress1.Text = "Verified Address 1"
-        Me.chkVerifiedAddress1.UseVisualStyleBackColor = True
-        '
-        'lblAge1
-        '
-        Me.lblAge1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblAge1.Location = New System.Drawing.Point(467, 390)
-        Me.lblAge1.Name = "lblAge1"
-        Me.lblAge1.Size = New System.Drawing.Size(60, 20)
-        Me.lblAge1.TabIndex = 142
         '
         'tbcControl1
         '
         Me.tbcControl1.Controls.Add(Me.tabSearches)
-        Me.tbcControl1.Location = New System.Drawing.Point(6, 418)
+        Me.tbcControl1.Location = New System.Drawing.Point(6, 322)
         Me.tbcControl1.Name = "tbcControl1"
-        Me.tbcControl1.Size = New System.Drawing.Size(454, 670)
-        Me.tbcControl1.TabIndex = 143
+        Me.tbcControl1.Size = New System.Drawing.Size(454, 646)
+        Me.tbcControl1.TabIndex = 107
         '
         'tabSearches
         '
@@ -5657,18 +5364,16 @@ Partial Class frmRPAccount
         Me.tabSearches.Controls.Add(Me.txtScore11)
         Me.tabSearches.Controls.Add(Me.txtScore21)
         Me.tabSearches.Controls.Add(Me.Label215)
-        Me.tabSearches.Controls.Add(Me.txtSkiptrace_Date1)
-        Me.tabSearches.Controls.Add(Me.Label216)
         Me.tabSearches.Controls.Add(Me.txtEResultsDate11)
         Me.tabSearches.Controls.Add(Me.txtEResultsDate21)
         Me.tabSearches.Controls.Add(Me.txtEResultsDate31)
         Me.tabSearches.Controls.Add(Me.txtEResultsDate41)
-        Me.tabSearches.Controls.Add(Me.Label217)
+        Me.tabSearches.Controls.Add(Me.Label216)
         Me.tabSearches.Controls.Add(Me.txtESearchDate11)
         Me.tabSearches.Controls.Add(Me.txtESearchDate21)
         Me.tabSearches.Controls.Add(Me.txtESearchDate31)
         Me.tabSearches.Controls.Add(Me.txtESearchDate41)
-        Me.tabSearches.Controls.Add(Me.Label218)
+        Me.tabSearches.Controls.Add(Me.Label217)
         Me.tabSearches.Controls.Add(Me.chkDoEmployment11)
         Me.tabSearches.Controls.Add(Me.chkDoEmployment21)
         Me.tabSearches.Controls.Add(Me.chkDoEmployment31)
@@ -5677,12 +5382,13 @@ Partial Class frmRPAccount
         Me.tabSearches.Controls.Add(Me.chkDoSubPrime21)
         Me.tabSearches.Controls.Add(Me.cmdPaidSearches1)
         Me.tabSearches.Controls.Add(Me.cmdScore1)
-        Me.tabSearches.Controls.Add(Me.chkSkiptrace_Needed1)
         Me.tabSearches.Controls.Add(Me.cmdSend1)
         Me.tabSearches.Controls.Add(Me.cmdSubprime)
         Me.tabSearches.Controls.Add(Me.lblAdmin1)
-        Me.tabSearches.Controls.Add(Me.Label219)
+        Me.tabSearches.Controls.Add(Me.Label218)
+        Me.tabSearches.Controls.Add(Me.chkSkiptrace_Needed1)
         Me.tabSearches.Controls.Add(Me.Pick1_1)
+        Me.tabSearches.Controls.Add(Me.txtSkiptrace_Date1)
         Me.tabSearches.Controls.Add(Me.chkSearch02_Needed1)
         Me.tabSearches.Controls.Add(Me.Pick2_1)
         Me.tabSearches.Controls.Add(Me.txtSearch02_Date1)
@@ -5797,584 +5503,576 @@ Partial Class frmRPAccount
         Me.Label215.TabIndex = 8
         Me.Label215.Text = "Scores"
         '
-        'txtSkiptrace_Date1
+        'txtEResultsDate11
         '
-        Me.txtSkiptrace_Date1.Location = New System.Drawing.Point(114, 78)
-        Me.txtSkiptrace_Date1.Name = "txtSkiptrace_Date1"
-        Me.txtSkiptrace_Date1.Size = New System.Drawing.Size(76, 20)
-        Me.txtSkiptrace_Date1.TabIndex = 9
+        Me.txtEResultsDate11.Location = New System.Drawing.Point(114, 78)
+        Me.txtEResultsDate11.Name = "txtEResultsDate11"
+        Me.txtEResultsDate11.Size = New System.Drawing.Size(76, 20)
+        Me.txtEResultsDate11.TabIndex = 9
+        '
+        'txtEResultsDate21
+        '
+        Me.txtEResultsDate21.Location = New System.Drawing.Point(194, 78)
+        Me.txtEResultsDate21.Name = "txtEResultsDate21"
+        Me.txtEResultsDate21.Size = New System.Drawing.Size(76, 20)
+        Me.txtEResultsDate21.TabIndex = 10
+        '
+        'txtEResultsDate31
+        '
+        Me.txtEResultsDate31.Location = New System.Drawing.Point(274, 78)
+        Me.txtEResultsDate31.Name = "txtEResultsDate31"
+        Me.txtEResultsDate31.Size = New System.Drawing.Size(76, 20)
+        Me.txtEResultsDate31.TabIndex = 11
+        '
+        'txtEResultsDate41
+        '
+        Me.txtEResultsDate41.Location = New System.Drawing.Point(354, 78)
+        Me.txtEResultsDate41.Name = "txtEResultsDate41"
+        Me.txtEResultsDate41.Size = New System.Drawing.Size(76, 20)
+        Me.txtEResultsDate41.TabIndex = 12
         '
         'Label216
         '
         Me.Label216.Location = New System.Drawing.Point(6, 81)
         Me.Label216.Name = "Label216"
         Me.Label216.Size = New System.Drawing.Size(106, 18)
-        Me.Label216.TabIndex = 10
-        Me.Label216.Text = "Skiptrace date"
+        Me.Label216.TabIndex = 13
+        Me.Label216.Text = "E Results Date"
         '
-        'txtEResultsDate11
+        'txtESearchDate11
         '
-        Me.txtEResultsDate11.Location = New System.Drawing.Point(114, 102)
-        Me.txtEResultsDate11.Name = "txtEResultsDate11"
-        Me.txtEResultsDate11.Size = New System.Drawing.Size(76, 20)
-        Me.txtEResultsDate11.TabIndex = 11
+        Me.txtESearchDate11.Location = New System.Drawing.Point(107, 102)
+        Me.txtESearchDate11.Name = "txtESearchDate11"
+        Me.txtESearchDate11.Size = New System.Drawing.Size(76, 20)
+        Me.txtESearchDate11.TabIndex = 14
         '
-        'txtEResultsDate21
+        'txtESearchDate21
         '
-        Me.txtEResultsDate21.Location = New System.Drawing.Point(194, 102)
-        Me.txtEResultsDate21.Name = "txtEResultsDate21"
-        Me.txtEResultsDate21.Size = New System.Drawing.Size(76, 20)
-        Me.txtEResultsDate21.TabIndex = 12
+        Me.txtESearchDate21.Location = New System.Drawing.Point(187, 102)
+        Me.txtESearchDate21.Name = "txtESearchDate21"
+        Me.txtESearchDate21.Size = New System.Drawing.Size(76, 20)
+        Me.txtESearchDate21.TabIndex = 15
         '
-        'txtEResultsDate31
+        'txtESearchDate31
         '
-        Me.txtEResultsDate31.Location = New System.Drawing.Point(274, 102)
-        Me.txtEResultsDate31.Name = "txtEResultsDate31"
-        Me.txtEResultsDate31.Size = New System.Drawing.Size(76, 20)
-        Me.txtEResultsDate31.TabIndex = 13
+        Me.txtESearchDate31.Location = New System.Drawing.Point(267, 102)
+        Me.txtESearchDate31.Name = "txtESearchDate31"
+        Me.txtESearchDate31.Size = New System.Drawing.Size(76, 20)
+        Me.txtESearchDate31.TabIndex = 16
         '
-        'txtEResultsDate41
+        'txtESearchDate41
         '
-        Me.txtEResultsDate41.Location = New System.Drawing.Point(354, 102)
-        Me.txtEResultsDate41.Name = "txtEResultsDate41"
-        Me.txtEResultsDate41.Size = New System.Drawing.Size(76, 20)
-        Me.txtEResultsDate41.TabIndex = 14
+        Me.txtESearchDate41.Location = New System.Drawing.Point(347, 102)
+        Me.txtESearchDate41.Name = "txtESearchDate41"
+        Me.txtESearchDate41.Size = New System.Drawing.Size(76, 20)
+        Me.txtESearchDate41.TabIndex = 17
         '
         'Label217
         '
         Me.Label217.Location = New System.Drawing.Point(6, 105)
         Me.Label217.Name = "Label217"
-        Me.Label217.Size = New System.Drawing.Size(106, 18)
-        Me.Label217.TabIndex = 15
-        Me.Label217.Text = "E Results Date"
-        '
-        'txtESearchDate11
-        '
-        Me.txtESearchDate11.Location = New System.Drawing.Point(107, 126)
-        Me.txtESearchDate11.Name = "txtESearchDate11"
-        Me.txtESearchDate11.Size = New System.Drawing.Size(76, 20)
-        Me.txtESearchDate11.TabIndex = 16
-        '
-        'txtESearchDate21
-        '
-        Me.txtESearchDate21.Location = New System.Drawing.Point(187, 126)
-        Me.txtESearchDate21.Name = "txtESearchDate21"
-        Me.txtESearchDate21.Size = New System.Drawing.Size(76, 20)
-        Me.txtESearchDate21.TabIndex = 17
-        '
-        'txtESearchDate31
-        '
-        Me.txtESearchDate31.Location = New System.Drawing.Point(267, 126)
-        Me.txtESearchDate31.Name = "txtESearchDate31"
-        Me.txtESearchDate31.Size = New System.Drawing.Size(76, 20)
-        Me.txtESearchDate31.TabIndex = 18
-        '
-        'txtESearchDate41
-        '
-        Me.txtESearchDate41.Location = New System.Drawing.Point(347, 126)
-        Me.txtESearchDate41.Name = "txtESearchDate41"
-        Me.txtESearchDate41.Size = New System.Drawing.Size(76, 20)
-        Me.txtESearchDate41.TabIndex = 19
-        '
-        'Label218
-        '
-        Me.Label218.Location = New System.Drawing.Point(6, 129)
-        Me.Label218.Name = "Label218"
-        Me.Label218.Size = New System.Drawing.Size(99, 18)
-        Me.Label218.TabIndex = 20
-        Me.Label218.Text = "E Search Date"
+        Me.Label217.Size = New System.Drawing.Size(99, 18)
+        Me.Label217.TabIndex = 18
+        Me.Label217.Text = "E Search Date"
         '
         'chkDoEmployment11
         '
-        Me.chkDoEmployment11.Location = New System.Drawing.Point(6, 150)
+        Me.chkDoEmployment11.Location = New System.Drawing.Point(6, 126)
         Me.chkDoEmployment11.Name = "chkDoEmployment11"
         Me.chkDoEmployment11.Size = New System.Drawing.Size(142, 20)
-        Me.chkDoEmployment11.TabIndex = 21
+        Me.chkDoEmployment11.TabIndex = 19
         Me.chkDoEmployment11.Text = "Do Employment 11"
         Me.chkDoEmployment11.UseVisualStyleBackColor = True
         '
         'chkDoEmployment21
         '
-        Me.chkDoEmployment21.Location = New System.Drawing.Point(158, 150)
+        Me.chkDoEmployment21.Location = New System.Drawing.Point(158, 126)
         Me.chkDoEmployment21.Name = "chkDoEmployment21"
         Me.chkDoEmployment21.Size = New System.Drawing.Size(142, 20)
-        Me.chkDoEmployment21.TabIndex = 22
+        Me.chkDoEmployment21.TabIndex = 20
         Me.chkDoEmployment21.Text = "Do Employment 21"
         Me.chkDoEmployment21.UseVisualStyleBackColor = True
         '
         'chkDoEmployment31
         '
-        Me.chkDoEmployment31.Location = New System.Drawing.Point(6, 174)
+        Me.chkDoEmployment31.Location = New System.Drawing.Point(6, 150)
         Me.chkDoEmployment31.Name = "chkDoEmployment31"
         Me.chkDoEmployment31.Size = New System.Drawing.Size(142, 20)
-        Me.chkDoEmployment31.TabIndex = 23
+        Me.chkDoEmployment31.TabIndex = 21
         Me.chkDoEmployment31.Text = "Do Employment 31"
         Me.chkDoEmployment31.UseVisualStyleBackColor = True
         '
         'chkDoEmployment41
         '
-        Me.chkDoEmployment41.Location = New System.Drawing.Point(158, 174)
+        Me.chkDoEmployment41.Location = New System.Drawing.Point(158, 150)
         Me.chkDoEmployment41.Name = "chkDoEmployment41"
         Me.chkDoEmployment41.Size = New System.Drawing.Size(142, 20)
-        Me.chkDoEmployment41.TabIndex = 24
+        Me.chkDoEmployment41.TabIndex = 22
         Me.chkDoEmployment41.Text = "Do Employment 41"
         Me.chkDoEmployment41.UseVisualStyleBackColor = True
         '
         'chkDoSubPrime11
         '
-        Me.chkDoSubPrime11.Location = New System.Drawing.Point(6, 198)
+        Me.chkDoSubPrime11.Location = New System.Drawing.Point(6, 174)
         Me.chkDoSubPrime11.Name = "chkDoSubPrime11"
         Me.chkDoSubPrime11.Size = New System.Drawing.Size(135, 20)
-        Me.chkDoSubPrime11.TabIndex = 25
+        Me.chkDoSubPrime11.TabIndex = 23
         Me.chkDoSubPrime11.Text = "Do Sub Prime 11"
         Me.chkDoSubPrime11.UseVisualStyleBackColor = True
         '
         'chkDoSubPrime21
         '
-        Me.chkDoSubPrime21.Location = New System.Drawing.Point(151, 198)
+        Me.chkDoSubPrime21.Location = New System.Drawing.Point(151, 174)
         Me.chkDoSubPrime21.Name = "chkDoSubPrime21"
         Me.chkDoSubPrime21.Size = New System.Drawing.Size(135, 20)
-        Me.chkDoSubPrime21.TabIndex = 26
+        Me.chkDoSubPrime21.TabIndex = 24
         Me.chkDoSubPrime21.Text = "Do Sub Prime 21"
         Me.chkDoSubPrime21.UseVisualStyleBackColor = True
         '
         'cmdPaidSearches1
         '
-        Me.cmdPaidSearches1.Location = New System.Drawing.Point(172, 221)
+        Me.cmdPaidSearches1.Location = New System.Drawing.Point(6, 197)
         Me.cmdPaidSearches1.Name = "cmdPaidSearches1"
         Me.cmdPaidSearches1.Size = New System.Drawing.Size(127, 23)
-        Me.cmdPaidSearches1.TabIndex = 27
+        Me.cmdPaidSearches1.TabIndex = 25
         Me.cmdPaidSearches1.Text = "Paid Searches 1"
         Me.cmdPaidSearches1.UseVisualStyleBackColor = True
         '
         'cmdScore1
         '
-        Me.cmdScore1.Location = New System.Drawing.Point(309, 221)
+        Me.cmdScore1.Location = New System.Drawing.Point(143, 197)
         Me.cmdScore1.Name = "cmdScore1"
         Me.cmdScore1.Size = New System.Drawing.Size(80, 23)
-        Me.cmdScore1.TabIndex = 28
+        Me.cmdScore1.TabIndex = 26
         Me.cmdScore1.Text = "Score 1"
         Me.cmdScore1.UseVisualStyleBackColor = True
         '
-        'chkSkiptrace_Needed1
-        '
-        Me.chkSkiptrace_Needed1.Location = New System.Drawing.Point(6, 222)
-        Me.chkSkiptrace_Needed1.Name = "chkSkiptrace_Needed1"
-        Me.chkSkiptrace_Needed1.Size = New System.Drawing.Size(156, 20)
-        Me.chkSkiptrace_Needed1.TabIndex = 29
-        Me.chkSkiptrace_Needed1.Text = "Skiptrace Needed 1"
-        Me.chkSkiptrace_Needed1.UseVisualStyleBackColor = True
-        '
         'cmdSend1
         '
-        Me.cmdSend1.Location = New System.Drawing.Point(6, 245)
+        Me.cmdSend1.Location = New System.Drawing.Point(233, 197)
         Me.cmdSend1.Name = "cmdSend1"
         Me.cmdSend1.Size = New System.Drawing.Size(80, 23)
-        Me.cmdSend1.TabIndex = 30
+        Me.cmdSend1.TabIndex = 27
         Me.cmdSend1.Text = "Send 1"
         Me.cmdSend1.UseVisualStyleBackColor = True
         '
         'cmdSubprime
         '
-        Me.cmdSubprime.Location = New System.Drawing.Point(96, 245)
+        Me.cmdSubprime.Location = New System.Drawing.Point(323, 197)
         Me.cmdSubprime.Name = "cmdSubprime"
         Me.cmdSubprime.Size = New System.Drawing.Size(80, 23)
-        Me.cmdSubprime.TabIndex = 31
+        Me.cmdSubprime.TabIndex = 28
         Me.cmdSubprime.Text = "Subprime"
         Me.cmdSubprime.UseVisualStyleBackColor = True
         '
         'lblAdmin1
         '
         Me.lblAdmin1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblAdmin1.Location = New System.Drawing.Point(186, 246)
+        Me.lblAdmin1.Location = New System.Drawing.Point(6, 222)
         Me.lblAdmin1.Name = "lblAdmin1"
         Me.lblAdmin1.Size = New System.Drawing.Size(60, 20)
-        Me.lblAdmin1.TabIndex = 32
+        Me.lblAdmin1.TabIndex = 29
         '
-        'Label219
+        'Label218
         '
-        Me.Label219.Location = New System.Drawing.Point(270, 278)
-        Me.Label219.Name = "Label219"
-        Me.Label219.Size = New System.Drawing.Size(95, 18)
-        Me.Label219.TabIndex = 33
-        Me.Label219.Text = "Search Date 1"
+        Me.Label218.Location = New System.Drawing.Point(270, 254)
+        Me.Label218.Name = "Label218"
+        Me.Label218.Size = New System.Drawing.Size(95, 18)
+        Me.Label218.TabIndex = 30
+        Me.Label218.Text = "Search Date 1"
+        '
+        'chkSkiptrace_Needed1
+        '
+        Me.chkSkiptrace_Needed1.Location = New System.Drawing.Point(6, 272)
+        Me.chkSkiptrace_Needed1.Name = "chkSkiptrace_Needed1"
+        Me.chkSkiptrace_Needed1.Size = New System.Drawing.Size(156, 20)
+        Me.chkSkiptrace_Needed1.TabIndex = 31
+        Me.chkSkiptrace_Needed1.Text = "Skiptrace Needed 1"
+        Me.chkSkiptrace_Needed1.UseVisualStyleBackColor = True
         '
         'Pick1_1
         '
         Me.Pick1_1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick1_1.Location = New System.Drawing.Point(166, 296)
+        Me.Pick1_1.Location = New System.Drawing.Point(166, 272)
         Me.Pick1_1.Name = "Pick1_1"
         Me.Pick1_1.Size = New System.Drawing.Size(100, 20)
-        Me.Pick1_1.TabIndex = 34
+        Me.Pick1_1.TabIndex = 32
+        '
+        'txtSkiptrace_Date1
+        '
+        Me.txtSkiptrace_Date1.Location = New System.Drawing.Point(270, 272)
+        Me.txtSkiptrace_Date1.Name = "txtSkiptrace_Date1"
+        Me.txtSkiptrace_Date1.Size = New System.Drawing.Size(76, 20)
+        Me.txtSkiptrace_Date1.TabIndex = 33
         '
         'chkSearch02_Needed1
         '
-        Me.chkSearch02_Needed1.Location = New System.Drawing.Point(6, 318)
+        Me.chkSearch02_Needed1.Location = New System.Drawing.Point(6, 294)
         Me.chkSearch02_Needed1.Name = "chkSearch02_Needed1"
         Me.chkSearch02_Needed1.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch02_Needed1.TabIndex = 35
+        Me.chkSearch02_Needed1.TabIndex = 34
         Me.chkSearch02_Needed1.Text = "Search 02 Needed 1"
         Me.chkSearch02_Needed1.UseVisualStyleBackColor = True
         '
         'Pick2_1
         '
         Me.Pick2_1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick2_1.Location = New System.Drawing.Point(166, 318)
+        Me.Pick2_1.Location = New System.Drawing.Point(166, 294)
         Me.Pick2_1.Name = "Pick2_1"
         Me.Pick2_1.Size = New System.Drawing.Size(100, 20)
-        Me.Pick2_1.TabIndex = 36
+        Me.Pick2_1.TabIndex = 35
         '
         'txtSearch02_Date1
         '
-        Me.txtSearch02_Date1.Location = New System.Drawing.Point(270, 318)
+        Me.txtSearch02_Date1.Location = New System.Drawing.Point(270, 294)
         Me.txtSearch02_Date1.Name = "txtSearch02_Date1"
         Me.txtSearch02_Date1.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch02_Date1.TabIndex = 37
+        Me.txtSearch02_Date1.TabIndex = 36
         '
         'chkSearch03_Needed1
         '
-        Me.chkSearch03_Needed1.Location = New System.Drawing.Point(6, 340)
+        Me.chkSearch03_Needed1.Location = New System.Drawing.Point(6, 316)
         Me.chkSearch03_Needed1.Name = "chkSearch03_Needed1"
         Me.chkSearch03_Needed1.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch03_Needed1.TabIndex = 38
+        Me.chkSearch03_Needed1.TabIndex = 37
         Me.chkSearch03_Needed1.Text = "Search 03 Needed 1"
         Me.chkSearch03_Needed1.UseVisualStyleBackColor = True
         '
         'Pick3_1
         '
         Me.Pick3_1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick3_1.Location = New System.Drawing.Point(166, 340)
+        Me.Pick3_1.Location = New System.Drawing.Point(166, 316)
         Me.Pick3_1.Name = "Pick3_1"
         Me.Pick3_1.Size = New System.Drawing.Size(100, 20)
-        Me.Pick3_1.TabIndex = 39
+        Me.Pick3_1.TabIndex = 38
         '
         'txtSearch03_Date1
         '
-        Me.txtSearch03_Date1.Location = New System.Drawing.Point(270, 340)
+        Me.txtSearch03_Date1.Location = New System.Drawing.Point(270, 316)
         Me.txtSearch03_Date1.Name = "txtSearch03_Date1"
         Me.txtSearch03_Date1.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch03_Date1.TabIndex = 40
+        Me.txtSearch03_Date1.TabIndex = 39
         '
         'chkSearch04_Needed1
         '
-        Me.chkSearch04_Needed1.Location = New System.Drawing.Point(6, 362)
+        Me.chkSearch04_Needed1.Location = New System.Drawing.Point(6, 338)
         Me.chkSearch04_Needed1.Name = "chkSearch04_Needed1"
         Me.chkSearch04_Needed1.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch04_Needed1.TabIndex = 41
+        Me.chkSearch04_Needed1.TabIndex = 40
         Me.chkSearch04_Needed1.Text = "Search 04 Needed 1"
         Me.chkSearch04_Needed1.UseVisualStyleBackColor = True
         '
         'Pick4_1
         '
         Me.Pick4_1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick4_1.Location = New System.Drawing.Point(166, 362)
+        Me.Pick4_1.Location = New System.Drawing.Point(166, 338)
         Me.Pick4_1.Name = "Pick4_1"
         Me.Pick4_1.Size = New System.Drawing.Size(100, 20)
-        Me.Pick4_1.TabIndex = 42
+        Me.Pick4_1.TabIndex = 41
         '
         'txtSearch04_Date1
         '
-        Me.txtSearch04_Date1.Location = New System.Drawing.Point(270, 362)
+        Me.txtSearch04_Date1.Location = New System.Drawing.Point(270, 338)
         Me.txtSearch04_Date1.Name = "txtSearch04_Date1"
         Me.txtSearch04_Date1.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch04_Date1.TabIndex = 43
+        Me.txtSearch04_Date1.TabIndex = 42
         '
         'chkSearch05_Needed1
         '
-        Me.chkSearch05_Needed1.Location = New System.Drawing.Point(6, 384)
+        Me.chkSearch05_Needed1.Location = New System.Drawing.Point(6, 360)
         Me.chkSearch05_Needed1.Name = "chkSearch05_Needed1"
         Me.chkSearch05_Needed1.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch05_Needed1.TabIndex = 44
+        Me.chkSearch05_Needed1.TabIndex = 43
         Me.chkSearch05_Needed1.Text = "Search 05 Needed 1"
         Me.chkSearch05_Needed1.UseVisualStyleBackColor = True
         '
         'Pick5_1
         '
         Me.Pick5_1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick5_1.Location = New System.Drawing.Point(166, 384)
+        Me.Pick5_1.Location = New System.Drawing.Point(166, 360)
         Me.Pick5_1.Name = "Pick5_1"
         Me.Pick5_1.Size = New System.Drawing.Size(100, 20)
-        Me.Pick5_1.TabIndex = 45
+        Me.Pick5_1.TabIndex = 44
         '
         'txtSearch05_Date1
         '
-        Me.txtSearch05_Date1.Location = New System.Drawing.Point(270, 384)
+        Me.txtSearch05_Date1.Location = New System.Drawing.Point(270, 360)
         Me.txtSearch05_Date1.Name = "txtSearch05_Date1"
         Me.txtSearch05_Date1.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch05_Date1.TabIndex = 46
+        Me.txtSearch05_Date1.TabIndex = 45
         '
         'chkSearch06_Needed1
         '
-        Me.chkSearch06_Needed1.Location = New System.Drawing.Point(6, 406)
+        Me.chkSearch06_Needed1.Location = New System.Drawing.Point(6, 382)
         Me.chkSearch06_Needed1.Name = "chkSearch06_Needed1"
         Me.chkSearch06_Needed1.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch06_Needed1.TabIndex = 47
+        Me.chkSearch06_Needed1.TabIndex = 46
         Me.chkSearch06_Needed1.Text = "Search 06 Needed 1"
         Me.chkSearch06_Needed1.UseVisualStyleBackColor = True
         '
         'Pick6_1
         '
         Me.Pick6_1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick6_1.Location = New System.Drawing.Point(166, 406)
+        Me.Pick6_1.Location = New System.Drawing.Point(166, 382)
         Me.Pick6_1.Name = "Pick6_1"
         Me.Pick6_1.Size = New System.Drawing.Size(100, 20)
-        Me.Pick6_1.TabIndex = 48
+        Me.Pick6_1.TabIndex = 47
         '
         'txtSearch06_Date1
         '
-        Me.txtSearch06_Date1.Location = New System.Drawing.Point(270, 406)
+        Me.txtSearch06_Date1.Location = New System.Drawing.Point(270, 382)
         Me.txtSearch06_Date1.Name = "txtSearch06_Date1"
         Me.txtSearch06_Date1.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch06_Date1.TabIndex = 49
+        Me.txtSearch06_Date1.TabIndex = 48
         '
         'chkSearch07_Needed1
         '
-        Me.chkSearch07_Needed1.Location = New System.Drawing.Point(6, 428)
+        Me.chkSearch07_Needed1.Location = New System.Drawing.Point(6, 404)
         Me.chkSearch07_Needed1.Name = "chkSearch07_Needed1"
         Me.chkSearch07_Needed1.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch07_Needed1.TabIndex = 50
+        Me.chkSearch07_Needed1.TabIndex = 49
         Me.chkSearch07_Needed1.Text = "Search 07 Needed 1"
         Me.chkSearch07_Needed1.UseVisualStyleBackColor = True
         '
         'Pick7_1
         '
         Me.Pick7_1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick7_1.Location = New System.Drawing.Point(166, 428)
+        Me.Pick7_1.Location = New System.Drawing.Point(166, 404)
         Me.Pick7_1.Name = "Pick7_1"
         Me.Pick7_1.Size = New System.Drawing.Size(100, 20)
-        Me.Pick7_1.TabIndex = 51
+        Me.Pick7_1.TabIndex = 50
         '
         'txtSearch07_Date1
         '
-        Me.txtSearch07_Date1.Location = New System.Drawing.Point(270, 428)
+        Me.txtSearch07_Date1.Location = New System.Drawing.Point(270, 404)
         Me.txtSearch07_Date1.Name = "txtSearch07_Date1"
         Me.txtSearch07_Date1.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch07_Date1.TabIndex = 52
+        Me.txtSearch07_Date1.TabIndex = 51
         '
         'chkSearch08_Needed1
         '
-        Me.chkSearch08_Needed1.Location = New System.Drawing.Point(6, 450)
+        Me.chkSearch08_Needed1.Location = New System.Drawing.Point(6, 426)
         Me.chkSearch08_Needed1.Name = "chkSearch08_Needed1"
         Me.chkSearch08_Needed1.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch08_Needed1.TabIndex = 53
+        Me.chkSearch08_Needed1.TabIndex = 52
         Me.chkSearch08_Needed1.Text = "Search 08 Needed 1"
         Me.chkSearch08_Needed1.UseVisualStyleBackColor = True
         '
         'Pick8_1
         '
         Me.Pick8_1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick8_1.Location = New System.Drawing.Point(166, 450)
+        Me.Pick8_1.Location = New System.Drawing.Point(166, 426)
         Me.Pick8_1.Name = "Pick8_1"
         Me.Pick8_1.Size = New System.Drawing.Size(100, 20)
-        Me.Pick8_1.TabIndex = 54
+        Me.Pick8_1.TabIndex = 53
         '
         'txtSearch08_Date1
         '
-        Me.txtSearch08_Date1.Location = New System.Drawing.Point(270, 450)
+        Me.txtSearch08_Date1.Location = New System.Drawing.Point(270, 426)
         Me.txtSearch08_Date1.Name = "txtSearch08_Date1"
         Me.txtSearch08_Date1.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch08_Date1.TabIndex = 55
+        Me.txtSearch08_Date1.TabIndex = 54
         '
         'chkSearch09_Needed1
         '
-        Me.chkSearch09_Needed1.Location = New System.Drawing.Point(6, 472)
+        Me.chkSearch09_Needed1.Location = New System.Drawing.Point(6, 448)
         Me.chkSearch09_Needed1.Name = "chkSearch09_Needed1"
         Me.chkSearch09_Needed1.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch09_Needed1.TabIndex = 56
+        Me.chkSearch09_Needed1.TabIndex = 55
         Me.chkSearch09_Needed1.Text = "Search 09 Needed 1"
         Me.chkSearch09_Needed1.UseVisualStyleBackColor = True
         '
         'Pick9_1
         '
         Me.Pick9_1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick9_1.Location = New System.Drawing.Point(166, 472)
+        Me.Pick9_1.Location = New System.Drawing.Point(166, 448)
         Me.Pick9_1.Name = "Pick9_1"
         Me.Pick9_1.Size = New System.Drawing.Size(100, 20)
-        Me.Pick9_1.TabIndex = 57
+        Me.Pick9_1.TabIndex = 56
         '
         'txtSearch09_Date1
         '
-        Me.txtSearch09_Date1.Location = New System.Drawing.Point(270, 472)
+        Me.txtSearch09_Date1.Location = New System.Drawing.Point(270, 448)
         Me.txtSearch09_Date1.Name = "txtSearch09_Date1"
         Me.txtSearch09_Date1.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch09_Date1.TabIndex = 58
+        Me.txtSearch09_Date1.TabIndex = 57
         '
         'chkSearch10_Needed1
         '
-        Me.chkSearch10_Needed1.Location = New System.Drawing.Point(6, 494)
+        Me.chkSearch10_Needed1.Location = New System.Drawing.Point(6, 470)
         Me.chkSearch10_Needed1.Name = "chkSearch10_Needed1"
         Me.chkSearch10_Needed1.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch10_Needed1.TabIndex = 59
+        Me.chkSearch10_Needed1.TabIndex = 58
         Me.chkSearch10_Needed1.Text = "Search 10 Needed 1"
         Me.chkSearch10_Needed1.UseVisualStyleBackColor = True
         '
         'Pick10_1
         '
         Me.Pick10_1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick10_1.Location = New System.Drawing.Point(166, 494)
+        Me.Pick10_1.Location = New System.Drawing.Point(166, 470)
         Me.Pick10_1.Name = "Pick10_1"
         Me.Pick10_1.Size = New System.Drawing.Size(100, 20)
-        Me.Pick10_1.TabIndex = 60
+        Me.Pick10_1.TabIndex = 59
         '
         'txtSearch10_Date1
         '
-        Me.txtSearch10_Date1.Location = New System.Drawing.Point(270, 494)
+        Me.txtSearch10_Date1.Location = New System.Drawing.Point(270, 470)
         Me.txtSearch10_Date1.Name = "txtSearch10_Date1"
         Me.txtSearch10_Date1.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch10_Date1.TabIndex = 61
+        Me.txtSearch10_Date1.TabIndex = 60
         '
         'chkSearch11_Needed1
         '
-        Me.chkSearch11_Needed1.Location = New System.Drawing.Point(6, 516)
+        Me.chkSearch11_Needed1.Location = New System.Drawing.Point(6, 492)
         Me.chkSearch11_Needed1.Name = "chkSearch11_Needed1"
         Me.chkSearch11_Needed1.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch11_Needed1.TabIndex = 62
+        Me.chkSearch11_Needed1.TabIndex = 61
         Me.chkSearch11_Needed1.Text = "Search 11 Needed 1"
         Me.chkSearch11_Needed1.UseVisualStyleBackColor = True
         '
         'Pick11_1
         '
         Me.Pick11_1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick11_1.Location = New System.Drawing.Point(166, 516)
+        Me.Pick11_1.Location = New System.Drawing.Point(166, 492)
         Me.Pick11_1.Name = "Pick11_1"
         Me.Pick11_1.Size = New System.Drawing.Size(100, 20)
-        Me.Pick11_1.TabIndex = 63
+        Me.Pick11_1.TabIndex = 62
         '
         'txtSearch11_Date1
         '
-        Me.txtSearch11_Date1.Location = New System.Drawing.Point(270, 516)
+        Me.txtSearch11_Date1.Location = New System.Drawing.Point(270, 492)
         Me.txtSearch11_Date1.Name = "txtSearch11_Date1"
         Me.txtSearch11_Date1.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch11_Date1.TabIndex = 64
+        Me.txtSearch11_Date1.TabIndex = 63
         '
         'chkSearch12_Needed1
         '
-        Me.chkSearch12_Needed1.Location = New System.Drawing.Point(6, 538)
+        Me.chkSearch12_Needed1.Location = New System.Drawing.Point(6, 514)
         Me.chkSearch12_Needed1.Name = "chkSearch12_Needed1"
         Me.chkSearch12_Needed1.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch12_Needed1.TabIndex = 65
+        Me.chkSearch12_Needed1.TabIndex = 64
         Me.chkSearch12_Needed1.Text = "Search 12 Needed 1"
         Me.chkSearch12_Needed1.UseVisualStyleBackColor = True
         '
         'Pick12_1
         '
         Me.Pick12_1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick12_1.Location = New System.Drawing.Point(166, 538)
+        Me.Pick12_1.Location = New System.Drawing.Point(166, 514)
         Me.Pick12_1.Name = "Pick12_1"
         Me.Pick12_1.Size = New System.Drawing.Size(100, 20)
-        Me.Pick12_1.TabIndex = 66
+        Me.Pick12_1.TabIndex = 65
         '
         'txtSearch12_Date1
         '
-        Me.txtSearch12_Date1.Location = New System.Drawing.Point(270, 538)
+        Me.txtSearch12_Date1.Location = New System.Drawing.Point(270, 514)
         Me.txtSearch12_Date1.Name = "txtSearch12_Date1"
         Me.txtSearch12_Date1.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch12_Date1.TabIndex = 67
+        Me.txtSearch12_Date1.TabIndex = 66
         '
         'chkSearch13_Needed1
         '
-        Me.chkSearch13_Needed1.Location = New System.Drawing.Point(6, 560)
+        Me.chkSearch13_Needed1.Location = New System.Drawing.Point(6, 536)
         Me.chkSearch13_Needed1.Name = "chkSearch13_Needed1"
         Me.chkSearch13_Needed1.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch13_Needed1.TabIndex = 68
+        Me.chkSearch13_Needed1.TabIndex = 67
         Me.chkSearch13_Needed1.Text = "Search 13 Needed 1"
         Me.chkSearch13_Needed1.UseVisualStyleBackColor = True
         '
         'Pick13_1
         '
         Me.Pick13_1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick13_1.Location = New System.Drawing.Point(166, 560)
+        Me.Pick13_1.Location = New System.Drawing.Point(166, 536)
         Me.Pick13_1.Name = "Pick13_1"
         Me.Pick13_1.Size = New System.Drawing.Size(100, 20)
-        Me.Pick13_1.TabIndex = 69
+        Me.Pick13_1.TabIndex = 68
         '
         'txtSearch13_Date1
         '
-        Me.txtSearch13_Date1.Location = New System.Drawing.Point(270, 560)
+        Me.txtSearch13_Date1.Location = New System.Drawing.Point(270, 536)
         Me.txtSearch13_Date1.Name = "txtSearch13_Date1"
         Me.txtSearch13_Date1.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch13_Date1.TabIndex = 70
+        Me.txtSearch13_Date1.TabIndex = 69
         '
         'chkSearch14_Needed1
         '
-        Me.chkSearch14_Needed1.Location = New System.Drawing.Point(6, 582)
+        Me.chkSearch14_Needed1.Location = New System.Drawing.Point(6, 558)
         Me.chkSearch14_Needed1.Name = "chkSearch14_Needed1"
         Me.chkSearch14_Needed1.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch14_Needed1.TabIndex = 71
+        Me.chkSearch14_Needed1.TabIndex = 70
         Me.chkSearch14_Needed1.Text = "Search 14 Needed 1"
         Me.chkSearch14_Needed1.UseVisualStyleBackColor = True
         '
         'Pick14_1
         '
         Me.Pick14_1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick14_1.Location = New System.Drawing.Point(166, 582)
+        Me.Pick14_1.Location = New System.Drawing.Point(166, 558)
         Me.Pick14_1.Name = "Pick14_1"
         Me.Pick14_1.Size = New System.Drawing.Size(100, 20)
-        Me.Pick14_1.TabIndex = 72
+        Me.Pick14_1.TabIndex = 71
         '
         'txtSearch14_Date1
         '
-        Me.txtSearch14_Date1.Location = New System.Drawing.Point(270, 582)
+        Me.txtSearch14_Date1.Location = New System.Drawing.Point(270, 558)
         Me.txtSearch14_Date1.Name = "txtSearch14_Date1"
         Me.txtSearch14_Date1.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch14_Date1.TabIndex = 73
+        Me.txtSearch14_Date1.TabIndex = 72
         '
         'chkSearch15_Needed1
         '
-        Me.chkSearch15_Needed1.Location = New System.Drawing.Point(6, 604)
+        Me.chkSearch15_Needed1.Location = New System.Drawing.Point(6, 580)
         Me.chkSearch15_Needed1.Name = "chkSearch15_Needed1"
         Me.chkSearch15_Needed1.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch15_Needed1.TabIndex = 74
+        Me.chkSearch15_Needed1.TabIndex = 73
         Me.chkSearch15_Needed1.Text = "Search 15 Needed 1"
         Me.chkSearch15_Needed1.UseVisualStyleBackColor = True
         '
         'Pick15_1
         '
         Me.Pick15_1.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick15_1.Location = New System.Drawing.Point(166, 604)
+        Me.Pick15_1.Location = New System.Drawing.Point(166, 580)
         Me.Pick15_1.Name = "Pick15_1"
         Me.Pick15_1.Size = New System.Drawing.Size(100, 20)
-        Me.Pick15_1.TabIndex = 75
+        Me.Pick15_1.TabIndex = 74
         '
         'txtSearch15_Date1
         '
-        Me.txtSearch15_Date1.Location = New System.Drawing.Point(270, 604)
+        Me.txtSearch15_Date1.Location = New System.Drawing.Point(270, 580)
         Me.txtSearch15_Date1.Name = "txtSearch15_Date1"
         Me.txtSearch15_Date1.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch15_Date1.TabIndex = 76
+        Me.txtSearch15_Date1.TabIndex = 75
         '
         'Panel10
         '
-        Me.Panel10.Controls.Add(Me.Label241)
+        Me.Panel10.Controls.Add(Me.Label219)
         Me.Panel10.Controls.Add(Me.txtAccountNumber1Letters)
         Me.Panel10.Controls.Add(Me.txtIDNumber1Letters)
         Me.Panel10.Controls.Add(Me.txtLetterSettle1)
         Me.Panel10.Controls.Add(Me.txtLetterSettlePer1)
+        Me.Panel10.Controls.Add(Me.Label241)
         Me.Panel10.Controls.Add(Me.Label243)
-        Me.Panel10.Controls.Add(Me.Label249)
         Me.Panel10.Controls.Add(Me.txtPaymentStartDate1)
         Me.Panel10.Controls.Add(Me.txtNumberofDays1)
         Me.Panel10.Controls.Add(Me.txtPaymentAmount1)
-        Me.Panel10.Controls.Add(Me.Label250)
+        Me.Panel10.Controls.Add(Me.Label249)
         Me.Panel10.Controls.Add(Me.txtLetterReviewDate1)
         Me.Panel10.Controls.Add(Me.txtLastDueDate1)
         Me.Panel10.Controls.Add(Me.PickerLetters1_1)
         Me.Panel10.Controls.Add(Me.PickerLetters2_1)
         Me.Panel10.Controls.Add(Me.chkDeleteD1Review)
-        Me.Panel10.Controls.Add(Me.Label251)
+        Me.Panel10.Controls.Add(Me.Label250)
         Me.Panel10.Controls.Add(Me.cmdNote2Debtor1)
         Me.Panel10.Controls.Add(Me.cmdResetDates1)
         Me.Panel10.Controls.Add(Me.rdoDays1)
         Me.Panel10.Controls.Add(Me.rdoMonthly1)
         Me.Panel10.Controls.Add(Me.lblSettle1)
         Me.Panel10.Controls.Add(Me.Panel7)
+        Me.Panel10.Controls.Add(Me.Label252)
         Me.Panel10.Controls.Add(Me.Label254)
         Me.Panel10.Controls.Add(Me.Label257)
         Me.Panel10.Controls.Add(Me.Label258)
         Me.Panel10.Controls.Add(Me.Label260)
         Me.Panel10.Controls.Add(Me.Label262)
         Me.Panel10.Controls.Add(Me.Label264)
-        Me.Panel10.Controls.Add(Me.Label265)
         Me.Panel10.Controls.Add(Me.chkLetter011)
         Me.Panel10.Controls.Add(Me.chkNeedLetter011)
         Me.Panel10.Controls.Add(Me.chkPayroll011)
@@ -6471,18 +6169,18 @@ Partial Class frmRPAccount
         Me.Panel10.Controls.Add(Me.txtPayrollDue121)
         Me.Panel10.Controls.Add(Me.txtPayrollPrint121)
         Me.Panel10.Controls.Add(Me.txtToPrintDate121)
-        Me.Panel10.Location = New System.Drawing.Point(472, 418)
+        Me.Panel10.Location = New System.Drawing.Point(472, 322)
         Me.Panel10.Name = "Panel10"
         Me.Panel10.Size = New System.Drawing.Size(739, 490)
-        Me.Panel10.TabIndex = 144
+        Me.Panel10.TabIndex = 108
         '
-        'Label241
+        'Label219
         '
-        Me.Label241.Location = New System.Drawing.Point(6, 4)
-        Me.Label241.Name = "Label241"
-        Me.Label241.Size = New System.Drawing.Size(132, 18)
-        Me.Label241.TabIndex = 0
-        Me.Label241.Text = "Debtor 1 letters"
+        Me.Label219.Location = New System.Drawing.Point(6, 4)
+        Me.Label219.Name = "Label219"
+        Me.Label219.Size = New System.Drawing.Size(132, 18)
+        Me.Label219.TabIndex = 0
+        Me.Label219.Text = "Debtor 1 letters"
         '
         'txtAccountNumber1Letters
         '
@@ -6512,21 +6210,21 @@ Partial Class frmRPAccount
         Me.txtLetterSettlePer1.Size = New System.Drawing.Size(76, 20)
         Me.txtLetterSettlePer1.TabIndex = 4
         '
+        'Label241
+        '
+        Me.Label241.Location = New System.Drawing.Point(6, 27)
+        Me.Label241.Name = "Label241"
+        Me.Label241.Size = New System.Drawing.Size(162, 18)
+        Me.Label241.TabIndex = 5
+        Me.Label241.Text = "Account / ID (letters)"
+        '
         'Label243
         '
-        Me.Label243.Location = New System.Drawing.Point(6, 27)
+        Me.Label243.Location = New System.Drawing.Point(374, 27)
         Me.Label243.Name = "Label243"
-        Me.Label243.Size = New System.Drawing.Size(162, 18)
-        Me.Label243.TabIndex = 5
-        Me.Label243.Text = "Account / ID (letters)"
-        '
-        'Label249
-        '
-        Me.Label249.Location = New System.Drawing.Point(374, 27)
-        Me.Label249.Name = "Label249"
-        Me.Label249.Size = New System.Drawing.Size(85, 18)
-        Me.Label249.TabIndex = 6
-        Me.Label249.Text = "Settle $, %"
+        Me.Label243.Size = New System.Drawing.Size(85, 18)
+        Me.Label243.TabIndex = 6
+        Me.Label243.Text = "Settle $, %"
         '
         'txtPaymentStartDate1
         '
@@ -6549,13 +6247,13 @@ Partial Class frmRPAccount
         Me.txtPaymentAmount1.Size = New System.Drawing.Size(95, 20)
         Me.txtPaymentAmount1.TabIndex = 9
         '
-        'Label250
+        'Label249
         '
-        Me.Label250.Location = New System.Drawing.Point(6, 51)
-        Me.Label250.Name = "Label250"
-        Me.Label250.Size = New System.Drawing.Size(168, 18)
-        Me.Label250.TabIndex = 10
-        Me.Label250.Text = "Start date, days, amount"
+        Me.Label249.Location = New System.Drawing.Point(6, 51)
+        Me.Label249.Name = "Label249"
+        Me.Label249.Size = New System.Drawing.Size(168, 18)
+        Me.Label249.TabIndex = 10
+        Me.Label249.Text = "Start date, days, amount"
         '
         'txtLetterReviewDate1
         '
@@ -6596,13 +6294,13 @@ Partial Class frmRPAccount
         Me.chkDeleteD1Review.Text = "Delete D 1 Review"
         Me.chkDeleteD1Review.UseVisualStyleBackColor = True
         '
-        'Label251
+        'Label250
         '
-        Me.Label251.Location = New System.Drawing.Point(6, 75)
-        Me.Label251.Name = "Label251"
-        Me.Label251.Size = New System.Drawing.Size(155, 18)
-        Me.Label251.TabIndex = 16
-        Me.Label251.Text = "Review, last due date"
+        Me.Label250.Location = New System.Drawing.Point(6, 75)
+        Me.Label250.Name = "Label250"
+        Me.Label250.Size = New System.Drawing.Size(155, 18)
+        Me.Label250.TabIndex = 16
+        Me.Label250.Text = "Review, last due date"
         '
         'cmdNote2Debtor1
         '
@@ -6650,7 +6348,7 @@ Partial Class frmRPAccount
         '
         'Panel7
         '
-        Me.Panel7.Controls.Add(Me.Label252)
+        Me.Panel7.Controls.Add(Me.Label251)
         Me.Panel7.Controls.Add(Me.rdoSettleDollar1)
         Me.Panel7.Controls.Add(Me.rdoSettlePer1)
         Me.Panel7.Location = New System.Drawing.Point(6, 124)
@@ -6658,13 +6356,13 @@ Partial Class frmRPAccount
         Me.Panel7.Size = New System.Drawing.Size(283, 56)
         Me.Panel7.TabIndex = 22
         '
-        'Label252
+        'Label251
         '
-        Me.Label252.Location = New System.Drawing.Point(6, 4)
-        Me.Label252.Name = "Label252"
-        Me.Label252.Size = New System.Drawing.Size(83, 18)
-        Me.Label252.TabIndex = 0
-        Me.Label252.Text = "Settle by"
+        Me.Label251.Location = New System.Drawing.Point(6, 4)
+        Me.Label251.Name = "Label251"
+        Me.Label251.Size = New System.Drawing.Size(83, 18)
+        Me.Label251.TabIndex = 0
+        Me.Label251.Text = "Settle by"
         '
         'rdoSettleDollar1
         '
@@ -6684,61 +6382,61 @@ Partial Class frmRPAccount
         Me.rdoSettlePer1.Text = "Settle Per 1"
         Me.rdoSettlePer1.UseVisualStyleBackColor = True
         '
+        'Label252
+        '
+        Me.Label252.Location = New System.Drawing.Point(110, 192)
+        Me.Label252.Name = "Label252"
+        Me.Label252.Size = New System.Drawing.Size(83, 18)
+        Me.Label252.TabIndex = 23
+        Me.Label252.Text = "Need Letter"
+        '
         'Label254
         '
-        Me.Label254.Location = New System.Drawing.Point(110, 192)
+        Me.Label254.Location = New System.Drawing.Point(197, 192)
         Me.Label254.Name = "Label254"
-        Me.Label254.Size = New System.Drawing.Size(83, 18)
-        Me.Label254.TabIndex = 23
-        Me.Label254.Text = "Need Letter"
+        Me.Label254.Size = New System.Drawing.Size(55, 18)
+        Me.Label254.TabIndex = 24
+        Me.Label254.Text = "Payroll"
         '
         'Label257
         '
-        Me.Label257.Location = New System.Drawing.Point(197, 192)
+        Me.Label257.Location = New System.Drawing.Point(256, 192)
         Me.Label257.Name = "Label257"
-        Me.Label257.Size = New System.Drawing.Size(55, 18)
-        Me.Label257.TabIndex = 24
-        Me.Label257.Text = "Payroll"
+        Me.Label257.Size = New System.Drawing.Size(88, 18)
+        Me.Label257.TabIndex = 25
+        Me.Label257.Text = "Printed Date"
         '
         'Label258
         '
-        Me.Label258.Location = New System.Drawing.Point(256, 192)
+        Me.Label258.Location = New System.Drawing.Point(348, 192)
         Me.Label258.Name = "Label258"
-        Me.Label258.Size = New System.Drawing.Size(88, 18)
-        Me.Label258.TabIndex = 25
-        Me.Label258.Text = "Printed Date"
+        Me.Label258.Size = New System.Drawing.Size(76, 18)
+        Me.Label258.TabIndex = 26
+        Me.Label258.Text = "Due Date"
         '
         'Label260
         '
-        Me.Label260.Location = New System.Drawing.Point(348, 192)
+        Me.Label260.Location = New System.Drawing.Point(428, 192)
         Me.Label260.Name = "Label260"
-        Me.Label260.Size = New System.Drawing.Size(76, 18)
-        Me.Label260.TabIndex = 26
-        Me.Label260.Text = "Due Date"
+        Me.Label260.Size = New System.Drawing.Size(81, 18)
+        Me.Label260.TabIndex = 27
+        Me.Label260.Text = "Payroll Due"
         '
         'Label262
         '
-        Me.Label262.Location = New System.Drawing.Point(428, 192)
+        Me.Label262.Location = New System.Drawing.Point(513, 192)
         Me.Label262.Name = "Label262"
-        Me.Label262.Size = New System.Drawing.Size(81, 18)
-        Me.Label262.TabIndex = 27
-        Me.Label262.Text = "Payroll Due"
+        Me.Label262.Size = New System.Drawing.Size(95, 18)
+        Me.Label262.TabIndex = 28
+        Me.Label262.Text = "Payroll Print"
         '
         'Label264
         '
-        Me.Label264.Location = New System.Drawing.Point(513, 192)
+        Me.Label264.Location = New System.Drawing.Point(612, 192)
         Me.Label264.Name = "Label264"
         Me.Label264.Size = New System.Drawing.Size(95, 18)
-        Me.Label264.TabIndex = 28
-        Me.Label264.Text = "Payroll Print"
-        '
-        'Label265
-        '
-        Me.Label265.Location = New System.Drawing.Point(612, 192)
-        Me.Label265.Name = "Label265"
-        Me.Label265.Size = New System.Drawing.Size(95, 18)
-        Me.Label265.TabIndex = 29
-        Me.Label265.Text = "To Print Date"
+        Me.Label264.TabIndex = 29
+        Me.Label264.Text = "To Print Date"
         '
         'chkLetter011
         '
@@ -7472,6 +7170,299 @@ Partial Class frmRPAccount
         Me.txtToPrintDate121.Size = New System.Drawing.Size(76, 20)
         Me.txtToPrintDate121.TabIndex = 125
         '
+        'txtUserDefinedD11
+        '
+        Me.txtUserDefinedD11.Location = New System.Drawing.Point(601, 820)
+        Me.txtUserDefinedD11.Name = "txtUserDefinedD11"
+        Me.txtUserDefinedD11.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD11.TabIndex = 109
+        '
+        'txtUserDefinedD12
+        '
+        Me.txtUserDefinedD12.Location = New System.Drawing.Point(835, 820)
+        Me.txtUserDefinedD12.Name = "txtUserDefinedD12"
+        Me.txtUserDefinedD12.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD12.TabIndex = 110
+        '
+        'txtUserDefinedD13
+        '
+        Me.txtUserDefinedD13.Location = New System.Drawing.Point(1069, 820)
+        Me.txtUserDefinedD13.Name = "txtUserDefinedD13"
+        Me.txtUserDefinedD13.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD13.TabIndex = 111
+        '
+        'lblUserDefinedD11
+        '
+        Me.lblUserDefinedD11.Location = New System.Drawing.Point(472, 823)
+        Me.lblUserDefinedD11.Name = "lblUserDefinedD11"
+        Me.lblUserDefinedD11.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD11.TabIndex = 112
+        Me.lblUserDefinedD11.Text = "User Defined D 11"
+        '
+        'lblUserDefinedD12
+        '
+        Me.lblUserDefinedD12.Location = New System.Drawing.Point(706, 823)
+        Me.lblUserDefinedD12.Name = "lblUserDefinedD12"
+        Me.lblUserDefinedD12.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD12.TabIndex = 113
+        Me.lblUserDefinedD12.Text = "User Defined D 12"
+        '
+        'lblUserDefinedD13
+        '
+        Me.lblUserDefinedD13.Location = New System.Drawing.Point(940, 823)
+        Me.lblUserDefinedD13.Name = "lblUserDefinedD13"
+        Me.lblUserDefinedD13.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD13.TabIndex = 114
+        Me.lblUserDefinedD13.Text = "User Defined D 13"
+        '
+        'txtUserDefinedD14
+        '
+        Me.txtUserDefinedD14.Location = New System.Drawing.Point(601, 844)
+        Me.txtUserDefinedD14.Name = "txtUserDefinedD14"
+        Me.txtUserDefinedD14.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD14.TabIndex = 115
+        '
+        'txtUserDefinedD15
+        '
+        Me.txtUserDefinedD15.Location = New System.Drawing.Point(835, 844)
+        Me.txtUserDefinedD15.Name = "txtUserDefinedD15"
+        Me.txtUserDefinedD15.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD15.TabIndex = 116
+        '
+        'txtUserDefinedD16
+        '
+        Me.txtUserDefinedD16.Location = New System.Drawing.Point(1069, 844)
+        Me.txtUserDefinedD16.Name = "txtUserDefinedD16"
+        Me.txtUserDefinedD16.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD16.TabIndex = 117
+        '
+        'lblUserDefinedD14
+        '
+        Me.lblUserDefinedD14.Location = New System.Drawing.Point(472, 847)
+        Me.lblUserDefinedD14.Name = "lblUserDefinedD14"
+        Me.lblUserDefinedD14.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD14.TabIndex = 118
+        Me.lblUserDefinedD14.Text = "User Defined D 14"
+        '
+        'lblUserDefinedD15
+        '
+        Me.lblUserDefinedD15.Location = New System.Drawing.Point(706, 847)
+        Me.lblUserDefinedD15.Name = "lblUserDefinedD15"
+        Me.lblUserDefinedD15.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD15.TabIndex = 119
+        Me.lblUserDefinedD15.Text = "User Defined D 15"
+        '
+        'lblUserDefinedD16
+        '
+        Me.lblUserDefinedD16.Location = New System.Drawing.Point(940, 847)
+        Me.lblUserDefinedD16.Name = "lblUserDefinedD16"
+        Me.lblUserDefinedD16.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD16.TabIndex = 120
+        Me.lblUserDefinedD16.Text = "User Defined D 16"
+        '
+        'txtUserDefinedD17
+        '
+        Me.txtUserDefinedD17.Location = New System.Drawing.Point(601, 868)
+        Me.txtUserDefinedD17.Name = "txtUserDefinedD17"
+        Me.txtUserDefinedD17.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD17.TabIndex = 121
+        '
+        'txtUserDefinedD18
+        '
+        Me.txtUserDefinedD18.Location = New System.Drawing.Point(835, 868)
+        Me.txtUserDefinedD18.Name = "txtUserDefinedD18"
+        Me.txtUserDefinedD18.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD18.TabIndex = 122
+        '
+        'txtUserDefinedD19
+        '
+        Me.txtUserDefinedD19.Location = New System.Drawing.Point(1069, 868)
+        Me.txtUserDefinedD19.Name = "txtUserDefinedD19"
+        Me.txtUserDefinedD19.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD19.TabIndex = 123
+        '
+        'lblUserDefinedD17
+        '
+        Me.lblUserDefinedD17.Location = New System.Drawing.Point(472, 871)
+        Me.lblUserDefinedD17.Name = "lblUserDefinedD17"
+        Me.lblUserDefinedD17.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD17.TabIndex = 124
+        Me.lblUserDefinedD17.Text = "User Defined D 17"
+        '
+        'lblUserDefinedD18
+        '
+        Me.lblUserDefinedD18.Location = New System.Drawing.Point(706, 871)
+        Me.lblUserDefinedD18.Name = "lblUserDefinedD18"
+        Me.lblUserDefinedD18.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD18.TabIndex = 125
+        Me.lblUserDefinedD18.Text = "User Defined D 18"
+        '
+        'lblUserDefinedD19
+        '
+        Me.lblUserDefinedD19.Location = New System.Drawing.Point(940, 871)
+        Me.lblUserDefinedD19.Name = "lblUserDefinedD19"
+        Me.lblUserDefinedD19.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD19.TabIndex = 126
+        Me.lblUserDefinedD19.Text = "User Defined D 19"
+        '
+        'txtUserDefinedD110
+        '
+        Me.txtUserDefinedD110.Location = New System.Drawing.Point(608, 892)
+        Me.txtUserDefinedD110.Name = "txtUserDefinedD110"
+        Me.txtUserDefinedD110.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD110.TabIndex = 127
+        '
+        'chkActiveDebtor1
+        '
+        Me.chkActiveDebtor1.Location = New System.Drawing.Point(713, 892)
+        Me.chkActiveDebtor1.Name = "chkActiveDebtor1"
+        Me.chkActiveDebtor1.Size = New System.Drawing.Size(135, 20)
+        Me.chkActiveDebtor1.TabIndex = 128
+        Me.chkActiveDebtor1.Text = "Active Debtor 1"
+        Me.chkActiveDebtor1.UseVisualStyleBackColor = True
+        '
+        'chkActiveExecution1
+        '
+        Me.chkActiveExecution1.Location = New System.Drawing.Point(858, 892)
+        Me.chkActiveExecution1.Name = "chkActiveExecution1"
+        Me.chkActiveExecution1.Size = New System.Drawing.Size(156, 20)
+        Me.chkActiveExecution1.TabIndex = 129
+        Me.chkActiveExecution1.Text = "Active Execution 1"
+        Me.chkActiveExecution1.UseVisualStyleBackColor = True
+        '
+        'chkActivePayment1
+        '
+        Me.chkActivePayment1.Location = New System.Drawing.Point(1024, 892)
+        Me.chkActivePayment1.Name = "chkActivePayment1"
+        Me.chkActivePayment1.Size = New System.Drawing.Size(142, 20)
+        Me.chkActivePayment1.TabIndex = 130
+        Me.chkActivePayment1.Text = "Active Payment 1"
+        Me.chkActivePayment1.UseVisualStyleBackColor = True
+        '
+        'lblUserDefinedD110
+        '
+        Me.lblUserDefinedD110.Location = New System.Drawing.Point(472, 895)
+        Me.lblUserDefinedD110.Name = "lblUserDefinedD110"
+        Me.lblUserDefinedD110.Size = New System.Drawing.Size(134, 18)
+        Me.lblUserDefinedD110.TabIndex = 131
+        Me.lblUserDefinedD110.Text = "User Defined D 110"
+        '
+        'chkDead_End1
+        '
+        Me.chkDead_End1.Location = New System.Drawing.Point(472, 916)
+        Me.chkDead_End1.Name = "chkDead_End1"
+        Me.chkDead_End1.Size = New System.Drawing.Size(100, 20)
+        Me.chkDead_End1.TabIndex = 132
+        Me.chkDead_End1.Text = "Dead End 1"
+        Me.chkDead_End1.UseVisualStyleBackColor = True
+        '
+        'chkDoNotCall1
+        '
+        Me.chkDoNotCall1.Location = New System.Drawing.Point(582, 916)
+        Me.chkDoNotCall1.Name = "chkDoNotCall1"
+        Me.chkDoNotCall1.Size = New System.Drawing.Size(121, 20)
+        Me.chkDoNotCall1.TabIndex = 133
+        Me.chkDoNotCall1.Text = "Do Not Call 1"
+        Me.chkDoNotCall1.UseVisualStyleBackColor = True
+        '
+        'chkIsCollection1
+        '
+        Me.chkIsCollection1.Location = New System.Drawing.Point(713, 916)
+        Me.chkIsCollection1.Name = "chkIsCollection1"
+        Me.chkIsCollection1.Size = New System.Drawing.Size(135, 20)
+        Me.chkIsCollection1.TabIndex = 134
+        Me.chkIsCollection1.Text = "Is Collection 1"
+        Me.chkIsCollection1.UseVisualStyleBackColor = True
+        '
+        'chkIsJudgment1
+        '
+        Me.chkIsJudgment1.Location = New System.Drawing.Point(858, 916)
+        Me.chkIsJudgment1.Name = "chkIsJudgment1"
+        Me.chkIsJudgment1.Size = New System.Drawing.Size(121, 20)
+        Me.chkIsJudgment1.TabIndex = 135
+        Me.chkIsJudgment1.Text = "Is Judgment 1"
+        Me.chkIsJudgment1.UseVisualStyleBackColor = True
+        '
+        'chkMarkDebtor1
+        '
+        Me.chkMarkDebtor1.Location = New System.Drawing.Point(989, 916)
+        Me.chkMarkDebtor1.Name = "chkMarkDebtor1"
+        Me.chkMarkDebtor1.Size = New System.Drawing.Size(121, 20)
+        Me.chkMarkDebtor1.TabIndex = 136
+        Me.chkMarkDebtor1.Text = "Mark Debtor 1"
+        Me.chkMarkDebtor1.UseVisualStyleBackColor = True
+        '
+        'chkNeither1
+        '
+        Me.chkNeither1.Location = New System.Drawing.Point(472, 940)
+        Me.chkNeither1.Name = "chkNeither1"
+        Me.chkNeither1.Size = New System.Drawing.Size(93, 20)
+        Me.chkNeither1.TabIndex = 137
+        Me.chkNeither1.Text = "Neither 1"
+        Me.chkNeither1.UseVisualStyleBackColor = True
+        '
+        'chkPossExecution1
+        '
+        Me.chkPossExecution1.Location = New System.Drawing.Point(575, 940)
+        Me.chkPossExecution1.Name = "chkPossExecution1"
+        Me.chkPossExecution1.Size = New System.Drawing.Size(142, 20)
+        Me.chkPossExecution1.TabIndex = 138
+        Me.chkPossExecution1.Text = "Poss Execution 1"
+        Me.chkPossExecution1.UseVisualStyleBackColor = True
+        '
+        'chkSSI1
+        '
+        Me.chkSSI1.Location = New System.Drawing.Point(727, 940)
+        Me.chkSSI1.Name = "chkSSI1"
+        Me.chkSSI1.Size = New System.Drawing.Size(65, 20)
+        Me.chkSSI1.TabIndex = 139
+        Me.chkSSI1.Text = "SSI 1"
+        Me.chkSSI1.UseVisualStyleBackColor = True
+        '
+        'chkUpLowD1
+        '
+        Me.chkUpLowD1.Location = New System.Drawing.Point(802, 940)
+        Me.chkUpLowD1.Name = "chkUpLowD1"
+        Me.chkUpLowD1.Size = New System.Drawing.Size(100, 20)
+        Me.chkUpLowD1.TabIndex = 140
+        Me.chkUpLowD1.Text = "Up Low D 1"
+        Me.chkUpLowD1.UseVisualStyleBackColor = True
+        '
+        'chkVerifiedAddress1
+        '
+        Me.chkVerifiedAddress1.Location = New System.Drawing.Point(912, 940)
+        Me.chkVerifiedAddress1.Name = "chkVerifiedAddress1"
+        Me.chkVerifiedAddress1.Size = New System.Drawing.Size(156, 20)
+        Me.chkVerifiedAddress1.TabIndex = 141
+        Me.chkVerifiedAddress1.Text = "Verified Address 1"
+        Me.chkVerifiedAddress1.UseVisualStyleBackColor = True
+        '
+        'cmdNewEmployOrBank1
+        '
+        Me.cmdNewEmployOrBank1.Location = New System.Drawing.Point(472, 963)
+        Me.cmdNewEmployOrBank1.Name = "cmdNewEmployOrBank1"
+        Me.cmdNewEmployOrBank1.Size = New System.Drawing.Size(162, 23)
+        Me.cmdNewEmployOrBank1.TabIndex = 142
+        Me.cmdNewEmployOrBank1.Text = "New Employ Or Bank 1"
+        Me.cmdNewEmployOrBank1.UseVisualStyleBackColor = True
+        '
+        'cmdSpellCheck1
+        '
+        Me.cmdSpellCheck1.Location = New System.Drawing.Point(644, 963)
+        Me.cmdSpellCheck1.Name = "cmdSpellCheck1"
+        Me.cmdSpellCheck1.Size = New System.Drawing.Size(113, 23)
+        Me.cmdSpellCheck1.TabIndex = 143
+        Me.cmdSpellCheck1.Text = "Spell Check 1"
+        Me.cmdSpellCheck1.UseVisualStyleBackColor = True
+        '
+        'lblAge1
+        '
+        Me.lblAge1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblAge1.Location = New System.Drawing.Point(767, 964)
+        Me.lblAge1.Name = "lblAge1"
+        Me.lblAge1.Size = New System.Drawing.Size(60, 20)
+        Me.lblAge1.TabIndex = 144
+        '
         'TabDebtor2
         '
         Me.TabDebtor2.AutoScroll = True
@@ -7481,8 +7472,8 @@ Partial Class frmRPAccount
         Me.TabDebtor2.Controls.Add(Me.txtD_FIRST_NAME2)
         Me.TabDebtor2.Controls.Add(Me.txtD_MAILNAME2)
         Me.TabDebtor2.Controls.Add(Me.txtAKA2)
+        Me.TabDebtor2.Controls.Add(Me.Label265)
         Me.TabDebtor2.Controls.Add(Me.Label266)
-        Me.TabDebtor2.Controls.Add(Me.Label267)
         Me.TabDebtor2.Controls.Add(Me.txtD_ADDRESS2)
         Me.TabDebtor2.Controls.Add(Me.txtD_CITY2)
         Me.TabDebtor2.Controls.Add(Me.txtD_State2)
@@ -7490,8 +7481,8 @@ Partial Class frmRPAccount
         Me.TabDebtor2.Controls.Add(Me.txtAddress_Date2)
         Me.TabDebtor2.Controls.Add(Me.txtAddress_Verified_Date2)
         Me.TabDebtor2.Controls.Add(Me.PickerDebtorAddress2)
+        Me.TabDebtor2.Controls.Add(Me.Label267)
         Me.TabDebtor2.Controls.Add(Me.Label272)
-        Me.TabDebtor2.Controls.Add(Me.Label273)
         Me.TabDebtor2.Controls.Add(Me.txtPhone1Date2)
         Me.TabDebtor2.Controls.Add(Me.PickerPhone12)
         Me.TabDebtor2.Controls.Add(Me.txtPhone2Date2)
@@ -7499,30 +7490,30 @@ Partial Class frmRPAccount
         Me.TabDebtor2.Controls.Add(Me.txtD_SSN2)
         Me.TabDebtor2.Controls.Add(Me.txtD_DOB2)
         Me.TabDebtor2.Controls.Add(Me.txtD_GENDER2)
+        Me.TabDebtor2.Controls.Add(Me.Label273)
         Me.TabDebtor2.Controls.Add(Me.Label274)
-        Me.TabDebtor2.Controls.Add(Me.Label297)
         Me.TabDebtor2.Controls.Add(Me.txtD_DL2)
         Me.TabDebtor2.Controls.Add(Me.txtD_DL_STATE2)
         Me.TabDebtor2.Controls.Add(Me.txtD_EMAIL2)
         Me.TabDebtor2.Controls.Add(Me.txtD_SPOUSE_NAME2)
         Me.TabDebtor2.Controls.Add(Me.txtD_SPOUSE_SSN2)
         Me.TabDebtor2.Controls.Add(Me.txtD_SPOUSE_DOB2)
+        Me.TabDebtor2.Controls.Add(Me.Label297)
         Me.TabDebtor2.Controls.Add(Me.Label315)
-        Me.TabDebtor2.Controls.Add(Me.Label316)
         Me.TabDebtor2.Controls.Add(Me.txtD_SPOUSE_DL2)
         Me.TabDebtor2.Controls.Add(Me.txtD_SPOUSE_DL_STATE2)
         Me.TabDebtor2.Controls.Add(Me.txtLandlor2)
         Me.TabDebtor2.Controls.Add(Me.txtLandlor_Date2)
+        Me.TabDebtor2.Controls.Add(Me.Label316)
         Me.TabDebtor2.Controls.Add(Me.Label317)
-        Me.TabDebtor2.Controls.Add(Me.Label318)
         Me.TabDebtor2.Controls.Add(Me.txtENAME2)
         Me.TabDebtor2.Controls.Add(Me.txtEADDRESS2)
         Me.TabDebtor2.Controls.Add(Me.txtEPHONE2)
         Me.TabDebtor2.Controls.Add(Me.txtEContact_Name2)
         Me.TabDebtor2.Controls.Add(Me.txtEDATE2)
         Me.TabDebtor2.Controls.Add(Me.txtEmployID2)
+        Me.TabDebtor2.Controls.Add(Me.Label318)
         Me.TabDebtor2.Controls.Add(Me.Label319)
-        Me.TabDebtor2.Controls.Add(Me.Label320)
         Me.TabDebtor2.Controls.Add(Me.txtBANKNAME12)
         Me.TabDebtor2.Controls.Add(Me.txtBADDRESS12)
         Me.TabDebtor2.Controls.Add(Me.txtBankPhone12)
@@ -7530,8 +7521,8 @@ Partial Class frmRPAccount
         Me.TabDebtor2.Controls.Add(Me.txtACCOUNT12)
         Me.TabDebtor2.Controls.Add(Me.txtBANKDATE12)
         Me.TabDebtor2.Controls.Add(Me.txtBankID12)
+        Me.TabDebtor2.Controls.Add(Me.Label320)
         Me.TabDebtor2.Controls.Add(Me.Label321)
-        Me.TabDebtor2.Controls.Add(Me.Label322)
         Me.TabDebtor2.Controls.Add(Me.txtBANKNAME22)
         Me.TabDebtor2.Controls.Add(Me.txtBADDRESS22)
         Me.TabDebtor2.Controls.Add(Me.txtBankPhone22)
@@ -7539,14 +7530,14 @@ Partial Class frmRPAccount
         Me.TabDebtor2.Controls.Add(Me.txtACCOUNT22)
         Me.TabDebtor2.Controls.Add(Me.txtBANKDATE22)
         Me.TabDebtor2.Controls.Add(Me.txtBankID22)
+        Me.TabDebtor2.Controls.Add(Me.Label322)
         Me.TabDebtor2.Controls.Add(Me.Label323)
-        Me.TabDebtor2.Controls.Add(Me.Label324)
         Me.TabDebtor2.Controls.Add(Me.txtASSETS12)
         Me.TabDebtor2.Controls.Add(Me.txtASSETSDATE12)
         Me.TabDebtor2.Controls.Add(Me.txtASSETS22)
         Me.TabDebtor2.Controls.Add(Me.txtASSETSDATE22)
+        Me.TabDebtor2.Controls.Add(Me.Label324)
         Me.TabDebtor2.Controls.Add(Me.Label325)
-        Me.TabDebtor2.Controls.Add(Me.Label326)
         Me.TabDebtor2.Controls.Add(Me.txtOTHER12)
         Me.TabDebtor2.Controls.Add(Me.txtOtherDate12)
         Me.TabDebtor2.Controls.Add(Me.txtOTHER22)
@@ -7555,55 +7546,56 @@ Partial Class frmRPAccount
         Me.TabDebtor2.Controls.Add(Me.txtOtherDate32)
         Me.TabDebtor2.Controls.Add(Me.txtOTHER42)
         Me.TabDebtor2.Controls.Add(Me.txtOtherDate42)
+        Me.TabDebtor2.Controls.Add(Me.Label326)
         Me.TabDebtor2.Controls.Add(Me.Label327)
-        Me.TabDebtor2.Controls.Add(Me.Label328)
         Me.TabDebtor2.Controls.Add(Me.txtIdNumber2)
         Me.TabDebtor2.Controls.Add(Me.txtCountyResidence2)
         Me.TabDebtor2.Controls.Add(Me.cboBank12)
         Me.TabDebtor2.Controls.Add(Me.cboBank22)
         Me.TabDebtor2.Controls.Add(Me.cboEmployer2)
+        Me.TabDebtor2.Controls.Add(Me.Label328)
         Me.TabDebtor2.Controls.Add(Me.Label329)
         Me.TabDebtor2.Controls.Add(Me.Label330)
-        Me.TabDebtor2.Controls.Add(Me.Label331)
         Me.TabDebtor2.Controls.Add(Me.cboLastResult2)
         Me.TabDebtor2.Controls.Add(Me.txtD_PHONE12)
         Me.TabDebtor2.Controls.Add(Me.txtD_PHONE22)
         Me.TabDebtor2.Controls.Add(Me.txtDebtorRemarks2)
         Me.TabDebtor2.Controls.Add(Me.txtFollowUp2)
+        Me.TabDebtor2.Controls.Add(Me.Label331)
         Me.TabDebtor2.Controls.Add(Me.Label332)
         Me.TabDebtor2.Controls.Add(Me.Label333)
         Me.TabDebtor2.Controls.Add(Me.Label334)
-        Me.TabDebtor2.Controls.Add(Me.Label335)
         Me.TabDebtor2.Controls.Add(Me.txtNewNotes2)
         Me.TabDebtor2.Controls.Add(Me.txtNotes2)
+        Me.TabDebtor2.Controls.Add(Me.Label335)
+        Me.TabDebtor2.Controls.Add(Me.Label336)
+        Me.TabDebtor2.Controls.Add(Me.tbcControl2)
+        Me.TabDebtor2.Controls.Add(Me.Panel11)
         Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD21)
         Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD22)
         Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD23)
-        Me.TabDebtor2.Controls.Add(Me.Label336)
-        Me.TabDebtor2.Controls.Add(Me.Label338)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD21)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD22)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD23)
         Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD24)
         Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD25)
         Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD26)
-        Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD27)
-        Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD28)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD24)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD25)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD26)
+        Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD27)
+        Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD28)
+        Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD29)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD27)
         Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD28)
-        Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD29)
+        Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD29)
         Me.TabDebtor2.Controls.Add(Me.txtUserDefinedD210)
         Me.TabDebtor2.Controls.Add(Me.chkActiveDebtor2)
         Me.TabDebtor2.Controls.Add(Me.chkActiveExecution2)
         Me.TabDebtor2.Controls.Add(Me.chkActivePayment2)
+        Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD210)
         Me.TabDebtor2.Controls.Add(Me.chkDead_End2)
         Me.TabDebtor2.Controls.Add(Me.chkDoNotCall2)
-        Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD29)
-        Me.TabDebtor2.Controls.Add(Me.lblUserDefinedD210)
-        Me.TabDebtor2.Controls.Add(Me.cmdNewEmployOrBank2)
         Me.TabDebtor2.Controls.Add(Me.chkIsCollection2)
         Me.TabDebtor2.Controls.Add(Me.chkIsJudgment2)
         Me.TabDebtor2.Controls.Add(Me.chkMarkDebtor2)
@@ -7612,10 +7604,9 @@ Partial Class frmRPAccount
         Me.TabDebtor2.Controls.Add(Me.chkSSI2)
         Me.TabDebtor2.Controls.Add(Me.chkUpLowD2)
         Me.TabDebtor2.Controls.Add(Me.chkVerifiedAddress2)
+        Me.TabDebtor2.Controls.Add(Me.cmdNewEmployOrBank2)
         Me.TabDebtor2.Controls.Add(Me.cmdSpellCheck2)
         Me.TabDebtor2.Controls.Add(Me.lblAge2)
-        Me.TabDebtor2.Controls.Add(Me.tbcControl2)
-        Me.TabDebtor2.Controls.Add(Me.Panel11)
         Me.TabDebtor2.Name = "TabDebtor2"
         Me.TabDebtor2.Padding = New System.Windows.Forms.Padding(3)
         Me.TabDebtor2.TabIndex = 2
@@ -7677,21 +7668,21 @@ Partial Class frmRPAccount
         Me.txtAKA2.Size = New System.Drawing.Size(95, 20)
         Me.txtAKA2.TabIndex = 5
         '
+        'Label265
+        '
+        Me.Label265.Location = New System.Drawing.Point(6, 9)
+        Me.Label265.Name = "Label265"
+        Me.Label265.Size = New System.Drawing.Size(120, 18)
+        Me.Label265.TabIndex = 6
+        Me.Label265.Text = "Last, first name"
+        '
         'Label266
         '
-        Me.Label266.Location = New System.Drawing.Point(6, 9)
+        Me.Label266.Location = New System.Drawing.Point(462, 9)
         Me.Label266.Name = "Label266"
-        Me.Label266.Size = New System.Drawing.Size(120, 18)
-        Me.Label266.TabIndex = 6
-        Me.Label266.Text = "Last, first name"
-        '
-        'Label267
-        '
-        Me.Label267.Location = New System.Drawing.Point(462, 9)
-        Me.Label267.Name = "Label267"
-        Me.Label267.Size = New System.Drawing.Size(106, 18)
-        Me.Label267.TabIndex = 7
-        Me.Label267.Text = "Mail name, AKA"
+        Me.Label266.Size = New System.Drawing.Size(106, 18)
+        Me.Label266.TabIndex = 7
+        Me.Label266.Text = "Mail name, AKA"
         '
         'txtD_ADDRESS2
         '
@@ -7743,21 +7734,21 @@ Partial Class frmRPAccount
         Me.PickerDebtorAddress2.Size = New System.Drawing.Size(100, 20)
         Me.PickerDebtorAddress2.TabIndex = 14
         '
+        'Label267
+        '
+        Me.Label267.Location = New System.Drawing.Point(6, 33)
+        Me.Label267.Name = "Label267"
+        Me.Label267.Size = New System.Drawing.Size(168, 18)
+        Me.Label267.TabIndex = 15
+        Me.Label267.Text = "Address, city, state, zip"
+        '
         'Label272
         '
-        Me.Label272.Location = New System.Drawing.Point(6, 33)
+        Me.Label272.Location = New System.Drawing.Point(605, 33)
         Me.Label272.Name = "Label272"
-        Me.Label272.Size = New System.Drawing.Size(168, 18)
-        Me.Label272.TabIndex = 15
-        Me.Label272.Text = "Address, city, state, zip"
-        '
-        'Label273
-        '
-        Me.Label273.Location = New System.Drawing.Point(605, 33)
-        Me.Label273.Name = "Label273"
-        Me.Label273.Size = New System.Drawing.Size(162, 18)
-        Me.Label273.TabIndex = 16
-        Me.Label273.Text = "Address date, verified"
+        Me.Label272.Size = New System.Drawing.Size(162, 18)
+        Me.Label272.TabIndex = 16
+        Me.Label272.Text = "Address date, verified"
         '
         'txtPhone1Date2
         '
@@ -7810,21 +7801,21 @@ Partial Class frmRPAccount
         Me.txtD_GENDER2.Size = New System.Drawing.Size(95, 20)
         Me.txtD_GENDER2.TabIndex = 23
         '
+        'Label273
+        '
+        Me.Label273.Location = New System.Drawing.Point(6, 57)
+        Me.Label273.Name = "Label273"
+        Me.Label273.Size = New System.Drawing.Size(85, 18)
+        Me.Label273.TabIndex = 24
+        Me.Label273.Text = "Phone dates"
+        '
         'Label274
         '
-        Me.Label274.Location = New System.Drawing.Point(6, 57)
+        Me.Label274.Location = New System.Drawing.Point(467, 57)
         Me.Label274.Name = "Label274"
-        Me.Label274.Size = New System.Drawing.Size(85, 18)
-        Me.Label274.TabIndex = 24
-        Me.Label274.Text = "Phone dates"
-        '
-        'Label297
-        '
-        Me.Label297.Location = New System.Drawing.Point(467, 57)
-        Me.Label297.Name = "Label297"
-        Me.Label297.Size = New System.Drawing.Size(120, 18)
-        Me.Label297.TabIndex = 25
-        Me.Label297.Text = "SSN, DOB, gender"
+        Me.Label274.Size = New System.Drawing.Size(120, 18)
+        Me.Label274.TabIndex = 25
+        Me.Label274.Text = "SSN, DOB, gender"
         '
         'txtD_DL2
         '
@@ -7868,21 +7859,21 @@ Partial Class frmRPAccount
         Me.txtD_SPOUSE_DOB2.Size = New System.Drawing.Size(76, 20)
         Me.txtD_SPOUSE_DOB2.TabIndex = 31
         '
+        'Label297
+        '
+        Me.Label297.Location = New System.Drawing.Point(6, 81)
+        Me.Label297.Name = "Label297"
+        Me.Label297.Size = New System.Drawing.Size(162, 18)
+        Me.Label297.TabIndex = 32
+        Me.Label297.Text = "Licence, state, e-mail"
+        '
         'Label315
         '
-        Me.Label315.Location = New System.Drawing.Point(6, 81)
+        Me.Label315.Location = New System.Drawing.Point(538, 81)
         Me.Label315.Name = "Label315"
-        Me.Label315.Size = New System.Drawing.Size(162, 18)
-        Me.Label315.TabIndex = 32
-        Me.Label315.Text = "Licence, state, e-mail"
-        '
-        'Label316
-        '
-        Me.Label316.Location = New System.Drawing.Point(538, 81)
-        Me.Label316.Name = "Label316"
-        Me.Label316.Size = New System.Drawing.Size(155, 18)
-        Me.Label316.TabIndex = 33
-        Me.Label316.Text = "Spouse name, SSN, DOB"
+        Me.Label315.Size = New System.Drawing.Size(155, 18)
+        Me.Label315.TabIndex = 33
+        Me.Label315.Text = "Spouse name, SSN, DOB"
         '
         'txtD_SPOUSE_DL2
         '
@@ -7912,21 +7903,21 @@ Partial Class frmRPAccount
         Me.txtLandlor_Date2.Size = New System.Drawing.Size(76, 20)
         Me.txtLandlor_Date2.TabIndex = 37
         '
+        'Label316
+        '
+        Me.Label316.Location = New System.Drawing.Point(6, 105)
+        Me.Label316.Name = "Label316"
+        Me.Label316.Size = New System.Drawing.Size(155, 18)
+        Me.Label316.TabIndex = 38
+        Me.Label316.Text = "Spouse licence, state"
+        '
         'Label317
         '
-        Me.Label317.Location = New System.Drawing.Point(6, 105)
+        Me.Label317.Location = New System.Drawing.Point(367, 105)
         Me.Label317.Name = "Label317"
-        Me.Label317.Size = New System.Drawing.Size(155, 18)
-        Me.Label317.TabIndex = 38
-        Me.Label317.Text = "Spouse licence, state"
-        '
-        'Label318
-        '
-        Me.Label318.Location = New System.Drawing.Point(367, 105)
-        Me.Label318.Name = "Label318"
-        Me.Label318.Size = New System.Drawing.Size(106, 18)
-        Me.Label318.TabIndex = 39
-        Me.Label318.Text = "Landlord, date"
+        Me.Label317.Size = New System.Drawing.Size(106, 18)
+        Me.Label317.TabIndex = 39
+        Me.Label317.Text = "Landlord, date"
         '
         'txtENAME2
         '
@@ -7970,21 +7961,21 @@ Partial Class frmRPAccount
         Me.txtEmployID2.Size = New System.Drawing.Size(95, 20)
         Me.txtEmployID2.TabIndex = 45
         '
+        'Label318
+        '
+        Me.Label318.Location = New System.Drawing.Point(6, 129)
+        Me.Label318.Name = "Label318"
+        Me.Label318.Size = New System.Drawing.Size(168, 18)
+        Me.Label318.TabIndex = 46
+        Me.Label318.Text = "Employer, address, phone"
+        '
         'Label319
         '
-        Me.Label319.Location = New System.Drawing.Point(6, 129)
+        Me.Label319.Location = New System.Drawing.Point(609, 129)
         Me.Label319.Name = "Label319"
         Me.Label319.Size = New System.Drawing.Size(168, 18)
-        Me.Label319.TabIndex = 46
-        Me.Label319.Text = "Employer, address, phone"
-        '
-        'Label320
-        '
-        Me.Label320.Location = New System.Drawing.Point(609, 129)
-        Me.Label320.Name = "Label320"
-        Me.Label320.Size = New System.Drawing.Size(168, 18)
-        Me.Label320.TabIndex = 47
-        Me.Label320.Text = "Employer contact, date, ID"
+        Me.Label319.TabIndex = 47
+        Me.Label319.Text = "Employer contact, date, ID"
         '
         'txtBANKNAME12
         '
@@ -8035,21 +8026,21 @@ Partial Class frmRPAccount
         Me.txtBankID12.Size = New System.Drawing.Size(95, 20)
         Me.txtBankID12.TabIndex = 54
         '
+        'Label320
+        '
+        Me.Label320.Location = New System.Drawing.Point(6, 153)
+        Me.Label320.Name = "Label320"
+        Me.Label320.Size = New System.Drawing.Size(168, 18)
+        Me.Label320.TabIndex = 55
+        Me.Label320.Text = "Bank 1: name, address, phone"
+        '
         'Label321
         '
-        Me.Label321.Location = New System.Drawing.Point(6, 153)
+        Me.Label321.Location = New System.Drawing.Point(609, 153)
         Me.Label321.Name = "Label321"
         Me.Label321.Size = New System.Drawing.Size(168, 18)
-        Me.Label321.TabIndex = 55
-        Me.Label321.Text = "Bank 1: name, address, phone"
-        '
-        'Label322
-        '
-        Me.Label322.Location = New System.Drawing.Point(609, 153)
-        Me.Label322.Name = "Label322"
-        Me.Label322.Size = New System.Drawing.Size(168, 18)
-        Me.Label322.TabIndex = 56
-        Me.Label322.Text = "Bank 1: routing, account, date, ID"
+        Me.Label321.TabIndex = 56
+        Me.Label321.Text = "Bank 1: routing, account, date, ID"
         '
         'txtBANKNAME22
         '
@@ -8100,21 +8091,21 @@ Partial Class frmRPAccount
         Me.txtBankID22.Size = New System.Drawing.Size(95, 20)
         Me.txtBankID22.TabIndex = 63
         '
+        'Label322
+        '
+        Me.Label322.Location = New System.Drawing.Point(6, 177)
+        Me.Label322.Name = "Label322"
+        Me.Label322.Size = New System.Drawing.Size(168, 18)
+        Me.Label322.TabIndex = 64
+        Me.Label322.Text = "Bank 2: name, address, phone"
+        '
         'Label323
         '
-        Me.Label323.Location = New System.Drawing.Point(6, 177)
+        Me.Label323.Location = New System.Drawing.Point(609, 177)
         Me.Label323.Name = "Label323"
         Me.Label323.Size = New System.Drawing.Size(168, 18)
-        Me.Label323.TabIndex = 64
-        Me.Label323.Text = "Bank 2: name, address, phone"
-        '
-        'Label324
-        '
-        Me.Label324.Location = New System.Drawing.Point(609, 177)
-        Me.Label324.Name = "Label324"
-        Me.Label324.Size = New System.Drawing.Size(168, 18)
-        Me.Label324.TabIndex = 65
-        Me.Label324.Text = "Bank 2: routing, account, date, ID"
+        Me.Label323.TabIndex = 65
+        Me.Label323.Text = "Bank 2: routing, account, date, ID"
         '
         'txtASSETS12
         '
@@ -8144,21 +8135,21 @@ Partial Class frmRPAccount
         Me.txtASSETSDATE22.Size = New System.Drawing.Size(160, 20)
         Me.txtASSETSDATE22.TabIndex = 69
         '
+        'Label324
+        '
+        Me.Label324.Location = New System.Drawing.Point(6, 201)
+        Me.Label324.Name = "Label324"
+        Me.Label324.Size = New System.Drawing.Size(106, 18)
+        Me.Label324.TabIndex = 70
+        Me.Label324.Text = "Assets 1, date"
+        '
         'Label325
         '
-        Me.Label325.Location = New System.Drawing.Point(6, 201)
+        Me.Label325.Location = New System.Drawing.Point(448, 201)
         Me.Label325.Name = "Label325"
         Me.Label325.Size = New System.Drawing.Size(106, 18)
-        Me.Label325.TabIndex = 70
-        Me.Label325.Text = "Assets 1, date"
-        '
-        'Label326
-        '
-        Me.Label326.Location = New System.Drawing.Point(448, 201)
-        Me.Label326.Name = "Label326"
-        Me.Label326.Size = New System.Drawing.Size(106, 18)
-        Me.Label326.TabIndex = 71
-        Me.Label326.Text = "Assets 2, date"
+        Me.Label325.TabIndex = 71
+        Me.Label325.Text = "Assets 2, date"
         '
         'txtOTHER12
         '
@@ -8216,21 +8207,21 @@ Partial Class frmRPAccount
         Me.txtOtherDate42.Size = New System.Drawing.Size(76, 20)
         Me.txtOtherDate42.TabIndex = 79
         '
+        'Label326
+        '
+        Me.Label326.Location = New System.Drawing.Point(6, 225)
+        Me.Label326.Name = "Label326"
+        Me.Label326.Size = New System.Drawing.Size(78, 18)
+        Me.Label326.TabIndex = 80
+        Me.Label326.Text = "Other 1, 2"
+        '
         'Label327
         '
-        Me.Label327.Location = New System.Drawing.Point(6, 225)
+        Me.Label327.Location = New System.Drawing.Point(580, 225)
         Me.Label327.Name = "Label327"
         Me.Label327.Size = New System.Drawing.Size(78, 18)
-        Me.Label327.TabIndex = 80
-        Me.Label327.Text = "Other 1, 2"
-        '
-        'Label328
-        '
-        Me.Label328.Location = New System.Drawing.Point(580, 225)
-        Me.Label328.Name = "Label328"
-        Me.Label328.Size = New System.Drawing.Size(78, 18)
-        Me.Label328.TabIndex = 81
-        Me.Label328.Text = "Other 3, 4"
+        Me.Label327.TabIndex = 81
+        Me.Label327.Text = "Other 3, 4"
         '
         'txtIdNumber2
         '
@@ -8267,29 +8258,29 @@ Partial Class frmRPAccount
         Me.cboEmployer2.Size = New System.Drawing.Size(150, 20)
         Me.cboEmployer2.TabIndex = 86
         '
+        'Label328
+        '
+        Me.Label328.Location = New System.Drawing.Point(6, 249)
+        Me.Label328.Name = "Label328"
+        Me.Label328.Size = New System.Drawing.Size(168, 18)
+        Me.Label328.TabIndex = 87
+        Me.Label328.Text = "ID, county of residence"
+        '
         'Label329
         '
-        Me.Label329.Location = New System.Drawing.Point(6, 249)
+        Me.Label329.Location = New System.Drawing.Point(380, 249)
         Me.Label329.Name = "Label329"
-        Me.Label329.Size = New System.Drawing.Size(168, 18)
-        Me.Label329.TabIndex = 87
-        Me.Label329.Text = "ID, county of residence"
+        Me.Label329.Size = New System.Drawing.Size(36, 18)
+        Me.Label329.TabIndex = 88
+        Me.Label329.Text = "Bank"
         '
         'Label330
         '
-        Me.Label330.Location = New System.Drawing.Point(380, 249)
+        Me.Label330.Location = New System.Drawing.Point(732, 249)
         Me.Label330.Name = "Label330"
-        Me.Label330.Size = New System.Drawing.Size(36, 18)
-        Me.Label330.TabIndex = 88
-        Me.Label330.Text = "Bank"
-        '
-        'Label331
-        '
-        Me.Label331.Location = New System.Drawing.Point(732, 249)
-        Me.Label331.Name = "Label331"
-        Me.Label331.Size = New System.Drawing.Size(78, 18)
-        Me.Label331.TabIndex = 89
-        Me.Label331.Text = "Employer 2"
+        Me.Label330.Size = New System.Drawing.Size(78, 18)
+        Me.Label330.TabIndex = 89
+        Me.Label330.Text = "Employer 2"
         '
         'cboLastResult2
         '
@@ -8326,37 +8317,37 @@ Partial Class frmRPAccount
         Me.txtFollowUp2.Size = New System.Drawing.Size(95, 20)
         Me.txtFollowUp2.TabIndex = 94
         '
+        'Label331
+        '
+        Me.Label331.Location = New System.Drawing.Point(6, 273)
+        Me.Label331.Name = "Label331"
+        Me.Label331.Size = New System.Drawing.Size(99, 18)
+        Me.Label331.TabIndex = 95
+        Me.Label331.Text = "Last Result 2"
+        '
         'Label332
         '
-        Me.Label332.Location = New System.Drawing.Point(6, 273)
+        Me.Label332.Location = New System.Drawing.Point(267, 273)
         Me.Label332.Name = "Label332"
-        Me.Label332.Size = New System.Drawing.Size(99, 18)
-        Me.Label332.TabIndex = 95
-        Me.Label332.Text = "Last Result 2"
+        Me.Label332.Size = New System.Drawing.Size(43, 18)
+        Me.Label332.TabIndex = 96
+        Me.Label332.Text = "Phone"
         '
         'Label333
         '
-        Me.Label333.Location = New System.Drawing.Point(267, 273)
+        Me.Label333.Location = New System.Drawing.Point(516, 273)
         Me.Label333.Name = "Label333"
-        Me.Label333.Size = New System.Drawing.Size(43, 18)
-        Me.Label333.TabIndex = 96
-        Me.Label333.Text = "Phone"
+        Me.Label333.Size = New System.Drawing.Size(120, 18)
+        Me.Label333.TabIndex = 97
+        Me.Label333.Text = "Debtor Remarks 2"
         '
         'Label334
         '
-        Me.Label334.Location = New System.Drawing.Point(516, 273)
+        Me.Label334.Location = New System.Drawing.Point(808, 273)
         Me.Label334.Name = "Label334"
-        Me.Label334.Size = New System.Drawing.Size(120, 18)
-        Me.Label334.TabIndex = 97
-        Me.Label334.Text = "Debtor Remarks 2"
-        '
-        'Label335
-        '
-        Me.Label335.Location = New System.Drawing.Point(808, 273)
-        Me.Label335.Name = "Label335"
-        Me.Label335.Size = New System.Drawing.Size(85, 18)
-        Me.Label335.TabIndex = 98
-        Me.Label335.Text = "Follow Up 2"
+        Me.Label334.Size = New System.Drawing.Size(85, 18)
+        Me.Label334.TabIndex = 98
+        Me.Label334.Text = "Follow Up 2"
         '
         'txtNewNotes2
         '
@@ -8372,347 +8363,52 @@ Partial Class frmRPAccount
         Me.txtNotes2.Size = New System.Drawing.Size(160, 20)
         Me.txtNotes2.TabIndex = 100
         '
-        'txtUserDefinedD21
+        'Label335
         '
-        Me.txtUserDefinedD21.Location = New System.Drawing.Point(621, 294)
-        Me.txtUserDefinedD21.Name = "txtUserDefinedD21"
-        Me.txtUserDefinedD21.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD21.TabIndex = 101
-        '
-        'txtUserDefinedD22
-        '
-        Me.txtUserDefinedD22.Location = New System.Drawing.Point(855, 294)
-        Me.txtUserDefinedD22.Name = "txtUserDefinedD22"
-        Me.txtUserDefinedD22.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD22.TabIndex = 102
-        '
-        'txtUserDefinedD23
-        '
-        Me.txtUserDefinedD23.Location = New System.Drawing.Point(1089, 294)
-        Me.txtUserDefinedD23.Name = "txtUserDefinedD23"
-        Me.txtUserDefinedD23.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD23.TabIndex = 103
+        Me.Label335.Location = New System.Drawing.Point(6, 297)
+        Me.Label335.Name = "Label335"
+        Me.Label335.Size = New System.Drawing.Size(85, 18)
+        Me.Label335.TabIndex = 101
+        Me.Label335.Text = "New Notes 2"
         '
         'Label336
         '
-        Me.Label336.Location = New System.Drawing.Point(6, 297)
+        Me.Label336.Location = New System.Drawing.Point(263, 297)
         Me.Label336.Name = "Label336"
-        Me.Label336.Size = New System.Drawing.Size(85, 18)
-        Me.Label336.TabIndex = 104
-        Me.Label336.Text = "New Notes 2"
-        '
-        'Label338
-        '
-        Me.Label338.Location = New System.Drawing.Point(263, 297)
-        Me.Label338.Name = "Label338"
-        Me.Label338.Size = New System.Drawing.Size(57, 18)
-        Me.Label338.TabIndex = 105
-        Me.Label338.Text = "Notes 2"
-        '
-        'lblUserDefinedD21
-        '
-        Me.lblUserDefinedD21.Location = New System.Drawing.Point(492, 297)
-        Me.lblUserDefinedD21.Name = "lblUserDefinedD21"
-        Me.lblUserDefinedD21.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD21.TabIndex = 106
-        Me.lblUserDefinedD21.Text = "User Defined D 21"
-        '
-        'lblUserDefinedD22
-        '
-        Me.lblUserDefinedD22.Location = New System.Drawing.Point(726, 297)
-        Me.lblUserDefinedD22.Name = "lblUserDefinedD22"
-        Me.lblUserDefinedD22.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD22.TabIndex = 107
-        Me.lblUserDefinedD22.Text = "User Defined D 22"
-        '
-        'lblUserDefinedD23
-        '
-        Me.lblUserDefinedD23.Location = New System.Drawing.Point(960, 297)
-        Me.lblUserDefinedD23.Name = "lblUserDefinedD23"
-        Me.lblUserDefinedD23.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD23.TabIndex = 108
-        Me.lblUserDefinedD23.Text = "User Defined D 23"
-        '
-        'txtUserDefinedD24
-        '
-        Me.txtUserDefinedD24.Location = New System.Drawing.Point(135, 318)
-        Me.txtUserDefinedD24.Name = "txtUserDefinedD24"
-        Me.txtUserDefinedD24.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD24.TabIndex = 109
-        '
-        'txtUserDefinedD25
-        '
-        Me.txtUserDefinedD25.Location = New System.Drawing.Point(369, 318)
-        Me.txtUserDefinedD25.Name = "txtUserDefinedD25"
-        Me.txtUserDefinedD25.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD25.TabIndex = 110
-        '
-        'txtUserDefinedD26
-        '
-        Me.txtUserDefinedD26.Location = New System.Drawing.Point(603, 318)
-        Me.txtUserDefinedD26.Name = "txtUserDefinedD26"
-        Me.txtUserDefinedD26.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD26.TabIndex = 111
-        '
-        'txtUserDefinedD27
-        '
-        Me.txtUserDefinedD27.Location = New System.Drawing.Point(837, 318)
-        Me.txtUserDefinedD27.Name = "txtUserDefinedD27"
-        Me.txtUserDefinedD27.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD27.TabIndex = 112
-        '
-        'txtUserDefinedD28
-        '
-        Me.txtUserDefinedD28.Location = New System.Drawing.Point(1071, 318)
-        Me.txtUserDefinedD28.Name = "txtUserDefinedD28"
-        Me.txtUserDefinedD28.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD28.TabIndex = 113
-        '
-        'lblUserDefinedD24
-        '
-        Me.lblUserDefinedD24.Location = New System.Drawing.Point(6, 321)
-        Me.lblUserDefinedD24.Name = "lblUserDefinedD24"
-        Me.lblUserDefinedD24.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD24.TabIndex = 114
-        Me.lblUserDefinedD24.Text = "User Defined D 24"
-        '
-        'lblUserDefinedD25
-        '
-        Me.lblUserDefinedD25.Location = New System.Drawing.Point(240, 321)
-        Me.lblUserDefinedD25.Name = "lblUserDefinedD25"
-        Me.lblUserDefinedD25.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD25.TabIndex = 115
-        Me.lblUserDefinedD25.Text = "User Defined D 25"
-        '
-        'lblUserDefinedD26
-        '
-        Me.lblUserDefinedD26.Location = New System.Drawing.Point(474, 321)
-        Me.lblUserDefinedD26.Name = "lblUserDefinedD26"
-        Me.lblUserDefinedD26.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD26.TabIndex = 116
-        Me.lblUserDefinedD26.Text = "User Defined D 26"
-        '
-        'lblUserDefinedD27
-        '
-        Me.lblUserDefinedD27.Location = New System.Drawing.Point(708, 321)
-        Me.lblUserDefinedD27.Name = "lblUserDefinedD27"
-        Me.lblUserDefinedD27.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD27.TabIndex = 117
-        Me.lblUserDefinedD27.Text = "User Defined D 27"
-        '
-        'lblUserDefinedD28
-        '
-        Me.lblUserDefinedD28.Location = New System.Drawing.Point(942, 321)
-        Me.lblUserDefinedD28.Name = "lblUserDefinedD28"
-        Me.lblUserDefinedD28.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD28.TabIndex = 118
-        Me.lblUserDefinedD28.Text = "User Defined D 28"
-        '
-        'txtUserDefinedD29
-        '
-        Me.txtUserDefinedD29.Location = New System.Drawing.Point(135, 342)
-        Me.txtUserDefinedD29.Name = "txtUserDefinedD29"
-        Me.txtUserDefinedD29.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD29.TabIndex = 119
-        '
-        'txtUserDefinedD210
-        '
-        Me.txtUserDefinedD210.Location = New System.Drawing.Point(376, 342)
-        Me.txtUserDefinedD210.Name = "txtUserDefinedD210"
-        Me.txtUserDefinedD210.Size = New System.Drawing.Size(95, 20)
-        Me.txtUserDefinedD210.TabIndex = 120
-        '
-        'chkActiveDebtor2
-        '
-        Me.chkActiveDebtor2.Location = New System.Drawing.Point(481, 342)
-        Me.chkActiveDebtor2.Name = "chkActiveDebtor2"
-        Me.chkActiveDebtor2.Size = New System.Drawing.Size(135, 20)
-        Me.chkActiveDebtor2.TabIndex = 121
-        Me.chkActiveDebtor2.Text = "Active Debtor 2"
-        Me.chkActiveDebtor2.UseVisualStyleBackColor = True
-        '
-        'chkActiveExecution2
-        '
-        Me.chkActiveExecution2.Location = New System.Drawing.Point(626, 342)
-        Me.chkActiveExecution2.Name = "chkActiveExecution2"
-        Me.chkActiveExecution2.Size = New System.Drawing.Size(156, 20)
-        Me.chkActiveExecution2.TabIndex = 122
-        Me.chkActiveExecution2.Text = "Active Execution 2"
-        Me.chkActiveExecution2.UseVisualStyleBackColor = True
-        '
-        'chkActivePayment2
-        '
-        Me.chkActivePayment2.Location = New System.Drawing.Point(792, 342)
-        Me.chkActivePayment2.Name = "chkActivePayment2"
-        Me.chkActivePayment2.Size = New System.Drawing.Size(142, 20)
-        Me.chkActivePayment2.TabIndex = 123
-        Me.chkActivePayment2.Text = "Active Payment 2"
-        Me.chkActivePayment2.UseVisualStyleBackColor = True
-        '
-        'chkDead_End2
-        '
-        Me.chkDead_End2.Location = New System.Drawing.Point(944, 342)
-        Me.chkDead_End2.Name = "chkDead_End2"
-        Me.chkDead_End2.Size = New System.Drawing.Size(100, 20)
-        Me.chkDead_End2.TabIndex = 124
-        Me.chkDead_End2.Text = "Dead End 2"
-        Me.chkDead_End2.UseVisualStyleBackColor = True
-        '
-        'chkDoNotCall2
-        '
-        Me.chkDoNotCall2.Location = New System.Drawing.Point(1054, 342)
-        Me.chkDoNotCall2.Name = "chkDoNotCall2"
-        Me.chkDoNotCall2.Size = New System.Drawing.Size(121, 20)
-        Me.chkDoNotCall2.TabIndex = 125
-        Me.chkDoNotCall2.Text = "Do Not Call 2"
-        Me.chkDoNotCall2.UseVisualStyleBackColor = True
-        '
-        'lblUserDefinedD29
-        '
-        Me.lblUserDefinedD29.Location = New System.Drawing.Point(6, 345)
-        Me.lblUserDefinedD29.Name = "lblUserDefinedD29"
-        Me.lblUserDefinedD29.Size = New System.Drawing.Size(127, 18)
-        Me.lblUserDefinedD29.TabIndex = 126
-        Me.lblUserDefinedD29.Text = "User Defined D 29"
-        '
-        'lblUserDefinedD210
-        '
-        Me.lblUserDefinedD210.Location = New System.Drawing.Point(240, 345)
-        Me.lblUserDefinedD210.Name = "lblUserDefinedD210"
-        Me.lblUserDefinedD210.Size = New System.Drawing.Size(134, 18)
-        Me.lblUserDefinedD210.TabIndex = 127
-        Me.lblUserDefinedD210.Text = "User Defined D 210"
-        '
-        'cmdNewEmployOrBank2
-        '
-        Me.cmdNewEmployOrBank2.Location = New System.Drawing.Point(1019, 365)
-        Me.cmdNewEmployOrBank2.Name = "cmdNewEmployOrBank2"
-        Me.cmdNewEmployOrBank2.Size = New System.Drawing.Size(162, 23)
-        Me.cmdNewEmployOrBank2.TabIndex = 128
-        Me.cmdNewEmployOrBank2.Text = "New Employ Or Bank 2"
-        Me.cmdNewEmployOrBank2.UseVisualStyleBackColor = True
-        '
-        'chkIsCollection2
-        '
-        Me.chkIsCollection2.Location = New System.Drawing.Point(6, 366)
-        Me.chkIsCollection2.Name = "chkIsCollection2"
-        Me.chkIsCollection2.Size = New System.Drawing.Size(135, 20)
-        Me.chkIsCollection2.TabIndex = 129
-        Me.chkIsCollection2.Text = "Is Collection 2"
-        Me.chkIsCollection2.UseVisualStyleBackColor = True
-        '
-        'chkIsJudgment2
-        '
-        Me.chkIsJudgment2.Location = New System.Drawing.Point(151, 366)
-        Me.chkIsJudgment2.Name = "chkIsJudgment2"
-        Me.chkIsJudgment2.Size = New System.Drawing.Size(121, 20)
-        Me.chkIsJudgment2.TabIndex = 130
-        Me.chkIsJudgment2.Text = "Is Judgment 2"
-        Me.chkIsJudgment2.UseVisualStyleBackColor = True
-        '
-        'chkMarkDebtor2
-        '
-        Me.chkMarkDebtor2.Location = New System.Drawing.Point(282, 366)
-        Me.chkMarkDebtor2.Name = "chkMarkDebtor2"
-        Me.chkMarkDebtor2.Size = New System.Drawing.Size(121, 20)
-        Me.chkMarkDebtor2.TabIndex = 131
-        Me.chkMarkDebtor2.Text = "Mark Debtor 2"
-        Me.chkMarkDebtor2.UseVisualStyleBackColor = True
-        '
-        'chkNeither2
-        '
-        Me.chkNeither2.Location = New System.Drawing.Point(413, 366)
-        Me.chkNeither2.Name = "chkNeither2"
-        Me.chkNeither2.Size = New System.Drawing.Size(93, 20)
-        Me.chkNeither2.TabIndex = 132
-        Me.chkNeither2.Text = "Neither 2"
-        Me.chkNeither2.UseVisualStyleBackColor = True
-        '
-        'chkPossExecution2
-        '
-        Me.chkPossExecution2.Location = New System.Drawing.Point(516, 366)
-        Me.chkPossExecution2.Name = "chkPossExecution2"
-        Me.chkPossExecution2.Size = New System.Drawing.Size(142, 20)
-        Me.chkPossExecution2.TabIndex = 133
-        Me.chkPossExecution2.Text = "Poss Execution 2"
-        Me.chkPossExecution2.UseVisualStyleBackColor = True
-        '
-        'chkSSI2
-        '
-        Me.chkSSI2.Location = New System.Drawing.Point(668, 366)
-        Me.chkSSI2.Name = "chkSSI2"
-        Me.chkSSI2.Size = New System.Drawing.Size(65, 20)
-        Me.chkSSI2.TabIndex = 134
-        Me.chkSSI2.Text = "SSI 2"
-        Me.chkSSI2.UseVisualStyleBackColor = True
-        '
-        'chkUpLowD2
-        '
-        Me.chkUpLowD2.Location = New System.Drawing.Point(743, 366)
-        Me.chkUpLowD2.Name = "chkUpLowD2"
-        Me.chkUpLowD2.Size = New System.Drawing.Size(100, 20)
-        Me.chkUpLowD2.TabIndex = 135
-        Me.chkUpLowD2.Text = "Up Low D 2"
-        Me.chkUpLowD2.UseVisualStyleBackColor = True
-        '
-        'chkVerifiedAddress2
-        '
-        Me.chkVerifiedAddress2.Location = New System.Drawing.Point(853, 366)
-        Me.chkVerifiedAddress2.Name = "chkVerifiedAddress2"
-        Me.chkVerifiedAddress2.Size = New System.Drawing.Size(156, 20)
-        Me.chkVerifiedAddress2.TabIndex = 136
-        Me.chkVerifiedAddress2.Text = "Verified Address 2"
-        Me.chkVerifiedAddress2.UseVisualStyleBackColor = True
-        '
-        'cmdSpellCheck2
-        '
-        Me.cmdSpellCheck2.Location = New System.Drawing.Point(6, 389)
-        Me.cmdSpellCheck2.Name = "cmdSpellCheck2"
-        Me.cmdSpellCheck2.Size = New System.Drawing.Size(113, 23)
-        Me.cmdSpellCheck2.TabIndex = 137
-        Me.cmdSpellCheck2.Text = "Spell Check 2"
-        Me.cmdSpellCheck2.UseVisualStyleBackColor = True
-        '
-        'lblAge2
-        '
-        Me.lblAge2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblAge2.Location = New System.Drawing.Point(129, 390)
-        Me.lblAge2.Name = "lblAge2"
-        Me.lblAge2.Size = New System.Drawing.Size(60, 20)
-        Me.lblAge2.TabIndex = 138
+        Me.Label336.Size = New System.Drawing.Size(57, 18)
+        Me.Label336.TabIndex = 102
+        Me.Label336.Text = "Notes 2"
         '
         'tbcControl2
         '
         Me.tbcControl2.Controls.Add(Me.TabSearches2)
-        Me.tbcControl2.Location = New System.Drawing.Point(6, 418)
+        Me.tbcControl2.Location = New System.Drawing.Point(6, 322)
         Me.tbcControl2.Name = "tbcControl2"
-        Me.tbcControl2.Size = New System.Drawing.Size(454, 670)
-        Me.tbcControl2.TabIndex = 139
+        Me.tbcControl2.Size = New System.Drawing.Size(454, 622)
+        Me.tbcControl2.TabIndex = 103
         '
         'TabSearches2
         '
         Me.TabSearches2.AutoScroll = True
         Me.TabSearches2.Controls.Add(Me.txtSubSearchDate12)
         Me.TabSearches2.Controls.Add(Me.txtSubSearchDate22)
-        Me.TabSearches2.Controls.Add(Me.Label339)
+        Me.TabSearches2.Controls.Add(Me.Label338)
         Me.TabSearches2.Controls.Add(Me.txtSubPrimeDate12)
         Me.TabSearches2.Controls.Add(Me.txtSubPrimeDate22)
-        Me.TabSearches2.Controls.Add(Me.Label343)
+        Me.TabSearches2.Controls.Add(Me.Label339)
         Me.TabSearches2.Controls.Add(Me.txtScore12)
         Me.TabSearches2.Controls.Add(Me.txtScore22)
-        Me.TabSearches2.Controls.Add(Me.Label344)
-        Me.TabSearches2.Controls.Add(Me.txtSkiptrace_Date2)
-        Me.TabSearches2.Controls.Add(Me.Label366)
+        Me.TabSearches2.Controls.Add(Me.Label343)
         Me.TabSearches2.Controls.Add(Me.txtEResultsDate12)
         Me.TabSearches2.Controls.Add(Me.txtEResultsDate22)
         Me.TabSearches2.Controls.Add(Me.txtEResultsDate32)
         Me.TabSearches2.Controls.Add(Me.txtEResultsDate42)
-        Me.TabSearches2.Controls.Add(Me.Label367)
+        Me.TabSearches2.Controls.Add(Me.Label344)
         Me.TabSearches2.Controls.Add(Me.txtESearchDate12)
         Me.TabSearches2.Controls.Add(Me.txtESearchDate22)
         Me.TabSearches2.Controls.Add(Me.txtESearchDate32)
         Me.TabSearches2.Controls.Add(Me.txtESearchDate42)
-        Me.TabSearches2.Controls.Add(Me.Label369)
+        Me.TabSearches2.Controls.Add(Me.Label366)
         Me.TabSearches2.Controls.Add(Me.chkDoEmployment12)
         Me.TabSearches2.Controls.Add(Me.chkDoEmployment22)
         Me.TabSearches2.Controls.Add(Me.chkDoEmployment32)
@@ -8721,11 +8417,12 @@ Partial Class frmRPAccount
         Me.TabSearches2.Controls.Add(Me.chkDoSubPrime22)
         Me.TabSearches2.Controls.Add(Me.cmdPaidSearches2)
         Me.TabSearches2.Controls.Add(Me.cmdScore2)
-        Me.TabSearches2.Controls.Add(Me.chkSkiptrace_Needed2)
         Me.TabSearches2.Controls.Add(Me.cmdSend2)
         Me.TabSearches2.Controls.Add(Me.lblAdmin2)
-        Me.TabSearches2.Controls.Add(Me.Label371)
+        Me.TabSearches2.Controls.Add(Me.Label367)
+        Me.TabSearches2.Controls.Add(Me.chkSkiptrace_Needed2)
         Me.TabSearches2.Controls.Add(Me.Pick1_2)
+        Me.TabSearches2.Controls.Add(Me.txtSkiptrace_Date2)
         Me.TabSearches2.Controls.Add(Me.chkSearch02_Needed2)
         Me.TabSearches2.Controls.Add(Me.Pick2_2)
         Me.TabSearches2.Controls.Add(Me.txtSearch02_Date2)
@@ -8788,13 +8485,13 @@ Partial Class frmRPAccount
         Me.txtSubSearchDate22.Size = New System.Drawing.Size(76, 20)
         Me.txtSubSearchDate22.TabIndex = 1
         '
-        'Label339
+        'Label338
         '
-        Me.Label339.Location = New System.Drawing.Point(6, 9)
-        Me.Label339.Name = "Label339"
-        Me.Label339.Size = New System.Drawing.Size(120, 18)
-        Me.Label339.TabIndex = 2
-        Me.Label339.Text = "Sub search dates"
+        Me.Label338.Location = New System.Drawing.Point(6, 9)
+        Me.Label338.Name = "Label338"
+        Me.Label338.Size = New System.Drawing.Size(120, 18)
+        Me.Label338.TabIndex = 2
+        Me.Label338.Text = "Sub search dates"
         '
         'txtSubPrimeDate12
         '
@@ -8810,13 +8507,13 @@ Partial Class frmRPAccount
         Me.txtSubPrimeDate22.Size = New System.Drawing.Size(76, 20)
         Me.txtSubPrimeDate22.TabIndex = 4
         '
-        'Label343
+        'Label339
         '
-        Me.Label343.Location = New System.Drawing.Point(6, 33)
-        Me.Label343.Name = "Label343"
-        Me.Label343.Size = New System.Drawing.Size(113, 18)
-        Me.Label343.TabIndex = 5
-        Me.Label343.Text = "Sub prime dates"
+        Me.Label339.Location = New System.Drawing.Point(6, 33)
+        Me.Label339.Name = "Label339"
+        Me.Label339.Size = New System.Drawing.Size(113, 18)
+        Me.Label339.TabIndex = 5
+        Me.Label339.Text = "Sub prime dates"
         '
         'txtScore12
         '
@@ -8832,582 +8529,574 @@ Partial Class frmRPAccount
         Me.txtScore22.Size = New System.Drawing.Size(95, 20)
         Me.txtScore22.TabIndex = 7
         '
-        'Label344
+        'Label343
         '
-        Me.Label344.Location = New System.Drawing.Point(6, 57)
-        Me.Label344.Name = "Label344"
-        Me.Label344.Size = New System.Drawing.Size(50, 18)
-        Me.Label344.TabIndex = 8
-        Me.Label344.Text = "Scores"
-        '
-        'txtSkiptrace_Date2
-        '
-        Me.txtSkiptrace_Date2.Location = New System.Drawing.Point(114, 78)
-        Me.txtSkiptrace_Date2.Name = "txtSkiptrace_Date2"
-        Me.txtSkiptrace_Date2.Size = New System.Drawing.Size(76, 20)
-        Me.txtSkiptrace_Date2.TabIndex = 9
-        '
-        'Label366
-        '
-        Me.Label366.Location = New System.Drawing.Point(6, 81)
-        Me.Label366.Name = "Label366"
-        Me.Label366.Size = New System.Drawing.Size(106, 18)
-        Me.Label366.TabIndex = 10
-        Me.Label366.Text = "Skiptrace date"
+        Me.Label343.Location = New System.Drawing.Point(6, 57)
+        Me.Label343.Name = "Label343"
+        Me.Label343.Size = New System.Drawing.Size(50, 18)
+        Me.Label343.TabIndex = 8
+        Me.Label343.Text = "Scores"
         '
         'txtEResultsDate12
         '
-        Me.txtEResultsDate12.Location = New System.Drawing.Point(114, 102)
+        Me.txtEResultsDate12.Location = New System.Drawing.Point(114, 78)
         Me.txtEResultsDate12.Name = "txtEResultsDate12"
         Me.txtEResultsDate12.Size = New System.Drawing.Size(76, 20)
-        Me.txtEResultsDate12.TabIndex = 11
+        Me.txtEResultsDate12.TabIndex = 9
         '
         'txtEResultsDate22
         '
-        Me.txtEResultsDate22.Location = New System.Drawing.Point(194, 102)
+        Me.txtEResultsDate22.Location = New System.Drawing.Point(194, 78)
         Me.txtEResultsDate22.Name = "txtEResultsDate22"
         Me.txtEResultsDate22.Size = New System.Drawing.Size(76, 20)
-        Me.txtEResultsDate22.TabIndex = 12
+        Me.txtEResultsDate22.TabIndex = 10
         '
         'txtEResultsDate32
         '
-        Me.txtEResultsDate32.Location = New System.Drawing.Point(274, 102)
+        Me.txtEResultsDate32.Location = New System.Drawing.Point(274, 78)
         Me.txtEResultsDate32.Name = "txtEResultsDate32"
         Me.txtEResultsDate32.Size = New System.Drawing.Size(76, 20)
-        Me.txtEResultsDate32.TabIndex = 13
+        Me.txtEResultsDate32.TabIndex = 11
         '
         'txtEResultsDate42
         '
-        Me.txtEResultsDate42.Location = New System.Drawing.Point(354, 102)
+        Me.txtEResultsDate42.Location = New System.Drawing.Point(354, 78)
         Me.txtEResultsDate42.Name = "txtEResultsDate42"
         Me.txtEResultsDate42.Size = New System.Drawing.Size(76, 20)
-        Me.txtEResultsDate42.TabIndex = 14
+        Me.txtEResultsDate42.TabIndex = 12
         '
-        'Label367
+        'Label344
         '
-        Me.Label367.Location = New System.Drawing.Point(6, 105)
-        Me.Label367.Name = "Label367"
-        Me.Label367.Size = New System.Drawing.Size(106, 18)
-        Me.Label367.TabIndex = 15
-        Me.Label367.Text = "E Results Date"
+        Me.Label344.Location = New System.Drawing.Point(6, 81)
+        Me.Label344.Name = "Label344"
+        Me.Label344.Size = New System.Drawing.Size(106, 18)
+        Me.Label344.TabIndex = 13
+        Me.Label344.Text = "E Results Date"
         '
         'txtESearchDate12
         '
-        Me.txtESearchDate12.Location = New System.Drawing.Point(107, 126)
+        Me.txtESearchDate12.Location = New System.Drawing.Point(107, 102)
         Me.txtESearchDate12.Name = "txtESearchDate12"
         Me.txtESearchDate12.Size = New System.Drawing.Size(76, 20)
-        Me.txtESearchDate12.TabIndex = 16
+        Me.txtESearchDate12.TabIndex = 14
         '
         'txtESearchDate22
         '
-        Me.txtESearchDate22.Location = New System.Drawing.Point(187, 126)
+        Me.txtESearchDate22.Location = New System.Drawing.Point(187, 102)
         Me.txtESearchDate22.Name = "txtESearchDate22"
         Me.txtESearchDate22.Size = New System.Drawing.Size(76, 20)
-        Me.txtESearchDate22.TabIndex = 17
+        Me.txtESearchDate22.TabIndex = 15
         '
         'txtESearchDate32
         '
-        Me.txtESearchDate32.Location = New System.Drawing.Point(267, 126)
+        Me.txtESearchDate32.Location = New System.Drawing.Point(267, 102)
         Me.txtESearchDate32.Name = "txtESearchDate32"
         Me.txtESearchDate32.Size = New System.Drawing.Size(76, 20)
-        Me.txtESearchDate32.TabIndex = 18
+        Me.txtESearchDate32.TabIndex = 16
         '
         'txtESearchDate42
         '
-        Me.txtESearchDate42.Location = New System.Drawing.Point(347, 126)
+        Me.txtESearchDate42.Location = New System.Drawing.Point(347, 102)
         Me.txtESearchDate42.Name = "txtESearchDate42"
         Me.txtESearchDate42.Size = New System.Drawing.Size(76, 20)
-        Me.txtESearchDate42.TabIndex = 19
+        Me.txtESearchDate42.TabIndex = 17
         '
-        'Label369
+        'Label366
         '
-        Me.Label369.Location = New System.Drawing.Point(6, 129)
-        Me.Label369.Name = "Label369"
-        Me.Label369.Size = New System.Drawing.Size(99, 18)
-        Me.Label369.TabIndex = 20
-        Me.Label369.Text = "E Search Date"
+        Me.Label366.Location = New System.Drawing.Point(6, 105)
+        Me.Label366.Name = "Label366"
+        Me.Label366.Size = New System.Drawing.Size(99, 18)
+        Me.Label366.TabIndex = 18
+        Me.Label366.Text = "E Search Date"
         '
         'chkDoEmployment12
         '
-        Me.chkDoEmployment12.Location = New System.Drawing.Point(6, 150)
+        Me.chkDoEmployment12.Location = New System.Drawing.Point(6, 126)
         Me.chkDoEmployment12.Name = "chkDoEmployment12"
         Me.chkDoEmployment12.Size = New System.Drawing.Size(142, 20)
-        Me.chkDoEmployment12.TabIndex = 21
+        Me.chkDoEmployment12.TabIndex = 19
         Me.chkDoEmployment12.Text = "Do Employment 12"
         Me.chkDoEmployment12.UseVisualStyleBackColor = True
         '
         'chkDoEmployment22
         '
-        Me.chkDoEmployment22.Location = New System.Drawing.Point(158, 150)
+        Me.chkDoEmployment22.Location = New System.Drawing.Point(158, 126)
         Me.chkDoEmployment22.Name = "chkDoEmployment22"
         Me.chkDoEmployment22.Size = New System.Drawing.Size(142, 20)
-        Me.chkDoEmployment22.TabIndex = 22
+        Me.chkDoEmployment22.TabIndex = 20
         Me.chkDoEmployment22.Text = "Do Employment 22"
         Me.chkDoEmployment22.UseVisualStyleBackColor = True
         '
         'chkDoEmployment32
         '
-        Me.chkDoEmployment32.Location = New System.Drawing.Point(6, 174)
+        Me.chkDoEmployment32.Location = New System.Drawing.Point(6, 150)
         Me.chkDoEmployment32.Name = "chkDoEmployment32"
         Me.chkDoEmployment32.Size = New System.Drawing.Size(142, 20)
-        Me.chkDoEmployment32.TabIndex = 23
+        Me.chkDoEmployment32.TabIndex = 21
         Me.chkDoEmployment32.Text = "Do Employment 32"
         Me.chkDoEmployment32.UseVisualStyleBackColor = True
         '
         'chkDoEmployment42
         '
-        Me.chkDoEmployment42.Location = New System.Drawing.Point(158, 174)
+        Me.chkDoEmployment42.Location = New System.Drawing.Point(158, 150)
         Me.chkDoEmployment42.Name = "chkDoEmployment42"
         Me.chkDoEmployment42.Size = New System.Drawing.Size(142, 20)
-        Me.chkDoEmployment42.TabIndex = 24
+        Me.chkDoEmployment42.TabIndex = 22
         Me.chkDoEmployment42.Text = "Do Employment 42"
         Me.chkDoEmployment42.UseVisualStyleBackColor = True
         '
         'chkDoSubPrime12
         '
-        Me.chkDoSubPrime12.Location = New System.Drawing.Point(6, 198)
+        Me.chkDoSubPrime12.Location = New System.Drawing.Point(6, 174)
         Me.chkDoSubPrime12.Name = "chkDoSubPrime12"
         Me.chkDoSubPrime12.Size = New System.Drawing.Size(135, 20)
-        Me.chkDoSubPrime12.TabIndex = 25
+        Me.chkDoSubPrime12.TabIndex = 23
         Me.chkDoSubPrime12.Text = "Do Sub Prime 12"
         Me.chkDoSubPrime12.UseVisualStyleBackColor = True
         '
         'chkDoSubPrime22
         '
-        Me.chkDoSubPrime22.Location = New System.Drawing.Point(151, 198)
+        Me.chkDoSubPrime22.Location = New System.Drawing.Point(151, 174)
         Me.chkDoSubPrime22.Name = "chkDoSubPrime22"
         Me.chkDoSubPrime22.Size = New System.Drawing.Size(135, 20)
-        Me.chkDoSubPrime22.TabIndex = 26
+        Me.chkDoSubPrime22.TabIndex = 24
         Me.chkDoSubPrime22.Text = "Do Sub Prime 22"
         Me.chkDoSubPrime22.UseVisualStyleBackColor = True
         '
         'cmdPaidSearches2
         '
-        Me.cmdPaidSearches2.Location = New System.Drawing.Point(172, 221)
+        Me.cmdPaidSearches2.Location = New System.Drawing.Point(6, 197)
         Me.cmdPaidSearches2.Name = "cmdPaidSearches2"
         Me.cmdPaidSearches2.Size = New System.Drawing.Size(127, 23)
-        Me.cmdPaidSearches2.TabIndex = 27
+        Me.cmdPaidSearches2.TabIndex = 25
         Me.cmdPaidSearches2.Text = "Paid Searches 2"
         Me.cmdPaidSearches2.UseVisualStyleBackColor = True
         '
         'cmdScore2
         '
-        Me.cmdScore2.Location = New System.Drawing.Point(309, 221)
+        Me.cmdScore2.Location = New System.Drawing.Point(143, 197)
         Me.cmdScore2.Name = "cmdScore2"
         Me.cmdScore2.Size = New System.Drawing.Size(80, 23)
-        Me.cmdScore2.TabIndex = 28
+        Me.cmdScore2.TabIndex = 26
         Me.cmdScore2.Text = "Score 2"
         Me.cmdScore2.UseVisualStyleBackColor = True
         '
-        'chkSkiptrace_Needed2
-        '
-        Me.chkSkiptrace_Needed2.Location = New System.Drawing.Point(6, 222)
-        Me.chkSkiptrace_Needed2.Name = "chkSkiptrace_Needed2"
-        Me.chkSkiptrace_Needed2.Size = New System.Drawing.Size(156, 20)
-        Me.chkSkiptrace_Needed2.TabIndex = 29
-        Me.chkSkiptrace_Needed2.Text = "Skiptrace Needed 2"
-        Me.chkSkiptrace_Needed2.UseVisualStyleBackColor = True
-        '
         'cmdSend2
         '
-        Me.cmdSend2.Location = New System.Drawing.Point(6, 245)
+        Me.cmdSend2.Location = New System.Drawing.Point(233, 197)
         Me.cmdSend2.Name = "cmdSend2"
         Me.cmdSend2.Size = New System.Drawing.Size(80, 23)
-        Me.cmdSend2.TabIndex = 30
+        Me.cmdSend2.TabIndex = 27
         Me.cmdSend2.Text = "Send 2"
         Me.cmdSend2.UseVisualStyleBackColor = True
         '
         'lblAdmin2
         '
         Me.lblAdmin2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblAdmin2.Location = New System.Drawing.Point(96, 246)
+        Me.lblAdmin2.Location = New System.Drawing.Point(323, 198)
         Me.lblAdmin2.Name = "lblAdmin2"
         Me.lblAdmin2.Size = New System.Drawing.Size(60, 20)
-        Me.lblAdmin2.TabIndex = 31
+        Me.lblAdmin2.TabIndex = 28
         '
-        'Label371
+        'Label367
         '
-        Me.Label371.Location = New System.Drawing.Point(270, 278)
-        Me.Label371.Name = "Label371"
-        Me.Label371.Size = New System.Drawing.Size(95, 18)
-        Me.Label371.TabIndex = 32
-        Me.Label371.Text = "Search Date 2"
+        Me.Label367.Location = New System.Drawing.Point(270, 230)
+        Me.Label367.Name = "Label367"
+        Me.Label367.Size = New System.Drawing.Size(95, 18)
+        Me.Label367.TabIndex = 29
+        Me.Label367.Text = "Search Date 2"
+        '
+        'chkSkiptrace_Needed2
+        '
+        Me.chkSkiptrace_Needed2.Location = New System.Drawing.Point(6, 248)
+        Me.chkSkiptrace_Needed2.Name = "chkSkiptrace_Needed2"
+        Me.chkSkiptrace_Needed2.Size = New System.Drawing.Size(156, 20)
+        Me.chkSkiptrace_Needed2.TabIndex = 30
+        Me.chkSkiptrace_Needed2.Text = "Skiptrace Needed 2"
+        Me.chkSkiptrace_Needed2.UseVisualStyleBackColor = True
         '
         'Pick1_2
         '
         Me.Pick1_2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick1_2.Location = New System.Drawing.Point(166, 296)
+        Me.Pick1_2.Location = New System.Drawing.Point(166, 248)
         Me.Pick1_2.Name = "Pick1_2"
         Me.Pick1_2.Size = New System.Drawing.Size(100, 20)
-        Me.Pick1_2.TabIndex = 33
+        Me.Pick1_2.TabIndex = 31
+        '
+        'txtSkiptrace_Date2
+        '
+        Me.txtSkiptrace_Date2.Location = New System.Drawing.Point(270, 248)
+        Me.txtSkiptrace_Date2.Name = "txtSkiptrace_Date2"
+        Me.txtSkiptrace_Date2.Size = New System.Drawing.Size(76, 20)
+        Me.txtSkiptrace_Date2.TabIndex = 32
         '
         'chkSearch02_Needed2
         '
-        Me.chkSearch02_Needed2.Location = New System.Drawing.Point(6, 318)
+        Me.chkSearch02_Needed2.Location = New System.Drawing.Point(6, 270)
         Me.chkSearch02_Needed2.Name = "chkSearch02_Needed2"
         Me.chkSearch02_Needed2.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch02_Needed2.TabIndex = 34
+        Me.chkSearch02_Needed2.TabIndex = 33
         Me.chkSearch02_Needed2.Text = "Search 02 Needed 2"
         Me.chkSearch02_Needed2.UseVisualStyleBackColor = True
         '
         'Pick2_2
         '
         Me.Pick2_2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick2_2.Location = New System.Drawing.Point(166, 318)
+        Me.Pick2_2.Location = New System.Drawing.Point(166, 270)
         Me.Pick2_2.Name = "Pick2_2"
         Me.Pick2_2.Size = New System.Drawing.Size(100, 20)
-        Me.Pick2_2.TabIndex = 35
+        Me.Pick2_2.TabIndex = 34
         '
         'txtSearch02_Date2
         '
-        Me.txtSearch02_Date2.Location = New System.Drawing.Point(270, 318)
+        Me.txtSearch02_Date2.Location = New System.Drawing.Point(270, 270)
         Me.txtSearch02_Date2.Name = "txtSearch02_Date2"
         Me.txtSearch02_Date2.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch02_Date2.TabIndex = 36
+        Me.txtSearch02_Date2.TabIndex = 35
         '
         'chkSearch03_Needed2
         '
-        Me.chkSearch03_Needed2.Location = New System.Drawing.Point(6, 340)
+        Me.chkSearch03_Needed2.Location = New System.Drawing.Point(6, 292)
         Me.chkSearch03_Needed2.Name = "chkSearch03_Needed2"
         Me.chkSearch03_Needed2.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch03_Needed2.TabIndex = 37
+        Me.chkSearch03_Needed2.TabIndex = 36
         Me.chkSearch03_Needed2.Text = "Search 03 Needed 2"
         Me.chkSearch03_Needed2.UseVisualStyleBackColor = True
         '
         'Pick3_2
         '
         Me.Pick3_2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick3_2.Location = New System.Drawing.Point(166, 340)
+        Me.Pick3_2.Location = New System.Drawing.Point(166, 292)
         Me.Pick3_2.Name = "Pick3_2"
         Me.Pick3_2.Size = New System.Drawing.Size(100, 20)
-        Me.Pick3_2.TabIndex = 38
+        Me.Pick3_2.TabIndex = 37
         '
         'txtSearch03_Date2
         '
-        Me.txtSearch03_Date2.Location = New System.Drawing.Point(270, 340)
+        Me.txtSearch03_Date2.Location = New System.Drawing.Point(270, 292)
         Me.txtSearch03_Date2.Name = "txtSearch03_Date2"
         Me.txtSearch03_Date2.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch03_Date2.TabIndex = 39
+        Me.txtSearch03_Date2.TabIndex = 38
         '
         'chkSearch04_Needed2
         '
-        Me.chkSearch04_Needed2.Location = New System.Drawing.Point(6, 362)
+        Me.chkSearch04_Needed2.Location = New System.Drawing.Point(6, 314)
         Me.chkSearch04_Needed2.Name = "chkSearch04_Needed2"
         Me.chkSearch04_Needed2.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch04_Needed2.TabIndex = 40
+        Me.chkSearch04_Needed2.TabIndex = 39
         Me.chkSearch04_Needed2.Text = "Search 04 Needed 2"
         Me.chkSearch04_Needed2.UseVisualStyleBackColor = True
         '
         'Pick4_2
         '
         Me.Pick4_2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick4_2.Location = New System.Drawing.Point(166, 362)
+        Me.Pick4_2.Location = New System.Drawing.Point(166, 314)
         Me.Pick4_2.Name = "Pick4_2"
         Me.Pick4_2.Size = New System.Drawing.Size(100, 20)
-        Me.Pick4_2.TabIndex = 41
+        Me.Pick4_2.TabIndex = 40
         '
         'txtSearch04_Date2
         '
-        Me.txtSearch04_Date2.Location = New System.Drawing.Point(270, 362)
+        Me.txtSearch04_Date2.Location = New System.Drawing.Point(270, 314)
         Me.txtSearch04_Date2.Name = "txtSearch04_Date2"
         Me.txtSearch04_Date2.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch04_Date2.TabIndex = 42
+        Me.txtSearch04_Date2.TabIndex = 41
         '
         'chkSearch05_Needed2
         '
-        Me.chkSearch05_Needed2.Location = New System.Drawing.Point(6, 384)
+        Me.chkSearch05_Needed2.Location = New System.Drawing.Point(6, 336)
         Me.chkSearch05_Needed2.Name = "chkSearch05_Needed2"
         Me.chkSearch05_Needed2.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch05_Needed2.TabIndex = 43
+        Me.chkSearch05_Needed2.TabIndex = 42
         Me.chkSearch05_Needed2.Text = "Search 05 Needed 2"
         Me.chkSearch05_Needed2.UseVisualStyleBackColor = True
         '
         'Pick5_2
         '
         Me.Pick5_2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick5_2.Location = New System.Drawing.Point(166, 384)
+        Me.Pick5_2.Location = New System.Drawing.Point(166, 336)
         Me.Pick5_2.Name = "Pick5_2"
         Me.Pick5_2.Size = New System.Drawing.Size(100, 20)
-        Me.Pick5_2.TabIndex = 44
+        Me.Pick5_2.TabIndex = 43
         '
         'txtSearch05_Date2
         '
-        Me.txtSearch05_Date2.Location = New System.Drawing.Point(270, 384)
+        Me.txtSearch05_Date2.Location = New System.Drawing.Point(270, 336)
         Me.txtSearch05_Date2.Name = "txtSearch05_Date2"
         Me.txtSearch05_Date2.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch05_Date2.TabIndex = 45
+        Me.txtSearch05_Date2.TabIndex = 44
         '
         'chkSearch06_Needed2
         '
-        Me.chkSearch06_Needed2.Location = New System.Drawing.Point(6, 406)
+        Me.chkSearch06_Needed2.Location = New System.Drawing.Point(6, 358)
         Me.chkSearch06_Needed2.Name = "chkSearch06_Needed2"
         Me.chkSearch06_Needed2.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch06_Needed2.TabIndex = 46
+        Me.chkSearch06_Needed2.TabIndex = 45
         Me.chkSearch06_Needed2.Text = "Search 06 Needed 2"
         Me.chkSearch06_Needed2.UseVisualStyleBackColor = True
         '
         'Pick6_2
         '
         Me.Pick6_2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick6_2.Location = New System.Drawing.Point(166, 406)
+        Me.Pick6_2.Location = New System.Drawing.Point(166, 358)
         Me.Pick6_2.Name = "Pick6_2"
         Me.Pick6_2.Size = New System.Drawing.Size(100, 20)
-        Me.Pick6_2.TabIndex = 47
+        Me.Pick6_2.TabIndex = 46
         '
         'txtSearch06_Date2
         '
-        Me.txtSearch06_Date2.Location = New System.Drawing.Point(270, 406)
+        Me.txtSearch06_Date2.Location = New System.Drawing.Point(270, 358)
         Me.txtSearch06_Date2.Name = "txtSearch06_Date2"
         Me.txtSearch06_Date2.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch06_Date2.TabIndex = 48
+        Me.txtSearch06_Date2.TabIndex = 47
         '
         'chkSearch07_Needed2
         '
-        Me.chkSearch07_Needed2.Location = New System.Drawing.Point(6, 428)
+        Me.chkSearch07_Needed2.Location = New System.Drawing.Point(6, 380)
         Me.chkSearch07_Needed2.Name = "chkSearch07_Needed2"
         Me.chkSearch07_Needed2.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch07_Needed2.TabIndex = 49
+        Me.chkSearch07_Needed2.TabIndex = 48
         Me.chkSearch07_Needed2.Text = "Search 07 Needed 2"
         Me.chkSearch07_Needed2.UseVisualStyleBackColor = True
         '
         'Pick7_2
         '
         Me.Pick7_2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick7_2.Location = New System.Drawing.Point(166, 428)
+        Me.Pick7_2.Location = New System.Drawing.Point(166, 380)
         Me.Pick7_2.Name = "Pick7_2"
         Me.Pick7_2.Size = New System.Drawing.Size(100, 20)
-        Me.Pick7_2.TabIndex = 50
+        Me.Pick7_2.TabIndex = 49
         '
         'txtSearch07_Date2
         '
-        Me.txtSearch07_Date2.Location = New System.Drawing.Point(270, 428)
+        Me.txtSearch07_Date2.Location = New System.Drawing.Point(270, 380)
         Me.txtSearch07_Date2.Name = "txtSearch07_Date2"
         Me.txtSearch07_Date2.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch07_Date2.TabIndex = 51
+        Me.txtSearch07_Date2.TabIndex = 50
         '
         'chkSearch08_Needed2
         '
-        Me.chkSearch08_Needed2.Location = New System.Drawing.Point(6, 450)
+        Me.chkSearch08_Needed2.Location = New System.Drawing.Point(6, 402)
         Me.chkSearch08_Needed2.Name = "chkSearch08_Needed2"
         Me.chkSearch08_Needed2.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch08_Needed2.TabIndex = 52
+        Me.chkSearch08_Needed2.TabIndex = 51
         Me.chkSearch08_Needed2.Text = "Search 08 Needed 2"
         Me.chkSearch08_Needed2.UseVisualStyleBackColor = True
         '
         'Pick8_2
         '
         Me.Pick8_2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick8_2.Location = New System.Drawing.Point(166, 450)
+        Me.Pick8_2.Location = New System.Drawing.Point(166, 402)
         Me.Pick8_2.Name = "Pick8_2"
         Me.Pick8_2.Size = New System.Drawing.Size(100, 20)
-        Me.Pick8_2.TabIndex = 53
+        Me.Pick8_2.TabIndex = 52
         '
         'txtSearch08_Date2
         '
-        Me.txtSearch08_Date2.Location = New System.Drawing.Point(270, 450)
+        Me.txtSearch08_Date2.Location = New System.Drawing.Point(270, 402)
         Me.txtSearch08_Date2.Name = "txtSearch08_Date2"
         Me.txtSearch08_Date2.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch08_Date2.TabIndex = 54
+        Me.txtSearch08_Date2.TabIndex = 53
         '
         'chkSearch09_Needed2
         '
-        Me.chkSearch09_Needed2.Location = New System.Drawing.Point(6, 472)
+        Me.chkSearch09_Needed2.Location = New System.Drawing.Point(6, 424)
         Me.chkSearch09_Needed2.Name = "chkSearch09_Needed2"
         Me.chkSearch09_Needed2.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch09_Needed2.TabIndex = 55
+        Me.chkSearch09_Needed2.TabIndex = 54
         Me.chkSearch09_Needed2.Text = "Search 09 Needed 2"
         Me.chkSearch09_Needed2.UseVisualStyleBackColor = True
         '
         'Pick9_2
         '
         Me.Pick9_2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick9_2.Location = New System.Drawing.Point(166, 472)
+        Me.Pick9_2.Location = New System.Drawing.Point(166, 424)
         Me.Pick9_2.Name = "Pick9_2"
         Me.Pick9_2.Size = New System.Drawing.Size(100, 20)
-        Me.Pick9_2.TabIndex = 56
+        Me.Pick9_2.TabIndex = 55
         '
         'txtSearch09_Date2
         '
-        Me.txtSearch09_Date2.Location = New System.Drawing.Point(270, 472)
+        Me.txtSearch09_Date2.Location = New System.Drawing.Point(270, 424)
         Me.txtSearch09_Date2.Name = "txtSearch09_Date2"
         Me.txtSearch09_Date2.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch09_Date2.TabIndex = 57
+        Me.txtSearch09_Date2.TabIndex = 56
         '
         'chkSearch10_Needed2
         '
-        Me.chkSearch10_Needed2.Location = New System.Drawing.Point(6, 494)
+        Me.chkSearch10_Needed2.Location = New System.Drawing.Point(6, 446)
         Me.chkSearch10_Needed2.Name = "chkSearch10_Needed2"
         Me.chkSearch10_Needed2.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch10_Needed2.TabIndex = 58
+        Me.chkSearch10_Needed2.TabIndex = 57
         Me.chkSearch10_Needed2.Text = "Search 10 Needed 2"
         Me.chkSearch10_Needed2.UseVisualStyleBackColor = True
         '
         'Pick10_2
         '
         Me.Pick10_2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick10_2.Location = New System.Drawing.Point(166, 494)
+        Me.Pick10_2.Location = New System.Drawing.Point(166, 446)
         Me.Pick10_2.Name = "Pick10_2"
         Me.Pick10_2.Size = New System.Drawing.Size(100, 20)
-        Me.Pick10_2.TabIndex = 59
+        Me.Pick10_2.TabIndex = 58
         '
         'txtSearch10_Date2
         '
-        Me.txtSearch10_Date2.Location = New System.Drawing.Point(270, 494)
+        Me.txtSearch10_Date2.Location = New System.Drawing.Point(270, 446)
         Me.txtSearch10_Date2.Name = "txtSearch10_Date2"
         Me.txtSearch10_Date2.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch10_Date2.TabIndex = 60
+        Me.txtSearch10_Date2.TabIndex = 59
         '
         'chkSearch11_Needed2
         '
-        Me.chkSearch11_Needed2.Location = New System.Drawing.Point(6, 516)
+        Me.chkSearch11_Needed2.Location = New System.Drawing.Point(6, 468)
         Me.chkSearch11_Needed2.Name = "chkSearch11_Needed2"
         Me.chkSearch11_Needed2.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch11_Needed2.TabIndex = 61
+        Me.chkSearch11_Needed2.TabIndex = 60
         Me.chkSearch11_Needed2.Text = "Search 11 Needed 2"
         Me.chkSearch11_Needed2.UseVisualStyleBackColor = True
         '
         'Pick11_2
         '
         Me.Pick11_2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick11_2.Location = New System.Drawing.Point(166, 516)
+        Me.Pick11_2.Location = New System.Drawing.Point(166, 468)
         Me.Pick11_2.Name = "Pick11_2"
         Me.Pick11_2.Size = New System.Drawing.Size(100, 20)
-        Me.Pick11_2.TabIndex = 62
+        Me.Pick11_2.TabIndex = 61
         '
         'txtSearch11_Date2
         '
-        Me.txtSearch11_Date2.Location = New System.Drawing.Point(270, 516)
+        Me.txtSearch11_Date2.Location = New System.Drawing.Point(270, 468)
         Me.txtSearch11_Date2.Name = "txtSearch11_Date2"
         Me.txtSearch11_Date2.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch11_Date2.TabIndex = 63
+        Me.txtSearch11_Date2.TabIndex = 62
         '
         'chkSearch12_Needed2
         '
-        Me.chkSearch12_Needed2.Location = New System.Drawing.Point(6, 538)
+        Me.chkSearch12_Needed2.Location = New System.Drawing.Point(6, 490)
         Me.chkSearch12_Needed2.Name = "chkSearch12_Needed2"
         Me.chkSearch12_Needed2.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch12_Needed2.TabIndex = 64
+        Me.chkSearch12_Needed2.TabIndex = 63
         Me.chkSearch12_Needed2.Text = "Search 12 Needed 2"
         Me.chkSearch12_Needed2.UseVisualStyleBackColor = True
         '
         'Pick12_2
         '
         Me.Pick12_2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick12_2.Location = New System.Drawing.Point(166, 538)
+        Me.Pick12_2.Location = New System.Drawing.Point(166, 490)
         Me.Pick12_2.Name = "Pick12_2"
         Me.Pick12_2.Size = New System.Drawing.Size(100, 20)
-        Me.Pick12_2.TabIndex = 65
+        Me.Pick12_2.TabIndex = 64
         '
         'txtSearch12_Date2
         '
-        Me.txtSearch12_Date2.Location = New System.Drawing.Point(270, 538)
+        Me.txtSearch12_Date2.Location = New System.Drawing.Point(270, 490)
         Me.txtSearch12_Date2.Name = "txtSearch12_Date2"
         Me.txtSearch12_Date2.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch12_Date2.TabIndex = 66
+        Me.txtSearch12_Date2.TabIndex = 65
         '
         'chkSearch13_Needed2
         '
-        Me.chkSearch13_Needed2.Location = New System.Drawing.Point(6, 560)
+        Me.chkSearch13_Needed2.Location = New System.Drawing.Point(6, 512)
         Me.chkSearch13_Needed2.Name = "chkSearch13_Needed2"
         Me.chkSearch13_Needed2.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch13_Needed2.TabIndex = 67
+        Me.chkSearch13_Needed2.TabIndex = 66
         Me.chkSearch13_Needed2.Text = "Search 13 Needed 2"
         Me.chkSearch13_Needed2.UseVisualStyleBackColor = True
         '
         'Pick13_2
         '
         Me.Pick13_2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick13_2.Location = New System.Drawing.Point(166, 560)
+        Me.Pick13_2.Location = New System.Drawing.Point(166, 512)
         Me.Pick13_2.Name = "Pick13_2"
         Me.Pick13_2.Size = New System.Drawing.Size(100, 20)
-        Me.Pick13_2.TabIndex = 68
+        Me.Pick13_2.TabIndex = 67
         '
         'txtSearch13_Date2
         '
-        Me.txtSearch13_Date2.Location = New System.Drawing.Point(270, 560)
+        Me.txtSearch13_Date2.Location = New System.Drawing.Point(270, 512)
         Me.txtSearch13_Date2.Name = "txtSearch13_Date2"
         Me.txtSearch13_Date2.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch13_Date2.TabIndex = 69
+        Me.txtSearch13_Date2.TabIndex = 68
         '
         'chkSearch14_Needed2
         '
-        Me.chkSearch14_Needed2.Location = New System.Drawing.Point(6, 582)
+        Me.chkSearch14_Needed2.Location = New System.Drawing.Point(6, 534)
         Me.chkSearch14_Needed2.Name = "chkSearch14_Needed2"
         Me.chkSearch14_Needed2.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch14_Needed2.TabIndex = 70
+        Me.chkSearch14_Needed2.TabIndex = 69
         Me.chkSearch14_Needed2.Text = "Search 14 Needed 2"
         Me.chkSearch14_Needed2.UseVisualStyleBackColor = True
         '
         'Pick14_2
         '
         Me.Pick14_2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick14_2.Location = New System.Drawing.Point(166, 582)
+        Me.Pick14_2.Location = New System.Drawing.Point(166, 534)
         Me.Pick14_2.Name = "Pick14_2"
         Me.Pick14_2.Size = New System.Drawing.Size(100, 20)
-        Me.Pick14_2.TabIndex = 71
+        Me.Pick14_2.TabIndex = 70
         '
         'txtSearch14_Date2
         '
-        Me.txtSearch14_Date2.Location = New System.Drawing.Point(270, 582)
+        Me.txtSearch14_Date2.Location = New System.Drawing.Point(270, 534)
         Me.txtSearch14_Date2.Name = "txtSearch14_Date2"
         Me.txtSearch14_Date2.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch14_Date2.TabIndex = 72
+        Me.txtSearch14_Date2.TabIndex = 71
         '
         'chkSearch15_Needed2
         '
-        Me.chkSearch15_Needed2.Location = New System.Drawing.Point(6, 604)
+        Me.chkSearch15_Needed2.Location = New System.Drawing.Point(6, 556)
         Me.chkSearch15_Needed2.Name = "chkSearch15_Needed2"
         Me.chkSearch15_Needed2.Size = New System.Drawing.Size(156, 20)
-        Me.chkSearch15_Needed2.TabIndex = 73
+        Me.chkSearch15_Needed2.TabIndex = 72
         Me.chkSearch15_Needed2.Text = "Search 15 Needed 2"
         Me.chkSearch15_Needed2.UseVisualStyleBackColor = True
         '
         'Pick15_2
         '
         Me.Pick15_2.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.Pick15_2.Location = New System.Drawing.Point(166, 604)
+        Me.Pick15_2.Location = New System.Drawing.Point(166, 556)
         Me.Pick15_2.Name = "Pick15_2"
         Me.Pick15_2.Size = New System.Drawing.Size(100, 20)
-        Me.Pick15_2.TabIndex = 74
+        Me.Pick15_2.TabIndex = 73
         '
         'txtSearch15_Date2
         '
-        Me.txtSearch15_Date2.Location = New System.Drawing.Point(270, 604)
+        Me.txtSearch15_Date2.Location = New System.Drawing.Point(270, 556)
         Me.txtSearch15_Date2.Name = "txtSearch15_Date2"
         Me.txtSearch15_Date2.Size = New System.Drawing.Size(76, 20)
-        Me.txtSearch15_Date2.TabIndex = 75
+        Me.txtSearch15_Date2.TabIndex = 74
         '
         'Panel11
         '
-        Me.Panel11.Controls.Add(Me.Label373)
+        Me.Panel11.Controls.Add(Me.Label369)
         Me.Panel11.Controls.Add(Me.txtAccountNumber2Letters)
         Me.Panel11.Controls.Add(Me.txtIDNumber2Letters)
         Me.Panel11.Controls.Add(Me.txtLetterSettle2)
         Me.Panel11.Controls.Add(Me.txtLetterSettlePer2)
-        Me.Panel11.Controls.Add(Me.Label374)
-        Me.Panel11.Controls.Add(Me.Label376)
+        Me.Panel11.Controls.Add(Me.Label371)
+        Me.Panel11.Controls.Add(Me.Label373)
         Me.Panel11.Controls.Add(Me.txtPaymentStartDate2)
         Me.Panel11.Controls.Add(Me.txtNumberofDays2)
         Me.Panel11.Controls.Add(Me.txtPaymentAmount2)
-        Me.Panel11.Controls.Add(Me.Label377)
+        Me.Panel11.Controls.Add(Me.Label374)
         Me.Panel11.Controls.Add(Me.txtLetterReviewDate2)
         Me.Panel11.Controls.Add(Me.txtLastDueDate2)
         Me.Panel11.Controls.Add(Me.PickerLetters1_2)
         Me.Panel11.Controls.Add(Me.PickerLetters2_2)
         Me.Panel11.Controls.Add(Me.chkDeleteD2Review)
-        Me.Panel11.Controls.Add(Me.Label378)
+        Me.Panel11.Controls.Add(Me.Label376)
         Me.Panel11.Controls.Add(Me.cmdNote2Debtor2)
         Me.Panel11.Controls.Add(Me.cmdResetDates2)
         Me.Panel11.Controls.Add(Me.rdoDays2)
         Me.Panel11.Controls.Add(Me.rdoMonthly2)
         Me.Panel11.Controls.Add(Me.Panel6)
+        Me.Panel11.Controls.Add(Me.Label378)
+        Me.Panel11.Controls.Add(Me.Label379)
         Me.Panel11.Controls.Add(Me.Label380)
         Me.Panel11.Controls.Add(Me.Label381)
         Me.Panel11.Controls.Add(Me.Label382)
         Me.Panel11.Controls.Add(Me.Label383)
         Me.Panel11.Controls.Add(Me.Label384)
-        Me.Panel11.Controls.Add(Me.Label386)
-        Me.Panel11.Controls.Add(Me.Label395)
         Me.Panel11.Controls.Add(Me.chkLetter012)
         Me.Panel11.Controls.Add(Me.chkNeedLetter012)
         Me.Panel11.Controls.Add(Me.chkPayroll012)
@@ -9504,18 +9193,18 @@ Partial Class frmRPAccount
         Me.Panel11.Controls.Add(Me.txtPayrollDue122)
         Me.Panel11.Controls.Add(Me.txtPayrollPrint122)
         Me.Panel11.Controls.Add(Me.txtToPrintDate122)
-        Me.Panel11.Location = New System.Drawing.Point(472, 418)
+        Me.Panel11.Location = New System.Drawing.Point(472, 322)
         Me.Panel11.Name = "Panel11"
         Me.Panel11.Size = New System.Drawing.Size(739, 490)
-        Me.Panel11.TabIndex = 140
+        Me.Panel11.TabIndex = 104
         '
-        'Label373
+        'Label369
         '
-        Me.Label373.Location = New System.Drawing.Point(6, 4)
-        Me.Label373.Name = "Label373"
-        Me.Label373.Size = New System.Drawing.Size(132, 18)
-        Me.Label373.TabIndex = 0
-        Me.Label373.Text = "Debtor 2 letters"
+        Me.Label369.Location = New System.Drawing.Point(6, 4)
+        Me.Label369.Name = "Label369"
+        Me.Label369.Size = New System.Drawing.Size(132, 18)
+        Me.Label369.TabIndex = 0
+        Me.Label369.Text = "Debtor 2 letters"
         '
         'txtAccountNumber2Letters
         '
@@ -9545,21 +9234,21 @@ Partial Class frmRPAccount
         Me.txtLetterSettlePer2.Size = New System.Drawing.Size(76, 20)
         Me.txtLetterSettlePer2.TabIndex = 4
         '
-        'Label374
+        'Label371
         '
-        Me.Label374.Location = New System.Drawing.Point(6, 27)
-        Me.Label374.Name = "Label374"
-        Me.Label374.Size = New System.Drawing.Size(162, 18)
-        Me.Label374.TabIndex = 5
-        Me.Label374.Text = "Account / ID (letters)"
+        Me.Label371.Location = New System.Drawing.Point(6, 27)
+        Me.Label371.Name = "Label371"
+        Me.Label371.Size = New System.Drawing.Size(162, 18)
+        Me.Label371.TabIndex = 5
+        Me.Label371.Text = "Account / ID (letters)"
         '
-        'Label376
+        'Label373
         '
-        Me.Label376.Location = New System.Drawing.Point(374, 27)
-        Me.Label376.Name = "Label376"
-        Me.Label376.Size = New System.Drawing.Size(85, 18)
-        Me.Label376.TabIndex = 6
-        Me.Label376.Text = "Settle $, %"
+        Me.Label373.Location = New System.Drawing.Point(374, 27)
+        Me.Label373.Name = "Label373"
+        Me.Label373.Size = New System.Drawing.Size(85, 18)
+        Me.Label373.TabIndex = 6
+        Me.Label373.Text = "Settle $, %"
         '
         'txtPaymentStartDate2
         '
@@ -9582,13 +9271,13 @@ Partial Class frmRPAccount
         Me.txtPaymentAmount2.Size = New System.Drawing.Size(95, 20)
         Me.txtPaymentAmount2.TabIndex = 9
         '
-        'Label377
+        'Label374
         '
-        Me.Label377.Location = New System.Drawing.Point(6, 51)
-        Me.Label377.Name = "Label377"
-        Me.Label377.Size = New System.Drawing.Size(168, 18)
-        Me.Label377.TabIndex = 10
-        Me.Label377.Text = "Start date, days, amount"
+        Me.Label374.Location = New System.Drawing.Point(6, 51)
+        Me.Label374.Name = "Label374"
+        Me.Label374.Size = New System.Drawing.Size(168, 18)
+        Me.Label374.TabIndex = 10
+        Me.Label374.Text = "Start date, days, amount"
         '
         'txtLetterReviewDate2
         '
@@ -9629,13 +9318,13 @@ Partial Class frmRPAccount
         Me.chkDeleteD2Review.Text = "Delete D 2 Review"
         Me.chkDeleteD2Review.UseVisualStyleBackColor = True
         '
-        'Label378
+        'Label376
         '
-        Me.Label378.Location = New System.Drawing.Point(6, 75)
-        Me.Label378.Name = "Label378"
-        Me.Label378.Size = New System.Drawing.Size(155, 18)
-        Me.Label378.TabIndex = 16
-        Me.Label378.Text = "Review, last due date"
+        Me.Label376.Location = New System.Drawing.Point(6, 75)
+        Me.Label376.Name = "Label376"
+        Me.Label376.Size = New System.Drawing.Size(155, 18)
+        Me.Label376.TabIndex = 16
+        Me.Label376.Text = "Review, last due date"
         '
         'cmdNote2Debtor2
         '
@@ -9675,7 +9364,7 @@ Partial Class frmRPAccount
         '
         'Panel6
         '
-        Me.Panel6.Controls.Add(Me.Label379)
+        Me.Panel6.Controls.Add(Me.Label377)
         Me.Panel6.Controls.Add(Me.rdoSettleDollar2)
         Me.Panel6.Controls.Add(Me.rdoSettlePer2)
         Me.Panel6.Location = New System.Drawing.Point(6, 124)
@@ -9683,13 +9372,13 @@ Partial Class frmRPAccount
         Me.Panel6.Size = New System.Drawing.Size(283, 56)
         Me.Panel6.TabIndex = 21
         '
-        'Label379
+        'Label377
         '
-        Me.Label379.Location = New System.Drawing.Point(6, 4)
-        Me.Label379.Name = "Label379"
-        Me.Label379.Size = New System.Drawing.Size(83, 18)
-        Me.Label379.TabIndex = 0
-        Me.Label379.Text = "Settle by"
+        Me.Label377.Location = New System.Drawing.Point(6, 4)
+        Me.Label377.Name = "Label377"
+        Me.Label377.Size = New System.Drawing.Size(83, 18)
+        Me.Label377.TabIndex = 0
+        Me.Label377.Text = "Settle by"
         '
         'rdoSettleDollar2
         '
@@ -9709,61 +9398,61 @@ Partial Class frmRPAccount
         Me.rdoSettlePer2.Text = "Settle Per 2"
         Me.rdoSettlePer2.UseVisualStyleBackColor = True
         '
+        'Label378
+        '
+        Me.Label378.Location = New System.Drawing.Point(110, 192)
+        Me.Label378.Name = "Label378"
+        Me.Label378.Size = New System.Drawing.Size(83, 18)
+        Me.Label378.TabIndex = 22
+        Me.Label378.Text = "Need Letter"
+        '
+        'Label379
+        '
+        Me.Label379.Location = New System.Drawing.Point(197, 192)
+        Me.Label379.Name = "Label379"
+        Me.Label379.Size = New System.Drawing.Size(55, 18)
+        Me.Label379.TabIndex = 23
+        Me.Label379.Text = "Payroll"
+        '
         'Label380
         '
-        Me.Label380.Location = New System.Drawing.Point(110, 192)
+        Me.Label380.Location = New System.Drawing.Point(256, 192)
         Me.Label380.Name = "Label380"
-        Me.Label380.Size = New System.Drawing.Size(83, 18)
-        Me.Label380.TabIndex = 22
-        Me.Label380.Text = "Need Letter"
+        Me.Label380.Size = New System.Drawing.Size(88, 18)
+        Me.Label380.TabIndex = 24
+        Me.Label380.Text = "Printed Date"
         '
         'Label381
         '
-        Me.Label381.Location = New System.Drawing.Point(197, 192)
+        Me.Label381.Location = New System.Drawing.Point(348, 192)
         Me.Label381.Name = "Label381"
-        Me.Label381.Size = New System.Drawing.Size(55, 18)
-        Me.Label381.TabIndex = 23
-        Me.Label381.Text = "Payroll"
+        Me.Label381.Size = New System.Drawing.Size(76, 18)
+        Me.Label381.TabIndex = 25
+        Me.Label381.Text = "Due Date"
         '
         'Label382
         '
-        Me.Label382.Location = New System.Drawing.Point(256, 192)
+        Me.Label382.Location = New System.Drawing.Point(428, 192)
         Me.Label382.Name = "Label382"
-        Me.Label382.Size = New System.Drawing.Size(88, 18)
-        Me.Label382.TabIndex = 24
-        Me.Label382.Text = "Printed Date"
+        Me.Label382.Size = New System.Drawing.Size(81, 18)
+        Me.Label382.TabIndex = 26
+        Me.Label382.Text = "Payroll Due"
         '
         'Label383
         '
-        Me.Label383.Location = New System.Drawing.Point(348, 192)
+        Me.Label383.Location = New System.Drawing.Point(513, 192)
         Me.Label383.Name = "Label383"
-        Me.Label383.Size = New System.Drawing.Size(76, 18)
-        Me.Label383.TabIndex = 25
-        Me.Label383.Text = "Due Date"
+        Me.Label383.Size = New System.Drawing.Size(95, 18)
+        Me.Label383.TabIndex = 27
+        Me.Label383.Text = "Payroll Print"
         '
         'Label384
         '
-        Me.Label384.Location = New System.Drawing.Point(428, 192)
+        Me.Label384.Location = New System.Drawing.Point(612, 192)
         Me.Label384.Name = "Label384"
-        Me.Label384.Size = New System.Drawing.Size(81, 18)
-        Me.Label384.TabIndex = 26
-        Me.Label384.Text = "Payroll Due"
-        '
-        'Label386
-        '
-        Me.Label386.Location = New System.Drawing.Point(513, 192)
-        Me.Label386.Name = "Label386"
-        Me.Label386.Size = New System.Drawing.Size(95, 18)
-        Me.Label386.TabIndex = 27
-        Me.Label386.Text = "Payroll Print"
-        '
-        'Label395
-        '
-        Me.Label395.Location = New System.Drawing.Point(612, 192)
-        Me.Label395.Name = "Label395"
-        Me.Label395.Size = New System.Drawing.Size(95, 18)
-        Me.Label395.TabIndex = 28
-        Me.Label395.Text = "To Print Date"
+        Me.Label384.Size = New System.Drawing.Size(95, 18)
+        Me.Label384.TabIndex = 28
+        Me.Label384.Text = "To Print Date"
         '
         'chkLetter012
         '
@@ -10497,6 +10186,299 @@ Partial Class frmRPAccount
         Me.txtToPrintDate122.Size = New System.Drawing.Size(76, 20)
         Me.txtToPrintDate122.TabIndex = 124
         '
+        'txtUserDefinedD21
+        '
+        Me.txtUserDefinedD21.Location = New System.Drawing.Point(601, 820)
+        Me.txtUserDefinedD21.Name = "txtUserDefinedD21"
+        Me.txtUserDefinedD21.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD21.TabIndex = 105
+        '
+        'txtUserDefinedD22
+        '
+        Me.txtUserDefinedD22.Location = New System.Drawing.Point(835, 820)
+        Me.txtUserDefinedD22.Name = "txtUserDefinedD22"
+        Me.txtUserDefinedD22.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD22.TabIndex = 106
+        '
+        'txtUserDefinedD23
+        '
+        Me.txtUserDefinedD23.Location = New System.Drawing.Point(1069, 820)
+        Me.txtUserDefinedD23.Name = "txtUserDefinedD23"
+        Me.txtUserDefinedD23.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD23.TabIndex = 107
+        '
+        'lblUserDefinedD21
+        '
+        Me.lblUserDefinedD21.Location = New System.Drawing.Point(472, 823)
+        Me.lblUserDefinedD21.Name = "lblUserDefinedD21"
+        Me.lblUserDefinedD21.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD21.TabIndex = 108
+        Me.lblUserDefinedD21.Text = "User Defined D 21"
+        '
+        'lblUserDefinedD22
+        '
+        Me.lblUserDefinedD22.Location = New System.Drawing.Point(706, 823)
+        Me.lblUserDefinedD22.Name = "lblUserDefinedD22"
+        Me.lblUserDefinedD22.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD22.TabIndex = 109
+        Me.lblUserDefinedD22.Text = "User Defined D 22"
+        '
+        'lblUserDefinedD23
+        '
+        Me.lblUserDefinedD23.Location = New System.Drawing.Point(940, 823)
+        Me.lblUserDefinedD23.Name = "lblUserDefinedD23"
+        Me.lblUserDefinedD23.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD23.TabIndex = 110
+        Me.lblUserDefinedD23.Text = "User Defined D 23"
+        '
+        'txtUserDefinedD24
+        '
+        Me.txtUserDefinedD24.Location = New System.Drawing.Point(601, 844)
+        Me.txtUserDefinedD24.Name = "txtUserDefinedD24"
+        Me.txtUserDefinedD24.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD24.TabIndex = 111
+        '
+        'txtUserDefinedD25
+        '
+        Me.txtUserDefinedD25.Location = New System.Drawing.Point(835, 844)
+        Me.txtUserDefinedD25.Name = "txtUserDefinedD25"
+        Me.txtUserDefinedD25.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD25.TabIndex = 112
+        '
+        'txtUserDefinedD26
+        '
+        Me.txtUserDefinedD26.Location = New System.Drawing.Point(1069, 844)
+        Me.txtUserDefinedD26.Name = "txtUserDefinedD26"
+        Me.txtUserDefinedD26.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD26.TabIndex = 113
+        '
+        'lblUserDefinedD24
+        '
+        Me.lblUserDefinedD24.Location = New System.Drawing.Point(472, 847)
+        Me.lblUserDefinedD24.Name = "lblUserDefinedD24"
+        Me.lblUserDefinedD24.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD24.TabIndex = 114
+        Me.lblUserDefinedD24.Text = "User Defined D 24"
+        '
+        'lblUserDefinedD25
+        '
+        Me.lblUserDefinedD25.Location = New System.Drawing.Point(706, 847)
+        Me.lblUserDefinedD25.Name = "lblUserDefinedD25"
+        Me.lblUserDefinedD25.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD25.TabIndex = 115
+        Me.lblUserDefinedD25.Text = "User Defined D 25"
+        '
+        'lblUserDefinedD26
+        '
+        Me.lblUserDefinedD26.Location = New System.Drawing.Point(940, 847)
+        Me.lblUserDefinedD26.Name = "lblUserDefinedD26"
+        Me.lblUserDefinedD26.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD26.TabIndex = 116
+        Me.lblUserDefinedD26.Text = "User Defined D 26"
+        '
+        'txtUserDefinedD27
+        '
+        Me.txtUserDefinedD27.Location = New System.Drawing.Point(601, 868)
+        Me.txtUserDefinedD27.Name = "txtUserDefinedD27"
+        Me.txtUserDefinedD27.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD27.TabIndex = 117
+        '
+        'txtUserDefinedD28
+        '
+        Me.txtUserDefinedD28.Location = New System.Drawing.Point(835, 868)
+        Me.txtUserDefinedD28.Name = "txtUserDefinedD28"
+        Me.txtUserDefinedD28.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD28.TabIndex = 118
+        '
+        'txtUserDefinedD29
+        '
+        Me.txtUserDefinedD29.Location = New System.Drawing.Point(1069, 868)
+        Me.txtUserDefinedD29.Name = "txtUserDefinedD29"
+        Me.txtUserDefinedD29.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD29.TabIndex = 119
+        '
+        'lblUserDefinedD27
+        '
+        Me.lblUserDefinedD27.Location = New System.Drawing.Point(472, 871)
+        Me.lblUserDefinedD27.Name = "lblUserDefinedD27"
+        Me.lblUserDefinedD27.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD27.TabIndex = 120
+        Me.lblUserDefinedD27.Text = "User Defined D 27"
+        '
+        'lblUserDefinedD28
+        '
+        Me.lblUserDefinedD28.Location = New System.Drawing.Point(706, 871)
+        Me.lblUserDefinedD28.Name = "lblUserDefinedD28"
+        Me.lblUserDefinedD28.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD28.TabIndex = 121
+        Me.lblUserDefinedD28.Text = "User Defined D 28"
+        '
+        'lblUserDefinedD29
+        '
+        Me.lblUserDefinedD29.Location = New System.Drawing.Point(940, 871)
+        Me.lblUserDefinedD29.Name = "lblUserDefinedD29"
+        Me.lblUserDefinedD29.Size = New System.Drawing.Size(127, 18)
+        Me.lblUserDefinedD29.TabIndex = 122
+        Me.lblUserDefinedD29.Text = "User Defined D 29"
+        '
+        'txtUserDefinedD210
+        '
+        Me.txtUserDefinedD210.Location = New System.Drawing.Point(608, 892)
+        Me.txtUserDefinedD210.Name = "txtUserDefinedD210"
+        Me.txtUserDefinedD210.Size = New System.Drawing.Size(95, 20)
+        Me.txtUserDefinedD210.TabIndex = 123
+        '
+        'chkActiveDebtor2
+        '
+        Me.chkActiveDebtor2.Location = New System.Drawing.Point(713, 892)
+        Me.chkActiveDebtor2.Name = "chkActiveDebtor2"
+        Me.chkActiveDebtor2.Size = New System.Drawing.Size(135, 20)
+        Me.chkActiveDebtor2.TabIndex = 124
+        Me.chkActiveDebtor2.Text = "Active Debtor 2"
+        Me.chkActiveDebtor2.UseVisualStyleBackColor = True
+        '
+        'chkActiveExecution2
+        '
+        Me.chkActiveExecution2.Location = New System.Drawing.Point(858, 892)
+        Me.chkActiveExecution2.Name = "chkActiveExecution2"
+        Me.chkActiveExecution2.Size = New System.Drawing.Size(156, 20)
+        Me.chkActiveExecution2.TabIndex = 125
+        Me.chkActiveExecution2.Text = "Active Execution 2"
+        Me.chkActiveExecution2.UseVisualStyleBackColor = True
+        '
+        'chkActivePayment2
+        '
+        Me.chkActivePayment2.Location = New System.Drawing.Point(1024, 892)
+        Me.chkActivePayment2.Name = "chkActivePayment2"
+        Me.chkActivePayment2.Size = New System.Drawing.Size(142, 20)
+        Me.chkActivePayment2.TabIndex = 126
+        Me.chkActivePayment2.Text = "Active Payment 2"
+        Me.chkActivePayment2.UseVisualStyleBackColor = True
+        '
+        'lblUserDefinedD210
+        '
+        Me.lblUserDefinedD210.Location = New System.Drawing.Point(472, 895)
+        Me.lblUserDefinedD210.Name = "lblUserDefinedD210"
+        Me.lblUserDefinedD210.Size = New System.Drawing.Size(134, 18)
+        Me.lblUserDefinedD210.TabIndex = 127
+        Me.lblUserDefinedD210.Text = "User Defined D 210"
+        '
+        'chkDead_End2
+        '
+        Me.chkDead_End2.Location = New System.Drawing.Point(472, 916)
+        Me.chkDead_End2.Name = "chkDead_End2"
+        Me.chkDead_End2.Size = New System.Drawing.Size(100, 20)
+        Me.chkDead_End2.TabIndex = 128
+        Me.chkDead_End2.Text = "Dead End 2"
+        Me.chkDead_End2.UseVisualStyleBackColor = True
+        '
+        'chkDoNotCall2
+        '
+        Me.chkDoNotCall2.Location = New System.Drawing.Point(582, 916)
+        Me.chkDoNotCall2.Name = "chkDoNotCall2"
+        Me.chkDoNotCall2.Size = New System.Drawing.Size(121, 20)
+        Me.chkDoNotCall2.TabIndex = 129
+        Me.chkDoNotCall2.Text = "Do Not Call 2"
+        Me.chkDoNotCall2.UseVisualStyleBackColor = True
+        '
+        'chkIsCollection2
+        '
+        Me.chkIsCollection2.Location = New System.Drawing.Point(713, 916)
+        Me.chkIsCollection2.Name = "chkIsCollection2"
+        Me.chkIsCollection2.Size = New System.Drawing.Size(135, 20)
+        Me.chkIsCollection2.TabIndex = 130
+        Me.chkIsCollection2.Text = "Is Collection 2"
+        Me.chkIsCollection2.UseVisualStyleBackColor = True
+        '
+        'chkIsJudgment2
+        '
+        Me.chkIsJudgment2.Location = New System.Drawing.Point(858, 916)
+        Me.chkIsJudgment2.Name = "chkIsJudgment2"
+        Me.chkIsJudgment2.Size = New System.Drawing.Size(121, 20)
+        Me.chkIsJudgment2.TabIndex = 131
+        Me.chkIsJudgment2.Text = "Is Judgment 2"
+        Me.chkIsJudgment2.UseVisualStyleBackColor = True
+        '
+        'chkMarkDebtor2
+        '
+        Me.chkMarkDebtor2.Location = New System.Drawing.Point(989, 916)
+        Me.chkMarkDebtor2.Name = "chkMarkDebtor2"
+        Me.chkMarkDebtor2.Size = New System.Drawing.Size(121, 20)
+        Me.chkMarkDebtor2.TabIndex = 132
+        Me.chkMarkDebtor2.Text = "Mark Debtor 2"
+        Me.chkMarkDebtor2.UseVisualStyleBackColor = True
+        '
+        'chkNeither2
+        '
+        Me.chkNeither2.Location = New System.Drawing.Point(472, 940)
+        Me.chkNeither2.Name = "chkNeither2"
+        Me.chkNeither2.Size = New System.Drawing.Size(93, 20)
+        Me.chkNeither2.TabIndex = 133
+        Me.chkNeither2.Text = "Neither 2"
+        Me.chkNeither2.UseVisualStyleBackColor = True
+        '
+        'chkPossExecution2
+        '
+        Me.chkPossExecution2.Location = New System.Drawing.Point(575, 940)
+        Me.chkPossExecution2.Name = "chkPossExecution2"
+        Me.chkPossExecution2.Size = New System.Drawing.Size(142, 20)
+        Me.chkPossExecution2.TabIndex = 134
+        Me.chkPossExecution2.Text = "Poss Execution 2"
+        Me.chkPossExecution2.UseVisualStyleBackColor = True
+        '
+        'chkSSI2
+        '
+        Me.chkSSI2.Location = New System.Drawing.Point(727, 940)
+        Me.chkSSI2.Name = "chkSSI2"
+        Me.chkSSI2.Size = New System.Drawing.Size(65, 20)
+        Me.chkSSI2.TabIndex = 135
+        Me.chkSSI2.Text = "SSI 2"
+        Me.chkSSI2.UseVisualStyleBackColor = True
+        '
+        'chkUpLowD2
+        '
+        Me.chkUpLowD2.Location = New System.Drawing.Point(802, 940)
+        Me.chkUpLowD2.Name = "chkUpLowD2"
+        Me.chkUpLowD2.Size = New System.Drawing.Size(100, 20)
+        Me.chkUpLowD2.TabIndex = 136
+        Me.chkUpLowD2.Text = "Up Low D 2"
+        Me.chkUpLowD2.UseVisualStyleBackColor = True
+        '
+        'chkVerifiedAddress2
+        '
+        Me.chkVerifiedAddress2.Location = New System.Drawing.Point(912, 940)
+        Me.chkVerifiedAddress2.Name = "chkVerifiedAddress2"
+        Me.chkVerifiedAddress2.Size = New System.Drawing.Size(156, 20)
+        Me.chkVerifiedAddress2.TabIndex = 137
+        Me.chkVerifiedAddress2.Text = "Verified Address 2"
+        Me.chkVerifiedAddress2.UseVisualStyleBackColor = True
+        '
+        'cmdNewEmployOrBank2
+        '
+        Me.cmdNewEmployOrBank2.Location = New System.Drawing.Point(472, 963)
+        Me.cmdNewEmployOrBank2.Name = "cmdNewEmployOrBank2"
+        Me.cmdNewEmployOrBank2.Size = New System.Drawing.Size(162, 23)
+        Me.cmdNewEmployOrBank2.TabIndex = 138
+        Me.cmdNewEmployOrBank2.Text = "New Employ Or Bank 2"
+        Me.cmdNewEmployOrBank2.UseVisualStyleBackColor = True
+        '
+        'cmdSpellCheck2
+        '
+        Me.cmdSpellCheck2.Location = New System.Drawing.Point(644, 963)
+        Me.cmdSpellCheck2.Name = "cmdSpellCheck2"
+        Me.cmdSpellCheck2.Size = New System.Drawing.Size(113, 23)
+        Me.cmdSpellCheck2.TabIndex = 139
+        Me.cmdSpellCheck2.Text = "Spell Check 2"
+        Me.cmdSpellCheck2.UseVisualStyleBackColor = True
+        '
+        'lblAge2
+        '
+        Me.lblAge2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblAge2.Location = New System.Drawing.Point(767, 964)
+        Me.lblAge2.Name = "lblAge2"
+        Me.lblAge2.Size = New System.Drawing.Size(60, 20)
+        Me.lblAge2.TabIndex = 140
+        '
         'TabCreditor
         '
         Me.TabCreditor.AutoScroll = True
@@ -10504,7 +10486,7 @@ Partial Class frmRPAccount
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryFirstName1)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryLastName2)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryFirstName2)
-        Me.TabCreditor.Controls.Add(Me.Label396)
+        Me.TabCreditor.Controls.Add(Me.Label386)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryCity1)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryState1)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryZip1)
@@ -10515,8 +10497,8 @@ Partial Class frmRPAccount
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryDOB1)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimarySSN2)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryDOB2)
-        Me.TabCreditor.Controls.Add(Me.Label397)
-        Me.TabCreditor.Controls.Add(Me.Label398)
+        Me.TabCreditor.Controls.Add(Me.Label395)
+        Me.TabCreditor.Controls.Add(Me.Label396)
         Me.TabCreditor.Controls.Add(Me.txtPrincipalPerC1)
         Me.TabCreditor.Controls.Add(Me.txtCostsPerC1)
         Me.TabCreditor.Controls.Add(Me.txtOJCFeesPerC1)
@@ -10525,25 +10507,25 @@ Partial Class frmRPAccount
         Me.TabCreditor.Controls.Add(Me.txtOJCFeesPerC2)
         Me.TabCreditor.Controls.Add(Me.txtJudgmentCreditor1ID)
         Me.TabCreditor.Controls.Add(Me.txtJudgmentCreditor2ID)
-        Me.TabCreditor.Controls.Add(Me.Label399)
-        Me.TabCreditor.Controls.Add(Me.Label400)
+        Me.TabCreditor.Controls.Add(Me.Label397)
+        Me.TabCreditor.Controls.Add(Me.Label398)
         Me.TabCreditor.Controls.Add(Me.cboActiveCreditor1)
         Me.TabCreditor.Controls.Add(Me.cboActiveCreditor2)
         Me.TabCreditor.Controls.Add(Me.cboInActiveCreditor1)
         Me.TabCreditor.Controls.Add(Me.cboInActiveCreditor2)
-        Me.TabCreditor.Controls.Add(Me.Label401)
-        Me.TabCreditor.Controls.Add(Me.Label402)
+        Me.TabCreditor.Controls.Add(Me.Label399)
+        Me.TabCreditor.Controls.Add(Me.Label400)
         Me.TabCreditor.Controls.Add(Me.txtC_CreditorsIDName1)
         Me.TabCreditor.Controls.Add(Me.txtC_CreditorsIDName2)
-        Me.TabCreditor.Controls.Add(Me.Label403)
+        Me.TabCreditor.Controls.Add(Me.Label401)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryAddress11)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryAddress12)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryAddress21)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryAddress22)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryEmail1)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryEmail2)
-        Me.TabCreditor.Controls.Add(Me.Label404)
-        Me.TabCreditor.Controls.Add(Me.Label405)
+        Me.TabCreditor.Controls.Add(Me.Label402)
+        Me.TabCreditor.Controls.Add(Me.Label403)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryMailname11)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryMailname12)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryMailname21)
@@ -10552,17 +10534,17 @@ Partial Class frmRPAccount
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryPhone12)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryPhone21)
         Me.TabCreditor.Controls.Add(Me.txtC_PrimaryPhone22)
-        Me.TabCreditor.Controls.Add(Me.Label406)
-        Me.TabCreditor.Controls.Add(Me.Label564)
+        Me.TabCreditor.Controls.Add(Me.Label404)
+        Me.TabCreditor.Controls.Add(Me.Label405)
         Me.TabCreditor.Controls.Add(Me.txtCreditorID1)
         Me.TabCreditor.Controls.Add(Me.txtCreditorID2)
         Me.TabCreditor.Controls.Add(Me.txtCreditorOther1)
         Me.TabCreditor.Controls.Add(Me.txtCreditorOther2)
         Me.TabCreditor.Controls.Add(Me.txtCreditorsIDName1)
         Me.TabCreditor.Controls.Add(Me.txtCreditorsIDName2)
+        Me.TabCreditor.Controls.Add(Me.Label406)
+        Me.TabCreditor.Controls.Add(Me.Label564)
         Me.TabCreditor.Controls.Add(Me.Label576)
-        Me.TabCreditor.Controls.Add(Me.Label577)
-        Me.TabCreditor.Controls.Add(Me.Label590)
         Me.TabCreditor.Controls.Add(Me.txtMaxPayC1)
         Me.TabCreditor.Controls.Add(Me.txtMaxPayC2)
         Me.TabCreditor.Controls.Add(Me.chkActiveCreditor1)
@@ -10571,7 +10553,7 @@ Partial Class frmRPAccount
         Me.TabCreditor.Controls.Add(Me.chkCreditorMarked2)
         Me.TabCreditor.Controls.Add(Me.chkUpLowC1)
         Me.TabCreditor.Controls.Add(Me.chkUpLowC2)
-        Me.TabCreditor.Controls.Add(Me.Label592)
+        Me.TabCreditor.Controls.Add(Me.Label577)
         Me.TabCreditor.Controls.Add(Me.cmdAddNewCreditor1)
         Me.TabCreditor.Controls.Add(Me.cmdAddNewCreditor2)
         Me.TabCreditor.Controls.Add(Me.cmdLockUnlockCreditor1)
@@ -10616,13 +10598,13 @@ Partial Class frmRPAccount
         Me.txtC_PrimaryFirstName2.Size = New System.Drawing.Size(160, 20)
         Me.txtC_PrimaryFirstName2.TabIndex = 3
         '
-        'Label396
+        'Label386
         '
-        Me.Label396.Location = New System.Drawing.Point(6, 9)
-        Me.Label396.Name = "Label396"
-        Me.Label396.Size = New System.Drawing.Size(168, 18)
-        Me.Label396.TabIndex = 4
-        Me.Label396.Text = "Primary name (last, first)"
+        Me.Label386.Location = New System.Drawing.Point(6, 9)
+        Me.Label386.Name = "Label386"
+        Me.Label386.Size = New System.Drawing.Size(168, 18)
+        Me.Label386.TabIndex = 4
+        Me.Label386.Text = "Primary name (last, first)"
         '
         'txtC_PrimaryCity1
         '
@@ -10694,21 +10676,21 @@ Partial Class frmRPAccount
         Me.txtC_PrimaryDOB2.Size = New System.Drawing.Size(76, 20)
         Me.txtC_PrimaryDOB2.TabIndex = 14
         '
-        'Label397
+        'Label395
         '
-        Me.Label397.Location = New System.Drawing.Point(6, 33)
-        Me.Label397.Name = "Label397"
-        Me.Label397.Size = New System.Drawing.Size(120, 18)
-        Me.Label397.TabIndex = 15
-        Me.Label397.Text = "City, state, zip"
+        Me.Label395.Location = New System.Drawing.Point(6, 33)
+        Me.Label395.Name = "Label395"
+        Me.Label395.Size = New System.Drawing.Size(120, 18)
+        Me.Label395.TabIndex = 15
+        Me.Label395.Text = "City, state, zip"
         '
-        'Label398
+        'Label396
         '
-        Me.Label398.Location = New System.Drawing.Point(652, 33)
-        Me.Label398.Name = "Label398"
-        Me.Label398.Size = New System.Drawing.Size(64, 18)
-        Me.Label398.TabIndex = 16
-        Me.Label398.Text = "SSN, DOB"
+        Me.Label396.Location = New System.Drawing.Point(652, 33)
+        Me.Label396.Name = "Label396"
+        Me.Label396.Size = New System.Drawing.Size(64, 18)
+        Me.Label396.TabIndex = 16
+        Me.Label396.Text = "SSN, DOB"
         '
         'txtPrincipalPerC1
         '
@@ -10766,21 +10748,21 @@ Partial Class frmRPAccount
         Me.txtJudgmentCreditor2ID.Size = New System.Drawing.Size(95, 20)
         Me.txtJudgmentCreditor2ID.TabIndex = 24
         '
-        'Label399
+        'Label397
         '
-        Me.Label399.Location = New System.Drawing.Point(6, 57)
-        Me.Label399.Name = "Label399"
-        Me.Label399.Size = New System.Drawing.Size(168, 18)
-        Me.Label399.TabIndex = 25
-        Me.Label399.Text = "Principal, costs, OJC %"
+        Me.Label397.Location = New System.Drawing.Point(6, 57)
+        Me.Label397.Name = "Label397"
+        Me.Label397.Size = New System.Drawing.Size(168, 18)
+        Me.Label397.TabIndex = 25
+        Me.Label397.Text = "Principal, costs, OJC %"
         '
-        'Label400
+        'Label398
         '
-        Me.Label400.Location = New System.Drawing.Point(776, 57)
-        Me.Label400.Name = "Label400"
-        Me.Label400.Size = New System.Drawing.Size(155, 18)
-        Me.Label400.TabIndex = 26
-        Me.Label400.Text = "Judgment creditor IDs"
+        Me.Label398.Location = New System.Drawing.Point(776, 57)
+        Me.Label398.Name = "Label398"
+        Me.Label398.Size = New System.Drawing.Size(155, 18)
+        Me.Label398.TabIndex = 26
+        Me.Label398.Text = "Judgment creditor IDs"
         '
         'cboActiveCreditor1
         '
@@ -10814,21 +10796,21 @@ Partial Class frmRPAccount
         Me.cboInActiveCreditor2.Size = New System.Drawing.Size(150, 20)
         Me.cboInActiveCreditor2.TabIndex = 30
         '
-        'Label401
+        'Label399
         '
-        Me.Label401.Location = New System.Drawing.Point(6, 81)
-        Me.Label401.Name = "Label401"
-        Me.Label401.Size = New System.Drawing.Size(113, 18)
-        Me.Label401.TabIndex = 31
-        Me.Label401.Text = "Active Creditor"
+        Me.Label399.Location = New System.Drawing.Point(6, 81)
+        Me.Label399.Name = "Label399"
+        Me.Label399.Size = New System.Drawing.Size(113, 18)
+        Me.Label399.TabIndex = 31
+        Me.Label399.Text = "Active Creditor"
         '
-        'Label402
+        'Label400
         '
-        Me.Label402.Location = New System.Drawing.Point(435, 81)
-        Me.Label402.Name = "Label402"
-        Me.Label402.Size = New System.Drawing.Size(134, 18)
-        Me.Label402.TabIndex = 32
-        Me.Label402.Text = "In Active Creditor"
+        Me.Label400.Location = New System.Drawing.Point(435, 81)
+        Me.Label400.Name = "Label400"
+        Me.Label400.Size = New System.Drawing.Size(134, 18)
+        Me.Label400.TabIndex = 32
+        Me.Label400.Text = "In Active Creditor"
         '
         'txtC_CreditorsIDName1
         '
@@ -10844,13 +10826,13 @@ Partial Class frmRPAccount
         Me.txtC_CreditorsIDName2.Size = New System.Drawing.Size(160, 20)
         Me.txtC_CreditorsIDName2.TabIndex = 34
         '
-        'Label403
+        'Label401
         '
-        Me.Label403.Location = New System.Drawing.Point(6, 105)
-        Me.Label403.Name = "Label403"
-        Me.Label403.Size = New System.Drawing.Size(127, 18)
-        Me.Label403.TabIndex = 35
-        Me.Label403.Text = "Creditors ID Name"
+        Me.Label401.Location = New System.Drawing.Point(6, 105)
+        Me.Label401.Name = "Label401"
+        Me.Label401.Size = New System.Drawing.Size(127, 18)
+        Me.Label401.TabIndex = 35
+        Me.Label401.Text = "Creditors ID Name"
         '
         'txtC_PrimaryAddress11
         '
@@ -10894,21 +10876,21 @@ Partial Class frmRPAccount
         Me.txtC_PrimaryEmail2.Size = New System.Drawing.Size(160, 20)
         Me.txtC_PrimaryEmail2.TabIndex = 41
         '
-        'Label404
+        'Label402
         '
-        Me.Label404.Location = New System.Drawing.Point(6, 129)
-        Me.Label404.Name = "Label404"
-        Me.Label404.Size = New System.Drawing.Size(113, 18)
-        Me.Label404.TabIndex = 42
-        Me.Label404.Text = "Primary Address"
+        Me.Label402.Location = New System.Drawing.Point(6, 129)
+        Me.Label402.Name = "Label402"
+        Me.Label402.Size = New System.Drawing.Size(113, 18)
+        Me.Label402.TabIndex = 42
+        Me.Label402.Text = "Primary Address"
         '
-        'Label405
+        'Label403
         '
-        Me.Label405.Location = New System.Drawing.Point(783, 129)
-        Me.Label405.Name = "Label405"
-        Me.Label405.Size = New System.Drawing.Size(99, 18)
-        Me.Label405.TabIndex = 43
-        Me.Label405.Text = "Primary Email"
+        Me.Label403.Location = New System.Drawing.Point(783, 129)
+        Me.Label403.Name = "Label403"
+        Me.Label403.Size = New System.Drawing.Size(99, 18)
+        Me.Label403.TabIndex = 43
+        Me.Label403.Text = "Primary Email"
         '
         'txtC_PrimaryMailname11
         '
@@ -10966,21 +10948,21 @@ Partial Class frmRPAccount
         Me.txtC_PrimaryPhone22.Size = New System.Drawing.Size(95, 20)
         Me.txtC_PrimaryPhone22.TabIndex = 51
         '
-        'Label406
+        'Label404
         '
-        Me.Label406.Location = New System.Drawing.Point(6, 153)
-        Me.Label406.Name = "Label406"
-        Me.Label406.Size = New System.Drawing.Size(120, 18)
-        Me.Label406.TabIndex = 52
-        Me.Label406.Text = "Primary Mailname"
+        Me.Label404.Location = New System.Drawing.Point(6, 153)
+        Me.Label404.Name = "Label404"
+        Me.Label404.Size = New System.Drawing.Size(120, 18)
+        Me.Label404.TabIndex = 52
+        Me.Label404.Text = "Primary Mailname"
         '
-        'Label564
+        'Label405
         '
-        Me.Label564.Location = New System.Drawing.Point(530, 153)
-        Me.Label564.Name = "Label564"
-        Me.Label564.Size = New System.Drawing.Size(99, 18)
-        Me.Label564.TabIndex = 53
-        Me.Label564.Text = "Primary Phone"
+        Me.Label405.Location = New System.Drawing.Point(530, 153)
+        Me.Label405.Name = "Label405"
+        Me.Label405.Size = New System.Drawing.Size(99, 18)
+        Me.Label405.TabIndex = 53
+        Me.Label405.Text = "Primary Phone"
         '
         'txtCreditorID1
         '
@@ -11024,29 +11006,29 @@ Partial Class frmRPAccount
         Me.txtCreditorsIDName2.Size = New System.Drawing.Size(160, 20)
         Me.txtCreditorsIDName2.TabIndex = 59
         '
+        'Label406
+        '
+        Me.Label406.Location = New System.Drawing.Point(6, 177)
+        Me.Label406.Name = "Label406"
+        Me.Label406.Size = New System.Drawing.Size(85, 18)
+        Me.Label406.TabIndex = 60
+        Me.Label406.Text = "Creditor ID"
+        '
+        'Label564
+        '
+        Me.Label564.Location = New System.Drawing.Point(297, 177)
+        Me.Label564.Name = "Label564"
+        Me.Label564.Size = New System.Drawing.Size(106, 18)
+        Me.Label564.TabIndex = 61
+        Me.Label564.Text = "Creditor Other"
+        '
         'Label576
         '
-        Me.Label576.Location = New System.Drawing.Point(6, 177)
+        Me.Label576.Location = New System.Drawing.Point(739, 177)
         Me.Label576.Name = "Label576"
-        Me.Label576.Size = New System.Drawing.Size(85, 18)
-        Me.Label576.TabIndex = 60
-        Me.Label576.Text = "Creditor ID"
-        '
-        'Label577
-        '
-        Me.Label577.Location = New System.Drawing.Point(297, 177)
-        Me.Label577.Name = "Label577"
-        Me.Label577.Size = New System.Drawing.Size(106, 18)
-        Me.Label577.TabIndex = 61
-        Me.Label577.Text = "Creditor Other"
-        '
-        'Label590
-        '
-        Me.Label590.Location = New System.Drawing.Point(739, 177)
-        Me.Label590.Name = "Label590"
-        Me.Label590.Size = New System.Drawing.Size(127, 18)
-        Me.Label590.TabIndex = 62
-        Me.Label590.Text = "Creditors ID Name"
+        Me.Label576.Size = New System.Drawing.Size(127, 18)
+        Me.Label576.TabIndex = 62
+        Me.Label576.Text = "Creditors ID Name"
         '
         'txtMaxPayC1
         '
@@ -11116,13 +11098,13 @@ Partial Class frmRPAccount
         Me.chkUpLowC2.Text = "Up Low C 2"
         Me.chkUpLowC2.UseVisualStyleBackColor = True
         '
-        'Label592
+        'Label577
         '
-        Me.Label592.Location = New System.Drawing.Point(6, 201)
-        Me.Label592.Name = "Label592"
-        Me.Label592.Size = New System.Drawing.Size(71, 18)
-        Me.Label592.TabIndex = 71
-        Me.Label592.Text = "Max Pay C"
+        Me.Label577.Location = New System.Drawing.Point(6, 201)
+        Me.Label577.Name = "Label577"
+        Me.Label577.Size = New System.Drawing.Size(71, 18)
+        Me.Label577.TabIndex = 71
+        Me.Label577.Text = "Max Pay C"
         '
         'cmdAddNewCreditor1
         '
@@ -11322,9 +11304,9 @@ Partial Class frmRPAccount
         Me.TabDebtorList.Controls.Add(Me.lstDebtorList)
         Me.TabDebtorList.Controls.Add(Me.Line4)
         Me.TabDebtorList.Controls.Add(Me.Line6)
+        Me.TabDebtorList.Controls.Add(Me.Label590)
+        Me.TabDebtorList.Controls.Add(Me.Label592)
         Me.TabDebtorList.Controls.Add(Me.Label594)
-        Me.TabDebtorList.Controls.Add(Me.Label596)
-        Me.TabDebtorList.Controls.Add(Me.Label606)
         Me.TabDebtorList.Controls.Add(Me.Panel1)
         Me.TabDebtorList.Controls.Add(Me.tbcControl3)
         Me.TabDebtorList.Controls.Add(Me.tbcControl4)
@@ -11373,65 +11355,74 @@ Partial Class frmRPAccount
         Me.Line6.Size = New System.Drawing.Size(200, 2)
         Me.Line6.TabIndex = 4
         '
+        'Label590
+        '
+        Me.Label590.Location = New System.Drawing.Point(6, 9)
+        Me.Label590.Name = "Label590"
+        Me.Label590.Size = New System.Drawing.Size(99, 18)
+        Me.Label590.TabIndex = 5
+        Me.Label590.Text = "Active Debtor"
+        '
+        'Label592
+        '
+        Me.Label592.Location = New System.Drawing.Point(267, 9)
+        Me.Label592.Name = "Label592"
+        Me.Label592.Size = New System.Drawing.Size(120, 18)
+        Me.Label592.TabIndex = 6
+        Me.Label592.Text = "In Active Debtor"
+        '
         'Label594
         '
-        Me.Label594.Location = New System.Drawing.Point(6, 9)
+        Me.Label594.Location = New System.Drawing.Point(549, 9)
         Me.Label594.Name = "Label594"
-        Me.Label594.Size = New System.Drawing.Size(99, 18)
-        Me.Label594.TabIndex = 5
-        Me.Label594.Text = "Active Debtor"
-        '
-        'Label596
-        '
-        Me.Label596.Location = New System.Drawing.Point(267, 9)
-        Me.Label596.Name = "Label596"
-        Me.Label596.Size = New System.Drawing.Size(120, 18)
-        Me.Label596.TabIndex = 6
-        Me.Label596.Text = "In Active Debtor"
-        '
-        'Label606
-        '
-        Me.Label606.Location = New System.Drawing.Point(549, 9)
-        Me.Label606.Name = "Label606"
-        Me.Label606.Size = New System.Drawing.Size(85, 18)
-        Me.Label606.TabIndex = 7
-        Me.Label606.Text = "Debtor List"
+        Me.Label594.Size = New System.Drawing.Size(85, 18)
+        Me.Label594.TabIndex = 7
+        Me.Label594.Text = "Debtor List"
         '
         'Panel1
         '
+        Me.Panel1.Controls.Add(Me.Label596)
         Me.Panel1.Controls.Add(Me.cmdAddNew)
         Me.Panel1.Controls.Add(Me.cmdLockUnlockDebtor)
         Me.Panel1.Controls.Add(Me.cmdRemove)
         Me.Panel1.Location = New System.Drawing.Point(6, 174)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(262, 62)
+        Me.Panel1.Size = New System.Drawing.Size(262, 80)
         Me.Panel1.TabIndex = 8
+        '
+        'Label596
+        '
+        Me.Label596.Location = New System.Drawing.Point(6, 4)
+        Me.Label596.Name = "Label596"
+        Me.Label596.Size = New System.Drawing.Size(69, 18)
+        Me.Label596.TabIndex = 0
+        Me.Label596.Text = "Debtors"
         '
         'cmdAddNew
         '
         Me.cmdAddNew.Enabled = False
-        Me.cmdAddNew.Location = New System.Drawing.Point(6, 5)
+        Me.cmdAddNew.Location = New System.Drawing.Point(6, 23)
         Me.cmdAddNew.Name = "cmdAddNew"
         Me.cmdAddNew.Size = New System.Drawing.Size(80, 23)
-        Me.cmdAddNew.TabIndex = 0
+        Me.cmdAddNew.TabIndex = 1
         Me.cmdAddNew.Text = "Add New"
         Me.cmdAddNew.UseVisualStyleBackColor = True
         '
         'cmdLockUnlockDebtor
         '
-        Me.cmdLockUnlockDebtor.Location = New System.Drawing.Point(96, 5)
+        Me.cmdLockUnlockDebtor.Location = New System.Drawing.Point(96, 23)
         Me.cmdLockUnlockDebtor.Name = "cmdLockUnlockDebtor"
         Me.cmdLockUnlockDebtor.Size = New System.Drawing.Size(148, 23)
-        Me.cmdLockUnlockDebtor.TabIndex = 1
+        Me.cmdLockUnlockDebtor.TabIndex = 2
         Me.cmdLockUnlockDebtor.Text = "Lock Unlock Debtor"
         Me.cmdLockUnlockDebtor.UseVisualStyleBackColor = True
         '
         'cmdRemove
         '
-        Me.cmdRemove.Location = New System.Drawing.Point(6, 29)
+        Me.cmdRemove.Location = New System.Drawing.Point(6, 47)
         Me.cmdRemove.Name = "cmdRemove"
         Me.cmdRemove.Size = New System.Drawing.Size(80, 23)
-        Me.cmdRemove.TabIndex = 2
+        Me.cmdRemove.TabIndex = 3
         Me.cmdRemove.Text = "Remove"
         Me.cmdRemove.UseVisualStyleBackColor = True
         '
@@ -11440,7 +11431,7 @@ Partial Class frmRPAccount
         Me.tbcControl3.Controls.Add(Me.TabStyle)
         Me.tbcControl3.Controls.Add(Me.TabDebtorExams)
         Me.tbcControl3.Controls.Add(Me.TabSolicitationLetters)
-        Me.tbcControl3.Location = New System.Drawing.Point(6, 244)
+        Me.tbcControl3.Location = New System.Drawing.Point(6, 262)
         Me.tbcControl3.Name = "tbcControl3"
         Me.tbcControl3.Size = New System.Drawing.Size(1139, 342)
         Me.tbcControl3.TabIndex = 9
@@ -11454,8 +11445,8 @@ Partial Class frmRPAccount
         Me.TabStyle.Controls.Add(Me.lstLetters)
         Me.TabStyle.Controls.Add(Me.txtCopies)
         Me.TabStyle.Controls.Add(Me.chkMarkedPrint)
+        Me.TabStyle.Controls.Add(Me.Label606)
         Me.TabStyle.Controls.Add(Me.Label607)
-        Me.TabStyle.Controls.Add(Me.Label610)
         Me.TabStyle.Controls.Add(Me.cmdOpenLetter3)
         Me.TabStyle.Controls.Add(Me.cmdPayAsYouGo)
         Me.TabStyle.Controls.Add(Me.cmdPayAsYouGo1)
@@ -11521,21 +11512,21 @@ Partial Class frmRPAccount
         Me.chkMarkedPrint.Text = "Marked Print"
         Me.chkMarkedPrint.UseVisualStyleBackColor = True
         '
+        'Label606
+        '
+        Me.Label606.Location = New System.Drawing.Point(6, 9)
+        Me.Label606.Name = "Label606"
+        Me.Label606.Size = New System.Drawing.Size(57, 18)
+        Me.Label606.TabIndex = 6
+        Me.Label606.Text = "Letters"
+        '
         'Label607
         '
-        Me.Label607.Location = New System.Drawing.Point(6, 9)
+        Me.Label607.Location = New System.Drawing.Point(335, 9)
         Me.Label607.Name = "Label607"
-        Me.Label607.Size = New System.Drawing.Size(57, 18)
-        Me.Label607.TabIndex = 6
-        Me.Label607.Text = "Letters"
-        '
-        'Label610
-        '
-        Me.Label610.Location = New System.Drawing.Point(335, 9)
-        Me.Label610.Name = "Label610"
-        Me.Label610.Size = New System.Drawing.Size(50, 18)
-        Me.Label610.TabIndex = 7
-        Me.Label610.Text = "Copies"
+        Me.Label607.Size = New System.Drawing.Size(50, 18)
+        Me.Label607.TabIndex = 7
+        Me.Label607.Text = "Copies"
         '
         'cmdOpenLetter3
         '
@@ -11609,7 +11600,7 @@ Partial Class frmRPAccount
         '
         'Panel3
         '
-        Me.Panel3.Controls.Add(Me.Label612)
+        Me.Panel3.Controls.Add(Me.Label610)
         Me.Panel3.Controls.Add(Me.rdoDebtor1)
         Me.Panel3.Controls.Add(Me.rdoDebtor2)
         Me.Panel3.Location = New System.Drawing.Point(6, 198)
@@ -11617,13 +11608,13 @@ Partial Class frmRPAccount
         Me.Panel3.Size = New System.Drawing.Size(206, 56)
         Me.Panel3.TabIndex = 16
         '
-        'Label612
+        'Label610
         '
-        Me.Label612.Location = New System.Drawing.Point(6, 4)
-        Me.Label612.Name = "Label612"
-        Me.Label612.Size = New System.Drawing.Size(83, 18)
-        Me.Label612.TabIndex = 0
-        Me.Label612.Text = "Print for"
+        Me.Label610.Location = New System.Drawing.Point(6, 4)
+        Me.Label610.Name = "Label610"
+        Me.Label610.Size = New System.Drawing.Size(83, 18)
+        Me.Label610.TabIndex = 0
+        Me.Label610.Text = "Print for"
         '
         'rdoDebtor1
         '
@@ -11655,7 +11646,7 @@ Partial Class frmRPAccount
         Me.TabDebtorExams.Controls.Add(Me.chkActiveDebtorExam)
         Me.TabDebtorExams.Controls.Add(Me.chkExamDone)
         Me.TabDebtorExams.Controls.Add(Me.chkPossDebtorExam)
-        Me.TabDebtorExams.Controls.Add(Me.Label613)
+        Me.TabDebtorExams.Controls.Add(Me.Label612)
         Me.TabDebtorExams.Name = "TabDebtorExams"
         Me.TabDebtorExams.Padding = New System.Windows.Forms.Padding(3)
         Me.TabDebtorExams.TabIndex = 1
@@ -11735,13 +11726,13 @@ Partial Class frmRPAccount
         Me.chkPossDebtorExam.Text = "Poss Debtor Exam"
         Me.chkPossDebtorExam.UseVisualStyleBackColor = True
         '
-        'Label613
+        'Label612
         '
-        Me.Label613.Location = New System.Drawing.Point(6, 9)
-        Me.Label613.Name = "Label613"
-        Me.Label613.Size = New System.Drawing.Size(168, 18)
-        Me.Label613.TabIndex = 9
-        Me.Label613.Text = "Exam filed, served, date, time"
+        Me.Label612.Location = New System.Drawing.Point(6, 9)
+        Me.Label612.Name = "Label612"
+        Me.Label612.Size = New System.Drawing.Size(168, 18)
+        Me.Label612.TabIndex = 9
+        Me.Label612.Text = "Exam filed, served, date, time"
         '
         'TabSolicitationLetters
         '
@@ -11752,12 +11743,12 @@ Partial Class frmRPAccount
         Me.TabSolicitationLetters.Controls.Add(Me.PickerLettersS)
         Me.TabSolicitationLetters.Controls.Add(Me.txtIDNumberSolicit)
         Me.TabSolicitationLetters.Controls.Add(Me.chkDeleteSReview)
+        Me.TabSolicitationLetters.Controls.Add(Me.Label613)
         Me.TabSolicitationLetters.Controls.Add(Me.Label614)
-        Me.TabSolicitationLetters.Controls.Add(Me.Label615)
         Me.TabSolicitationLetters.Controls.Add(Me.Panel12)
+        Me.TabSolicitationLetters.Controls.Add(Me.Label616)
         Me.TabSolicitationLetters.Controls.Add(Me.Label617)
         Me.TabSolicitationLetters.Controls.Add(Me.Label618)
-        Me.TabSolicitationLetters.Controls.Add(Me.Label619)
         Me.TabSolicitationLetters.Controls.Add(Me.DateTimePicker1)
         Me.TabSolicitationLetters.Controls.Add(Me.chkLetter02)
         Me.TabSolicitationLetters.Controls.Add(Me.chkNeedLetter02)
@@ -11861,25 +11852,25 @@ Partial Class frmRPAccount
         Me.chkDeleteSReview.Text = "Delete S Review"
         Me.chkDeleteSReview.UseVisualStyleBackColor = True
         '
+        'Label613
+        '
+        Me.Label613.Location = New System.Drawing.Point(6, 9)
+        Me.Label613.Name = "Label613"
+        Me.Label613.Size = New System.Drawing.Size(120, 18)
+        Me.Label613.TabIndex = 6
+        Me.Label613.Text = "Start date, days"
+        '
         'Label614
         '
-        Me.Label614.Location = New System.Drawing.Point(6, 9)
+        Me.Label614.Location = New System.Drawing.Point(398, 9)
         Me.Label614.Name = "Label614"
-        Me.Label614.Size = New System.Drawing.Size(120, 18)
-        Me.Label614.TabIndex = 6
-        Me.Label614.Text = "Start date, days"
-        '
-        'Label615
-        '
-        Me.Label615.Location = New System.Drawing.Point(398, 9)
-        Me.Label615.Name = "Label615"
-        Me.Label615.Size = New System.Drawing.Size(127, 18)
-        Me.Label615.TabIndex = 7
-        Me.Label615.Text = "ID Number Solicit"
+        Me.Label614.Size = New System.Drawing.Size(127, 18)
+        Me.Label614.TabIndex = 7
+        Me.Label614.Text = "ID Number Solicit"
         '
         'Panel12
         '
-        Me.Panel12.Controls.Add(Me.Label616)
+        Me.Panel12.Controls.Add(Me.Label615)
         Me.Panel12.Controls.Add(Me.rdoDays)
         Me.Panel12.Controls.Add(Me.rdoMonthly)
         Me.Panel12.Location = New System.Drawing.Point(6, 34)
@@ -11887,13 +11878,13 @@ Partial Class frmRPAccount
         Me.Panel12.Size = New System.Drawing.Size(171, 56)
         Me.Panel12.TabIndex = 8
         '
-        'Label616
+        'Label615
         '
-        Me.Label616.Location = New System.Drawing.Point(6, 4)
-        Me.Label616.Name = "Label616"
-        Me.Label616.Size = New System.Drawing.Size(76, 18)
-        Me.Label616.TabIndex = 0
-        Me.Label616.Text = "Schedule"
+        Me.Label615.Location = New System.Drawing.Point(6, 4)
+        Me.Label615.Name = "Label615"
+        Me.Label615.Size = New System.Drawing.Size(76, 18)
+        Me.Label615.TabIndex = 0
+        Me.Label615.Text = "Schedule"
         '
         'rdoDays
         '
@@ -11913,29 +11904,29 @@ Partial Class frmRPAccount
         Me.rdoMonthly.Text = "Monthly"
         Me.rdoMonthly.UseVisualStyleBackColor = True
         '
+        'Label616
+        '
+        Me.Label616.Location = New System.Drawing.Point(286, 38)
+        Me.Label616.Name = "Label616"
+        Me.Label616.Size = New System.Drawing.Size(83, 18)
+        Me.Label616.TabIndex = 9
+        Me.Label616.Text = "Need Letter"
+        '
         'Label617
         '
-        Me.Label617.Location = New System.Drawing.Point(286, 38)
+        Me.Label617.Location = New System.Drawing.Point(493, 38)
         Me.Label617.Name = "Label617"
-        Me.Label617.Size = New System.Drawing.Size(83, 18)
-        Me.Label617.TabIndex = 9
-        Me.Label617.Text = "Need Letter"
+        Me.Label617.Size = New System.Drawing.Size(88, 18)
+        Me.Label617.TabIndex = 10
+        Me.Label617.Text = "Printed Date"
         '
         'Label618
         '
-        Me.Label618.Location = New System.Drawing.Point(493, 38)
+        Me.Label618.Location = New System.Drawing.Point(585, 38)
         Me.Label618.Name = "Label618"
-        Me.Label618.Size = New System.Drawing.Size(88, 18)
-        Me.Label618.TabIndex = 10
-        Me.Label618.Text = "Printed Date"
-        '
-        'Label619
-        '
-        Me.Label619.Location = New System.Drawing.Point(585, 38)
-        Me.Label619.Name = "Label619"
-        Me.Label619.Size = New System.Drawing.Size(95, 18)
-        Me.Label619.TabIndex = 11
-        Me.Label619.Text = "To Print Date"
+        Me.Label618.Size = New System.Drawing.Size(95, 18)
+        Me.Label618.TabIndex = 11
+        Me.Label618.Text = "To Print Date"
         '
         'DateTimePicker1
         '
@@ -12340,7 +12331,7 @@ Partial Class frmRPAccount
         'tbcControl4
         '
         Me.tbcControl4.Controls.Add(Me.TabCurrentGarnishments)
-        Me.tbcControl4.Location = New System.Drawing.Point(6, 594)
+        Me.tbcControl4.Location = New System.Drawing.Point(6, 612)
         Me.tbcControl4.Name = "tbcControl4"
         Me.tbcControl4.Size = New System.Drawing.Size(1218, 576)
         Me.tbcControl4.TabIndex = 10
@@ -12356,31 +12347,31 @@ Partial Class frmRPAccount
         Me.TabCurrentGarnishments.Controls.Add(Me.cboDebtorName2)
         Me.TabCurrentGarnishments.Controls.Add(Me.cboDebtorName3)
         Me.TabCurrentGarnishments.Controls.Add(Me.cboDebtorName4)
+        Me.TabCurrentGarnishments.Controls.Add(Me.Label619)
         Me.TabCurrentGarnishments.Controls.Add(Me.Label621)
-        Me.TabCurrentGarnishments.Controls.Add(Me.Label622)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtDebtorAddress1)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtDebtorAddress2)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtDebtorAddress3)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtDebtorAddress4)
-        Me.TabCurrentGarnishments.Controls.Add(Me.Label624)
+        Me.TabCurrentGarnishments.Controls.Add(Me.Label622)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtDebtorSSN1)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtDebtorSSN2)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtDebtorSSN3)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtDebtorSSN4)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtGarnishDays)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtGarnishmentCounty)
+        Me.TabCurrentGarnishments.Controls.Add(Me.Label624)
         Me.TabCurrentGarnishments.Controls.Add(Me.Label629)
         Me.TabCurrentGarnishments.Controls.Add(Me.Label630)
-        Me.TabCurrentGarnishments.Controls.Add(Me.Label631)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtGarnishmentDescription)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtGarnishmentNote)
         Me.TabCurrentGarnishments.Controls.Add(Me.chkActiveGarnishment)
         Me.TabCurrentGarnishments.Controls.Add(Me.chkGarnishmentMarked)
+        Me.TabCurrentGarnishments.Controls.Add(Me.Label631)
         Me.TabCurrentGarnishments.Controls.Add(Me.Label632)
-        Me.TabCurrentGarnishments.Controls.Add(Me.Label633)
         Me.TabCurrentGarnishments.Controls.Add(Me.Panel13)
         Me.TabCurrentGarnishments.Controls.Add(Me.Panel9)
-        Me.TabCurrentGarnishments.Controls.Add(Me.lbl75)
+        Me.TabCurrentGarnishments.Controls.Add(Me.lbl74)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtGarnOther1)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtGarnOther2)
         Me.TabCurrentGarnishments.Controls.Add(Me.txtGarnOther3)
@@ -12453,21 +12444,21 @@ Partial Class frmRPAccount
         Me.cboDebtorName4.Size = New System.Drawing.Size(150, 20)
         Me.cboDebtorName4.TabIndex = 7
         '
+        'Label619
+        '
+        Me.Label619.Location = New System.Drawing.Point(6, 9)
+        Me.Label619.Name = "Label619"
+        Me.Label619.Size = New System.Drawing.Size(113, 18)
+        Me.Label619.TabIndex = 8
+        Me.Label619.Text = "Start, end date"
+        '
         'Label621
         '
-        Me.Label621.Location = New System.Drawing.Point(6, 9)
+        Me.Label621.Location = New System.Drawing.Point(495, 9)
         Me.Label621.Name = "Label621"
-        Me.Label621.Size = New System.Drawing.Size(113, 18)
-        Me.Label621.TabIndex = 8
-        Me.Label621.Text = "Start, end date"
-        '
-        'Label622
-        '
-        Me.Label622.Location = New System.Drawing.Point(495, 9)
-        Me.Label622.Name = "Label622"
-        Me.Label622.Size = New System.Drawing.Size(85, 18)
-        Me.Label622.TabIndex = 9
-        Me.Label622.Text = "Debtor Name"
+        Me.Label621.Size = New System.Drawing.Size(85, 18)
+        Me.Label621.TabIndex = 9
+        Me.Label621.Text = "Debtor Name"
         '
         'txtDebtorAddress1
         '
@@ -12497,13 +12488,13 @@ Partial Class frmRPAccount
         Me.txtDebtorAddress4.Size = New System.Drawing.Size(160, 20)
         Me.txtDebtorAddress4.TabIndex = 13
         '
-        'Label624
+        'Label622
         '
-        Me.Label624.Location = New System.Drawing.Point(6, 33)
-        Me.Label624.Name = "Label624"
-        Me.Label624.Size = New System.Drawing.Size(106, 18)
-        Me.Label624.TabIndex = 14
-        Me.Label624.Text = "Debtor Address"
+        Me.Label622.Location = New System.Drawing.Point(6, 33)
+        Me.Label622.Name = "Label622"
+        Me.Label622.Size = New System.Drawing.Size(106, 18)
+        Me.Label622.TabIndex = 14
+        Me.Label622.Text = "Debtor Address"
         '
         'txtDebtorSSN1
         '
@@ -12547,29 +12538,29 @@ Partial Class frmRPAccount
         Me.txtGarnishmentCounty.Size = New System.Drawing.Size(95, 20)
         Me.txtGarnishmentCounty.TabIndex = 20
         '
+        'Label624
+        '
+        Me.Label624.Location = New System.Drawing.Point(6, 57)
+        Me.Label624.Name = "Label624"
+        Me.Label624.Size = New System.Drawing.Size(78, 18)
+        Me.Label624.TabIndex = 21
+        Me.Label624.Text = "Debtor SSN"
+        '
         'Label629
         '
-        Me.Label629.Location = New System.Drawing.Point(6, 57)
+        Me.Label629.Location = New System.Drawing.Point(488, 57)
         Me.Label629.Name = "Label629"
-        Me.Label629.Size = New System.Drawing.Size(78, 18)
-        Me.Label629.TabIndex = 21
-        Me.Label629.Text = "Debtor SSN"
+        Me.Label629.Size = New System.Drawing.Size(92, 18)
+        Me.Label629.TabIndex = 22
+        Me.Label629.Text = "Garnish Days"
         '
         'Label630
         '
-        Me.Label630.Location = New System.Drawing.Point(488, 57)
+        Me.Label630.Location = New System.Drawing.Point(668, 57)
         Me.Label630.Name = "Label630"
-        Me.Label630.Size = New System.Drawing.Size(92, 18)
-        Me.Label630.TabIndex = 22
-        Me.Label630.Text = "Garnish Days"
-        '
-        'Label631
-        '
-        Me.Label631.Location = New System.Drawing.Point(668, 57)
-        Me.Label631.Name = "Label631"
-        Me.Label631.Size = New System.Drawing.Size(134, 18)
-        Me.Label631.TabIndex = 23
-        Me.Label631.Text = "Garnishment County"
+        Me.Label630.Size = New System.Drawing.Size(134, 18)
+        Me.Label630.TabIndex = 23
+        Me.Label630.Text = "Garnishment County"
         '
         'txtGarnishmentDescription
         '
@@ -12603,43 +12594,43 @@ Partial Class frmRPAccount
         Me.chkGarnishmentMarked.Text = "Garnishment Marked"
         Me.chkGarnishmentMarked.UseVisualStyleBackColor = True
         '
+        'Label631
+        '
+        Me.Label631.Location = New System.Drawing.Point(6, 81)
+        Me.Label631.Name = "Label631"
+        Me.Label631.Size = New System.Drawing.Size(168, 18)
+        Me.Label631.TabIndex = 28
+        Me.Label631.Text = "Garnishment Description"
+        '
         'Label632
         '
-        Me.Label632.Location = New System.Drawing.Point(6, 81)
+        Me.Label632.Location = New System.Drawing.Point(346, 81)
         Me.Label632.Name = "Label632"
-        Me.Label632.Size = New System.Drawing.Size(168, 18)
-        Me.Label632.TabIndex = 28
-        Me.Label632.Text = "Garnishment Description"
-        '
-        'Label633
-        '
-        Me.Label633.Location = New System.Drawing.Point(346, 81)
-        Me.Label633.Name = "Label633"
-        Me.Label633.Size = New System.Drawing.Size(120, 18)
-        Me.Label633.TabIndex = 29
-        Me.Label633.Text = "Garnishment Note"
+        Me.Label632.Size = New System.Drawing.Size(120, 18)
+        Me.Label632.TabIndex = 29
+        Me.Label632.Text = "Garnishment Note"
         '
         'Panel13
         '
-        Me.Panel13.Controls.Add(Me.Label634)
+        Me.Panel13.Controls.Add(Me.Label633)
         Me.Panel13.Controls.Add(Me.lstGarnishmentList)
-        Me.Panel13.Controls.Add(Me.Label635)
+        Me.Panel13.Controls.Add(Me.Label634)
         Me.Panel13.Controls.Add(Me.cmdAddGarnishment)
         Me.Panel13.Controls.Add(Me.cmdDeleteGarn)
         Me.Panel13.Controls.Add(Me.txtGarnishmentID)
-        Me.Panel13.Controls.Add(Me.Label636)
+        Me.Panel13.Controls.Add(Me.Label635)
         Me.Panel13.Location = New System.Drawing.Point(6, 106)
         Me.Panel13.Name = "Panel13"
         Me.Panel13.Size = New System.Drawing.Size(473, 220)
         Me.Panel13.TabIndex = 30
         '
-        'Label634
+        'Label633
         '
-        Me.Label634.Location = New System.Drawing.Point(6, 4)
-        Me.Label634.Name = "Label634"
-        Me.Label634.Size = New System.Drawing.Size(104, 18)
-        Me.Label634.TabIndex = 0
-        Me.Label634.Text = "Garnishments"
+        Me.Label633.Location = New System.Drawing.Point(6, 4)
+        Me.Label633.Name = "Label633"
+        Me.Label633.Size = New System.Drawing.Size(104, 18)
+        Me.Label633.TabIndex = 0
+        Me.Label633.Text = "Garnishments"
         '
         'lstGarnishmentList
         '
@@ -12648,13 +12639,13 @@ Partial Class frmRPAccount
         Me.lstGarnishmentList.Size = New System.Drawing.Size(260, 160)
         Me.lstGarnishmentList.TabIndex = 1
         '
-        'Label635
+        'Label634
         '
-        Me.Label635.Location = New System.Drawing.Point(6, 27)
-        Me.Label635.Name = "Label635"
-        Me.Label635.Size = New System.Drawing.Size(120, 18)
-        Me.Label635.TabIndex = 2
-        Me.Label635.Text = "Garnishment List"
+        Me.Label634.Location = New System.Drawing.Point(6, 27)
+        Me.Label634.Name = "Label634"
+        Me.Label634.Size = New System.Drawing.Size(120, 18)
+        Me.Label634.TabIndex = 2
+        Me.Label634.Text = "Garnishment List"
         '
         'cmdAddGarnishment
         '
@@ -12681,28 +12672,28 @@ Partial Class frmRPAccount
         Me.txtGarnishmentID.Size = New System.Drawing.Size(95, 20)
         Me.txtGarnishmentID.TabIndex = 5
         '
-        'Label636
+        'Label635
         '
-        Me.Label636.Location = New System.Drawing.Point(6, 191)
-        Me.Label636.Name = "Label636"
-        Me.Label636.Size = New System.Drawing.Size(106, 18)
-        Me.Label636.TabIndex = 6
-        Me.Label636.Text = "Garnishment ID"
+        Me.Label635.Location = New System.Drawing.Point(6, 191)
+        Me.Label635.Name = "Label635"
+        Me.Label635.Size = New System.Drawing.Size(106, 18)
+        Me.Label635.TabIndex = 6
+        Me.Label635.Text = "Garnishment ID"
         '
         'Panel9
         '
         Me.Panel9.Controls.Add(Me.txtGarnisheeName)
         Me.Panel9.Controls.Add(Me.txtGarnisheeContact)
         Me.Panel9.Controls.Add(Me.txtGarnisheePhone)
-        Me.Panel9.Controls.Add(Me.Label637)
+        Me.Panel9.Controls.Add(Me.Label636)
         Me.Panel9.Controls.Add(Me.txtGarnisheeAddress1)
         Me.Panel9.Controls.Add(Me.txtGarnisheeAddress2)
-        Me.Panel9.Controls.Add(Me.lbl17)
+        Me.Panel9.Controls.Add(Me.Label637)
         Me.Panel9.Controls.Add(Me.txtGarnishee)
         Me.Panel9.Controls.Add(Me.txtGarnisheeID)
         Me.Panel9.Controls.Add(Me.cboGarnishees)
+        Me.Panel9.Controls.Add(Me.lbl17)
         Me.Panel9.Controls.Add(Me.lbl73)
-        Me.Panel9.Controls.Add(Me.lbl74)
         Me.Panel9.Controls.Add(Me.cmdNewGarnishees)
         Me.Panel9.Location = New System.Drawing.Point(491, 106)
         Me.Panel9.Name = "Panel9"
@@ -12730,13 +12721,13 @@ Partial Class frmRPAccount
         Me.txtGarnisheePhone.Size = New System.Drawing.Size(95, 20)
         Me.txtGarnisheePhone.TabIndex = 2
         '
-        'Label637
+        'Label636
         '
-        Me.Label637.Location = New System.Drawing.Point(6, 9)
-        Me.Label637.Name = "Label637"
-        Me.Label637.Size = New System.Drawing.Size(168, 18)
-        Me.Label637.TabIndex = 3
-        Me.Label637.Text = "Garnishee name, contact"
+        Me.Label636.Location = New System.Drawing.Point(6, 9)
+        Me.Label636.Name = "Label636"
+        Me.Label636.Size = New System.Drawing.Size(168, 18)
+        Me.Label636.TabIndex = 3
+        Me.Label636.Text = "Garnishee name, contact"
         '
         'txtGarnisheeAddress1
         '
@@ -12752,13 +12743,13 @@ Partial Class frmRPAccount
         Me.txtGarnisheeAddress2.Size = New System.Drawing.Size(160, 20)
         Me.txtGarnisheeAddress2.TabIndex = 5
         '
-        'lbl17
+        'Label637
         '
-        Me.lbl17.Location = New System.Drawing.Point(6, 33)
-        Me.lbl17.Name = "lbl17"
-        Me.lbl17.Size = New System.Drawing.Size(127, 18)
-        Me.lbl17.TabIndex = 6
-        Me.lbl17.Text = "Garnishee address"
+        Me.Label637.Location = New System.Drawing.Point(6, 33)
+        Me.Label637.Name = "Label637"
+        Me.Label637.Size = New System.Drawing.Size(127, 18)
+        Me.Label637.TabIndex = 6
+        Me.Label637.Text = "Garnishee address"
         '
         'txtGarnishee
         '
@@ -12781,21 +12772,21 @@ Partial Class frmRPAccount
         Me.cboGarnishees.Size = New System.Drawing.Size(150, 20)
         Me.cboGarnishees.TabIndex = 9
         '
+        'lbl17
+        '
+        Me.lbl17.Location = New System.Drawing.Point(6, 57)
+        Me.lbl17.Name = "lbl17"
+        Me.lbl17.Size = New System.Drawing.Size(99, 18)
+        Me.lbl17.TabIndex = 10
+        Me.lbl17.Text = "Garnishee, ID"
+        '
         'lbl73
         '
-        Me.lbl73.Location = New System.Drawing.Point(6, 57)
+        Me.lbl73.Location = New System.Drawing.Point(311, 57)
         Me.lbl73.Name = "lbl73"
-        Me.lbl73.Size = New System.Drawing.Size(99, 18)
-        Me.lbl73.TabIndex = 10
-        Me.lbl73.Text = "Garnishee, ID"
-        '
-        'lbl74
-        '
-        Me.lbl74.Location = New System.Drawing.Point(311, 57)
-        Me.lbl74.Name = "lbl74"
-        Me.lbl74.Size = New System.Drawing.Size(78, 18)
-        Me.lbl74.TabIndex = 11
-        Me.lbl74.Text = "Garnishees"
+        Me.lbl73.Size = New System.Drawing.Size(78, 18)
+        Me.lbl73.TabIndex = 11
+        Me.lbl73.Text = "Garnishees"
         '
         'cmdNewGarnishees
         '
@@ -12806,13 +12797,13 @@ Partial Class frmRPAccount
         Me.cmdNewGarnishees.Text = "New Garnishees"
         Me.cmdNewGarnishees.UseVisualStyleBackColor = True
         '
-        'lbl75
+        'lbl74
         '
-        Me.lbl75.Location = New System.Drawing.Point(6, 338)
-        Me.lbl75.Name = "lbl75"
-        Me.lbl75.Size = New System.Drawing.Size(160, 18)
-        Me.lbl75.TabIndex = 32
-        Me.lbl75.Text = "Garn Other"
+        Me.lbl74.Location = New System.Drawing.Point(6, 338)
+        Me.lbl74.Name = "lbl74"
+        Me.lbl74.Size = New System.Drawing.Size(160, 18)
+        Me.lbl74.TabIndex = 32
+        Me.lbl74.Text = "Garn Other"
         '
         'txtGarnOther1
         '
@@ -15062,6 +15053,7 @@ Partial Class frmRPAccount
         Me.TabExpenses.Controls.Add(Me.lblAdjustedTotalExpenses)
         Me.TabExpenses.Controls.Add(Me.lblTotalExpenses)
         Me.TabExpenses.Controls.Add(Me.lblTotalNonExpenses)
+        Me.TabExpenses.Controls.Add(Me.lbl75)
         Me.TabExpenses.Controls.Add(Me.lbl76)
         Me.TabExpenses.Controls.Add(Me.lbl79)
         Me.TabExpenses.Controls.Add(Me.lbl80)
@@ -15070,7 +15062,6 @@ Partial Class frmRPAccount
         Me.TabExpenses.Controls.Add(Me.lbl136)
         Me.TabExpenses.Controls.Add(Me.lbl137)
         Me.TabExpenses.Controls.Add(Me.lbl140)
-        Me.TabExpenses.Controls.Add(Me.lbl141)
         Me.TabExpenses.Controls.Add(Me.PickExpenseDate1)
         Me.TabExpenses.Controls.Add(Me.txtExpenseAmount1)
         Me.TabExpenses.Controls.Add(Me.txtExpenseDate1)
@@ -15229,77 +15220,77 @@ Partial Class frmRPAccount
         Me.lblTotalNonExpenses.Size = New System.Drawing.Size(90, 20)
         Me.lblTotalNonExpenses.TabIndex = 2
         '
+        'lbl75
+        '
+        Me.lbl75.Location = New System.Drawing.Point(6, 9)
+        Me.lbl75.Name = "lbl75"
+        Me.lbl75.Size = New System.Drawing.Size(168, 18)
+        Me.lbl75.TabIndex = 3
+        Me.lbl75.Text = "Adjusted Total Expenses"
+        '
         'lbl76
         '
-        Me.lbl76.Location = New System.Drawing.Point(6, 9)
+        Me.lbl76.Location = New System.Drawing.Point(276, 9)
         Me.lbl76.Name = "lbl76"
-        Me.lbl76.Size = New System.Drawing.Size(168, 18)
-        Me.lbl76.TabIndex = 3
-        Me.lbl76.Text = "Adjusted Total Expenses"
+        Me.lbl76.Size = New System.Drawing.Size(106, 18)
+        Me.lbl76.TabIndex = 4
+        Me.lbl76.Text = "Total Expenses"
         '
         'lbl79
         '
-        Me.lbl79.Location = New System.Drawing.Point(276, 9)
+        Me.lbl79.Location = New System.Drawing.Point(484, 9)
         Me.lbl79.Name = "lbl79"
-        Me.lbl79.Size = New System.Drawing.Size(106, 18)
-        Me.lbl79.TabIndex = 4
-        Me.lbl79.Text = "Total Expenses"
+        Me.lbl79.Size = New System.Drawing.Size(134, 18)
+        Me.lbl79.TabIndex = 5
+        Me.lbl79.Text = "Total Non Expenses"
         '
         'lbl80
         '
-        Me.lbl80.Location = New System.Drawing.Point(484, 9)
+        Me.lbl80.Location = New System.Drawing.Point(110, 38)
         Me.lbl80.Name = "lbl80"
-        Me.lbl80.Size = New System.Drawing.Size(134, 18)
-        Me.lbl80.TabIndex = 5
-        Me.lbl80.Text = "Total Non Expenses"
+        Me.lbl80.Size = New System.Drawing.Size(102, 18)
+        Me.lbl80.TabIndex = 6
+        Me.lbl80.Text = "Expense Amount"
         '
         'lbl81
         '
-        Me.lbl81.Location = New System.Drawing.Point(110, 38)
+        Me.lbl81.Location = New System.Drawing.Point(216, 38)
         Me.lbl81.Name = "lbl81"
-        Me.lbl81.Size = New System.Drawing.Size(102, 18)
-        Me.lbl81.TabIndex = 6
-        Me.lbl81.Text = "Expense Amount"
+        Me.lbl81.Size = New System.Drawing.Size(88, 18)
+        Me.lbl81.TabIndex = 7
+        Me.lbl81.Text = "Expense Date"
         '
         'lbl131
         '
-        Me.lbl131.Location = New System.Drawing.Point(216, 38)
+        Me.lbl131.Location = New System.Drawing.Point(308, 38)
         Me.lbl131.Name = "lbl131"
-        Me.lbl131.Size = New System.Drawing.Size(88, 18)
-        Me.lbl131.TabIndex = 7
-        Me.lbl131.Text = "Expense Date"
+        Me.lbl131.Size = New System.Drawing.Size(160, 18)
+        Me.lbl131.TabIndex = 8
+        Me.lbl131.Text = "Expense Memo"
         '
         'lbl136
         '
-        Me.lbl136.Location = New System.Drawing.Point(308, 38)
+        Me.lbl136.Location = New System.Drawing.Point(592, 38)
         Me.lbl136.Name = "lbl136"
-        Me.lbl136.Size = New System.Drawing.Size(160, 18)
-        Me.lbl136.TabIndex = 8
-        Me.lbl136.Text = "Expense Memo"
+        Me.lbl136.Size = New System.Drawing.Size(117, 18)
+        Me.lbl136.TabIndex = 9
+        Me.lbl136.Text = "Non Expense Amount"
         '
         'lbl137
         '
-        Me.lbl137.Location = New System.Drawing.Point(592, 38)
+        Me.lbl137.Location = New System.Drawing.Point(713, 38)
         Me.lbl137.Name = "lbl137"
-        Me.lbl137.Size = New System.Drawing.Size(117, 18)
-        Me.lbl137.TabIndex = 9
-        Me.lbl137.Text = "Non Expense Amount"
+        Me.lbl137.Size = New System.Drawing.Size(98, 18)
+        Me.lbl137.TabIndex = 10
+        Me.lbl137.Text = "Non Expense Date"
         '
         'lbl140
         '
-        Me.lbl140.Location = New System.Drawing.Point(713, 38)
+        Me.lbl140.Location = New System.Drawing.Point(815, 38)
         Me.lbl140.Name = "lbl140"
-        Me.lbl140.Size = New System.Drawing.Size(98, 18)
-        Me.lbl140.TabIndex = 10
-        Me.lbl140.Text = "Non Expense Date"
-        '
-        'lbl141
-        '
-        Me.lbl141.Location = New System.Drawing.Point(815, 38)
-        Me.lbl141.Name = "lbl141"
-        Me.lbl141.Size = New System.Drawing.Size(160, 18)
-        Me.lbl141.TabIndex = 11
-        Me.lbl141.Text = "Non Expense Memo"
+        Me.lbl140.Size = New System.Drawing.Size(160, 18)
+        Me.lbl140.TabIndex = 11
+        Me.lbl140.Text = "Non Expense Memo"
         '
         'PickExpenseDate1
         '
@@ -16292,7 +16283,7 @@ Partial Class frmRPAccount
         Me.TabUserDefined.Controls.Add(Me.lblUserDefined28)
         Me.TabUserDefined.Controls.Add(Me.lblUserDefined29)
         Me.TabUserDefined.Controls.Add(Me.lblUserDefined30)
-        Me.TabUserDefined.Controls.Add(Me.lbl241)
+        Me.TabUserDefined.Controls.Add(Me.lbl141)
         Me.TabUserDefined.Controls.Add(Me.lblUserDefinedG1)
         Me.TabUserDefined.Controls.Add(Me.lblUserDefinedG2)
         Me.TabUserDefined.Controls.Add(Me.lblUserDefinedG3)
@@ -16757,13 +16748,13 @@ Partial Class frmRPAccount
         Me.lblUserDefined30.TabIndex = 59
         Me.lblUserDefined30.Text = "User Defined 30"
         '
-        'lbl241
+        'lbl141
         '
-        Me.lbl241.Location = New System.Drawing.Point(6, 158)
-        Me.lbl241.Name = "lbl241"
-        Me.lbl241.Size = New System.Drawing.Size(122, 18)
-        Me.lbl241.TabIndex = 60
-        Me.lbl241.Text = "User Defined G"
+        Me.lbl141.Location = New System.Drawing.Point(6, 158)
+        Me.lbl141.Name = "lbl141"
+        Me.lbl141.Size = New System.Drawing.Size(122, 18)
+        Me.lbl141.TabIndex = 60
+        Me.lbl141.Text = "User Defined G"
         '
         'lblUserDefinedG1
         '
@@ -16833,16 +16824,16 @@ Partial Class frmRPAccount
         '
         Me.TabMemo.AutoScroll = True
         Me.TabMemo.Controls.Add(Me.txtClientNotes)
-        Me.TabMemo.Controls.Add(Me.lbl620)
+        Me.TabMemo.Controls.Add(Me.lbl241)
         Me.TabMemo.Controls.Add(Me.txtMemo)
-        Me.TabMemo.Controls.Add(Me.lbl623)
+        Me.TabMemo.Controls.Add(Me.lbl620)
         Me.TabMemo.Controls.Add(Me.txtNewNotes)
-        Me.TabMemo.Controls.Add(Me.lbl625)
+        Me.TabMemo.Controls.Add(Me.lbl623)
         Me.TabMemo.Controls.Add(Me.cmdSpellCheck3)
         Me.TabMemo.Controls.Add(Me.txtNoteToSelf)
         Me.TabMemo.Controls.Add(Me.lblLine02)
         Me.TabMemo.Controls.Add(Me.lblLine03)
-        Me.TabMemo.Controls.Add(Me.lbl626)
+        Me.TabMemo.Controls.Add(Me.lbl625)
         Me.TabMemo.Controls.Add(Me.Panel99)
         Me.TabMemo.Name = "TabMemo"
         Me.TabMemo.Padding = New System.Windows.Forms.Padding(3)
@@ -16859,13 +16850,13 @@ Partial Class frmRPAccount
         Me.txtClientNotes.Size = New System.Drawing.Size(560, 150)
         Me.txtClientNotes.TabIndex = 0
         '
-        'lbl620
+        'lbl241
         '
-        Me.lbl620.Location = New System.Drawing.Point(6, 9)
-        Me.lbl620.Name = "lbl620"
-        Me.lbl620.Size = New System.Drawing.Size(92, 18)
-        Me.lbl620.TabIndex = 1
-        Me.lbl620.Text = "Client Notes"
+        Me.lbl241.Location = New System.Drawing.Point(6, 9)
+        Me.lbl241.Name = "lbl241"
+        Me.lbl241.Size = New System.Drawing.Size(92, 18)
+        Me.lbl241.TabIndex = 1
+        Me.lbl241.Text = "Client Notes"
         '
         'txtMemo
         '
@@ -16876,13 +16867,13 @@ Partial Class frmRPAccount
         Me.txtMemo.Size = New System.Drawing.Size(560, 150)
         Me.txtMemo.TabIndex = 2
         '
-        'lbl623
+        'lbl620
         '
-        Me.lbl623.Location = New System.Drawing.Point(6, 163)
-        Me.lbl623.Name = "lbl623"
-        Me.lbl623.Size = New System.Drawing.Size(36, 18)
-        Me.lbl623.TabIndex = 3
-        Me.lbl623.Text = "Memo"
+        Me.lbl620.Location = New System.Drawing.Point(6, 163)
+        Me.lbl620.Name = "lbl620"
+        Me.lbl620.Size = New System.Drawing.Size(36, 18)
+        Me.lbl620.TabIndex = 3
+        Me.lbl620.Text = "Memo"
         '
         'txtNewNotes
         '
@@ -16893,13 +16884,13 @@ Partial Class frmRPAccount
         Me.txtNewNotes.Size = New System.Drawing.Size(560, 150)
         Me.txtNewNotes.TabIndex = 4
         '
-        'lbl625
+        'lbl623
         '
-        Me.lbl625.Location = New System.Drawing.Point(6, 317)
-        Me.lbl625.Name = "lbl625"
-        Me.lbl625.Size = New System.Drawing.Size(71, 18)
-        Me.lbl625.TabIndex = 5
-        Me.lbl625.Text = "New Notes"
+        Me.lbl623.Location = New System.Drawing.Point(6, 317)
+        Me.lbl623.Name = "lbl623"
+        Me.lbl623.Size = New System.Drawing.Size(71, 18)
+        Me.lbl623.TabIndex = 5
+        Me.lbl623.Text = "New Notes"
         '
         'cmdSpellCheck3
         '
@@ -16933,16 +16924,17 @@ Partial Class frmRPAccount
         Me.lblLine03.Size = New System.Drawing.Size(60, 20)
         Me.lblLine03.TabIndex = 9
         '
-        'lbl626
+        'lbl625
         '
-        Me.lbl626.Location = New System.Drawing.Point(6, 471)
-        Me.lbl626.Name = "lbl626"
-        Me.lbl626.Size = New System.Drawing.Size(92, 18)
-        Me.lbl626.TabIndex = 10
-        Me.lbl626.Text = "Note To Self"
+        Me.lbl625.Location = New System.Drawing.Point(6, 471)
+        Me.lbl625.Name = "lbl625"
+        Me.lbl625.Size = New System.Drawing.Size(92, 18)
+        Me.lbl625.TabIndex = 10
+        Me.lbl625.Text = "Note To Self"
         '
         'Panel99
         '
+        Me.Panel99.Controls.Add(Me.lbl626)
         Me.Panel99.Controls.Add(Me.lstDocList1)
         Me.Panel99.Controls.Add(Me.txtAttachedIDNumber1)
         Me.Panel99.Controls.Add(Me.lbl627)
@@ -16962,150 +16954,158 @@ Partial Class frmRPAccount
         Me.Panel99.Controls.Add(Me.lblOnlineDocName1)
         Me.Panel99.Location = New System.Drawing.Point(6, 496)
         Me.Panel99.Name = "Panel99"
-        Me.Panel99.Size = New System.Drawing.Size(619, 250)
+        Me.Panel99.Size = New System.Drawing.Size(619, 268)
         Me.Panel99.TabIndex = 11
+        '
+        'lbl626
+        '
+        Me.lbl626.Location = New System.Drawing.Point(6, 4)
+        Me.lbl626.Name = "lbl626"
+        Me.lbl626.Size = New System.Drawing.Size(146, 18)
+        Me.lbl626.TabIndex = 0
+        Me.lbl626.Text = "Attached documents"
         '
         'lstDocList1
         '
-        Me.lstDocList1.Location = New System.Drawing.Point(86, 6)
+        Me.lstDocList1.Location = New System.Drawing.Point(86, 24)
         Me.lstDocList1.Name = "lstDocList1"
         Me.lstDocList1.Size = New System.Drawing.Size(260, 160)
-        Me.lstDocList1.TabIndex = 0
+        Me.lstDocList1.TabIndex = 1
         '
         'txtAttachedIDNumber1
         '
-        Me.txtAttachedIDNumber1.Location = New System.Drawing.Point(506, 6)
+        Me.txtAttachedIDNumber1.Location = New System.Drawing.Point(506, 24)
         Me.txtAttachedIDNumber1.Name = "txtAttachedIDNumber1"
         Me.txtAttachedIDNumber1.Size = New System.Drawing.Size(95, 20)
-        Me.txtAttachedIDNumber1.TabIndex = 1
+        Me.txtAttachedIDNumber1.TabIndex = 2
         '
         'lbl627
         '
-        Me.lbl627.Location = New System.Drawing.Point(6, 9)
+        Me.lbl627.Location = New System.Drawing.Point(6, 27)
         Me.lbl627.Name = "lbl627"
         Me.lbl627.Size = New System.Drawing.Size(78, 18)
-        Me.lbl627.TabIndex = 2
+        Me.lbl627.TabIndex = 3
         Me.lbl627.Text = "Doc List 1"
         '
         'lbl628
         '
-        Me.lbl628.Location = New System.Drawing.Point(356, 9)
+        Me.lbl628.Location = New System.Drawing.Point(356, 27)
         Me.lbl628.Name = "lbl628"
         Me.lbl628.Size = New System.Drawing.Size(148, 18)
-        Me.lbl628.TabIndex = 3
+        Me.lbl628.TabIndex = 4
         Me.lbl628.Text = "Attached ID Number 1"
         '
         'cmdDelete1
         '
         Me.cmdDelete1.Enabled = False
-        Me.cmdDelete1.Location = New System.Drawing.Point(387, 169)
+        Me.cmdDelete1.Location = New System.Drawing.Point(387, 187)
         Me.cmdDelete1.Name = "cmdDelete1"
         Me.cmdDelete1.Size = New System.Drawing.Size(80, 23)
-        Me.cmdDelete1.TabIndex = 4
+        Me.cmdDelete1.TabIndex = 5
         Me.cmdDelete1.Text = "Delete 1"
         Me.cmdDelete1.UseVisualStyleBackColor = True
         '
         'cmdLetterSave1
         '
         Me.cmdLetterSave1.Enabled = False
-        Me.cmdLetterSave1.Location = New System.Drawing.Point(477, 169)
+        Me.cmdLetterSave1.Location = New System.Drawing.Point(477, 187)
         Me.cmdLetterSave1.Name = "cmdLetterSave1"
         Me.cmdLetterSave1.Size = New System.Drawing.Size(113, 23)
-        Me.cmdLetterSave1.TabIndex = 5
+        Me.cmdLetterSave1.TabIndex = 6
         Me.cmdLetterSave1.Text = "Letter Save 1"
         Me.cmdLetterSave1.UseVisualStyleBackColor = True
         '
         'txtLetterName1
         '
-        Me.txtLetterName1.Location = New System.Drawing.Point(107, 170)
+        Me.txtLetterName1.Location = New System.Drawing.Point(107, 188)
         Me.txtLetterName1.Name = "txtLetterName1"
         Me.txtLetterName1.Size = New System.Drawing.Size(160, 20)
-        Me.txtLetterName1.TabIndex = 6
+        Me.txtLetterName1.TabIndex = 7
         '
         'chkRestrict1
         '
         Me.chkRestrict1.Enabled = False
-        Me.chkRestrict1.Location = New System.Drawing.Point(277, 170)
+        Me.chkRestrict1.Location = New System.Drawing.Point(277, 188)
         Me.chkRestrict1.Name = "chkRestrict1"
         Me.chkRestrict1.Size = New System.Drawing.Size(100, 20)
-        Me.chkRestrict1.TabIndex = 7
+        Me.chkRestrict1.TabIndex = 8
         Me.chkRestrict1.Text = "Restrict 1"
         Me.chkRestrict1.UseVisualStyleBackColor = True
         '
         'lbl72A
         '
-        Me.lbl72A.Location = New System.Drawing.Point(6, 173)
+        Me.lbl72A.Location = New System.Drawing.Point(6, 191)
         Me.lbl72A.Name = "lbl72A"
         Me.lbl72A.Size = New System.Drawing.Size(99, 18)
-        Me.lbl72A.TabIndex = 8
+        Me.lbl72A.TabIndex = 9
         Me.lbl72A.Text = "Letter Name 1"
         '
         'cmdNamePath1
         '
-        Me.cmdNamePath1.Location = New System.Drawing.Point(6, 193)
+        Me.cmdNamePath1.Location = New System.Drawing.Point(6, 211)
         Me.cmdNamePath1.Name = "cmdNamePath1"
         Me.cmdNamePath1.Size = New System.Drawing.Size(99, 23)
-        Me.cmdNamePath1.TabIndex = 9
+        Me.cmdNamePath1.TabIndex = 10
         Me.cmdNamePath1.Text = "Name Path 1"
         Me.cmdNamePath1.UseVisualStyleBackColor = True
         '
         'cmdNew1
         '
-        Me.cmdNew1.Location = New System.Drawing.Point(115, 193)
+        Me.cmdNew1.Location = New System.Drawing.Point(115, 211)
         Me.cmdNew1.Name = "cmdNew1"
         Me.cmdNew1.Size = New System.Drawing.Size(80, 23)
-        Me.cmdNew1.TabIndex = 10
+        Me.cmdNew1.TabIndex = 11
         Me.cmdNew1.Text = "New 1"
         Me.cmdNew1.UseVisualStyleBackColor = True
         '
         'cmdOpenLetter1
         '
-        Me.cmdOpenLetter1.Location = New System.Drawing.Point(205, 193)
+        Me.cmdOpenLetter1.Location = New System.Drawing.Point(205, 211)
         Me.cmdOpenLetter1.Name = "cmdOpenLetter1"
         Me.cmdOpenLetter1.Size = New System.Drawing.Size(113, 23)
-        Me.cmdOpenLetter1.TabIndex = 11
+        Me.cmdOpenLetter1.TabIndex = 12
         Me.cmdOpenLetter1.Text = "Open Letter 1"
         Me.cmdOpenLetter1.UseVisualStyleBackColor = True
         '
         'lblFTPPassword1
         '
         Me.lblFTPPassword1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblFTPPassword1.Location = New System.Drawing.Point(328, 194)
+        Me.lblFTPPassword1.Location = New System.Drawing.Point(328, 212)
         Me.lblFTPPassword1.Name = "lblFTPPassword1"
         Me.lblFTPPassword1.Size = New System.Drawing.Size(108, 20)
-        Me.lblFTPPassword1.TabIndex = 12
+        Me.lblFTPPassword1.TabIndex = 13
         '
         'lblFTPServer1
         '
         Me.lblFTPServer1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblFTPServer1.Location = New System.Drawing.Point(446, 194)
+        Me.lblFTPServer1.Location = New System.Drawing.Point(446, 212)
         Me.lblFTPServer1.Name = "lblFTPServer1"
         Me.lblFTPServer1.Size = New System.Drawing.Size(94, 20)
-        Me.lblFTPServer1.TabIndex = 13
+        Me.lblFTPServer1.TabIndex = 14
         '
         'lblFTPUserName1
         '
         Me.lblFTPUserName1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblFTPUserName1.Location = New System.Drawing.Point(6, 218)
+        Me.lblFTPUserName1.Location = New System.Drawing.Point(6, 236)
         Me.lblFTPUserName1.Name = "lblFTPUserName1"
         Me.lblFTPUserName1.Size = New System.Drawing.Size(115, 20)
-        Me.lblFTPUserName1.TabIndex = 14
+        Me.lblFTPUserName1.TabIndex = 15
         '
         'lblHttpServer1
         '
         Me.lblHttpServer1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblHttpServer1.Location = New System.Drawing.Point(131, 218)
+        Me.lblHttpServer1.Location = New System.Drawing.Point(131, 236)
         Me.lblHttpServer1.Name = "lblHttpServer1"
         Me.lblHttpServer1.Size = New System.Drawing.Size(101, 20)
-        Me.lblHttpServer1.TabIndex = 15
+        Me.lblHttpServer1.TabIndex = 16
         '
         'lblOnlineDocName1
         '
         Me.lblOnlineDocName1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblOnlineDocName1.Location = New System.Drawing.Point(242, 218)
+        Me.lblOnlineDocName1.Location = New System.Drawing.Point(242, 236)
         Me.lblOnlineDocName1.Name = "lblOnlineDocName1"
         Me.lblOnlineDocName1.Size = New System.Drawing.Size(129, 20)
-        Me.lblOnlineDocName1.TabIndex = 16
+        Me.lblOnlineDocName1.TabIndex = 17
         '
         'Timer1
         '
