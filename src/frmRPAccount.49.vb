@@ -96,6 +96,10 @@ Partial Public Class frmRPAccount
         Return intRows
     End Function
 
+    ''' <summary>
+    ''' As the form's saves do: a busy, locked or timed-out database gets one more try after
+    ''' p_shoTimer * 7 ms; any other failure shows the run-time error message and returns 0.
+    ''' </summary>
     Private Function RunAccountCommand(ByVal cmdCommand As OleDb.OleDbCommand, ByVal strSQL As String, ByVal objValues() As Object) As Integer
         cmdCommand.CommandText = strSQL
         cmdCommand.Parameters.Clear()
@@ -103,7 +107,18 @@ Partial Public Class frmRPAccount
             cmdCommand.Parameters.AddWithValue("?", objValue)
         Next
         Try
-            Return cmdCommand.ExecuteNonQuery()
+            Try
+                Return cmdCommand.ExecuteNonQuery()
+            Catch excpt As Exception
+                If InStr(UCase(excpt.Message), "GENERAL NETWORK ERROR") > 0 Or InStr(UCase(excpt.Message), "COULD NOT UPDATE; CURRENTLY LOCKED") > 0 Or InStr(UCase(excpt.Message), "TIMEOUT EXPIRED") > 0 Then
+                    System.Threading.Thread.Sleep(p_shoTimer * 7)
+                    Return cmdCommand.ExecuteNonQuery()
+                End If
+                Throw
+            End Try
+        Catch Excep As Exception
+            MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & Excep.Message & "   " & Excep.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
+            Return 0
         Finally
             cmdCommand.Parameters.Clear()
         End Try
