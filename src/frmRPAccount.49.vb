@@ -188,6 +188,7 @@ Partial Public Class frmRPAccount
     ''' the IDNumber, the same items frmRPGarnishees lists.
     ''' </summary>
     Private Sub PopulateGarnishees()
+        Dim recRows As New DataTable
         Dim strSQL As String
         Dim lngCounter As Long
         Dim strListName As String
@@ -198,10 +199,10 @@ Partial Public Class frmRPAccount
             strSQL = strSQL & " WHERE OnlineID = ?"
         End If
         strSQL = strSQL & " ORDER BY ListName;"
-        FillAccountTable(strSQL, m_recSelectGarn, OnlineValues())
-        For lngCounter = 0 To m_recSelectGarn.Rows.Count - 1
-            strListName = Trim(m_recSelectGarn.Rows(lngCounter)("ListName").ToString)
-            strListName = strListName & Space(100) & "#" & Trim(m_recSelectGarn.Rows(lngCounter)("IDNumber").ToString)
+        FillAccountTable(strSQL, recRows, OnlineValues())
+        For lngCounter = 0 To recRows.Rows.Count - 1
+            strListName = Trim(recRows.Rows(lngCounter)("ListName").ToString)
+            strListName = strListName & Space(100) & "#" & Trim(recRows.Rows(lngCounter)("IDNumber").ToString)
             cboGarnishees.Items.Add(strListName)
         Next
     End Sub
@@ -212,6 +213,7 @@ Partial Public Class frmRPAccount
     ''' the list's double click take the text after the last "#").
     ''' </summary>
     Private Sub PopGarnishmentList()
+        Dim recRows As New DataTable
         Dim strSQL As String
         Dim lngCounter As Long
         Dim strName As String
@@ -221,13 +223,13 @@ Partial Public Class frmRPAccount
         strSQL = "SELECT IdNumber, GarnisheeName, StartDate FROM Garnishments"
         strSQL = strSQL & " WHERE AccountNumber = ?" & OnlineFilter()
         strSQL = strSQL & " ORDER BY StartDate;"
-        FillAccountTable(strSQL, m_recSelectGarn, OnlineValues(m_strAccountNumber))
-        For lngCounter = 0 To m_recSelectGarn.Rows.Count - 1
-            strName = Trim(m_recSelectGarn.Rows(lngCounter)("GarnisheeName").ToString)
+        FillAccountTable(strSQL, recRows, OnlineValues(m_strAccountNumber))
+        For lngCounter = 0 To recRows.Rows.Count - 1
+            strName = Trim(recRows.Rows(lngCounter)("GarnisheeName").ToString)
             If strName = "" Then strName = "Garnishment"
-            strStart = DateText(m_recSelectGarn.Rows(lngCounter)("StartDate"))
+            strStart = DateText(recRows.Rows(lngCounter)("StartDate"))
             If strStart > "" Then strName = strName & "  " & strStart
-            strName = strName & Space(100) & "#" & Trim(m_recSelectGarn.Rows(lngCounter)("IdNumber").ToString)
+            strName = strName & Space(100) & "#" & Trim(recRows.Rows(lngCounter)("IdNumber").ToString)
             lstGarnishmentList.Items.Add(strName)
         Next
     End Sub
@@ -237,18 +239,19 @@ Partial Public Class frmRPAccount
     ''' reads, and enables them. An ID that is not found leaves the panel cleared and disabled.
     ''' </summary>
     Private Sub PopulateGarnishment()
+        Dim recRows As New DataTable
         Dim strSQL As String
         Dim strID As String = Trim(txtGarnishmentID.Text)
         Dim rowG As DataRow
 
         strSQL = "SELECT Garnishments.* FROM Garnishments WHERE IdNumber = ?" & OnlineFilter() & ";"
-        FillAccountTable(strSQL, m_recSelectGarn, OnlineValues(strID))
+        FillAccountTable(strSQL, recRows, OnlineValues(strID))
         ClearGarnishmentFields()
-        If m_recSelectGarn.Rows.Count = 0 Then
+        If recRows.Rows.Count = 0 Then
             DisableGarnishment()
             Exit Sub
         End If
-        rowG = m_recSelectGarn.Rows(0)
+        rowG = recRows.Rows(0)
         txtGarnishmentID.Text = strID
 
         cboDebtorName1.Text = Trim(rowG("DebtorName1").ToString)
@@ -430,16 +433,17 @@ Partial Public Class frmRPAccount
     ''' Shows the account's DebtorExams row (filing, service and exam dates, exam time).
     ''' </summary>
     Private Sub PopulateDebtorExam()
+        Dim recRows As New DataTable
         Dim strSQL As String
 
         ClearDebtorExam()
         strSQL = "SELECT DebtorExams.* FROM DebtorExams WHERE AccountNumber = ?" & OnlineFilter() & ";"
-        FillAccountTable(strSQL, m_recSelectGarn, OnlineValues(m_strAccountNumber))
-        If m_recSelectGarn.Rows.Count > 0 Then
-            txtFileDate.Text = Trim(m_recSelectGarn.Rows(0)("FileDate").ToString)
-            txtServedDate.Text = DateText(m_recSelectGarn.Rows(0)("ServedDate"))
-            txtExamDate.Text = DateText(m_recSelectGarn.Rows(0)("ExamDate"))
-            txtExamTime.Text = Trim(m_recSelectGarn.Rows(0)("ExamTime").ToString)
+        FillAccountTable(strSQL, recRows, OnlineValues(m_strAccountNumber))
+        If recRows.Rows.Count > 0 Then
+            txtFileDate.Text = Trim(recRows.Rows(0)("FileDate").ToString)
+            txtServedDate.Text = DateText(recRows.Rows(0)("ServedDate"))
+            txtExamDate.Text = DateText(recRows.Rows(0)("ExamDate"))
+            txtExamTime.Text = Trim(recRows.Rows(0)("ExamTime").ToString)
         End If
         m_shoDebtorExamChanged = 0
     End Sub
@@ -448,6 +452,7 @@ Partial Public Class frmRPAccount
     ''' Writes the debtor exam fields to the account's DebtorExams row, adding the row the first time.
     ''' </summary>
     Private Sub SaveDebtorExam()
+        Dim recRows As New DataTable
         Dim strSQL As String
 
         If m_shoIsLockedJ = 1 Then Exit Sub
@@ -459,8 +464,8 @@ Partial Public Class frmRPAccount
         End If
 
         strSQL = "SELECT AccountNumber FROM DebtorExams WHERE AccountNumber = ?" & OnlineFilter() & ";"
-        FillAccountTable(strSQL, m_recSelectGarn, OnlineValues(m_strAccountNumber))
-        If m_recSelectGarn.Rows.Count = 0 Then
+        FillAccountTable(strSQL, recRows, OnlineValues(m_strAccountNumber))
+        If recRows.Rows.Count = 0 Then
             strSQL = "INSERT INTO DebtorExams (AccountNumber, OnlineID) VALUES (?, ?);"
             ExecuteAccountDB(strSQL, m_strAccountNumber, p_strOnlineID(p_shoDataBase) & "")
         End If
@@ -491,15 +496,16 @@ Partial Public Class frmRPAccount
     ''' m_shoOnShow and m_shoSkipPaymentUpdate are 1, so filling the boxes raises no change.
     ''' </summary>
     Private Sub PopulatePayment()
+        Dim recRows As New DataTable
         Dim strSQL As String
         Dim rowP As DataRow
         Dim shoCounter As Short
         Dim strValue As String
 
         strSQL = "SELECT Payment1.* FROM Payment1 WHERE AccountNumber = ?" & OnlineFilter() & ";"
-        FillAccountTable(strSQL, m_recSelectP, OnlineValues(m_strAccountNumber))
-        If m_recSelectP.Rows.Count = 0 Then Exit Sub
-        rowP = m_recSelectP.Rows(0)
+        FillAccountTable(strSQL, recRows, OnlineValues(m_strAccountNumber))
+        If recRows.Rows.Count = 0 Then Exit Sub
+        rowP = recRows.Rows(0)
 
         For shoCounter = 1 To 5
             PaymentBox("txtDate", shoCounter).Text = DateText(rowP("LastDate" & shoCounter))
@@ -635,13 +641,14 @@ Partial Public Class frmRPAccount
     ''' pool (DebtPools.HeaderName); a pool without one prints under 'Main'.
     ''' </summary>
     Private Sub GetHeaderName()
+        Dim recRows As New DataTable
         Dim strSQL As String
         Dim strName As String = ""
 
         strSQL = "SELECT HeaderName FROM DebtPools WHERE DebtPool = ?;"
-        FillAccountTable(strSQL, m_recSelectHead, m_strDebtPool & "")
-        If m_recSelectHead.Rows.Count > 0 Then
-            strName = Trim(m_recSelectHead.Rows(0)("HeaderName").ToString)
+        FillAccountTable(strSQL, recRows, m_strDebtPool & "")
+        If recRows.Rows.Count > 0 Then
+            strName = Trim(recRows.Rows(0)("HeaderName").ToString)
         End If
         If strName = "" Then strName = "Main"
         m_strHeaderName = "'" & Replace(strName, "'", "''") & "'"
@@ -653,6 +660,7 @@ Partial Public Class frmRPAccount
     ''' header back after printing.
     ''' </summary>
     Private Sub GetLetterHeader()
+        Dim recRows As New DataTable
         Dim strSQL As String
         Dim strName As String = m_strHeaderName & ""
         Dim rowH As DataRow
@@ -666,9 +674,9 @@ Partial Public Class frmRPAccount
         If LCase(strName) = "rpsresetmain" Then strName = "Main"
 
         strSQL = "SELECT LetterHeaders.* FROM LetterHeaders WHERE HeaderName = ?" & OnlineFilter() & ";"
-        FillAccountTable(strSQL, m_recSelectHead, OnlineValues(strName))
-        If m_recSelectHead.Rows.Count = 0 Then Exit Sub
-        rowH = m_recSelectHead.Rows(0)
+        FillAccountTable(strSQL, recRows, OnlineValues(strName))
+        If recRows.Rows.Count = 0 Then Exit Sub
+        rowH = recRows.Rows(0)
         objValues = New Object() {Trim(rowH("CoNameLH").ToString), Trim(rowH("ContactLH").ToString),
             Trim(rowH("Address1LH").ToString), Trim(rowH("Address2LH").ToString),
             Trim(rowH("PhoneLH").ToString), Trim(rowH("WebsiteLH").ToString),
@@ -712,6 +720,7 @@ Partial Public Class frmRPAccount
     ''' in the work database.
     ''' </summary>
     Private Sub Populate4Query2()
+        Dim recRows As New DataTable
         Dim strSQL As String
         Dim strCreditor1 As String = ""
         Dim strCreditor2 As String = ""
@@ -723,10 +732,10 @@ Partial Public Class frmRPAccount
             TimerInternet.Enabled = True
         End If
         strSQL = "SELECT CreditorID, CreditorID2 FROM Judgment WHERE AccountNumber = ?" & OnlineFilter() & ";"
-        FillAccountTable(strSQL, m_recSelectJudge, OnlineValues(m_strAccountNumber))
-        If m_recSelectJudge.Rows.Count > 0 Then
-            strCreditor1 = Trim(m_recSelectJudge.Rows(0)("CreditorID").ToString)
-            strCreditor2 = Trim(m_recSelectJudge.Rows(0)("CreditorID2").ToString)
+        FillAccountTable(strSQL, recRows, OnlineValues(m_strAccountNumber))
+        If recRows.Rows.Count > 0 Then
+            strCreditor1 = Trim(recRows.Rows(0)("CreditorID").ToString)
+            strCreditor2 = Trim(recRows.Rows(0)("CreditorID2").ToString)
         End If
         If strCreditor1 > "" Then CopyRowsToW("Creditors", "IDNumber", strCreditor1)
         If strCreditor2 > "" Then CopyRowsToW("Creditors", "IDNumber", strCreditor2)
