@@ -97,7 +97,7 @@ Partial Public Class frmRPCollection
     ''' the connection string used for the main and BK paths.
     ''' </summary>
     Dim m_Connection2 As OleDbConnection = New OleDbConnection(p_strUserPathPrefix & p_strUsersPath & p_strUserPassword)
-    Dim m_Connection7A As OleDbConnection = New OleDbConnection(p_strOnlinePath7A)
+    Dim m_Connection7A As OleDbConnection = New OleDbConnection(p_strOnlinePath7)
     Dim m_ConnectionDB1 As OleDbConnection = New OleDbConnection(p_strOnlinePathDB1)
     Dim m_ConnectionDB2 As OleDbConnection = New OleDbConnection(p_strOnlinePathDB2)
     Dim m_ConnectionDB3 As OleDbConnection = New OleDbConnection(p_strOnlinePathDB3)

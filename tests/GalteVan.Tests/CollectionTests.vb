@@ -166,13 +166,13 @@ Public Class CollectionTests
         Dim form = OpenCollection(True,
             Account("A1", "ADMIN"), LatePayment("A1", -3), LatePayment("A1", -5),
             Account("A2", "ADMIN"), LatePayment("A2", -3))
-        Run("Contact2.mdb", "INSERT INTO Contact1 (ACCOUNTNO) VALUES ('OLD')")
+        Run("Contact1.mdb", "INSERT INTO Contact1 (ACCOUNTNO) VALUES ('OLD')")
         form.rdoLatePayments.Checked = True
         Assert.Equal(3, form.lstMain.Items.Count)
 
         form.cmdManualDialer.PerformClick()
 
-        Dim rows = Query("Contact2.mdb", "SELECT ACCOUNTNO, strDatabase, OnlineID FROM Contact1 ORDER BY ACCOUNTNO").Rows.Cast(Of DataRow)().ToList()
+        Dim rows = Query("Contact1.mdb", "SELECT ACCOUNTNO, strDatabase, OnlineID FROM Contact1 ORDER BY ACCOUNTNO").Rows.Cast(Of DataRow)().ToList()
         Assert.Equal({"A1|1|local", "A2|1|local"}, rows.Select(Function(r) r(0) & "|" & r(1) & "|" & r(2)).ToArray())
         Assert.True(form.IsDisposed)
     End Sub
