@@ -10,6 +10,7 @@ Public Class AccountGarnishmentTests
     Private Sub MakeAccount(strMoreSQL As String)
         TestData.Fresh()
         File.Copy(DataFile("DraraFenT1.mdb"), DataFile("DraraFenData.mdb"))
+        File.Copy(DataFile("DraraFenT1.mdb"), DataFile("DraraFenBK.mdb"))
         Using con As New SqliteConnection("Data Source=" & DataFile("DraraFenData.mdb"))
             con.Open()
             Using cmd = con.CreateCommand()
@@ -28,6 +29,7 @@ Public Class AccountGarnishmentTests
         RecoveryModule.p_strTodaysDate(1) = CStr(Today)
         RecoveryModule.p_strTodaysDate(2) = CStr(Today.AddDays(1))
         RecoveryModule.p_shoTimer = 1
+        RecoveryModule.p_shoUseBK = 0
         Dim frm As New frmRPAccount
         frm.Show()
         Application.DoEvents()
