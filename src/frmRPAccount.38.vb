@@ -671,7 +671,7 @@ Convert5:
     ''' tick 7 hides it and stops the timer. m_shoTimer1 is not reset here. For non-admins the panel
     ''' is hidden on every tick, and the timer keeps running.
     ''' </summary>
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         If m_shoIsAdmin = 0 Then
             pnlYourPercent.Visible = False
             lblYourPercent1.Visible = False
@@ -698,7 +698,7 @@ Convert5:
     ''' <summary>
     ''' Clicking the notice stops the blinking early and hides the panel.
     ''' </summary>
-    Private Sub lblYourPercent_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub lblYourPercent_Click(sender As System.Object, e As System.EventArgs) Handles lblYourPercent.Click, lblYourPercent1.Click
         Timer1.Enabled = False
         pnlYourPercent.Visible = False
     End Sub

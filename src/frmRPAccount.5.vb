@@ -59,7 +59,7 @@ Partial Public Class frmRPAccount
 
 
 #Region "Print"
-    Private Sub cmdJDStatementOfAccount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdJDStatementOfAccount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdJDStatementOfAccount.Click
 
         Dim shoStop As Short
         Dim strIDNumber As String = ""

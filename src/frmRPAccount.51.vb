@@ -2,7 +2,7 @@ Partial Public Class frmRPAccount
     Inherits System.Windows.Forms.Form
 
     ' The judgment, review diary, payment and expense parts of the screen: what typing in them
-    ' raises, what makes the payment figures recalculate, and the statement buttons.
+    ' raises, what makes the payment figures recalculate, and the sync heartbeat.
 
 #Region "Payments"
 
@@ -142,10 +142,6 @@ Partial Public Class frmRPAccount
         End If
         PaymentBox("txtPaidBy", shoSlot).Text = strName
         m_shoPaymentChanged = 1
-    End Sub
-
-    Private Sub cmdRecordPayment_Clicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRecordPayment.Click
-        cmdRecordPayment_Click(sender, e)
     End Sub
 
 #End Region
@@ -362,38 +358,7 @@ Partial Public Class frmRPAccount
 
 #End Region
 
-#Region "Statements and timers"
-
-    ' The statement routines carry other names than their buttons (cmdPrintStatement_Click prints
-    ' the monthly statement, cmdPrintDetail_Click the statement of account).
-    Private Sub cmdMonthlyStatement_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-        Handles cmdMonthlyStatement.Click, cmdMonthlyStatement1.Click
-        cmdPrintStatement_Click(sender, e)
-    End Sub
-
-    Private Sub cmdPayAsYouGo_Clicked(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-        Handles cmdPayAsYouGo.Click, cmdPayAsYouGo1.Click
-        cmdPayAsYouGo_Click(sender, e)
-    End Sub
-
-    Private Sub cmdStatementOfAccount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-        Handles cmdStatementOfAccount.Click, cmdStatementOfAccount1.Click
-        cmdPrintDetail_Click(sender, e)
-    End Sub
-
-    Private Sub cmdJDStatementOfAccount_Clicked(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-        Handles cmdJDStatementOfAccount.Click
-        cmdJDStatementOfAccount_Click(sender, e)
-    End Sub
-
-    Private Sub Timer1_Ticked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Timer1_Tick(sender, e)
-    End Sub
-
-    Private Sub lblYourPercent_Clicked(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-        Handles lblYourPercent.Click, lblYourPercent1.Click
-        lblYourPercent_Click(sender, e)
-    End Sub
+#Region "Sync"
 
     ''' <summary>
     ''' The sync heartbeat, as the menu's: reads the sync status from SyncIDTable in the work database

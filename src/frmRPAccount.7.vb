@@ -168,7 +168,7 @@ Partial Public Class frmRPAccount
     ''' The pay-as-you-go path must be copied into the temp statement path before the shared print
     ''' routine runs.
     ''' </summary>
-    Private Sub cmdPayAsYouGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPayAsYouGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPayAsYouGo.Click, cmdPayAsYouGo1.Click
         m_strTempStatementPath = m_strPayAsYouGoPath
         PrintMonthlyORPayAsYouGO()
     End Sub

@@ -13,7 +13,7 @@ Partial Public Class frmRPAccount
     ''' CreditorPayments are emptied before and after use, so a run never sees rows left from a
     ''' previous one.
     ''' </summary>
-    Private Sub cmdPrintDetail_Click(sender As Object, e As EventArgs)
+    Private Sub cmdPrintDetail_Click(sender As Object, e As EventArgs) Handles cmdStatementOfAccount.Click, cmdStatementOfAccount1.Click
         Dim shoCtr1 As Int16
         Dim shoCtr2 As Int16
         Dim shoCtr3 As Int16

@@ -16,13 +16,13 @@ Partial Public Class frmRPAccount
 #End Region
 
 
-    Private Sub cmdPrintStatement_Click(sender As Object, e As EventArgs)
+    Private Sub cmdPrintStatement_Click(sender As Object, e As EventArgs) Handles cmdMonthlyStatement.Click, cmdMonthlyStatement1.Click
         ' Overwrites any earlier temp path with the monthly statement path before printing starts.
         m_strTempStatementPath = m_strMonthlyStatementPath
         PrintMonthlyORPayAsYouGO()
     End Sub
 
-    Private Sub cmdRecordPayment_Click(sender As Object, e As EventArgs)
+    Private Sub cmdRecordPayment_Click(sender As Object, e As EventArgs) Handles cmdRecordPayment.Click
         ' Existing payment records are updated first; the new payment is recorded after.
         UpdatePayments()
         RecordPayment()
