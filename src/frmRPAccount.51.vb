@@ -187,7 +187,7 @@ Partial Public Class frmRPAccount
         cboReviewAssigned7.TextChanged, cboReviewAssigned8.TextChanged, cboReviewAssigned9.TextChanged, _
         cboReviewAssigned10.TextChanged, chkActiveDebtorExam.CheckedChanged, _
         chkActiveExecution.CheckedChanged, chkActivePayments.CheckedChanged, _
-        chkCompoundAPR.CheckedChanged, chkCourtCostInterest.CheckedChanged, chkMarked.CheckedChanged, _
+        chkMarked.CheckedChanged, _
         chkPossDebtorExam.CheckedChanged, chkDeleteReview1.CheckedChanged, _
         chkDeleteReview2.CheckedChanged, chkDeleteReview3.CheckedChanged, _
         chkDeleteReview4.CheckedChanged, chkDeleteReview5.CheckedChanged, _
@@ -234,11 +234,13 @@ Partial Public Class frmRPAccount
     End Sub
 
     ''' <summary>
-    ''' Compound interest and interest on court costs change how UpdatePayments accrues interest.
+    ''' Compound interest and interest on court costs are saved with the judgment and change how
+    ''' UpdatePayments accrues interest.
     ''' </summary>
     Private Sub InterestRules_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles chkCompoundAPR.CheckedChanged, chkCourtCostInterest.CheckedChanged
         If m_shoOnShow = 1 Then Exit Sub
+        m_shoJudgmentChanged = 1
         m_shoPaymentChanged = 1
         UpdatePayments()
     End Sub
