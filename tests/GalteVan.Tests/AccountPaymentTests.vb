@@ -236,6 +236,20 @@ Public Class AccountPaymentTests
         Assert.Equal("$30.00", Box(frm, "lblTotalAppPrincipal").Text)
     End Sub
 
+    ' A payment date that is no date is refused with a message and emptied, before the recalculation reads it.
+    <Fact>
+    Public Sub BadPaymentDateIsRefused()
+        MakeAccount()
+        Dim frm = OpenAccount()
+        Box(frm, "txtDate2").Text = "13/45/2026"
+        Using answers As New MessageAnswers("OK")
+            CallPrivate(frm, "PaymentDates_Leave", Box(frm, "txtDate2"), EventArgs.Empty)
+            Assert.Contains("""13/45/2026"" is not a valid date.", answers.Messages)
+        End Using
+        Assert.Equal("", Box(frm, "txtDate2").Text)
+        Assert.Equal("$1,100.00", Box(frm, "lblBalance").Text)
+    End Sub
+
     ' The sync heartbeat writes this program's time into the work database and runs on.
     <Fact>
     Public Sub SyncTimerWritesTheProgramsTime()
