@@ -30,7 +30,7 @@ Partial Public Class frmRPAccount
     Public WithEvents lblFTPPassword1 As Label
     Public WithEvents lblFTPUserName1 As Label
 
-    Private Sub cmdNew1_Click(sender As Object, e As EventArgs)
+    Private Sub cmdNew1_Click(sender As Object, e As EventArgs) Handles cmdNew1.Click
         cmdNew1.Enabled = False
         ' Unsaved edits get a prompt, but the fields are cleared next whatever the answer.
         If m_shoLetterChanged1 = 1 Then
@@ -61,7 +61,7 @@ Partial Public Class frmRPAccount
         m_shoLetterChanged1 = 0
         txtLetterName1.Focus()
     End Sub
-    Private Sub cmdLetterSave1_Click(sender As Object, e As EventArgs)
+    Private Sub cmdLetterSave1_Click(sender As Object, e As EventArgs) Handles cmdLetterSave1.Click
         Cursor.Current = Cursors.WaitCursor
         ' Nothing is saved when the name is blank, and the cursor is still reset below.
         If Trim(txtLetterName1.Text) > "" Then
@@ -207,13 +207,13 @@ Partial Public Class frmRPAccount
         End If
         Cursor.Current = Cursors.Default
     End Sub
-    Private Sub lstNameList1_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub lstNameList1_MouseClick(sender As Object, e As MouseEventArgs) Handles lstDocList1.MouseClick
         ' Delete is enabled only when an item is selected.
         If lstDocList1.SelectedIndex > -1 Then
             cmdDelete1.Enabled = True
         End If
     End Sub
-    Private Sub lstDocList1_MouseDoubleClick(sender As Object, e As MouseEventArgs)
+    Private Sub lstDocList1_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles lstDocList1.MouseDoubleClick
 
         Dim strSelectedName As String
 
@@ -269,7 +269,7 @@ Partial Public Class frmRPAccount
         End If
 
     End Sub
-    Private Sub cmdNamePath1_Click(sender As Object, e As EventArgs)
+    Private Sub cmdNamePath1_Click(sender As Object, e As EventArgs) Handles cmdNamePath1.Click
 
         Dim strTempFile As String
 

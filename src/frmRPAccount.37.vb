@@ -63,7 +63,7 @@ Partial Public Class frmRPAccount
     ''' and only when the p_shoRestrictedDoc entry for p_shoDataBase is 1. Otherwise its enabled
     ''' state is left as it was.
     ''' </summary>
-    Private Sub txtLetterName1_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txtLetterName1_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtLetterName1.TextChanged
         cmdLetterSave1.Enabled = True
         If p_shoRestrictedDoc(p_shoDataBase) = 1 Then
             chkRestrict1.Enabled = True
@@ -79,7 +79,7 @@ Partial Public Class frmRPAccount
     ''' day count are non-empty. An empty box compares as not greater than "" and leaves the end
     ''' date untouched.
     ''' </summary>
-    Private Sub txtGarnishDays_Leave(sender As System.Object, e As System.EventArgs)
+    Private Sub txtGarnishDays_Leave(sender As System.Object, e As System.EventArgs) Handles txtGarnishDays.Leave
         If (txtStartDate.Text > "" And txtGarnishDays.Text > "") Then
             Dim DueDate As Date
             Dim days As Short

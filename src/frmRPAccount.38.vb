@@ -440,7 +440,7 @@ Partial Public Class frmRPAccount
         m_shoIsRemove = 0
     End Sub
 
-    Private Sub cmdOpenLetter1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdOpenLetter1_Click(sender As System.Object, e As System.EventArgs) Handles cmdOpenLetter1.Click
         If lblLetterPath1.Text = "" Then Exit Sub
 
         cmdOpenLetter1.Enabled = False
@@ -479,7 +479,7 @@ Partial Public Class frmRPAccount
         Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub cmdOpenLetter3_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdOpenLetter3_Click(sender As System.Object, e As System.EventArgs) Handles cmdOpenLetter3.Click
         Cursor.Current = Cursors.WaitCursor
         DisableButtons()
 

@@ -271,7 +271,7 @@ Err_Print:
 
     End Sub
 
-    Private Sub txtDueDate121_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtDueDate121_TextChanged(sender As Object, e As EventArgs) Handles txtDueDate121.TextChanged
         ' Comparing with "" is true for any non-empty text. An edit outside a type change, or any
         ' edit while the debtor has a letters ID, marks debtor 1's letters as changed and clears
         ' the last due date.

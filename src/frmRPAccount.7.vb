@@ -173,7 +173,7 @@ Partial Public Class frmRPAccount
         PrintMonthlyORPayAsYouGO()
     End Sub
 
-    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
 
         Dim shoTries As Short
         Dim strMsg As String
