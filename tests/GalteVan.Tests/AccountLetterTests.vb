@@ -310,6 +310,49 @@ Public Class AccountLetterTests
         Assert.True(Box(form, "cmdOpenLetter1").Enabled)
     End Sub
 
+    ' J40 (online database): the document is uploaded by FTP to the server of the preferences, under OnlineID,
+    ' "O" and the next DocCounter, and its row names that server. The server is Debian's pyftpdlib on this machine.
+    <Fact>
+    Public Sub OnlineDocumentIsUploadedByFtp()
+        TestData.Fresh()
+        File.Copy(DataFile("DraraFenT1.mdb"), DataFile("DraraFenData.mdb"))
+        For Each strSchema In {"Main", "Users"}
+            Exec("Online2.mdb", File.ReadAllText(Path.Combine(TestData.Repo, "src", "Data", strSchema & ".sql")))
+        Next
+        Exec("Online2.mdb", AccountRows("ON2"))
+        Exec("Online2.mdb", "INSERT INTO PreferencesOther (ExpiringAgreement, ExpiringSOL, JCCollectionFee, JCJudgmentFee, VerifyDays, FTPServer, FTPUsername, FTPPassword, DocCounter, OnlineID) VALUES ('0', '0', '0', '0', '0', 'ftp://127.0.0.1:2121/', 'uploaduser', 'secret', '6', 'ON2')")
+        Dim strServerDir = Path.GetFullPath("ftp-root")
+        Directory.CreateDirectory(strServerDir)
+        File.WriteAllText("judgment.txt", "Judgment copy")
+        Using server = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m pyftpdlib -i 127.0.0.1 -p 2121 -w -u uploaduser -P secret -d """ & strServerDir & """") With {.UseShellExecute = False, .RedirectStandardError = True})
+            Try
+                Dim datWait = Now.AddSeconds(10)
+                Do Until Now > datWait
+                    Try
+                        Using client As New Net.Sockets.TcpClient("127.0.0.1", 2121)
+                        End Using
+                        Exit Do
+                    Catch ex As Net.Sockets.SocketException
+                        Threading.Thread.Sleep(100)
+                    End Try
+                Loop
+                p_shoDataBase = 2
+                p_strOnlineID(2) = "ON2"
+                p_strOnlinePathDB2 = p_strConnectionString & "C:\DraraFen\Online2.mdb" & p_strMainPassPost
+                Dim form = ShowAccount()
+                Assert.Empty(Attach(form, Path.GetFullPath("judgment.txt"), "Judgment"))
+            Finally
+                server.Kill()
+                server.WaitForExit()
+            End Try
+        End Using
+        Assert.Equal("Judgment copy", File.ReadAllText(Path.Combine(strServerDir, "ON2O7.txt")))
+        Dim row = Query("Online2.mdb", "SELECT DocName, FTPServer, AccountNumber FROM AttachedDocuments WHERE OnlineDocName = 'ON2O7.txt' AND OnlineID = 'ON2'").Rows(0)
+        Assert.Equal("Judgment", row("DocName"))
+        Assert.Equal("ftp://127.0.0.1:2121/", row("FTPServer"))
+        Assert.Equal("A100", row("AccountNumber"))
+    End Sub
+
     ' J43, J44: a double-clicked garnishment opens; a new one is added from a picked garnishee and debtor, with its
     ' end date from the days; the garnishee screen opens from the account; a garnishment is deleted on Yes only.
     <Fact>
@@ -398,6 +441,8 @@ Public Class AccountLetterTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        p_shoDataBase = 1
+        p_strOnlinePathDB2 = Nothing
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
