@@ -443,6 +443,7 @@ Public Class AccountLetterTests
     Public Sub Dispose() Implements IDisposable.Dispose
         p_shoDataBase = 1
         p_strOnlinePathDB2 = Nothing
+        p_shoGarnisheesFrom1 = 0
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
