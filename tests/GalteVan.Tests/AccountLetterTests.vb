@@ -259,18 +259,25 @@ Public Class AccountLetterTests
         Assert.Contains("C:\Forms\MrptDebtorStatus.rpt", PrintLog())
     End Sub
 
-    ' J35: the picked letter file is opened after the account is saved; a file that cannot be opened gets the
-    ' program's message.
+    ' J35: the picked letter file is opened after the account is saved (here a small program that leaves a file
+    ' when it runs).
     <Fact>
     Public Sub PickedLetterFileIsOpenedAfterSaving()
-        Dim form = OpenAccount("INSERT INTO NonScheduledLetters (LetterName, LetterPath, Account) VALUES ('Missing', 'C:\Forms\NoSuch.doc', 1)")
+        Dim form = OpenAccount("INSERT INTO NonScheduledLetters (LetterName, LetterPath, Account) VALUES ('Reply', 'reply.run', 1)")
+        File.WriteAllText("reply.run", "#!/bin/sh" & vbLf & "echo opened > reply.txt" & vbLf)
+        Process.Start("chmod", "+x reply.run").WaitForExit()
         CType(Box(form, "lstLetters"), ListBox).SelectedIndex = 0
         Box(form, "txtUserDefined2").Text = "saved first"
         Using answers As New MessageAnswers("OK")
             Click(form, "cmdOpenLetter3")
-            Assert.Contains("Unable to open link that was clicked.", answers.Messages)
+            Assert.Empty(answers.Messages)
         End Using
         Assert.Equal("saved first", Value("SELECT UserDefinedDF2 FROM DefinedFields WHERE AccountNumber = 'A100'"))
+        Dim datWait = Now.AddSeconds(10)
+        Do Until File.Exists("reply.txt") Or Now > datWait
+            Threading.Thread.Sleep(100)
+        Loop
+        Assert.Equal("opened", File.ReadAllText("reply.txt").Trim())
     End Sub
 
     ''' <summary>Attaches strFile under strName through New, the path the browse button sets, the name and Save.</summary>
@@ -286,28 +293,36 @@ Public Class AccountLetterTests
     End Function
 
     ' J40, J41 (local database): the document is copied into the store under its stored name (OnlineID, "L", the
-    ' next DocCounter, the extension), listed, and opens again from the list; without a file the program says so.
+    ' next DocCounter, the extension), listed, and opened again from the list (here a small program that leaves a
+    ' file when it runs); without a file the program says so.
     <Fact>
     Public Sub LocalDocumentIsAttachedListedAndOpened()
         Dim form = OpenAccount("UPDATE PreferencesOther SET DocCounter = '41'")
-        File.WriteAllText("notice.txt", "Dear debtor")
+        Dim strScript = "#!/bin/sh" & vbLf & "echo opened > opened.txt" & vbLf
+        File.WriteAllText("notice.run", strScript)
+        Process.Start("chmod", "+x notice.run").WaitForExit()
 
         Assert.Equal({"You need a letter name and a letter path!"}, Attach(form, "", "No file"))
         Assert.Equal(0, Query("DraraFenData.mdb", "SELECT * FROM AttachedDocuments").Rows.Count)
 
-        Attach(form, Path.GetFullPath("notice.txt"), "Notice")
+        Attach(form, Path.GetFullPath("notice.run"), "Notice")
         Dim row = Query("DraraFenData.mdb", "SELECT DocName, OnlineDocName, AccountNumber FROM AttachedDocuments").Rows(0)
         Assert.Equal("Notice", row("DocName"))
         Assert.Equal("A100", row("AccountNumber"))
         Dim strStored = row("OnlineDocName").ToString
-        Assert.Equal("CO1L42.txt", strStored)
-        Assert.Equal("Dear debtor", File.ReadAllText(p_strDocsPath & strStored))
+        Assert.Equal("CO1L42.run", strStored)
+        Assert.Equal(strScript, File.ReadAllText(p_strDocsPath & strStored))
 
         Dim docs = CType(Box(form, "lstDocList1"), ListBox)
         Assert.Equal(1, docs.Items.Count)
         DoubleClick(docs, 0)
         Assert.Equal("Notice", Box(form, "txtLetterName1").Text)
-        Assert.True(Box(form, "cmdOpenLetter1").Enabled)
+        Click(form, "cmdOpenLetter1")
+        Dim datWait = Now.AddSeconds(10)
+        Do Until File.Exists("opened.txt") Or Now > datWait
+            Threading.Thread.Sleep(100)
+        Loop
+        Assert.Equal("opened", File.ReadAllText("opened.txt").Trim())
     End Sub
 
     ' J40 (online database): the document is uploaded by FTP to the server of the preferences, under OnlineID,
