@@ -299,8 +299,7 @@ Partial Public Class frmRPAccount
     End Sub
 
     Private Sub DebtorExam_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-        Handles txtFileDate.TextChanged, txtServedDate.TextChanged, txtExamDate.TextChanged, txtExamTime.TextChanged, _
-        chkExamDone.CheckedChanged
+        Handles txtFileDate.TextChanged, txtServedDate.TextChanged, txtExamDate.TextChanged, txtExamTime.TextChanged
         If m_shoOnShow = 1 Then Exit Sub
         m_shoDebtorExamChanged = 1
     End Sub
@@ -328,7 +327,6 @@ Partial Public Class frmRPAccount
     Private Sub cmdDeleteAccount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeleteAccount.Click
         Dim strTable As String
 
-        If m_shoDeleteRecord <> 1 Or rdoPurged.Checked = False Then Exit Sub
         If MsgBox("Are you sure you want to delete account " & m_strAccountNumber & "?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, "Delete Account?") <> MsgBoxResult.Yes Then
             Exit Sub
         End If
