@@ -42,8 +42,7 @@ Partial Public Class frmRPAccount
         txtSearch06_Date1.TextChanged, txtSearch07_Date1.TextChanged, txtSearch08_Date1.TextChanged, _
         txtSearch09_Date1.TextChanged, txtSearch10_Date1.TextChanged, txtSearch11_Date1.TextChanged, _
         txtSearch12_Date1.TextChanged, txtSearch13_Date1.TextChanged, txtSearch14_Date1.TextChanged, _
-        txtSearch15_Date1.TextChanged, cboLastResult1.TextChanged, txtNewNotes1.TextChanged, _
-        cboLastResult1.TextChanged
+        txtSearch15_Date1.TextChanged, cboLastResult1.TextChanged, txtNewNotes1.TextChanged
         If m_shoOnShow = 1 Then Exit Sub
         m_shoDebtor1Changed = 1
         If sender Is txtD_DOB1 Then
@@ -166,8 +165,7 @@ Partial Public Class frmRPAccount
         txtSearch06_Date2.TextChanged, txtSearch07_Date2.TextChanged, txtSearch08_Date2.TextChanged, _
         txtSearch09_Date2.TextChanged, txtSearch10_Date2.TextChanged, txtSearch11_Date2.TextChanged, _
         txtSearch12_Date2.TextChanged, txtSearch13_Date2.TextChanged, txtSearch14_Date2.TextChanged, _
-        txtSearch15_Date2.TextChanged, cboLastResult2.TextChanged, txtNewNotes2.TextChanged, _
-        cboLastResult2.TextChanged
+        txtSearch15_Date2.TextChanged, cboLastResult2.TextChanged, txtNewNotes2.TextChanged
         If m_shoOnShow = 1 Then Exit Sub
         m_shoDebtor2Changed = 1
         If sender Is txtD_DOB2 Then
