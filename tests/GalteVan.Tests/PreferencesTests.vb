@@ -52,7 +52,7 @@ Public Class PreferencesTests
             m_Timer.Start()
         End Sub
         Private Sub m_Timer_Tick(sender As Object, e As EventArgs) Handles m_Timer.Tick
-            For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.GetType().Name <> "MessageBoxForm" AndAlso f.Controls.OfType(Of TextBox)().Any() AndAlso Not TypeOf f Is frmRPPreferences).ToList()
+            For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.GetType().Name <> "MessageBoxForm" AndAlso f.GetType().Namespace <> "GalteVan" AndAlso f.Controls.OfType(Of TextBox)().Any()).ToList()
                 Seen.Add(box.GetType().Name & ": " & box.Text)
                 box.Controls.OfType(Of TextBox)().First().Text = m_strAnswer
                 box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
@@ -117,7 +117,7 @@ Public Class PreferencesTests
         prefs.txtCompanyName.Text = "Not Saved"
         prefs.cmdCancel.PerformClick()
         Assert.True(prefs.IsDisposed)
-        Assert.Equal("preferences", p_strFromScreen)
+        Assert.Contains(Application.OpenForms.Cast(Of Form)(), Function(f) TypeOf f Is frmRPMenu AndAlso f.Visible)
         Assert.NotEqual("Not Saved", Query("DraraFenData.mdb", "SELECT Company_Name FROM CompanyInfo").Rows(0)(0).ToString())
     End Sub
 
