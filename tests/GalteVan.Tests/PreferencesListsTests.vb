@@ -34,6 +34,24 @@ Public Class PreferencesListsTests
         End Using
         Assert.Equal({"Skip:1", "No Answer - Message Left:2", "Default:3"}, Names("SELECT StatusName, StatusType FROM Status ORDER BY StatusType"))
         Assert.Empty(prefs.lstStatus4.Items)
+
+        ' The account screen's pickers list them.
+        prefs.cmdCancel.PerformClick()
+        PreferencesTests.Execute("DraraFenData.mdb", "INSERT INTO Judgment (AccountNumber, CreditorID, DebtPool, Judgment) VALUES ('A1', 'C1', 'Main', 1);" &
+            "INSERT INTO Debtors (IdNumber, D_LAST_NAME, Active_Debtor, WhoOpened) VALUES ('D1', 'Doe', 1, '');" &
+            "INSERT INTO DebtorIndex (AccountNumber, IdNumber, ActiveDebtor) VALUES ('A1', 'D1', 1);" &
+            "INSERT INTO Payment1 (AccountNumber) VALUES ('A1');" &
+            "INSERT INTO Creditors (IdNumber, C_CreditorsIDName, Active_Creditor) VALUES ('C1', 'Acme Lending', 1)")
+        p_strTodaysDate(1) = CStr(Today)
+        p_strTodaysDate(2) = CStr(DateAdd(DateInterval.Day, 1, Today))
+        p_strAccountNumber = "A1"
+        Dim account As New frmRPAccount
+        account.Show()
+        Application.DoEvents()
+        Assert.Contains("Skip", account.cboAccountStatus.Items.Cast(Of String)())
+        Assert.Contains("No Answer - Message Left", account.cboLastResult1.Items.Cast(Of String)())
+        Assert.Contains("Default", account.cboJudgeType.Items.Cast(Of String)())
+        Assert.DoesNotContain("Medical", account.cboCollectionType.Items.Cast(Of String)())
     End Sub
 
     <Fact>
@@ -118,6 +136,9 @@ Public Class PreferencesListsTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         PreferencesTests.Reset()
+        p_strAccountNumber = Nothing
+        p_strTodaysDate(1) = Nothing
+        p_strTodaysDate(2) = Nothing
     End Sub
 
 End Class
