@@ -73,11 +73,11 @@ Partial Public Class frmRPPreferences
     ' G4. DATABASE PATHS
     Private Sub cmdPath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPathMain.Click, cmdPathBK.Click, cmdPathUser.Click
         Dim txtPath As TextBox = txtDBPathMain
-        Dim strFile As String = "RecoveryProData.mdb"
+        Dim strFile As String = "DraraFenData.mdb"
         Dim strDirectory As String = p_strInitialDirectoryMain
         If sender Is cmdPathBK Then
             txtPath = txtDBPathBackUp
-            strFile = "RecoveryProBK.mdb"
+            strFile = "DraraFenBK.mdb"
             strDirectory = p_strInitialDirectoryBK
         ElseIf sender Is cmdPathUser Then
             txtPath = txtDBPathUsers

@@ -134,11 +134,13 @@ Public Class PreferencesTests
         prefs.txtOutMail.Text = "127.0.0.1"
         prefs.txtSMPTPort.Text = "2525"
         prefs.txtEmailOut.Text = "office@acme.example"
+        prefs.txtFTPServer.Text = "127.0.0.1"
+        prefs.txtFTPUsername.Text = "acme"
         prefs.txtDBPathBackUp.Text = "C:\DraraFen\Other\DraraFenBK.mdb"
         prefs.cmdSave.PerformClick()
 
-        Dim other = Query("DraraFenData.mdb", "SELECT MyCollectionFee, JudgmentSOL, PayAsYouGo, cboPayAsYouGo FROM PreferencesOther").Rows(0)
-        Assert.Equal({"33", "20", "C:\RecoveryPro\Letters\Scheduled Letters\SrptPayAsYouGoH1.rpt", "Statement - Custom Header; Style 1"}, other.ItemArray.Select(Function(o) o.ToString()))
+        Dim other = Query("DraraFenData.mdb", "SELECT MyCollectionFee, JudgmentSOL, PayAsYouGo, cboPayAsYouGo, FTPServer, FTPUsername FROM PreferencesOther").Rows(0)
+        Assert.Equal({"33", "20", "C:\RecoveryPro\Letters\Scheduled Letters\SrptPayAsYouGoH1.rpt", "Statement - Custom Header; Style 1", "127.0.0.1", "acme"}, other.ItemArray.Select(Function(o) o.ToString()))
         Assert.Equal("Spouse", Query("DraraFenData.mdb", "SELECT UserDefinedD1 FROM DefinedLabels").Rows(0)(0))
         Dim search = Query("DraraFenData.mdb", "SELECT Search02, Search02_Days FROM PreferencesSearches").Rows(0)
         Assert.Equal("O'Brien check", search(0))
@@ -154,6 +156,35 @@ Public Class PreferencesTests
         Assert.Equal("Spouse", prefs.txtUserDefinedD1.Text)
         Assert.Equal("O'Brien check", prefs.txtSearch02.Text)
         Assert.Equal("2525", prefs.txtSMPTPort.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ABrowsedDatabasePathIsSavedAndTheProgramRestarts()
+        LocalAdmin()
+        Dim strFolder = Path.Combine(Environment.CurrentDirectory, "server")
+        Directory.CreateDirectory(strFolder)
+        Dim strFile = Path.Combine(strFolder, "DraraFenData.mdb")
+        File.Copy(DataFile("DraraFenData.mdb"), strFile)
+        Dim prefs = Open()
+        ' Mono's file dialog: the name is typed into its name box and Open is clicked.
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   If Not prefs.OpenFileDialog1.GetType().BaseType.BaseType.GetField("form", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(prefs.OpenFileDialog1).Visible Then Exit Sub
+                                   timer.Stop()
+                                   Dim fields = GetType(FileDialog)
+                                   CType(fields.GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(prefs.OpenFileDialog1), ComboBox).Text = strFile
+                                   CType(fields.GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(prefs.OpenFileDialog1), Button).PerformClick()
+                               End Sub
+        timer.Start()
+        CallPrivate(prefs, "cmdPath_Click", prefs.cmdPathMain, EventArgs.Empty)
+        timer.Dispose()
+        Assert.Equal(strFile, prefs.txtDBPathMain.Text)
+        Using answers As New MessageAnswers("OK")
+            prefs.cmdSave.PerformClick()
+            Assert.Equal("Your settings have been updated. RecoveryPro will now restart.", answers.Messages(0))
+        End Using
+        Assert.Equal(strFile, Query("Path.mdb", "SELECT PathMain FROM Path").Rows(0)(0))
+        Assert.Equal(strFolder & "/", Query("Path.mdb", "SELECT InitialDirectoryMain FROM Path").Rows(0)(0))
     End Sub
 
     <Fact>
