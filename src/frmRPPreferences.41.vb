@@ -722,8 +722,9 @@ Partial Public Class frmRPPreferences
     End Sub
 
     '******************************
-    ' G11. THE FIRST AND LAST JUDGMENT LETTERS (their own lists, as cboC1 and cboC12)
+    ' G11. THE FIRST AND LAST JUDGMENT LETTERS (their own lists, as cboC1 and cboC12); the loader's own paths stay
     Private Sub cboJ1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboJ1.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         Dim str As String = sender.Text
         If str = "" Then
             txtPathJ1.Text = ""
@@ -750,6 +751,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboJ12_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboJ12.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         Dim strFile As String = sender.Text
         If strFile = "" Then
             txtPathJ12.Text = ""
@@ -769,6 +771,7 @@ Partial Public Class frmRPPreferences
     '******************************
     ' G12. STATEMENT REPORTS: the hidden label beside each picker holds the report SaveAll stores.
     Private Sub StatementReport_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPayAsYouGo.SelectedIndexChanged, cboJCMonthlyStatement.SelectedIndexChanged, cboJCStatementofAccount.SelectedIndexChanged, cboJCStatusReport.SelectedIndexChanged, cboJCPayments.SelectedIndexChanged, cboJDStatementofAccount.SelectedIndexChanged, cboGarnisheeMonthly.SelectedIndexChanged, cboJDMonthly.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         Dim lblReport As Label = CType(Me.Controls.Find("lbl" & Mid(sender.Name, 4), True)(0), Label)
         Dim strReport As String = Mid(sender.Name, 4)
         Select Case sender.SelectedIndex

@@ -476,6 +476,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboJ2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboJ2.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         If sender.Text = "" Then
             txtPathJ2.Text = ""
         Else
@@ -484,6 +485,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboJ3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboJ3.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         If sender.Text = "" Then
             txtPathJ3.Text = ""
         Else
@@ -492,6 +494,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboJ4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboJ4.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         If sender.Text = "" Then
             txtPathJ4.Text = ""
         Else
@@ -500,6 +503,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboJ5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboJ5.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         If sender.Text = "" Then
             txtPathJ5.Text = ""
         Else
@@ -508,6 +512,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboJ6_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboJ6.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         If sender.Text = "" Then
             txtPathJ6.Text = ""
         Else
@@ -516,6 +521,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboJ7_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboJ7.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         If sender.Text = "" Then
             txtPathJ7.Text = ""
         Else
@@ -524,6 +530,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboJ8_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboJ8.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         If sender.Text = "" Then
             txtPathJ8.Text = ""
         Else
@@ -532,6 +539,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboJ9_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboJ9.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         If sender.Text = "" Then
             txtPathJ9.Text = ""
         Else
@@ -540,6 +548,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboJ10_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboJ10.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         If sender.Text = "" Then
             txtPathJ10.Text = ""
         Else
@@ -548,6 +557,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboJ11_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboJ11.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         If sender.Text = "" Then
             txtPathJ11.Text = ""
         Else
@@ -556,6 +566,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboS5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboS5.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         If sender.Text = "" Then
             txtPathS5.Text = ""
         Else
@@ -564,6 +575,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboS6_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboS6.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         If sender.Text = "" Then
             txtPathS6.Text = ""
         Else
@@ -572,6 +584,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboS7_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboS7.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         If sender.Text = "" Then
             txtPathS7.Text = ""
         Else
@@ -580,6 +593,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboS8_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboS8.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         If sender.Text = "" Then
             txtPathS8.Text = ""
         Else
@@ -588,6 +602,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboS9_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboS9.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         If sender.Text = "" Then
             txtPathS9.Text = ""
         Else
@@ -596,6 +611,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboS10_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboS10.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         If sender.Text = "" Then
             txtPathS10.Text = ""
         Else
@@ -604,6 +620,7 @@ Partial Public Class frmRPPreferences
     End Sub
 
     Private Sub cboS11_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboS11.SelectedIndexChanged
+        If m_shoFirstThrough = 0 Then Exit Sub
         If sender.Text = "" Then
             txtPathS11.Text = ""
         Else
