@@ -62,6 +62,9 @@ Public Class PreferencesRatesTests
         PreferencesTests.LocalAdmin()
         File.WriteAllBytes(DataFile("Online.mdb"), New Byte() {})
         Dim prefs = PreferencesTests.Open()
+        ' An unregistered install (no internet, a short company ID) has the panel hidden: the registration
+        ' check stays. The button's handler is what a registered install reaches, and it is driven here.
+        Assert.Equal("You have to register RecoveryPro first!", prefs.Label343.Text)
         prefs.rdoToggle.Checked = True
         Assert.True(prefs.txtConnectionString.Enabled)
         prefs.txtConnectionString.Text = "Provider=SQLOLEDB;Data Source=C:\DraraFen\Online.mdb;User ID=acme;Password=pw"
