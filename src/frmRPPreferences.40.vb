@@ -231,6 +231,22 @@ Partial Public Class frmRPPreferences
         txtEnvelopeReturnName.Enabled = True
     End Sub
 
+    ''' <summary>
+    ''' The company's letterhead columns (CompanyInfo, which the reports print) hold the Main letter head, kept
+    ''' on the Letter Headers tab; SaveAll writes them from these fields.
+    ''' </summary>
+    Private Sub MainHeaderToCompany()
+        Dim recHeader As DataTable = SelectTable("SELECT * FROM LetterHeaders WHERE HeaderName = 'Main'" & OnlineFilter("AND") & ";")
+        If recHeader.Rows.Count = 0 Then Exit Sub
+        m_strCoNameLH = Trim(recHeader.Rows(0).Item("CoNameLH").ToString)
+        m_strContactLH = Trim(recHeader.Rows(0).Item("ContactLH").ToString)
+        m_strAddress1LH = Trim(recHeader.Rows(0).Item("Address1LH").ToString)
+        m_strAddress2LH = Trim(recHeader.Rows(0).Item("Address2LH").ToString)
+        m_strPhoneLH = Trim(recHeader.Rows(0).Item("PhoneLH").ToString)
+        m_strWebsiteLH = Trim(recHeader.Rows(0).Item("WebsiteLH").ToString)
+        m_strEnvelopeReturnName = Trim(recHeader.Rows(0).Item("EnvelopeReturnName").ToString)
+    End Sub
+
     '******************************
     ' DEBT POOLS
     Private Sub PopulatePoolList()

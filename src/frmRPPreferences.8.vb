@@ -59,6 +59,7 @@ Partial Public Class frmRPPreferences
         m_strAffiliation = Trim(txtAffiliation.Text)
 
         m_strComputerName = Trim(txtComputerName.Text)
+        MainHeaderToCompany()
         CheckCompany()
         strSQL = "UPDATE CompanyInfo SET"
         strSQL = strSQL & " Company_Name = '" & m_strCompany_Name & "'"

@@ -82,6 +82,11 @@ Public Class PreferencesListsTests
         End Using
         Assert.Equal({"Main:Acme:"}, Names("SELECT HeaderName, CoNameLH, PhoneLH FROM LetterHeaders"))
         Assert.Equal({"Portfolio A:Main"}, Names("SELECT DebtPool, HeaderName FROM DebtPools"))
+
+        ' The company's letterhead, which the reports print, is the Main letter head.
+        prefs.cmdSave.PerformClick()
+        Assert.Equal("Acme", Query("DraraFenData.mdb", "SELECT CoNameLH FROM CompanyInfo").Rows(0)(0))
+        Assert.Equal("Acme", Query("W.mdb", "SELECT CoNameLH FROM CompanyInfo").Rows(0)(0))
     End Sub
 
     <Fact>
