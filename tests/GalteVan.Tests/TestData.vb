@@ -9,7 +9,25 @@ Module TestData
 
     Public ReadOnly Repo As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
 
+    Private m_StartGlobals As Dictionary(Of FieldInfo, Object)
+
+    ''' <summary>The program's globals as its start leaves them: each test begins from them, whatever the one before set.</summary>
+    Private Sub ResetGlobals()
+        Dim fields = GetType(RecoveryModule).GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
+        If m_StartGlobals Is Nothing Then
+            m_StartGlobals = fields.ToDictionary(Function(f) f, Function(f) CopyOf(f.GetValue(Nothing)))
+        End If
+        For Each pair In m_StartGlobals
+            pair.Key.SetValue(Nothing, CopyOf(pair.Value))
+        Next
+    End Sub
+
+    Private Function CopyOf(value As Object) As Object
+        Return If(TypeOf value Is Array, DirectCast(value, Array).Clone(), value)
+    End Function
+
     Public Function Fresh() As String
+        ResetGlobals()
         Dim strFolder As String = Path.Combine(Path.GetTempPath(), "galtevan-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(strFolder, "c:\drarafen\application\application files"))
         Environment.CurrentDirectory = strFolder
