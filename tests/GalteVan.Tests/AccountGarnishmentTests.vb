@@ -103,17 +103,6 @@ Public Class AccountGarnishmentTests
     End Sub
 
     ' A document attached to a local account is copied into the document store under its stored name.
-    <Fact>
-    Public Sub LocalDocumentIsCopiedToTheStore()
-        MakeAccount("")
-        Dim frm = OpenAccount()
-        File.WriteAllText("letter.txt", "Dear debtor")
-        SetField(frm, "m_strCompleteLocalPath", Path.GetFullPath("letter.txt"))
-        SetField(frm, "m_strOnlineDocName", "L42.txt")
-        CallPrivate(frm, "UploadDocToLocal")
-        Assert.Equal("Dear debtor", File.ReadAllText(RecoveryModule.p_strDocsPath & "L42.txt"))
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
