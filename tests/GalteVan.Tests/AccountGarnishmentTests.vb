@@ -40,10 +40,6 @@ Public Class AccountGarnishmentTests
         Return CType(frm.GetType().GetProperty(strName, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(frm, Nothing), Control)
     End Function
 
-    Private Sub SetField(frm As frmRPAccount, strName As String, objValue As Object)
-        frm.GetType().GetField(strName, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frm, objValue)
-    End Sub
-
     ' The account's garnishment opens with the screen; an edit is saved as typed (a quote stays one quote).
     <Fact>
     Public Sub GarnishmentOpensWithTheAccountAndIsSaved()
