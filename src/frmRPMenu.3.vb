@@ -35,6 +35,8 @@ Partial Public Class frmRPMenu
         ' connections are gone.
         TimerUser.Enabled = False
         TimerSync.Enabled = False
+        TimerFlash.Enabled = False
+        TimerFlashDelay.Enabled = False
 
         CloseConnections()
 

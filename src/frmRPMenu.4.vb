@@ -82,7 +82,7 @@ Partial Public Class frmRPMenu
 
         Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
-        p_strLastList = "user1"
+        p_strLastList = "userdefined1"
         Populate_Other()
         Cursor.Current = System.Windows.Forms.Cursors.Default
     End Sub
@@ -91,7 +91,7 @@ Partial Public Class frmRPMenu
 
         Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
-        p_strLastList = "user2"
+        p_strLastList = "userdefined2"
         Populate_Other()
         Cursor.Current = System.Windows.Forms.Cursors.Default
     End Sub
@@ -100,7 +100,7 @@ Partial Public Class frmRPMenu
 
         Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
-        p_strLastList = "user3"
+        p_strLastList = "userdefined3"
         Populate_Other()
         Cursor.Current = System.Windows.Forms.Cursors.Default
     End Sub
@@ -232,7 +232,7 @@ Partial Public Class frmRPMenu
             lstFindAccount.Visible = True
             PanelNew.Visible = True
         Else
-            p_strID = lstNewAccount.Items(0)
+            p_strID = lstFindAccount.Items(0)
             NewClick()
         End If
 

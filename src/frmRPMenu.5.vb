@@ -25,17 +25,20 @@ Partial Public Class frmRPMenu
         'check case number for reserved characters
         If InStr(m_strTemp, "#") > 0 Then
             MsgBox("You can not use a '#' sign in your new case number.", vbCritical)
+            EnableButtons()
             txtNewCaseNumber.Focus()
             Exit Sub
         End If
         If InStr(m_strTemp, "'") > 0 Then
             MsgBox("You can not use an apostrophe ( ' ) sign in your new case number.", vbCritical)
+            EnableButtons()
             txtNewCaseNumber.Focus()
             Exit Sub
         End If
         If Len(m_strTemp) > 2 Then
             If (UCase(Strings.Left(m_strTemp, 3)) = "RPS") Then
                 MsgBox("'RPS' is a reserved word and can not be used at the beginning of your case number.", vbCritical)
+                EnableButtons()
                 txtNewCaseNumber.Focus()
                 Exit Sub
             End If
@@ -1350,6 +1353,8 @@ Partial Public Class frmRPMenu
         p_lngAccountCount = p_lngAccountCount + 1
         p_shoNeedAccountCount = 1
         p_shoSeeCreditorPercent = 1
+        ' Set before Show: the account screen's Load runs inside Show.
+        p_shoIsNew = 1
 
         Try
             CloseConnections()
@@ -1371,7 +1376,6 @@ Partial Public Class frmRPMenu
             End Try
         End Try
         m_shoWhereToGo = 1
-        p_shoIsNew = 1
         Me.Close()
     End Sub
 

@@ -209,7 +209,7 @@ DiaErr4:
         Dim ResponseValue As Microsoft.VisualBasic.MsgBoxResult = MsgBox("Your local server is busy. Do you want to try to reconnect?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Server Busy - Retry?")
         If ResponseValue = MsgBoxResult.No Then
             MsgBox("You have failed to connect to your local database. RecoveryPro will now close.", MsgBoxStyle.Critical)
-            m_shoWhereToGo = 1
+            m_shoWhereToGo = 0
             p_shoSkipShutDown = 1
             Me.Close()
         Else
