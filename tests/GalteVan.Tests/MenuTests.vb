@@ -273,6 +273,51 @@ Public Class MenuTests
         Assert.NotNull(LoginTests.SignIn(login, "admin", "admin"))
     End Sub
 
+    <Fact>
+    Public Sub StartLogsOutLapsedUsersCountsAccountsAndKeepsTheUserAlive()
+        TestData.Fresh()
+        Dim login = LoginTests.StartedLogin()
+        AddAccounts()
+        Using con As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & DataFile("Users.mdb"))
+            con.Open()
+            Using cmd = con.CreateCommand()
+                cmd.CommandText = "INSERT INTO Users (UserName, UserPassword, LoggedIn, CurrentSigned, SignOutTime) VALUES ('gone', 'x', 'Yes', '2020-01-01 00:00:00', '2020-01-01 00:00:00')"
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Dim menu = LoginTests.SignIn(login, "admin", "admin")
+
+        Assert.Equal("No", Query("Users.mdb", "SELECT LoggedIn FROM Users WHERE UserName = 'gone'").Rows(0)(0))
+        ' Six accounts: billed on the 25-account tier.
+        Assert.Equal("25", Query("Users.mdb", "SELECT NumberOfAccounts FROM ProgramSettings").Rows(0)(0))
+        Assert.Equal(FormatCurrency(5), Query("Users.mdb", "SELECT AmountDue FROM ProgramSettings").Rows(0)(0))
+
+        Using con As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & DataFile("Users.mdb"))
+            con.Open()
+            Using cmd = con.CreateCommand()
+                cmd.CommandText = "UPDATE Users SET CurrentSigned = '2020-01-01 00:00:00' WHERE UserName = 'admin'"
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        CallPrivate(menu, "UserTimer")
+        Assert.Equal(Date.UtcNow.Year, CDate(Query("Users.mdb", "SELECT CurrentSigned FROM Users WHERE UserName = 'admin'").Rows(0)(0)).Year)
+        Assert.Equal("Yes", Query("Users.mdb", "SELECT LoggedIn FROM Users WHERE UserName = 'admin'").Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub NumberBoxesRefuseApostropheAndHash()
+        Dim menu = SignedInMenu()
+        menu.txtNewNumber.Text = " a#1"
+        Using answers As New MessageAnswers("OK")
+            CallPrivate(menu, "Number_Leave", menu.txtNewNumber, EventArgs.Empty)
+            Assert.Contains("You can not use an Apostrophe ( ' ) or a '#' sign in an account number.", answers.Messages)
+        End Using
+        Assert.Equal("", menu.txtNewNumber.Text)
+        menu.txtOldNumber.Text = " j1 "
+        CallPrivate(menu, "Number_Leave", menu.txtOldNumber, EventArgs.Empty)
+        Assert.Equal("J1", menu.txtOldNumber.Text)
+    End Sub
+
     ''' <summary>Disposes every form a test opened (Dispose runs no FormClosed, so the host ends nothing).</summary>
     Friend Shared Sub CloseAll()
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
