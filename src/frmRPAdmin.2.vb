@@ -270,6 +270,12 @@ Partial Public Class frmRPAdmin
         CloseConnections()
 
         p_strFromScreen = "admin"
+        ' 3: Go to Account takes over; otherwise back to the menu (still open when Load refused entry).
+        If m_shoWhereToGo = 3 Then
+            frmRPAccount.Show()
+        Else
+            frmRPMenu.Show()
+        End If
 
     End Sub
 

@@ -79,6 +79,8 @@ Partial Public Class frmRPGarnishees
         End If
 
         CloseConnections()
+        ' Opened from the menu (not from an account): back to the menu.
+        If p_shoGarnisheesFrom1 = 0 Then frmRPMenu.Show()
     End Sub
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click

@@ -91,6 +91,8 @@ Partial Public Class frmRPLicense
         CloseConnections()
 
         p_strFromScreen = "license"
+        ' Back to the menu (still open when the password refused entry).
+        frmRPMenu.Show()
 
     End Sub
 

@@ -238,6 +238,22 @@ Public Class MenuTests
         Assert.Contains(Application.OpenForms.Cast(Of Form)(), Function(f) TypeOf f Is frmRPShutDown)
     End Sub
 
+    <Theory>
+    <InlineData("cmdQuickCollection_Click", "frmRPCollection")>
+    <InlineData("cmdGarnishees_Click", "frmRPGarnishees")>
+    Public Sub ClosingAScreenReturnsToTheMenu(strHandler As String, strForm As String)
+        Dim menu = SignedInMenu()
+        Using New MessageAnswers("OK")
+            CallPrivate(menu, strHandler, menu, EventArgs.Empty)
+            LoginTests.Pump()
+            Application.OpenForms.Cast(Of Form)().First(Function(f) f.GetType().Name = strForm).Close()
+            LoginTests.Pump()
+        End Using
+        Dim menuAgain = Application.OpenForms.OfType(Of frmRPMenu)().Single()
+        Assert.True(menuAgain.Visible)
+        Assert.Equal({"C1", "J1", "S1"}, Listed(menuAgain))
+    End Sub
+
     <Fact>
     Public Sub AdminAndLicensingAreRefusedWhileUnregisteredAndOffline()
         Dim menu = SignedInMenu()
