@@ -339,8 +339,10 @@ Public Class MenuTests
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
+        ' Globals a test's sign-in, cancel or list left behind.
         p_strLastList = ""
         p_strFromScreen = ""
+        p_shoSkipShutDown = 0
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
