@@ -270,10 +270,11 @@ Partial Public Class frmRPAdmin
         CloseConnections()
 
         p_strFromScreen = "admin"
-        ' 3: Go to Account takes over; otherwise back to the menu (still open when Load refused entry).
+        ' 3: Go to Account takes over; otherwise back to the menu, unless it stayed open (entry refused)
+        ' or the program is ending.
         If m_shoWhereToGo = 3 Then
             frmRPAccount.Show()
-        Else
+        ElseIf p_shoDontCloseMain = 0 And p_shoSkipShutDown = 0 Then
             frmRPMenu.Show()
         End If
 

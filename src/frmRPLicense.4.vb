@@ -91,8 +91,8 @@ Partial Public Class frmRPLicense
         CloseConnections()
 
         p_strFromScreen = "license"
-        ' Back to the menu (still open when the password refused entry).
-        frmRPMenu.Show()
+        ' Back to the menu, unless it stayed open (entry refused) or the program is ending.
+        If p_shoDontCloseMain = 0 And p_shoSkipShutDown = 0 Then frmRPMenu.Show()
 
     End Sub
 

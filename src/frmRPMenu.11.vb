@@ -99,7 +99,6 @@ Partial Public Class frmRPMenu
             GetAmountDue()
             p_shoNeedAccountCount = 0
         End If
-        p_strFromScreen = "menu"
 
         If p_strLastList = "" Or p_strLastList = "arbitration" Then p_strLastList = "main"
         Select Case p_strLastList
