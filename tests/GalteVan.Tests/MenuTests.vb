@@ -343,6 +343,9 @@ Public Class MenuTests
         p_strLastList = ""
         p_strFromScreen = ""
         p_shoSkipShutDown = 0
+        For shoDB As Short = 1 To 5
+            p_strPassword(shoDB) = ""
+        Next
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
