@@ -343,6 +343,7 @@ Public Class MenuTests
         p_strLastList = ""
         p_strFromScreen = ""
         p_shoSkipShutDown = 0
+        p_shoMaxAccounts = 0
         For shoDB As Short = 1 To 5
             p_strPassword(shoDB) = ""
         Next
