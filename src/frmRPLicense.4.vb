@@ -91,6 +91,8 @@ Partial Public Class frmRPLicense
         CloseConnections()
 
         p_strFromScreen = "license"
+        ' Back to the menu, unless it stayed open (entry refused) or the program is ending.
+        If p_shoDontCloseMain = 0 And p_shoSkipShutDown = 0 Then frmRPMenu.Show()
 
     End Sub
 
