@@ -270,13 +270,9 @@ Partial Public Class frmRPAdmin
         CloseConnections()
 
         p_strFromScreen = "admin"
-        ' 3: Go to Account takes over; otherwise back to the menu, unless it stayed open (entry refused)
-        ' or the program is ending.
-        If m_shoWhereToGo = 3 Then
-            frmRPAccount.Show()
-        ElseIf p_shoDontCloseMain = 0 And p_shoSkipShutDown = 0 Then
-            frmRPMenu.Show()
-        End If
+        ' Back to the menu, unless Go to Account was chosen (3), the menu stayed open (entry refused) or
+        ' the program is ending.
+        If m_shoWhereToGo <> 3 And p_shoDontCloseMain = 0 And p_shoSkipShutDown = 0 Then frmRPMenu.Show()
 
     End Sub
 

@@ -72,12 +72,8 @@ Partial Public Class frmRPCollection
         CloseConnections()
 
         p_strFromScreen = "collection"
-        ' 3: the chosen account takes over; otherwise back to the menu (as frmRPWIP's close does).
-        If m_shoWhereToGo = 3 Then
-            frmRPAccount.Show()
-        Else
-            frmRPMenu.Show()
-        End If
+        ' Back to the menu, unless an account was chosen (3).
+        If m_shoWhereToGo <> 3 Then frmRPMenu.Show()
     End Sub
 
     Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click
