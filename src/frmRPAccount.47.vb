@@ -617,6 +617,30 @@ lbl_ConnectionBroken:
     Private Sub DoOnLoad()
         Dim lngCount As Long
 
+        ' The list is read once, when the screen opens; Next/Previous keep it.
+        If m_recSelectContact.Rows.Count = 0 Then
+            If m_Connection7.State = ConnectionState.Closed Or m_Connection7.State = ConnectionState.Broken Then m_Connection7.Open()
+            Dim daContact As New OleDbDataAdapter("SELECT Contact1.* FROM Contact1;", m_Connection7)
+            daContact.Fill(m_recSelectContact)
+            daContact.Dispose()
+            m_Connection7.Close()
+            ' A manual dialer list hands over no account: the screen opens on the list's first.
+            If p_strAccountNumber = "" And m_recSelectContact.Rows.Count > 0 Then
+                p_strAccountNumber = Trim(m_recSelectContact.Rows(0).Item("AccountNo").ToString)
+                If Val(m_recSelectContact.Rows(0).Item("strDatabase").ToString) > 0 Then p_shoDataBase = CShort(Val(m_recSelectContact.Rows(0).Item("strDatabase").ToString))
+            End If
+            m_shoRowNumber = 0
+            For lngCount = 0 To m_recSelectContact.Rows.Count - 1
+                If Trim(m_recSelectContact.Rows(CInt(lngCount)).Item("AccountNo").ToString) = p_strAccountNumber Then
+                    m_shoRowNumber = CShort(lngCount)
+                    Exit For
+                End If
+            Next lngCount
+            If m_recSelectContact.Rows.Count > 0 Then
+                lblDebtorCount.Text = "Record #: " & CStr(m_shoRowNumber + 1) & " of " & m_recSelectContact.Rows.Count
+            End If
+        End If
+
         m_strAccountNumber = p_strAccountNumber
         m_shoDataBaseOpen = p_shoDataBase
         ' WhoOpened is compared upper-cased with this id.
@@ -626,25 +650,6 @@ lbl_ConnectionBroken:
         m_shoDeleteRecord = p_shoDeleteRecord(p_shoDataBase)
 
         m_strOldPrinter = PrintDialog1.PrinterSettings.PrinterName
-
-        ' The list is read once, when the screen opens; Next/Previous keep it.
-        If m_recSelectContact.Rows.Count = 0 Then
-            If m_Connection7.State = ConnectionState.Closed Or m_Connection7.State = ConnectionState.Broken Then m_Connection7.Open()
-            Dim daContact As New OleDbDataAdapter("SELECT Contact1.* FROM Contact1;", m_Connection7)
-            daContact.Fill(m_recSelectContact)
-            daContact.Dispose()
-            m_Connection7.Close()
-            m_shoRowNumber = 0
-            For lngCount = 0 To m_recSelectContact.Rows.Count - 1
-                If Trim(m_recSelectContact.Rows(CInt(lngCount)).Item("AccountNo").ToString) = m_strAccountNumber Then
-                    m_shoRowNumber = CShort(lngCount)
-                    Exit For
-                End If
-            Next lngCount
-            If m_recSelectContact.Rows.Count > 0 Then
-                lblDebtorCount.Text = "Record #: " & CStr(m_shoRowNumber + 1) & " of " & m_recSelectContact.Rows.Count
-            End If
-        End If
     End Sub
 
     ''' <summary>

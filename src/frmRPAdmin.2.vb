@@ -272,7 +272,11 @@ Partial Public Class frmRPAdmin
         p_strFromScreen = "admin"
         ' Back to the menu, unless Go to Account was chosen (3), the menu stayed open (entry refused) or
         ' the program is ending.
-        If m_shoWhereToGo <> 3 And p_shoDontCloseMain = 0 And p_shoSkipShutDown = 0 Then frmRPMenu.Show()
+        If m_shoWhereToGo = 3 Then
+            frmRPAccount.Show()
+        ElseIf p_shoDontCloseMain = 0 And p_shoSkipShutDown = 0 Then
+            frmRPMenu.Show()
+        End If
 
     End Sub
 

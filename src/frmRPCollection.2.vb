@@ -72,8 +72,12 @@ Partial Public Class frmRPCollection
         CloseConnections()
 
         p_strFromScreen = "collection"
-        ' Back to the menu, unless an account was chosen (3).
-        If m_shoWhereToGo <> 3 Then frmRPMenu.Show()
+        ' 3: the manual dialer list is made and the account screen works through it; otherwise back to the menu.
+        If m_shoWhereToGo = 3 Then
+            frmRPAccount.Show()
+        Else
+            frmRPMenu.Show()
+        End If
     End Sub
 
     Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click

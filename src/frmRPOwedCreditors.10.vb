@@ -47,6 +47,12 @@ Partial Public Class frmRPOwedCreditors
         Timer4.Enabled = False
         TimerUser.Enabled = False
         CloseConnections()
+        ' A lost connection the user gave up on ends the program; otherwise back to the menu.
+        If m_shoSkipShutDown = 1 Then
+            frmRPShutDown.Close()
+        Else
+            frmRPMenu.Show()
+        End If
     End Sub
 
     Private Sub cmdExit_Click(sender As Object, e As EventArgs) Handles cmdExit.Click

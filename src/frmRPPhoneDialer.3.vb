@@ -88,6 +88,12 @@ Partial Public Class frmRPPhoneDialer
         TimerSync.Enabled = False
         TimerUser.Enabled = False
         CloseConnections()
+        ' 1: the manual list is made and the account screen works through it; otherwise back to the menu.
+        If m_shoWhereToGo = 1 Then
+            frmRPAccount.Show()
+        Else
+            frmRPMenu.Show()
+        End If
     End Sub
 
     ''' <summary>Asks for the selected database's password, when it has one, and closes the screen on a wrong one.</summary>

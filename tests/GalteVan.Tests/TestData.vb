@@ -20,6 +20,10 @@ Module TestData
         For Each pair In m_StartGlobals
             pair.Key.SetValue(Nothing, CopyOf(pair.Value))
         Next
+        ' Today and tomorrow, as the splash sets them (the payment screen checks the system date against them).
+        p_strTodaysDate(1) = CStr(Today)
+        p_strTodaysDate(2) = CStr(Today.AddDays(1))
+        p_strTodaysDate(3) = CStr(Today.AddDays(2))
     End Sub
 
     Private Function CopyOf(value As Object) As Object
