@@ -85,9 +85,9 @@ Partial Public Class frmRPToDoList
 	Private m_shoPerforatedFile(48) As Short
 	Private m_shoOtherPaperFile(48) As Short
 	''' <summary>
-	''' Holds Short values, not strings.
+	''' The copies column text of each slot; Val reads the number when printing.
 	''' </summary>
-	Private m_strCopies(48) As Short
+	Private m_strCopies(48) As String
 
 	Private m_shoBarMax As Short = 500
 	Private m_blnWhoAssigned As Boolean = False

@@ -85,10 +85,9 @@ Partial Public Class frmRPToDoList
         ' Panel1.
         If lstDB.Items.Count > 1 Then
             Panel1.Visible = True
-        Else
-            ' Only reached with zero or one item; with zero, Items.Item(0) throws. The database
-            ' number is the last character of the item's text: text ending "3" gives 3, and a
-            ' non-digit last character gives 0.
+        ElseIf lstDB.Items.Count = 1 Then
+            ' The database number is the last character of the item's text: text ending "3"
+            ' gives 3, and a non-digit last character gives 0.
             p_shoDataBase = CShort(Val(Microsoft.VisualBasic.Right(CStr(lstDB.Items.Item(0)), 1)))
             Call DoOnShow()
         End If

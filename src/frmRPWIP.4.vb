@@ -103,10 +103,10 @@ Partial Public Class frmRPWIP
         System.Windows.Forms.Application.DoEvents()
 
         ' With two or more databases the panel lets the user choose. Otherwise the single entry's
-        ' slot is used directly. Items(0) needs at least one slot to be listed.
+        ' slot is used directly.
         If lstDB.Items.Count > 1 Then
             Me.Panel1.Visible = True
-        Else
+        ElseIf lstDB.Items.Count = 1 Then
             p_shoDataBase = Val(Microsoft.VisualBasic.Right(lstDB.Items(0), 1))
             DoOnShow()
         End If

@@ -427,8 +427,8 @@ Partial Public Class frmRPWIP
                     strCheck = strCheck + " ORDER BY debtors.Search15_date;"
             End Select
             ' The adapter from the previous pass is disposed before a new one is built for this
-            ' query.
-            m_daDataAdapter.Dispose()
+            ' query; on the first pass there is none yet.
+            If m_daDataAdapter IsNot Nothing Then m_daDataAdapter.Dispose()
             ' For databases 2 to 5, the query text is handed to OnlineSQL through m_strSQL, and
             ' the text it leaves there is what actually runs. The assignment must come before the
             ' call and the read-back after it.

@@ -1,0 +1,146 @@
+Imports Mono.Data.Sqlite
+
+''' <summary>The daily to-do list, opened as the menu's cmdToDoList does: globals set, default instance shown.</summary>
+Public Class ToDoListTests
+    Implements IDisposable
+
+    Private Shared Function Iso(intDays As Integer) As String
+        Return Today.AddDays(intDays).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    Private Shared Function Us(intDays As Integer) As String
+        Return Today.AddDays(intDays).ToString("M/d/yyyy", Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    ''' <summary>An account (Judgment row) of the local database, assigned to strWho, with more columns as "Col1, Col2=v1, v2".</summary>
+    Private Shared Function Account(strAccount As String, strWho As String, Optional strMore As String = "") As String
+        Return "INSERT INTO Judgment (AccountNumber, OnlineID, WhoAssigned, Judgment" & If(strMore = "", "", ", " & strMore.Split("="c)(0)) &
+               ") VALUES ('" & strAccount & "', 'local', '" & strWho & "', 1" & If(strMore = "", "", ", " & strMore.Split("="c)(1)) & ")"
+    End Function
+
+    ''' <summary>A debtor of an account, with a full address.</summary>
+    Private Shared Function Debtor(strID As String, strAccount As String, Optional strMore As String = "") As String
+        Return "INSERT INTO Debtors (IdNumber, OnlineID, D_LAST_NAME, D_FIRST_NAME, D_ADDRESS, D_CITY, D_State, D_Zip, Active_Debtor, Judgment" &
+               If(strMore = "", "", ", " & strMore.Split("="c)(0)) & ") VALUES ('" & strID & "', 'local', 'Last" & strID & "', 'First', '1 Main St', 'Town', 'CA', '90000', 1, 1" &
+               If(strMore = "", "", ", " & strMore.Split("="c)(1)) & "); " &
+               "INSERT INTO DebtorIndex (AccountNumber, IdNumber, OnlineID) VALUES ('" & strAccount & "', '" & strID & "', 'local')"
+    End Function
+
+    Private Shared Function LatePayment(strAccount As String, intDueDays As Integer) As String
+        Return "INSERT INTO DebtorLetters (AccountNumber, OnlineID, Letter12, LastDueDate) VALUES ('" & strAccount & "', 'local', 1, '" & Us(intDueDays) & "')"
+    End Function
+
+    ''' <summary>A scheduled letter (Type J, number n) due today on the given paper.</summary>
+    Private Shared Function Letter(strAccount As String, intNumber As Integer, intPrintDays As Integer) As String
+        Return "INSERT INTO LetterTable (AccountNumber, OnlineID, Type, LetterNumber, PrintDate, TodayDate, MailingName) VALUES ('" & strAccount &
+               "', 'local', 'J', '" & intNumber & "', '" & Iso(intPrintDays) & "', '" & Iso(0) & "', 'Mail " & strAccount & "')"
+    End Function
+
+    Private Sub Run(strFile As String, ParamArray strSQL() As String)
+        Using con As New SqliteConnection("Data Source=" & DataFile(strFile))
+            con.Open()
+            For Each strStatement In strSQL
+                Using cmd = con.CreateCommand()
+                    cmd.CommandText = strStatement
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+    End Sub
+
+    Private Shared Function DefaultInstance(strName As String) As Form
+        Dim forms = GetType(frmRPToDoList).Assembly.GetType("GalteVan.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Return forms.GetType().GetProperty(strName).GetValue(forms)
+    End Function
+
+    ''' <summary>A fresh main database with the given statements run on it, then the screen opened as the menu opens it.</summary>
+    Private Function OpenToDo(blnAdmin As Boolean, ParamArray strSQL() As String) As frmRPToDoList
+        TestData.Fresh()
+        File.Copy(DataFile("DraraFenT1.mdb"), DataFile("DraraFenData.mdb"))
+        File.Copy(DataFile("DraraFenT2.mdb"), DataFile("DraraFenBK.mdb"))
+        Run("DraraFenData.mdb", strSQL)
+        For i = 1 To 5
+            p_strOnlineID(i) = ""
+            p_shoPrintScheduled(i) = 0
+        Next
+        p_strOnlineID(1) = "local"
+        p_strUserID(1) = "ADMIN"
+        p_shoIsAdmin(1) = If(blnAdmin, 1, 0)
+        p_shoPrintScheduled(1) = 1
+        p_shoUseBK = 0
+        p_strLastToDo = ""
+        Dim form As frmRPToDoList = DefaultInstance("frmRPToDoList")
+        form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    ''' <summary>The key of a list line: after the last "#" before "####" OnlineID "#####" database.</summary>
+    Private Shared Function Key(strItem As String) As String
+        strItem = Strings.Left(strItem, InStrRev(strItem, "#####") - 1)
+        strItem = Strings.Left(strItem, InStrRev(strItem, "####") - 1)
+        Return Trim(Strings.Mid(strItem, InStrRev(strItem, "#") + 1))
+    End Function
+
+    Private Shared Function Keys(list As ListBox) As String()
+        Return list.Items.Cast(Of String)().Where(Function(s) InStr(s, "#gomerisagoodboy") = 0).Select(Function(s) Key(s)).OrderBy(Function(s) s).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub EachWorklistShowsItsAccounts()
+        Dim form = OpenToDo(False,
+            "UPDATE PreferencesOther SET ExpiringAgreement = '30', ExpiringSOL = '30', VerifyDays = '10'",
+            Account("A1", "ADMIN"), LatePayment("A1", -10),
+            Account("A2", "ADMIN", "AGREEMENT_EXPIRES='" & Iso(10) & "'"),
+            Account("A3", "ADMIN", "SOLDate='" & Iso(5) & "'"),
+            Account("A4", "ADMIN", "ContractsOut=1"),
+            Account("A5", "ADMIN", "ReviewDate1, ReviewDescription1='" & Us(-1) & "', 'Call back'"),
+            Account("A6", "ADMIN", "LastWorked='" & Iso(-40) & "'"),
+            "INSERT INTO Garnishments (AccountNumber, OnlineID, ActiveGarnishment, GarnisheeName) VALUES ('A6', 'local', 1, 'Acme')",
+            Account("A7", "ADMIN"), Debtor("D7", "A7", "Poss_Execution=1"),
+            Account("A8", "ADMIN"), Debtor("D8", "A8", "VerifiedAddress, Address_Date, Address_Verified_Date=1, '" & Us(-20) & "', '" & Us(-20) & "'"),
+            "INSERT INTO DebtorExams (AccountNumber, OnlineID, FileDate, ExamDate) VALUES ('A1', 'local', '" & Us(-2) & "', '" & Us(5) & "')",
+            "INSERT INTO Garnishments (AccountNumber, OnlineID, ActiveGarnishment, DebtorExam) VALUES ('A2', 'local', 0, 1)",
+            Account("B1", "OTHER"), LatePayment("B1", -10))
+
+        Assert.Equal({"A1"}, Keys(form.lstLatePayments))
+        Assert.Equal({"A2"}, Keys(form.lstExpiringAgreements))
+        Assert.Equal({"A3"}, Keys(form.lstExpiringSOL))
+        Assert.Equal({"A4"}, Keys(form.lstContractsOut))
+        Assert.Equal({"A5"}, Keys(form.lstReview))
+        Assert.Equal({"A6"}, Keys(form.lstGarnishment))
+        Assert.Equal({"D7"}, Keys(form.lstPossGarnishments))
+        Assert.Equal({"D8"}, Keys(form.lstVerifyAddresses))
+        Assert.Equal({"A1"}, Keys(form.lstDebtorExams))
+        Assert.Equal({"A2"}, Keys(form.lstPossDebtorExams))
+        Assert.Contains("A6", Keys(form.lstWIP))
+        Assert.Equal("1", form.lblLatePayments.Text)
+        Assert.Equal("1", form.lblReviewsDue.Text)
+        Assert.False(form.Panel3.Visible)
+
+        ' Each button shows its own list under its header, the others hidden.
+        For Each pair In {Tuple.Create(form.cmdLatePayments, form.lstLatePayments, "Late Payments"),
+                          Tuple.Create(form.cmdExpiringAgreements, form.lstExpiringAgreements, "Expiring Agreements"),
+                          Tuple.Create(form.cmdExpiringSOL, form.lstExpiringSOL, "Expiring SOL"),
+                          Tuple.Create(form.cmdContractsOut, form.lstContractsOut, "Contracts Out"),
+                          Tuple.Create(form.cmdGetReview, form.lstReview, "Reviews Due"),
+                          Tuple.Create(form.cmdWIP, form.lstWIP, "Last Date Worked"),
+                          Tuple.Create(form.cmdGarnishments, form.lstGarnishment, "Garnishments"),
+                          Tuple.Create(form.cmdPossGarnishments, form.lstPossGarnishments, "Possible Garnishments"),
+                          Tuple.Create(form.cmdVerifyAddresses, form.lstVerifyAddresses, "Verify Addresses Due"),
+                          Tuple.Create(form.cmdDebtorExams, form.lstDebtorExams, "Debtor Exams"),
+                          Tuple.Create(form.cmdPossDebtorExams, form.lstPossDebtorExams, "Possible Debtor Exams")}
+            pair.Item1.PerformClick()
+            Assert.True(pair.Item2.Visible, pair.Item3)
+            Assert.Equal(pair.Item3, form.lblHeader.Text)
+            Assert.False(form.lstMarked.Visible)
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
+    End Sub
+
+End Class
