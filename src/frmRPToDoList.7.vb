@@ -813,7 +813,8 @@ Partial Public Class frmRPToDoList
     ''' Prints the due letters of one paper type (1 regular, 2 perforated, 3 other): for each kind
     ''' of letter its rows are tagged, its report (the letter preferences' path and copies, slots
     ''' as GetLetterTypes fills them) goes to the printer chosen in the print dialog, and the rows
-    ''' are stamped printed (PrintTag). The old default printer is put back in ExitPrint.
+    ''' are stamped printed (PrintTag, cleared again by GetLetterTypes when the screen is next
+    ''' opened). The old default printer is put back in ExitPrint.
     ''' </summary>
     Private Sub PrintLetters(ByVal shoPaper As Short)
 
@@ -872,10 +873,16 @@ Partial Public Class frmRPToDoList
             ProgressBar2.Value = lngCount + 1
         Next
 
-        m_shoGetLetterType = 0
+        ' The paper's count is what is left to print (GetLetterTypes counts once per opening).
+        FillTable("SELECT AccountNumber FROM LetterTable WHERE PrintDate <= TodayDate AND PaperType = '" & shoPaper & "'" &
+                  " AND (PrintTag = '' OR PrintTag IS NULL) AND (MMInsert = '' OR MMInsert IS NULL)" & If(p_shoDataBase > 1, " AND OnlineID = ?", "") & ";", m_recSelectPrint)
+        Select Case shoPaper
+            Case 1 : lblRegularPaper.Text = m_recSelectPrint.Rows.Count
+            Case 2 : lblPerforatedPaper.Text = m_recSelectPrint.Rows.Count
+            Case 3 : lblOtherPaper.Text = m_recSelectPrint.Rows.Count
+        End Select
         m_shoFromLetterType = 0
         ExitPrint()
-        GetLetterTypes()
 
     End Sub
 

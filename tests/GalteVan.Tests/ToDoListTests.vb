@@ -137,6 +137,69 @@ Public Class ToDoListTests
         Next
     End Sub
 
+    ''' <summary>Answers the print dialog (a form of Mono's PrintDialog) with OK once it shows.</summary>
+    Private Class PrintDialogAnswer
+        Implements IDisposable
+        Public Shown As Integer
+        Private WithEvents m_Timer As New Timer With {.Interval = 50}
+        Public Sub New()
+            m_Timer.Start()
+        End Sub
+        Private Sub m_Timer_Tick(sender As Object, e As EventArgs) Handles m_Timer.Tick
+            For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.GetType().Name = "DialogForm" AndAlso f.Text = "Print").ToList()
+                Shown += 1
+                dialog.DialogResult = DialogResult.OK
+            Next
+        End Sub
+        Public Sub Dispose() Implements IDisposable.Dispose
+            m_Timer.Stop()
+            m_Timer.Dispose()
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub PrintsTheDueLettersOfEachPaperAndStampsThemPrinted()
+        Dim form = OpenToDo(False,
+            "UPDATE PreferencesJudgments SET Path1_J = 'Letter1.rpt', CopiesJ1 = '2', Path2_J = 'Letter2.rpt', PerforatedJ_2 = 1, Path3_J = 'Letter3.rpt', OtherPaperJ_3 = 1",
+            Account("A1", "ADMIN"), Letter("A1", 1, 0), Letter("A1", 2, -1), Letter("A1", 3, 0),
+            Account("A2", "ADMIN"), Letter("A2", 1, 0), Letter("A2", 2, 5))
+        Assert.Equal("2", form.lblRegularPaper.Text)
+        Assert.Equal("1", form.lblPerforatedPaper.Text)
+        Assert.Equal("1", form.lblOtherPaper.Text)
+
+        Using dialog As New PrintDialogAnswer()
+            form.cmdPrintRegularPaper.PerformClick()
+            form.cmdPrintPerforatedPaper.PerformClick()
+            form.cmdPrintOtherPaper.PerformClick()
+        End Using
+        Dim log = File.ReadAllLines("PrintLog.txt").Select(Function(l) l.Split(vbTab(0))(0) & " x" & l.Split(vbTab(0))(1)).ToArray()
+        Assert.Equal({"Letter1.rpt x2", "Letter2.rpt x1", "Letter3.rpt x1"}, log)
+        ' The printed rows are stamped; the letter not yet due is left alone.
+        Assert.Equal({"A1 1 X", "A1 2 X", "A1 3 X", "A2 1 X", "A2 2 "},
+                     Query("DraraFenData.mdb", "SELECT AccountNumber || ' ' || LetterNumber || ' ' || IFNULL(PrintTag, '') FROM LetterTable ORDER BY 1").Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString).ToArray())
+        Assert.Equal("0", form.lblRegularPaper.Text)
+        Assert.False(form.Panel2.Visible)
+        Assert.True(form.cmdExit.Enabled)
+
+        ' Nothing left to print says so.
+        Using answers As New MessageAnswers("OK")
+            form.cmdPrintRegularPaper.PerformClick()
+            Assert.Equal({"There are no letters to print on this paper."}, answers.Messages.ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EnvelopesAndLabelsPrintForTheDueLetters()
+        Dim form = OpenToDo(False, Account("A1", "ADMIN"), Letter("A1", 1, 0))
+        Using dialog As New PrintDialogAnswer()
+            form.cmdPrintE.PerformClick()
+            form.cmdPrintL.PerformClick()
+        End Using
+        Assert.Equal({"Envelopes.rpt", "Labels.rpt"}, File.ReadAllLines("PrintLog.txt").Select(Function(l) Path.GetFileName(l.Split(vbTab(0))(0))).ToArray())
+        ' The letter itself is still to print, and no row is left tagged.
+        Assert.Equal("", Query("DraraFenData.mdb", "SELECT IFNULL(PrintTag, '') || IFNULL(Tagged, '') FROM LetterTable").Rows(0)(0).ToString)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
