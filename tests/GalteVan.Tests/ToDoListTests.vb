@@ -200,6 +200,122 @@ Public Class ToDoListTests
         Assert.Equal("", Query("DraraFenData.mdb", "SELECT IFNULL(PrintTag, '') || IFNULL(Tagged, '') FROM LetterTable").Rows(0)(0).ToString)
     End Sub
 
+    <Fact>
+    Public Sub LatePaymentAndExpiringAgreementDatesAndTheUserFilter()
+        Dim form = OpenToDo(True,
+            "UPDATE PreferencesOther SET ExpiringAgreement = '30'",
+            Account("A1", "ADMIN"), LatePayment("A1", -1),
+            Account("A2", "ADMIN"), LatePayment("A2", 0),
+            Account("A3", "ADMIN", "AGREEMENT_EXPIRES='" & Iso(30) & "'"),
+            Account("A4", "ADMIN", "AGREEMENT_EXPIRES='" & Iso(31) & "'"),
+            Account("A5", "ADMIN", "AGREEMENT_EXPIRES, Closed='" & Iso(-5) & "', 1"),
+            Account("B1", "OTHER"), LatePayment("B1", -3))
+        ' Due before today only; an agreement from 30 days before it expires; closed accounts never.
+        Assert.Equal({"A1"}, Keys(form.lstLatePayments))
+        Assert.Equal({"A3"}, Keys(form.lstExpiringAgreements))
+
+        ' The admin sees every user's accounts, or the user picked.
+        form.chkAdmin.Checked = True
+        form.cmdReset.PerformClick()
+        Assert.Equal({"A1", "B1"}, Keys(form.lstLatePayments))
+        form.lstWhoAssigned.Items.Add("OTHER")
+        form.lstWhoAssigned.SelectedItem = "OTHER"
+        form.cmdReset.PerformClick()
+        Assert.Equal({"B1"}, Keys(form.lstLatePayments))
+        Assert.Equal(0, form.lstExpiringAgreements.Items.Count)
+    End Sub
+
+    <Fact>
+    Public Sub EmptyWorklistsShowNothingWithoutAnError()
+        Dim form = OpenToDo(False)
+        For Each list In {form.lstLatePayments, form.lstReview, form.lstWIP, form.lstGarnishment, form.lstPossGarnishments, form.lstDebtorExams,
+                          form.lstPossDebtorExams, form.lstExpiringAgreements, form.lstVerifyAddresses, form.lstContractsOut, form.lstExpiringSOL}
+            Assert.Equal(0, list.Items.Count)
+        Next
+        Assert.Equal("0", form.lblLatePayments.Text)
+        form.cmdVerifyAddresses.PerformClick()
+        Assert.False(form.cmdMarkAllDebtors.Visible)
+        Assert.True(form.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub DoubleClickOpensTheAccountAndItsClosingRefreshesTheList()
+        Dim form = OpenToDo(False, Account("A1", "ADMIN"), LatePayment("A1", -10),
+                            Account("A7", "ADMIN"), Debtor("D7", "A7", "Poss_Execution=1"))
+        form.cmdLatePayments.PerformClick()
+        form.lstLatePayments.SelectedIndex = 0
+        CallPrivate(form, "Lists_MouseDoubleClick", form.lstLatePayments, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+        Assert.Equal("A1", p_strAccountNumber)
+        Assert.Equal(1, p_shoDataBase)
+        Assert.Equal("latepayments", p_strLastToDo)
+        Dim frmAccount = DefaultInstance("frmRPAccount")
+        Assert.True(frmAccount.Visible)
+        Assert.True(form.Visible)
+
+        ' Meanwhile a second account fell behind: closing the account screen rebuilds and shows the list.
+        Run("DraraFenData.mdb", Account("A2", "ADMIN"), LatePayment("A2", -3))
+        form.cmdGetReview.PerformClick()
+        frmAccount.Close()
+        Application.DoEvents()
+        Assert.Equal({"A1", "A2"}, Keys(form.lstLatePayments))
+        Assert.True(form.lstLatePayments.Visible)
+        Assert.Equal("", p_strLastToDo)
+
+        ' A debtor's line opens the debtor's account.
+        form.cmdPossGarnishments.PerformClick()
+        form.lstPossGarnishments.SelectedIndex = 0
+        CallPrivate(form, "Lists_MouseDoubleClick", form.lstPossGarnishments, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+        Assert.Equal("A7", p_strAccountNumber)
+        Assert.Equal("possgarnishments", p_strLastToDo)
+    End Sub
+
+    <Fact>
+    Public Sub MarkAllDebtorsMarksTheDebtorsOfTheListForTheUser()
+        Dim form = OpenToDo(False, Account("A1", "ADMIN"), LatePayment("A1", -10), Debtor("D1", "A1"), Debtor("D2", "A1"),
+                            Account("A2", "ADMIN"), Debtor("D3", "A2"))
+        form.cmdLatePayments.PerformClick()
+        Assert.True(form.cmdMarkAllDebtors.Visible)
+        form.cmdMarkAllDebtors.PerformClick()
+        Assert.Equal({"D1 1 ADMIN", "D2 1 ADMIN", "D3 0 "},
+                     Query("DraraFenData.mdb", "SELECT IdNumber || ' ' || Marked || ' ' || IFNULL(WhoMarked, '') FROM Debtors ORDER BY 1").Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString).ToArray())
+        Assert.False(form.cmdMarkCancel.Visible)
+        Assert.True(form.cmdExit.Enabled)
+
+        ' The marked debtors are listed under Marked Records.
+        form.rdoDebtors.Checked = True
+        form.cmdGetMarked.PerformClick()
+        Assert.Equal({"D1", "D2"}, Keys(form.lstMarked))
+        Assert.True(form.lstMarked.Visible)
+        Assert.Equal("Marked Records", form.lblHeader.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CancelMarksStopsTheMarking()
+        Dim form = OpenToDo(False, Account("A1", "ADMIN"), LatePayment("A1", -10), Debtor("D1", "A1"))
+        form.cmdLatePayments.PerformClick()
+        ' Cancel is pressed as soon as the run shows its cancel button.
+        Dim timer As New Timer With {.Interval = 1}
+        AddHandler timer.Tick, Sub()
+                                   If form.cmdMarkCancel.Visible Then form.cmdMarkCancel.PerformClick()
+                               End Sub
+        timer.Start()
+        form.cmdMarkAllDebtors.PerformClick()
+        timer.Dispose()
+        Assert.Equal("0", Query("DraraFenData.mdb", "SELECT Marked || '' FROM Debtors").Rows(0)(0).ToString)
+    End Sub
+
+    <Fact>
+    Public Sub CloseGoesBackToTheMenu()
+        Dim form = OpenToDo(False)
+        p_strLastToDo = "latepayments"
+        form.cmdExit.PerformClick()
+        Assert.True(form.IsDisposed)
+        Assert.Equal("todolist", p_strFromScreen)
+        Assert.Equal("", p_strLastToDo)
+        Assert.Equal(0, p_shoOpenfrmToDoList)
+        Assert.True(DefaultInstance("frmRPMenu").Visible)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
