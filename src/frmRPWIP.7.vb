@@ -275,30 +275,39 @@ Partial Public Class frmRPWIP
     End Sub
 
     ''' <summary>
-    ''' Keeps this user signed in: the Users row of the database in use is stamped with the time.
+    ''' Keep-alive, as the menu's UserTimer: stamps CurrentSigned and SignOutTime (UTC) for the signed-in user of
+    ''' every listed database, so a session left on this screen is not taken for a lapsed one.
     ''' </summary>
     Private Sub TimerUser_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerUser.Tick
+        Dim shoDB As Short
         Dim cmdUser As OleDbCommand
-        Select Case p_shoDataBase
-            Case 2 : cmdUser = m_commandUserDB2
-            Case 3 : cmdUser = m_commandUserDB3
-            Case 4 : cmdUser = m_commandUserDB4
-            Case 5 : cmdUser = m_commandUserDB5
-            Case Else
-                cmdUser = m_commandUser2
-                If m_Connection2.State = ConnectionState.Closed Or m_Connection2.State = ConnectionState.Broken Then GetConnection2()
-        End Select
-        If p_shoDataBase > 1 Then ConnectionFor(p_shoDataBase)
-        cmdUser.CommandText = "UPDATE Users SET SignOutTime = ? WHERE UserName = ?" & If(p_shoDataBase > 1, " AND OnlineID = ?", "") & ";"
-        cmdUser.Parameters.Clear()
-        cmdUser.Parameters.AddWithValue("SignOutTime", CStr(Now))
-        cmdUser.Parameters.AddWithValue("UserName", p_strUserID(p_shoDataBase) & "")
-        If p_shoDataBase > 1 Then cmdUser.Parameters.AddWithValue("OnlineID", p_strOnlineID(p_shoDataBase) & "")
-        Try
-            cmdUser.ExecuteNonQuery()
-        Catch ex As Exception
-        End Try
-        cmdUser.Parameters.Clear()
+        Dim dteNow As Date = Date.UtcNow
+        For shoDB = 1 To 5
+            If p_strUserID(shoDB) > "" And p_strOnlineID(shoDB) > "" Then
+                Select Case shoDB
+                    Case 1
+                        If m_Connection2.State = ConnectionState.Closed Or m_Connection2.State = ConnectionState.Broken Then GetConnection2()
+                        cmdUser = m_commandUser2
+                    Case 2 : cmdUser = m_commandUserDB2
+                    Case 3 : cmdUser = m_commandUserDB3
+                    Case 4 : cmdUser = m_commandUserDB4
+                    Case Else : cmdUser = m_commandUserDB5
+                End Select
+                If shoDB > 1 Then ConnectionFor(shoDB)
+                cmdUser.CommandText = "UPDATE Users SET CurrentSigned = ?, SignOutTime = ? WHERE UserName = ?" & If(shoDB > 1, " AND OnlineID = ?", "") & ";"
+                cmdUser.Parameters.Clear()
+                cmdUser.Parameters.AddWithValue("CurrentSigned", dteNow)
+                cmdUser.Parameters.AddWithValue("SignOutTime", dteNow)
+                cmdUser.Parameters.AddWithValue("UserName", p_strUserID(shoDB))
+                If shoDB > 1 Then cmdUser.Parameters.AddWithValue("OnlineID", p_strOnlineID(shoDB))
+                Try
+                    cmdUser.ExecuteNonQuery()
+                Catch ex As Exception
+                    ' A busy database misses one stamp; the next tick writes it again.
+                End Try
+                cmdUser.Parameters.Clear()
+            End If
+        Next shoDB
     End Sub
 
 #End Region

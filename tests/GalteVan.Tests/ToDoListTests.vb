@@ -316,6 +316,26 @@ Public Class ToDoListTests
         Assert.True(DefaultInstance("frmRPMenu").Visible)
     End Sub
 
+    <Fact>
+    Public Sub TheAccountStatusFilterNarrowsContractsOutAndItsResetClearsIt()
+        Dim form = OpenToDo(False,
+            "INSERT INTO Status (OnlineID, StatusName, StatusType) VALUES ('local', 'Hold', '1'), ('local', 'Active', '1')",
+            Account("A1", "ADMIN", "ContractsOut, OtherStatus=1, 'Hold'"),
+            Account("A2", "ADMIN", "ContractsOut, OtherStatus=1, 'Active'"))
+        Assert.Equal({"Active", "Hold"}, form.cboAccountStatus.Items.Cast(Of String)().ToArray())
+        Assert.Equal({"A1", "A2"}, Keys(form.lstContractsOut))
+
+        form.cboAccountStatus.SelectedItem = "Hold"
+        Assert.Equal("Hold", form.lblAccountStatus.Text)
+        Assert.Equal({"A1"}, Keys(form.lstContractsOut))
+        Assert.Equal({"A1"}, Keys(form.lstWIP))
+        Assert.True(form.lstContractsOut.Visible)
+
+        form.cmdReviewReset.PerformClick()
+        Assert.Equal("", form.lblAccountStatus.Text)
+        Assert.Equal({"A1", "A2"}, Keys(form.lstContractsOut))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
