@@ -293,14 +293,11 @@ Public Class ToDoListTests
     Public Sub CancelMarksStopsTheMarking()
         Dim form = OpenToDo(False, Account("A1", "ADMIN"), LatePayment("A1", -10), Debtor("D1", "A1"))
         form.cmdLatePayments.PerformClick()
-        ' Cancel is pressed as soon as the run shows its cancel button.
-        Dim timer As New Timer With {.Interval = 1}
-        AddHandler timer.Tick, Sub()
-                                   If form.cmdMarkCancel.Visible Then form.cmdMarkCancel.PerformClick()
-                               End Sub
-        timer.Start()
+        ' Cancel is pressed as soon as the run offers it.
+        AddHandler form.cmdMarkCancel.EnabledChanged, Sub()
+                                                          If form.cmdMarkCancel.Enabled Then form.cmdMarkCancel.PerformClick()
+                                                      End Sub
         form.cmdMarkAllDebtors.PerformClick()
-        timer.Dispose()
         Assert.Equal("0", Query("DraraFenData.mdb", "SELECT Marked || '' FROM Debtors").Rows(0)(0).ToString)
     End Sub
 
