@@ -746,6 +746,73 @@ Partial Public Class frmRPToDoList
 
 #End Region
 
+#Region "Verify addresses"
+
+    ''' <summary>
+    ''' The debtors of the verify-addresses list, each once (a debtor of several accounts is listed
+    ''' for each).
+    ''' </summary>
+    Private Function VerifyDebtors() As List(Of String)
+        Dim lstIDs As New List(Of String)
+        Dim shoDB As Short
+        Dim strID As String
+        For Each objItem As Object In lstVerifyAddresses.Items
+            strID = ListKey(CStr(objItem), shoDB)
+            If strID > "" And Not lstIDs.Contains(strID) Then lstIDs.Add(strID)
+        Next
+        Return lstIDs
+    End Function
+
+    ''' <summary>
+    ''' Stages the mailing name and address of each debtor due for an address check in W's Debtors
+    ''' table, where the verify letters' merge reads them.
+    ''' </summary>
+    Private Sub cmdGetData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGetData.Click
+
+        Cursor.Current = Cursors.WaitCursor
+        If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then GetConnectionW()
+        m_commandW.Parameters.Clear()
+        m_commandW.CommandText = "DELETE Debtors.* FROM Debtors;"
+        m_commandW.ExecuteNonQuery()
+
+        For Each strID As String In VerifyDebtors()
+            FillTable("SELECT D_MAILNAME, D_ADDRESS, D_CITY, D_State, D_Zip FROM Debtors WHERE IdNumber = ?" & If(p_shoDataBase > 1, " AND OnlineID = ?", "") & ";", m_recSelectW, strID)
+            If m_recSelectW.Rows.Count > 0 Then
+                m_strD_MAILNAME = Trim(m_recSelectW.Rows(0).Item("D_MAILNAME").ToString)
+                m_strD_ADDRESS = Trim(m_recSelectW.Rows(0).Item("D_ADDRESS").ToString)
+                m_strD_CITY = Trim(m_recSelectW.Rows(0).Item("D_CITY").ToString)
+                m_strD_State = Trim(m_recSelectW.Rows(0).Item("D_State").ToString)
+                m_strD_Zip = Trim(m_recSelectW.Rows(0).Item("D_Zip").ToString)
+                m_commandW.CommandText = "INSERT INTO Debtors (IdNumber, OnlineID, D_MAILNAME, D_ADDRESS, D_CITY, D_State, D_Zip) VALUES (?, ?, ?, ?, ?, ?, ?);"
+                m_commandW.Parameters.Clear()
+                m_commandW.Parameters.AddWithValue("IdNumber", strID)
+                m_commandW.Parameters.AddWithValue("OnlineID", p_strOnlineID(p_shoDataBase) & "")
+                m_commandW.Parameters.AddWithValue("D_MAILNAME", m_strD_MAILNAME)
+                m_commandW.Parameters.AddWithValue("D_ADDRESS", m_strD_ADDRESS)
+                m_commandW.Parameters.AddWithValue("D_CITY", m_strD_CITY)
+                m_commandW.Parameters.AddWithValue("D_State", m_strD_State)
+                m_commandW.Parameters.AddWithValue("D_Zip", m_strD_Zip)
+                m_commandW.ExecuteNonQuery()
+                m_commandW.Parameters.Clear()
+            End If
+        Next
+        Cursor.Current = Cursors.Default
+
+    End Sub
+
+    ''' <summary>
+    ''' "Update Address Dates on Close": the debtors still listed for an address check get today as
+    ''' their address verified date when the screen closes.
+    ''' </summary>
+    Private Sub frmToDoList_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If m_shoChange <> 1 Or m_shoPopDone = 0 Then Exit Sub
+        For Each strID As String In VerifyDebtors()
+            TableUpdate("UPDATE Debtors SET Address_Verified_Date = ? WHERE IdNumber = ?", CStr(Today), strID)
+        Next
+    End Sub
+
+#End Region
+
 #Region "Printing"
 
     Private Sub cmdPrintRegularPaper_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrintRegularPaper.Click
@@ -784,9 +851,10 @@ Partial Public Class frmRPToDoList
     End Function
 
     ''' <summary>
-    ''' Runs one statement on LetterTable of the chosen database (and the backup for the local one).
+    ''' Runs one statement (LetterTable, Debtors) on the chosen database and the backup for the local
+    ''' one; for an online database the OnlineID condition is added.
     ''' </summary>
-    Private Sub LetterTableUpdate(ByVal strSQL As String, ByVal ParamArray aryValues() As Object)
+    Private Sub TableUpdate(ByVal strSQL As String, ByVal ParamArray aryValues() As Object)
         Dim cmdLetter As OleDbCommand
         Select Case p_shoDataBase
             Case 2 : cmdLetter = m_commandDB2
@@ -858,16 +926,16 @@ Partial Public Class frmRPToDoList
             If strType = "C" And shoNumber >= 1 And shoNumber <= 12 Then shoSlot = shoNumber + 12
             If strType = "S" And shoNumber >= 2 And shoNumber <= 11 Then shoSlot = shoNumber + 24
             If shoSlot > 0 AndAlso m_strPathFile(shoSlot) > "" Then
-                LetterTableUpdate("UPDATE LetterTable SET Tagged = 'X' WHERE PrintDate <= TodayDate AND PaperType = ? AND Type = ? AND LetterNumber = ?" &
+                TableUpdate("UPDATE LetterTable SET Tagged = 'X' WHERE PrintDate <= TodayDate AND PaperType = ? AND Type = ? AND LetterNumber = ?" &
                                   " AND (PrintTag = '' OR PrintTag IS NULL) AND (MMInsert = '' OR MMInsert IS NULL)", CStr(shoPaper), strType, CStr(shoNumber))
                 intCopies = Val(m_strCopies(shoSlot))
                 If intCopies = 0 Then intCopies = 1
                 Try
                     reportDocument1.FileName = m_strPathFile(shoSlot)
                     reportDocument1.PrintToPrinter(intCopies, True, 0, 0)
-                    LetterTableUpdate("UPDATE LetterTable SET PrintTag = 'X', Tagged = '' WHERE Tagged = 'X'")
+                    TableUpdate("UPDATE LetterTable SET PrintTag = 'X', Tagged = '' WHERE Tagged = 'X'")
                 Catch ex As Exception
-                    LetterTableUpdate("UPDATE LetterTable SET Tagged = '' WHERE Tagged = 'X'")
+                    TableUpdate("UPDATE LetterTable SET Tagged = '' WHERE Tagged = 'X'")
                     MsgBox("You have an invalid path: " & m_strPathFile(shoSlot), MsgBoxStyle.Critical)
                 End Try
             End If
@@ -908,14 +976,14 @@ Partial Public Class frmRPToDoList
         Panel2.Visible = True
         Panel2.BringToFront()
         Timer4.Enabled = True
-        LetterTableUpdate("UPDATE LetterTable SET Tagged = 'X' WHERE PrintDate <= TodayDate AND (PrintTag = '' OR PrintTag IS NULL) AND (MMInsert = '' OR MMInsert IS NULL)")
+        TableUpdate("UPDATE LetterTable SET Tagged = 'X' WHERE PrintDate <= TodayDate AND (PrintTag = '' OR PrintTag IS NULL) AND (MMInsert = '' OR MMInsert IS NULL)")
         Try
             reportDocument1.FileName = strReport
             reportDocument1.PrintToPrinter(1, True, 0, 0)
         Catch ex As Exception
             MsgBox("You have an invalid path: " & strReport, MsgBoxStyle.Critical)
         End Try
-        LetterTableUpdate("UPDATE LetterTable SET Tagged = '' WHERE Tagged = 'X'")
+        TableUpdate("UPDATE LetterTable SET Tagged = '' WHERE Tagged = 'X'")
         m_shoFromLetterType = 0
         ExitPrint()
 

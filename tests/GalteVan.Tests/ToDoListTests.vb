@@ -333,6 +333,27 @@ Public Class ToDoListTests
         Assert.Equal({"A1", "A2"}, Keys(form.lstContractsOut))
     End Sub
 
+    <Fact>
+    Public Sub VerifyAddressesMergeDataAndAddressDatesOnClose()
+        Dim form = OpenToDo(False, "UPDATE PreferencesOther SET VerifyDays = '10'",
+            Account("A8", "ADMIN"), Account("A9", "ADMIN"),
+            Debtor("D8", "A8", "VerifiedAddress, D_MAILNAME, Address_Date, Address_Verified_Date=1, 'Vera Verify', '" & Us(-20) & "', '" & Us(-20) & "'"),
+            "INSERT INTO DebtorIndex (AccountNumber, IdNumber, OnlineID) VALUES ('A9', 'D8', 'local')",
+            Account("A1", "ADMIN"), Debtor("D1", "A1", "VerifiedAddress, Address_Date, Address_Verified_Date=1, '" & Us(-20) & "', '" & Us(-5) & "'"))
+        form.cmdVerifyAddresses.PerformClick()
+        Assert.Equal({"D8", "D8"}, Keys(form.lstVerifyAddresses))
+
+        form.cmdGetData.PerformClick()
+        Assert.Equal({"D8 Vera Verify 1 Main St Town CA 90000"},
+                     Query("W.mdb", "SELECT IdNumber || ' ' || D_MAILNAME || ' ' || D_ADDRESS || ' ' || D_CITY || ' ' || D_State || ' ' || D_Zip FROM Debtors").Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString).ToArray())
+
+        Assert.True(form.chkVerifyLeave.Enabled)
+        form.chkVerifyLeave.Checked = True
+        form.cmdExit.PerformClick()
+        Assert.Equal(Today, CDate(Query("DraraFenData.mdb", "SELECT Address_Verified_Date || '' FROM Debtors WHERE IdNumber = 'D8'").Rows(0)(0)))
+        Assert.Equal(Today.AddDays(-5), CDate(Query("DraraFenData.mdb", "SELECT Address_Verified_Date || '' FROM Debtors WHERE IdNumber = 'D1'").Rows(0)(0)))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
