@@ -354,6 +354,26 @@ Public Class ToDoListTests
         Assert.Equal(Today.AddDays(-5), CDate(Query("DraraFenData.mdb", "SELECT Address_Verified_Date || '' FROM Debtors WHERE IdNumber = 'D1'").Rows(0)(0)))
     End Sub
 
+    <Fact>
+    Public Sub CancelLoadingClosesTheScreen()
+        TestData.Fresh()
+        File.Copy(DataFile("DraraFenT1.mdb"), DataFile("DraraFenData.mdb"))
+        p_strOnlineID(1) = "local"
+        p_strUserID(1) = "ADMIN"
+        For i = 2 To 5
+            p_strOnlineID(i) = ""
+        Next
+        Dim form As frmRPToDoList = DefaultInstance("frmRPToDoList")
+        ' Cancel is pressed as soon as the loading panel shows.
+        AddHandler form.Panel3.VisibleChanged, Sub()
+                                                   If form.Panel3.Visible Then form.cmdCancel1.PerformClick()
+                                               End Sub
+        form.Show()
+        Application.DoEvents()
+        Assert.True(form.IsDisposed)
+        Assert.Equal("todolist", p_strFromScreen)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
