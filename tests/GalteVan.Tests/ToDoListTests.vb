@@ -374,6 +374,34 @@ Public Class ToDoListTests
         Assert.Equal("todolist", p_strFromScreen)
     End Sub
 
+    <Fact>
+    Public Sub WithTwoDatabasesTheUserPicksOne()
+        TestData.Fresh()
+        File.Copy(DataFile("DraraFenT1.mdb"), DataFile("DraraFenData.mdb"))
+        Run("DraraFenData.mdb", Account("A1", "ADMIN"), LatePayment("A1", -10))
+        p_strOnlineID(1) = "local"
+        p_strOnlineID(2) = "co2"
+        p_strOnlineName1 = "Company Two"
+        p_strUserID(1) = "ADMIN"
+        For i = 3 To 5
+            p_strOnlineID(i) = ""
+        Next
+        Dim form As frmRPToDoList = DefaultInstance("frmRPToDoList")
+        form.Show()
+        Application.DoEvents()
+        p_strOnlineID(2) = ""
+        Assert.True(form.Panel1.Visible)
+        Assert.Equal(2, form.lstDB.Items.Count)
+        Assert.StartsWith("Company Two", CStr(form.lstDB.Items(1)))
+        Assert.Equal(0, form.lstLatePayments.Items.Count)
+
+        form.lstDB.SelectedIndex = 0
+        CallPrivate(form, "lstDB_DoubleClick", form.lstDB, EventArgs.Empty)
+        Assert.False(form.Panel1.Visible)
+        Assert.Equal(1, p_shoDataBase)
+        Assert.Equal({"A1"}, Keys(form.lstLatePayments))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
