@@ -234,7 +234,7 @@ Partial Public Class frmRPToDoList
         lblHeader.Text = strHeader
         chkVerifyLeave.Enabled = lstShow Is lstVerifyAddresses
         ' Marking works on the debtors of the list on show.
-        cmdMarkAllDebtors.Visible = lstShow.Items.Count > 0 And Not lstShow Is lstMarked
+        cmdMarkAllDebtors.Visible = lstShow.Items.Count > 0 And lstShow IsNot lstMarked
     End Sub
 
     Private Sub GetReview()
