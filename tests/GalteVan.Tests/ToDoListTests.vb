@@ -68,6 +68,11 @@ Public Class ToDoListTests
         p_shoIsAdmin(1) = If(blnAdmin, 1, 0)
         p_shoPrintScheduled(1) = 1
         p_shoUseBK = 0
+        p_shoHasOnline = 0
+        p_shoMaster = 0
+        p_strTodaysDate(1) = CStr(Today)
+        p_strTodaysDate(2) = CStr(DateAdd(DateInterval.Day, 1, Today))
+        p_shoAssignAcc(1) = 1
         p_strLastToDo = ""
         Dim form As frmRPToDoList = DefaultInstance("frmRPToDoList")
         form.Show()
@@ -241,7 +246,8 @@ Public Class ToDoListTests
     <Fact>
     Public Sub DoubleClickOpensTheAccountAndItsClosingRefreshesTheList()
         Dim form = OpenToDo(False, Account("A1", "ADMIN"), LatePayment("A1", -10),
-                            Account("A7", "ADMIN"), Debtor("D7", "A7", "Poss_Execution=1"))
+                            Account("A7", "ADMIN"), Debtor("D7", "A7", "Poss_Execution=1"),
+                            "INSERT INTO Payment1 (AccountNumber, OnlineID) VALUES ('A1', 'local'), ('A2', 'local'), ('A7', 'local')")
         form.cmdLatePayments.PerformClick()
         form.lstLatePayments.SelectedIndex = 0
         CallPrivate(form, "Lists_MouseDoubleClick", form.lstLatePayments, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))

@@ -22,6 +22,11 @@ Public Class WIPTests
         Return strSQL
     End Function
 
+    ''' <summary>The payments row the account screen reads.</summary>
+    Private Shared Function Payments(strAccount As String) As String
+        Return "INSERT INTO Payment1 (AccountNumber, OnlineID) VALUES ('" & strAccount & "', 'local')"
+    End Function
+
     Private Sub Run(strFile As String, ParamArray strSQL() As String)
         Using con As New SqliteConnection("Data Source=" & DataFile(strFile))
             con.Open()
@@ -58,6 +63,12 @@ Public Class WIPTests
         p_strOnlineID(1) = "local"
         p_strUserID(1) = "ADMIN"
         p_shoIsAdmin(1) = If(m_blnAdmin, 1, 0)
+        p_shoAssignAcc(1) = 1
+        p_shoUseBK = 0
+        p_shoHasOnline = 0
+        p_shoMaster = 0
+        p_strTodaysDate(1) = CStr(Today)
+        p_strTodaysDate(2) = CStr(DateAdd(DateInterval.Day, 1, Today))
         Dim form As frmRPWIP = DefaultInstance("frmRPWIP")
         form.Show()
         Application.DoEvents()
@@ -125,7 +136,7 @@ Public Class WIPTests
 
     <Fact>
     Public Sub ADebtorWithOneAccountOpensIt()
-        Dim form = OpenWIP(Account("A1", "ADMIN"), Debtor("D1", "Skiptrace_needed=1", "A1"))
+        Dim form = OpenWIP(Account("A1", "ADMIN"), Debtor("D1", "Skiptrace_needed=1", "A1"), Payments("A1"))
         form.lstSearch_01.SelectedIndex = 0
         CallPrivate(form, "lstSearch_MouseDoubleClick", form.lstSearch_01, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
         Assert.True(form.IsDisposed)
@@ -137,7 +148,7 @@ Public Class WIPTests
 
     <Fact>
     Public Sub ADebtorWithTwoAccountsIsAskedWhichOne()
-        Dim form = OpenWIP(Account("A1", "ADMIN"), Account("A2", "ADMIN"), Debtor("D1", "Skiptrace_needed=1", "A1", "A2"))
+        Dim form = OpenWIP(Account("A1", "ADMIN"), Account("A2", "ADMIN"), Debtor("D1", "Skiptrace_needed=1", "A1", "A2"), Payments("A1"), Payments("A2"))
         Assert.Equal({"D1"}, Keys(form.lstSearch_01))
         form.lstSearch_01.SelectedIndex = 0
         CallPrivate(form, "lstSearch_MouseDoubleClick", form.lstSearch_01, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
