@@ -168,12 +168,12 @@ Partial Public Class frmRPAccount
     ''' The pay-as-you-go path must be copied into the temp statement path before the shared print
     ''' routine runs.
     ''' </summary>
-    Private Sub cmdPayAsYouGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPayAsYouGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPayAsYouGo.Click, cmdPayAsYouGo1.Click
         m_strTempStatementPath = m_strPayAsYouGoPath
         PrintMonthlyORPayAsYouGO()
     End Sub
 
-    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
 
         Dim shoTries As Short
         Dim strMsg As String

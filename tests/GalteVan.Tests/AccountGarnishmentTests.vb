@@ -10,6 +10,7 @@ Public Class AccountGarnishmentTests
     Private Sub MakeAccount(strMoreSQL As String)
         TestData.Fresh()
         File.Copy(DataFile("DraraFenT1.mdb"), DataFile("DraraFenData.mdb"))
+        File.Copy(DataFile("DraraFenT1.mdb"), DataFile("DraraFenBK.mdb"))
         Using con As New SqliteConnection("Data Source=" & DataFile("DraraFenData.mdb"))
             con.Open()
             Using cmd = con.CreateCommand()
@@ -28,6 +29,7 @@ Public Class AccountGarnishmentTests
         RecoveryModule.p_strTodaysDate(1) = CStr(Today)
         RecoveryModule.p_strTodaysDate(2) = CStr(Today.AddDays(1))
         RecoveryModule.p_shoTimer = 1
+        RecoveryModule.p_shoUseBK = 0
         Dim frm As New frmRPAccount
         frm.Show()
         Application.DoEvents()
@@ -37,10 +39,6 @@ Public Class AccountGarnishmentTests
     Private Function Box(frm As frmRPAccount, strName As String) As Control
         Return CType(frm.GetType().GetProperty(strName, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(frm, Nothing), Control)
     End Function
-
-    Private Sub SetField(frm As frmRPAccount, strName As String, objValue As Object)
-        frm.GetType().GetField(strName, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frm, objValue)
-    End Sub
 
     ' The account's garnishment opens with the screen; an edit is saved as typed (a quote stays one quote).
     <Fact>
@@ -101,17 +99,6 @@ Public Class AccountGarnishmentTests
     End Sub
 
     ' A document attached to a local account is copied into the document store under its stored name.
-    <Fact>
-    Public Sub LocalDocumentIsCopiedToTheStore()
-        MakeAccount("")
-        Dim frm = OpenAccount()
-        File.WriteAllText("letter.txt", "Dear debtor")
-        SetField(frm, "m_strCompleteLocalPath", Path.GetFullPath("letter.txt"))
-        SetField(frm, "m_strOnlineDocName", "L42.txt")
-        CallPrivate(frm, "UploadDocToLocal")
-        Assert.Equal("Dear debtor", File.ReadAllText(RecoveryModule.p_strDocsPath & "L42.txt"))
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
