@@ -72,7 +72,7 @@ Partial Public Class frmRPCollection
         CloseConnections()
 
         p_strFromScreen = "collection"
-        ' 3: the chosen account takes over; otherwise back to the menu (as frmRPWIP's close does).
+        ' 3: the manual dialer list is made and the account screen works through it; otherwise back to the menu.
         If m_shoWhereToGo = 3 Then
             frmRPAccount.Show()
         Else
