@@ -444,8 +444,10 @@ Partial Public Class frmRPAccount
         txtSubPrimeDate12.Enabled = True
         txtSubPrimeDate22.Enabled = True
         txtSubSearchDate12.Enabled = True
+        txtSubSearchDate22.Enabled = True
         txtESearchDate12.Enabled = True
         txtESearchDate22.Enabled = True
+        txtESearchDate32.Enabled = True
         txtESearchDate42.Enabled = True
         txtEResultsDate12.Enabled = True
         txtEResultsDate22.Enabled = True
@@ -495,8 +497,10 @@ Partial Public Class frmRPAccount
         txtOtherDate42.Enabled = True
         chkDead_End2.Enabled = True
         chkDoSubPrime12.Enabled = True
+        chkDoSubPrime22.Enabled = True
         chkDoEmployment12.Enabled = True
         chkDoEmployment22.Enabled = True
+        chkDoEmployment32.Enabled = True
         chkDoEmployment42.Enabled = True
         chkSSI2.Enabled = True
         chkDoNotCall2.Enabled = True

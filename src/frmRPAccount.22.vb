@@ -201,6 +201,7 @@ Partial Public Class frmRPAccount
 
             txtJudgmentCreditor1ID.Text = m_strCreditor1ID
             txtCreditorID1.Text = m_strCreditor1ID
+            txtCreditorsIDName1.Text = txtC_CreditorsIDName1.Text
 
             If p_shoHasOnline = 1 Or p_shoDataBase > 1 Then
                 If p_shoDataBase > 1 And p_shoHasInternet = 0 Then

@@ -251,6 +251,7 @@ Partial Public Class frmRPAccount
 
             txtJudgmentCreditor2ID.Text = m_strCreditor2ID
             txtCreditorID2.Text = m_strCreditor2ID
+            txtCreditorsIDName2.Text = txtC_CreditorsIDName2.Text
 
             If p_shoHasOnline = 1 Or p_shoDataBase > 1 Then
                 If p_shoDataBase > 1 And p_shoHasInternet = 0 Then

@@ -213,6 +213,16 @@ Partial Public Class frmRPAccount
             cmdDelete1.Enabled = True
         End If
     End Sub
+    ''' <summary>
+    ''' Removes the document picked in the list from AttachedDocuments (its AutoNumber follows the
+    ''' last "#") and lists the account's documents again.
+    ''' </summary>
+    Private Sub cmdDelete1_Click(sender As Object, e As EventArgs) Handles cmdDelete1.Click
+        If lstDocList1.SelectedIndex < 0 Then Exit Sub
+        ExecuteAccountDB("DELETE FROM AttachedDocuments WHERE AutoNumber = ?" & OnlineFilter() & ";", OnlineValues(CLng(Val(ListItemID(lstDocList1.Text)))))
+        cmdDelete1.Enabled = False
+        PopulateDocList()
+    End Sub
     Private Sub lstDocList1_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles lstDocList1.MouseDoubleClick
 
         Dim strSelectedName As String

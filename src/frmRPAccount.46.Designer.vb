@@ -2240,14 +2240,14 @@ Partial Class frmRPAccount
         '
         Me.lblYourPercent.Location = New System.Drawing.Point(6, 6)
         Me.lblYourPercent.Name = "lblYourPercent"
-        Me.lblYourPercent.Size = New System.Drawing.Size(94, 20)
+        Me.lblYourPercent.Size = New System.Drawing.Size(236, 20)
         Me.lblYourPercent.TabIndex = 0
         '
         'lblYourPercent1
         '
-        Me.lblYourPercent1.Location = New System.Drawing.Point(110, 6)
+        Me.lblYourPercent1.Location = New System.Drawing.Point(6, 30)
         Me.lblYourPercent1.Name = "lblYourPercent1"
-        Me.lblYourPercent1.Size = New System.Drawing.Size(108, 20)
+        Me.lblYourPercent1.Size = New System.Drawing.Size(236, 20)
         Me.lblYourPercent1.TabIndex = 1
         Me.lblYourPercent1.Text = "Your Percent 1"
         '

@@ -591,6 +591,49 @@ lbl_ConnectionBroken:
         TimerInternet.Enabled = True
     End Sub
 
+    ''' <summary>
+    ''' Keep-alive, as the menu's UserTimer: stamps CurrentSigned and SignOutTime (UTC) for the signed-in user of
+    ''' every listed database, so a session left on this screen is not taken for a lapsed one.
+    ''' </summary>
+    Private Sub TimerUser_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerUser.Tick
+        Dim shoDB As Short
+        Dim cmdUser As OleDbCommand
+        Dim dteNow As Date = Date.UtcNow
+        For shoDB = 1 To 5
+            If p_strUserID(shoDB) > "" And p_strOnlineID(shoDB) > "" Then
+                Select Case shoDB
+                    Case 1
+                        If m_Connection2.State = ConnectionState.Closed Or m_Connection2.State = ConnectionState.Broken Then GetConnection2()
+                        cmdUser = m_commandUser2
+                    Case 2
+                        If m_ConnectionDB2.State = ConnectionState.Closed Or m_ConnectionDB2.State = ConnectionState.Broken Then GetConnectionDB2()
+                        cmdUser = m_commandUserDB2
+                    Case 3
+                        If m_ConnectionDB3.State = ConnectionState.Closed Or m_ConnectionDB3.State = ConnectionState.Broken Then GetConnectionDB3()
+                        cmdUser = m_commandUserDB3
+                    Case 4
+                        If m_ConnectionDB4.State = ConnectionState.Closed Or m_ConnectionDB4.State = ConnectionState.Broken Then GetConnectionDB4()
+                        cmdUser = m_commandUserDB4
+                    Case Else
+                        If m_ConnectionDB5.State = ConnectionState.Closed Or m_ConnectionDB5.State = ConnectionState.Broken Then GetConnectionDB5()
+                        cmdUser = m_commandUserDB5
+                End Select
+                cmdUser.CommandText = "UPDATE Users SET CurrentSigned = ?, SignOutTime = ? WHERE UserName = ?" & If(shoDB > 1, " AND OnlineID = ?", "") & ";"
+                cmdUser.Parameters.Clear()
+                cmdUser.Parameters.AddWithValue("CurrentSigned", dteNow)
+                cmdUser.Parameters.AddWithValue("SignOutTime", dteNow)
+                cmdUser.Parameters.AddWithValue("UserName", p_strUserID(shoDB))
+                If shoDB > 1 Then cmdUser.Parameters.AddWithValue("OnlineID", p_strOnlineID(shoDB))
+                Try
+                    cmdUser.ExecuteNonQuery()
+                Catch ex As Exception
+                    ' A busy database misses one stamp; the next tick writes it again.
+                End Try
+                cmdUser.Parameters.Clear()
+            End If
+        Next shoDB
+    End Sub
+
 #End Region
 
 #Region "Life cycle"
@@ -653,8 +696,8 @@ lbl_ConnectionBroken:
     End Sub
 
     ''' <summary>
-    ''' Releases this user's locks (WhoOpened) on the open account and its two debtors in the
-    ''' database the account came from, and writes the sync lock rows again as the open does.
+    ''' Releases this user's locks (WhoOpened) on the open account, its two debtors and its two
+    ''' creditors in the database the account came from, and writes the sync lock rows again as the open does.
     ''' </summary>
     Private Sub DoOnClose()
         Dim strSQL As String
@@ -686,7 +729,7 @@ lbl_ConnectionBroken:
         End Select
         If objCommand Is Nothing Then Exit Sub
 
-        For shoCount = 1 To 3
+        For shoCount = 1 To 5
             Select Case shoCount
                 Case 1
                     strTable = "Judgment"
@@ -700,6 +743,14 @@ lbl_ConnectionBroken:
                     strTable = "Debtors"
                     strKey = "IdNumber"
                     strID = m_strDebtor2ID
+                Case 4
+                    strTable = "Creditors"
+                    strKey = "IdNumber"
+                    strID = m_strCreditor1ID
+                Case 5
+                    strTable = "Creditors"
+                    strKey = "IdNumber"
+                    strID = m_strCreditor2ID
             End Select
             If strID > "" Then
                 strSQL = "UPDATE " & strTable & " SET WhoOpened = '' WHERE " & strKey & " = ? AND WhoOpened = ?"

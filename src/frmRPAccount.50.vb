@@ -391,7 +391,8 @@ Partial Public Class frmRPAccount
     End Sub
 
     ''' <summary>
-    ''' Empties a creditor slot for a creditor typed in by hand; SaveCreditor1/2 gives it its ID.
+    ''' Empties a creditor slot for a creditor typed in by hand; SaveCreditor1/2 gives it its ID and
+    ''' puts its name on the account.
     ''' </summary>
     Private Sub cmdAddNewCreditor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles cmdAddNewCreditor1.Click, cmdAddNewCreditor2.Click

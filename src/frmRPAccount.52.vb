@@ -73,7 +73,7 @@ Partial Public Class frmRPAccount
         txtToPrintDate02.Leave, txtToPrintDate03.Leave, txtToPrintDate04.Leave, txtToPrintDate05.Leave, _
         txtToPrintDate06.Leave, txtToPrintDate07.Leave, txtToPrintDate08.Leave, txtToPrintDate09.Leave, _
         txtToPrintDate10.Leave, txtToPrintDate11.Leave, txtPaymentStartDate.Leave, txtReviewDate.Leave, _
-        txtStartDate.Leave, txtEndDate.Leave, txtDOB1.Leave, txtServedDate.Leave, txtExamDate.Leave
+        txtStartDate.Leave, txtEndDate.Leave, txtServedDate.Leave, txtExamDate.Leave
         If m_shoOnShow = 1 Then Exit Sub
         If DateTextOK(sender) And Trim(sender.Text) > "" Then sender.Text = CStr(CDate(Trim(sender.Text)))
     End Sub
@@ -189,8 +189,7 @@ Partial Public Class frmRPAccount
         txtDebtorSSN3.TextChanged, txtDebtorSSN4.TextChanged, txtGarnishmentCounty.TextChanged, txtGarnishmentDescription.TextChanged, _
         txtGarnishmentNote.TextChanged, txtGarnOther1.TextChanged, txtGarnOther2.TextChanged, txtGarnOther3.TextChanged, _
         txtGarnOther4.TextChanged, txtGarnOther5.TextChanged, txtGarnOther6.TextChanged, txtGarnOther7.TextChanged, _
-        txtGarnOther8.TextChanged, txtStartDate.TextChanged, txtEndDate.TextChanged, _
-        txtDOB1.TextChanged
+        txtGarnOther8.TextChanged, txtStartDate.TextChanged, txtEndDate.TextChanged
         If m_shoOnShow = 1 Then Exit Sub
         m_shoGarnishmentChanged = 1
     End Sub
@@ -290,9 +289,10 @@ Partial Public Class frmRPAccount
 
     ''' <summary>
     ''' Opens the garnishee screen on this account's database, as the menu does; the picker is filled
-    ''' again when it closes.
+    ''' again when it closes (the employer and bank pickers fill themselves from it when dropped down).
     ''' </summary>
-    Private Sub cmdNewGarnishees_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNewGarnishees.Click
+    Private Sub cmdNewGarnishees_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+        Handles cmdNewGarnishees.Click, cmdNewEmployOrBank1.Click, cmdNewEmployOrBank2.Click
         p_shoGarnisheesFrom1 = 1
         frmRPGarnishees.ShowDialog(Me)
         PopulateGarnishees()

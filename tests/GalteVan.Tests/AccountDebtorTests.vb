@@ -209,6 +209,7 @@ Public Class AccountDebtorTests
         Dim strID = Value("SELECT IdNumber FROM Creditors WHERE C_CreditorsIDName = 'Fourth Fund'")
         Assert.False(String.IsNullOrEmpty(strID))
         Assert.Equal(strID, Value("SELECT CreditorID2 FROM Judgment WHERE AccountNumber = 'A100'"))
+        Assert.Equal("Fourth Fund", Value("SELECT CreditorsIDName2 FROM Judgment WHERE AccountNumber = 'A100'"))
     End Sub
 
     <Fact>

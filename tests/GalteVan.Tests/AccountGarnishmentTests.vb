@@ -81,6 +81,16 @@ Public Class AccountGarnishmentTests
         Assert.EndsWith("#" & rows.Rows(0)("IdNumber").ToString, CStr(CType(Box(frm, "lstGarnishmentList"), ListBox).Items(0)))
     End Sub
 
+    ' The date box on the debtor tab belongs to no garnishment: typing in it and saving adds none.
+    <Fact>
+    Public Sub TypingInTheDebtorTabsDateBoxAddsNoGarnishment()
+        MakeAccount("")
+        Dim frm = OpenAccount()
+        Box(frm, "txtDOB1").Text = "1/2/1980"
+        CType(Box(frm, "cmdSave"), Button).PerformClick()
+        Assert.Equal(0, Query("DraraFenData.mdb", "SELECT * FROM Garnishments").Rows.Count)
+    End Sub
+
     ' The debtor exam is one row per account: written the first time it is saved and shown when the account opens.
     <Fact>
     Public Sub DebtorExamIsSavedAndShownAgain()

@@ -89,6 +89,22 @@ Public Class AccountTests
         Assert.True(form.IsDisposed)
         Assert.Equal("", Field("DraraFenData.mdb", "SELECT WhoOpened FROM Judgment WHERE AccountNumber = 'A100'"))
         Assert.Equal("", Field("DraraFenData.mdb", "SELECT WhoOpened FROM Debtors WHERE IdNumber = 'D1'"))
+        Assert.Equal("", Field("DraraFenData.mdb", "SELECT WhoOpened FROM Creditors WHERE IdNumber = 'C1'"))
+    End Sub
+
+    <Fact>
+    Public Sub RemoveTakesThePickedDocumentOffTheAccount()
+        MakeAccounts()
+        Execute("DraraFenData.mdb", "INSERT INTO AttachedDocuments (AccountNumber, DocName, OnlineID) VALUES ('A100', 'Lease.pdf', 'LOCAL1')",
+                "INSERT INTO AttachedDocuments (AccountNumber, DocName, OnlineID) VALUES ('A100', 'Letter.doc', 'LOCAL1')")
+        Dim form = OpenAccount("A100")
+
+        form.lstDocList1.SelectedIndex = 0
+        CallPrivate(form, "cmdDelete1_Click", form.cmdDelete1, EventArgs.Empty)
+
+        Assert.Equal("Letter.doc", Field("DraraFenData.mdb", "SELECT group_concat(DocName) FROM AttachedDocuments"))
+        Assert.Equal(1, form.lstDocList1.Items.Count)
+        Assert.StartsWith("Letter.doc", CStr(form.lstDocList1.Items(0)))
     End Sub
 
     <Fact>
