@@ -113,7 +113,7 @@ Partial Public Class frmRPAccount
     ''' Lays the ticked letters of one debtor out again from the payment start date: the first
     ''' ticked letter is due on the start date, each next one a month later (Monthly) or the number
     ''' of days later (Days). A letter prints its days prior (m_lngDaysPrior, set by SetLetterNames
-    ''' for the account type) before it is due. Letters not ticked keep their dates.
+    ''' for the account type, held negated) before it is due. Letters not ticked keep their dates.
     ''' </summary>
     Private Sub ResetLetterDates(ByVal chkLetters() As CheckBox, ByVal txtDue() As TextBox, ByVal txtPrint() As TextBox,
                                  ByVal txtStart As TextBox, ByVal blnMonthly As Boolean, ByVal txtDays As TextBox)
@@ -138,7 +138,7 @@ Partial Public Class frmRPAccount
                     datDue = DateAdd(DateInterval.Day, shoCount * CInt(Val(txtDays.Text)), CDate(Trim(txtStart.Text)))
                 End If
                 txtDue(shoSlot).Text = CStr(datDue)
-                txtPrint(shoSlot).Text = CStr(DateAdd(DateInterval.Day, -m_lngDaysPrior(shoSlot + 1), datDue))
+                txtPrint(shoSlot).Text = CStr(DateAdd(DateInterval.Day, m_lngDaysPrior(shoSlot + 1), datDue))
                 shoCount = shoCount + 1
             End If
         Next

@@ -182,9 +182,8 @@ Public Class AccountLetterTests
     ' printed its days prior before it is due; without a start date nothing moves and the user is told.
     <Fact>
     Public Sub ResetDatesLayOutTheTickedLettersFromTheStartDate()
-        Dim form = OpenAccount()
-        Dim daysPrior = CType(form.GetType().GetField("m_lngDaysPrior", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), Short())
-        daysPrior(3) = 10
+        ' Letter 3 of a judgment prints 10 days before it is due (the judgment preferences).
+        Dim form = OpenAccount("UPDATE PreferencesJudgments SET Letter3J_Days = '10'")
         Check(form, "chkLetter032").Checked = True
         Check(form, "chkLetter052").Checked = True
         Check(form, "chkLetter122").Checked = True
