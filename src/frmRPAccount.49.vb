@@ -493,10 +493,13 @@ Partial Public Class frmRPAccount
     ''' Loads the account's Payment1 row into the payment grid: the inverse of SavePayment. Slot 5's
     ''' owed amounts (LastPrincipalOwed, LastInterestOwed, LastCourtOwed) and the interest each slot
     ''' took (AppInterest1-5) go back into the arrays UpdatePayments starts from. Runs on open while
-    ''' m_shoOnShow and m_shoSkipPaymentUpdate are 1, so filling the boxes raises no change.
+    ''' m_shoOnShow and m_shoSkipPaymentUpdate are 1, so filling the boxes raises no change. The
+    ''' Expenses row fills the expense and non-expense rows. An account without a Payment1 row gets
+    ''' one, and the insert is pending (m_shoInsertPayment = 1).
     ''' </summary>
     Private Sub PopulatePayment()
         Dim recRows As New DataTable
+        Dim recExpenses As New DataTable
         Dim strSQL As String
         Dim rowP As DataRow
         Dim shoCounter As Short
@@ -504,7 +507,13 @@ Partial Public Class frmRPAccount
 
         strSQL = "SELECT Payment1.* FROM Payment1 WHERE AccountNumber = ?" & OnlineFilter() & ";"
         FillAccountTable(strSQL, recRows, OnlineValues(m_strAccountNumber))
-        If recRows.Rows.Count = 0 Then Exit Sub
+        If recRows.Rows.Count = 0 Then
+            ' A new account (the menu inserts only its Judgment row): its Payment1 row is made here.
+            strSQL = "INSERT INTO Payment1 (AccountNumber, OnlineID) VALUES (?, ?);"
+            ExecuteAccountDB(strSQL, m_strAccountNumber, p_strOnlineID(p_shoDataBase) & "")
+            m_shoInsertPayment = 1
+            Exit Sub
+        End If
         rowP = recRows.Rows(0)
 
         For shoCounter = 1 To 5
@@ -551,6 +560,23 @@ Partial Public Class frmRPAccount
         If strValue > "" Then cboStateName.Text = strValue
         txtReviewInterest.Text = Trim(rowP("ReviewInterest").ToString)
         txtDateOwed.Text = DateText(rowP("DateOwed"))
+        chkCollectionFee.Checked = (UCase(rowP("CollectionFee").ToString) = "TRUE")
+
+        ' The expense and non-expense rows, from the account's Expenses row (the inverse of SaveExpenses).
+        strSQL = "SELECT Expenses.* FROM Expenses WHERE AccountNumber = ?" & OnlineFilter() & ";"
+        FillAccountTable(strSQL, recExpenses, OnlineValues(m_strAccountNumber))
+        If recExpenses.Rows.Count = 0 Then Exit Sub
+        rowP = recExpenses.Rows(0)
+        For shoCounter = 1 To 18
+            PaymentBox("txtExpenseAmount", shoCounter).Text = MoneyText(rowP("ExpenseAmount" & shoCounter))
+            PaymentBox("txtExpenseDate", shoCounter).Text = Trim(rowP("ExpenseDate" & shoCounter).ToString)
+            PaymentBox("txtExpenseMemo", shoCounter).Text = Trim(rowP("ExpenseMemo" & shoCounter).ToString)
+        Next
+        For shoCounter = 1 To 14
+            PaymentBox("txtNonExpenseAmount", shoCounter).Text = MoneyText(rowP("NonExpenseAmount" & shoCounter))
+            PaymentBox("txtNonExpenseDate", shoCounter).Text = Trim(rowP("NonExpenseDate" & shoCounter).ToString)
+            PaymentBox("txtNonExpenseMemo", shoCounter).Text = Trim(rowP("NonExpenseMemo" & shoCounter).ToString)
+        Next
     End Sub
 
     ''' <summary>
