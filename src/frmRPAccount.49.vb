@@ -494,8 +494,8 @@ Partial Public Class frmRPAccount
     ''' owed amounts (LastPrincipalOwed, LastInterestOwed, LastCourtOwed) and the interest each slot
     ''' took (AppInterest1-5) go back into the arrays UpdatePayments starts from. Runs on open while
     ''' m_shoOnShow and m_shoSkipPaymentUpdate are 1, so filling the boxes raises no change. The
-    ''' Expenses row fills the expense and non-expense rows. An account without a Payment1 row gets
-    ''' one, and the insert is pending (m_shoInsertPayment = 1).
+    ''' Expenses row fills the expense and non-expense rows. An account without a Payment1 or an
+    ''' Expenses row gets one, and the payment insert is pending (m_shoInsertPayment = 1).
     ''' </summary>
     Private Sub PopulatePayment()
         Dim recRows As New DataTable
@@ -504,6 +504,26 @@ Partial Public Class frmRPAccount
         Dim rowP As DataRow
         Dim shoCounter As Short
         Dim strValue As String
+
+        ' The expense and non-expense rows, from the account's Expenses row (the inverse of SaveExpenses);
+        ' a new account's row is made here, as its Payment1 row is below.
+        strSQL = "SELECT Expenses.* FROM Expenses WHERE AccountNumber = ?" & OnlineFilter() & ";"
+        FillAccountTable(strSQL, recExpenses, OnlineValues(m_strAccountNumber))
+        If recExpenses.Rows.Count = 0 Then
+            ExecuteAccountDB("INSERT INTO Expenses (AccountNumber, OnlineID) VALUES (?, ?);", m_strAccountNumber, p_strOnlineID(p_shoDataBase) & "")
+        Else
+            rowP = recExpenses.Rows(0)
+            For shoCounter = 1 To 18
+                PaymentBox("txtExpenseAmount", shoCounter).Text = MoneyText(rowP("ExpenseAmount" & shoCounter))
+                PaymentBox("txtExpenseDate", shoCounter).Text = Trim(rowP("ExpenseDate" & shoCounter).ToString)
+                PaymentBox("txtExpenseMemo", shoCounter).Text = Trim(rowP("ExpenseMemo" & shoCounter).ToString)
+            Next
+            For shoCounter = 1 To 14
+                PaymentBox("txtNonExpenseAmount", shoCounter).Text = MoneyText(rowP("NonExpenseAmount" & shoCounter))
+                PaymentBox("txtNonExpenseDate", shoCounter).Text = Trim(rowP("NonExpenseDate" & shoCounter).ToString)
+                PaymentBox("txtNonExpenseMemo", shoCounter).Text = Trim(rowP("NonExpenseMemo" & shoCounter).ToString)
+            Next
+        End If
 
         strSQL = "SELECT Payment1.* FROM Payment1 WHERE AccountNumber = ?" & OnlineFilter() & ";"
         FillAccountTable(strSQL, recRows, OnlineValues(m_strAccountNumber))
@@ -562,21 +582,6 @@ Partial Public Class frmRPAccount
         txtDateOwed.Text = DateText(rowP("DateOwed"))
         chkCollectionFee.Checked = (UCase(rowP("CollectionFee").ToString) = "TRUE")
 
-        ' The expense and non-expense rows, from the account's Expenses row (the inverse of SaveExpenses).
-        strSQL = "SELECT Expenses.* FROM Expenses WHERE AccountNumber = ?" & OnlineFilter() & ";"
-        FillAccountTable(strSQL, recExpenses, OnlineValues(m_strAccountNumber))
-        If recExpenses.Rows.Count = 0 Then Exit Sub
-        rowP = recExpenses.Rows(0)
-        For shoCounter = 1 To 18
-            PaymentBox("txtExpenseAmount", shoCounter).Text = MoneyText(rowP("ExpenseAmount" & shoCounter))
-            PaymentBox("txtExpenseDate", shoCounter).Text = Trim(rowP("ExpenseDate" & shoCounter).ToString)
-            PaymentBox("txtExpenseMemo", shoCounter).Text = Trim(rowP("ExpenseMemo" & shoCounter).ToString)
-        Next
-        For shoCounter = 1 To 14
-            PaymentBox("txtNonExpenseAmount", shoCounter).Text = MoneyText(rowP("NonExpenseAmount" & shoCounter))
-            PaymentBox("txtNonExpenseDate", shoCounter).Text = Trim(rowP("NonExpenseDate" & shoCounter).ToString)
-            PaymentBox("txtNonExpenseMemo", shoCounter).Text = Trim(rowP("NonExpenseMemo" & shoCounter).ToString)
-        Next
     End Sub
 
     ''' <summary>

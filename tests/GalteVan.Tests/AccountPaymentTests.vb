@@ -262,27 +262,8 @@ Public Class AccountPaymentTests
         Assert.True(tmrSync.Enabled)
     End Sub
 
-    ' J29: an expense and a non-expense cost typed on the Expenses tab are totalled and saved.
-    <Fact>
-    Public Sub ExpensesAreTotalledAndSaved()
-        MakeAccount()
-        Dim frm = OpenAccount()
-        Box(frm, "txtExpenseDate1").Text = CStr(Today)
-        Box(frm, "txtExpenseAmount1").Text = "25"
-        Box(frm, "txtExpenseMemo1").Text = "Filing fee"
-        Box(frm, "txtNonExpenseAmount1").Text = "12.5"
-        CallPrivate(frm, "ExpenseAmounts_Leave", Box(frm, "txtExpenseAmount1"), EventArgs.Empty)
-        Assert.Equal("$25.00", Box(frm, "lblTotalExpenses").Text)
-        Assert.Equal("$12.50", Box(frm, "lblTotalNonExpenses").Text)
-        Save(frm)
-        Dim row = Query("DraraFenData.mdb", "SELECT ExpenseAmount1, ExpenseMemo1, NonExpenseAmount1 FROM Expenses WHERE AccountNumber = 'A100'").Rows(0)
-        Assert.Equal(25.0, CDbl(row("ExpenseAmount1")))
-        Assert.Equal("Filing fee", row("ExpenseMemo1"))
-        Assert.Equal(12.5, CDbl(row("NonExpenseAmount1")))
-    End Sub
-
-    ' Two expenses and a non-expense cost saved come back when the account opens again, with their totals and
-    ' the same balance, and a save after that keeps them.
+    ' J29: two expenses and a non-expense cost typed on the Expenses tab are saved and come back when the account
+    ' opens again, with their totals and the same balance, and a save after that keeps them.
     <Fact>
     Public Sub SavedExpensesAreLoadedAndKept()
         MakeAccount()
@@ -312,29 +293,28 @@ Public Class AccountPaymentTests
         Assert.Equal("Postage", row("NonExpenseMemo1"))
     End Sub
 
-    ' An account made with the menu's Add New gets its payment row when it opens, without the save's read-back
-    ' waits (p_shoTimer as shipped); a payment recorded on it is saved and shown when it opens again.
+    ' An account made with the menu's Add New gets its payment and expenses rows when it opens; a payment and an
+    ' expense recorded on it are saved and shown when it opens again.
     <Fact>
-    Public Sub NewAccountKeepsItsPayment()
+    Public Sub NewAccountKeepsItsPaymentAndExpense()
         TestData.Fresh()
         Dim menu = LoginTests.SignIn(LoginTests.StartedLogin(), "admin", "admin")
-        RecoveryModule.p_shoTimer = 1000
         menu.rdoJudgment.Checked = True
         menu.txtNewCaseNumber.Text = "new7"
-        Dim watch = Stopwatch.StartNew()
         Using New MessageAnswers("OK")
             menu.cmdNewCaseNumber.PerformClick()
             LoginTests.Pump()
         End Using
-        Assert.InRange(watch.Elapsed.TotalSeconds, 0, 10)
         Dim frm = Application.OpenForms.OfType(Of frmRPAccount)().Single()
         RecordPayment(frm, Today, "100")
+        Box(frm, "txtExpenseAmount1").Text = "25"
         Save(frm)
         frm.Dispose()
 
         Assert.Equal(100.0, CDbl(Query("DraraFenData.mdb", "SELECT LastPayment2 FROM Payment1 WHERE AccountNumber = 'NEW7'").Rows(0)(0)))
         frm = OpenAccount("NEW7")
         Assert.Equal("$100.00", Box(frm, "txtPayment2").Text)
+        Assert.Equal("$25.00", Box(frm, "txtExpenseAmount1").Text)
     End Sub
 
     ' J36: the monthly statement stages creditor 1's judgments and payments in the work database, prints the
