@@ -777,6 +777,9 @@ Partial Public Class frmRPPreferences
         Select Case sender.SelectedIndex
             Case 0 : lblReport.Text = "C:\RecoveryPro\Letters\Scheduled Letters\Srpt" & strReport & "1.rpt"
             Case 1 : lblReport.Text = "C:\RecoveryPro\Letters\Scheduled Letters\Srpt" & strReport & "H1.rpt"
+            Case 2 : lblReport.Text = ""
+            Case 3 : lblReport.Text = "C:\RecoveryPro\Letters\Scheduled Letters\Srpt" & strReport & "2.rpt"
+            Case 4 : lblReport.Text = "C:\RecoveryPro\Letters\Scheduled Letters\Srpt" & strReport & "H2.rpt"
         End Select
     End Sub
 

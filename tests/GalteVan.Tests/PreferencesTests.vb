@@ -159,6 +159,18 @@ Public Class PreferencesTests
     End Sub
 
     <Fact>
+    Public Sub TheMonthlyStatementsStyle2ChoicesSaveTheirStyle2Reports()
+        LocalAdmin()
+        For Each pair In {Tuple.Create(3, "2", "Statement - Style 2"), Tuple.Create(4, "H2", "Statement - Custom Header; Style 2")}
+            Dim prefs = Open()
+            prefs.cboJCMonthlyStatement.SelectedIndex = pair.Item1
+            prefs.cmdSave.PerformClick()
+            Dim row = Query("DraraFenData.mdb", "SELECT JCMonthlyStatement, cboJCMonthlyStatement FROM PreferencesOther").Rows(0)
+            Assert.Equal({"C:\RecoveryPro\Letters\Scheduled Letters\SrptJCMonthlyStatement" & pair.Item2 & ".rpt", pair.Item3}, row.ItemArray.Select(Function(o) o.ToString()))
+        Next
+    End Sub
+
+    <Fact>
     Public Sub ABrowsedDatabasePathIsSavedAndTheProgramRestarts()
         LocalAdmin()
         Dim strFolder = Path.Combine(Environment.CurrentDirectory, "server")
