@@ -2621,5 +2621,8 @@ INSERT INTO PreferencesJudgments DEFAULT VALUES;
 INSERT INTO PreferencesSearches DEFAULT VALUES;
 INSERT INTO PreferencesSolicitations DEFAULT VALUES;
 INSERT INTO CompanyInfo (DefaultHeader, DefaultPool) VALUES ('Main', 'Main');
+-- LetterHeaders' 'Main' row is the one the sign-in upgrade copies from CompanyInfo (frmRPLogin.9.vb:170),
+-- whose letterhead columns are empty here, as is a fresh install's company ID.
+INSERT INTO LetterHeaders (HeaderName, CoNameLH, ContactLH, Address1LH, Address2LH, PhoneLH, WebsiteLH, EnvelopeReturnName, OnlineID) VALUES ('Main', '', '', '', '', '', '', '', '');
 INSERT INTO DefinedLabels (OnlineID) VALUES ('');
 COMMIT;

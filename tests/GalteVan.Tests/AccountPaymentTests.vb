@@ -391,7 +391,7 @@ Public Class AccountPaymentTests
         Execute("DraraFenData.mdb", "UPDATE Judgment SET DebtPool = 'West';" &
                 "INSERT INTO DebtPools (DebtPool, HeaderName) VALUES ('West', 'West Office');" &
                 "INSERT INTO LetterHeaders (HeaderName, CoNameLH, PhoneLH) VALUES ('West Office', 'Galte West', '555-0101');" &
-                "INSERT INTO LetterHeaders (HeaderName, CoNameLH, PhoneLH) VALUES ('Main', 'Galte Recovery', '555-0100');")
+                "UPDATE LetterHeaders SET CoNameLH = 'Galte Recovery', PhoneLH = '555-0100' WHERE HeaderName = 'Main';")
         Dim frm = OpenAccount()
         CallPrivate(frm, "GetHeaderName")
         CallPrivate(frm, "GetLetterHeader")

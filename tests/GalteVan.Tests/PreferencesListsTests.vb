@@ -57,7 +57,7 @@ Public Class PreferencesListsTests
     <Fact>
     Public Sub LetterHeadersAreAddedRenamedAndDeletedAndTheirPoolsFollow()
         PreferencesTests.LocalAdmin()
-        PreferencesTests.Execute("DraraFenData.mdb", "INSERT INTO LetterHeaders (HeaderName, CoNameLH) VALUES ('Main', 'Acme')")
+        PreferencesTests.Execute("DraraFenData.mdb", "UPDATE LetterHeaders SET CoNameLH = 'Acme' WHERE HeaderName = 'Main'")
         Dim prefs = PreferencesTests.Open()
         Assert.Equal("Acme", prefs.txtCoNameLH.Text)
         CallPrivate(prefs, "cmdNewHeader_Click", prefs.cmdNewHeader, EventArgs.Empty)
@@ -90,9 +90,21 @@ Public Class PreferencesListsTests
     End Sub
 
     <Fact>
+    Public Sub TheMainLetterHeadOfAFreshInstallIsSavedAndIsTheCompanysLetterhead()
+        PreferencesTests.LocalAdmin()
+        Dim prefs = PreferencesTests.Open()
+        prefs.txtCoNameLH.Text = "Acme Recovery"
+        CallPrivate(prefs, "cmdSaveHeader_Click", prefs.cmdSaveHeader, EventArgs.Empty)
+        prefs.cmdSave.PerformClick()
+        Assert.Equal({"Main:Acme Recovery"}, Names("SELECT HeaderName, CoNameLH FROM LetterHeaders"))
+        Assert.Equal("Acme Recovery", Query("DraraFenData.mdb", "SELECT CoNameLH FROM CompanyInfo").Rows(0)(0))
+        Assert.Equal("Acme Recovery", PreferencesTests.Open().txtCoNameLH.Text)
+    End Sub
+
+    <Fact>
     Public Sub ADeletedDebtPoolsUsersAndAccountsGoToTheDefaultPool()
         PreferencesTests.LocalAdmin()
-        PreferencesTests.Execute("DraraFenData.mdb", "INSERT INTO DebtPools (DebtPool, HeaderName) VALUES ('Main', 'Main'); INSERT INTO LetterHeaders (HeaderName) VALUES ('Main'), ('Bank')")
+        PreferencesTests.Execute("DraraFenData.mdb", "INSERT INTO DebtPools (DebtPool, HeaderName) VALUES ('Main', 'Main'); INSERT INTO LetterHeaders (HeaderName) VALUES ('Bank')")
         Dim prefs = PreferencesTests.Open()
         CallPrivate(prefs, "cmdNewPool_Click", prefs.cmdNewPool, EventArgs.Empty)
         prefs.txtDebtPool.Text = "Portfolio B"
