@@ -682,15 +682,15 @@ Partial Public Class frmRPToDoList
             End If
         End If
 
+        ' These carry this run's user filter in form fields and are set before PopReviewWip and
+        ' PopGarnishment are called.
+        m_strWhoAccount = l_strAssignedTo
+        m_shoMyAccounts = l_shoFilter    'filter those with no letter being printed on todo items
         PopReviewWip()
         ' Set again after PopReviewWip so the wait cursor shows while the remaining sections load.
         Cursor.Current = Cursors.WaitCursor
         Application.DoEvents()
 
-        ' These carry this run's user filter in form fields and are set before PopGarnishment is
-        ' called.
-        m_strWhoAccount = l_strAssignedTo
-        m_shoMyAccounts = l_shoFilter    'filter those with no letter being printed on todo items
         'lstPossGarnishments
         PopGarnishment()
         If m_shoPopDone = 0 Or p_strLastToDo = "possgarnishments" Then      'populate just 1 section

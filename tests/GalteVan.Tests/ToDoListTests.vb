@@ -231,6 +231,21 @@ Public Class ToDoListTests
     End Sub
 
     <Fact>
+    Public Sub ReviewsAndLastWorkedFollowTheUserFilterOfTheSameBuild()
+        Dim form = OpenToDo(True,
+            Account("A1", "ADMIN", "ReviewDate1, ReviewDescription1='" & Us(-1) & "', 'Call back'"),
+            Account("B1", "OTHER", "ReviewDate1, ReviewDescription1='" & Us(-1) & "', 'Call back'"),
+            Account("A2", "ADMIN"), Account("B2", "OTHER"))
+        Assert.Equal({"A1"}, Keys(form.lstReview))
+        Assert.Equal({"A2"}, Keys(form.lstWIP))
+        form.lstWhoAssigned.Items.Add("OTHER")
+        form.lstWhoAssigned.SelectedItem = "OTHER"
+        form.cmdReset.PerformClick()
+        Assert.Equal({"B1"}, Keys(form.lstReview))
+        Assert.Equal({"B2"}, Keys(form.lstWIP))
+    End Sub
+
+    <Fact>
     Public Sub EmptyWorklistsShowNothingWithoutAnError()
         Dim form = OpenToDo(False)
         For Each list In {form.lstLatePayments, form.lstReview, form.lstWIP, form.lstGarnishment, form.lstPossGarnishments, form.lstDebtorExams,
