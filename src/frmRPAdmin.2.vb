@@ -270,11 +270,13 @@ Partial Public Class frmRPAdmin
         CloseConnections()
 
         p_strFromScreen = "admin"
-        ' Back to the menu, unless Go to Account was chosen (3), the menu stayed open (entry refused) or
-        ' the program is ending.
+        ' Back to the menu, unless Go to Account was chosen (3), a lost connection the user gave up on
+        ' ends the program, or the menu stayed open (entry refused).
         If m_shoWhereToGo = 3 Then
             frmRPAccount.Show()
-        ElseIf p_shoDontCloseMain = 0 And p_shoSkipShutDown = 0 Then
+        ElseIf p_shoSkipShutDown = 1 Then
+            frmRPShutDown.Close()
+        ElseIf p_shoDontCloseMain = 0 Then
             frmRPMenu.Show()
         End If
 

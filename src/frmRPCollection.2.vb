@@ -63,6 +63,8 @@ Partial Public Class frmRPCollection
         PopulateAccountStatus()
         RebuildLists()
         m_shoHandler1 = 1
+        TimerUser.Enabled = True
+        TimerSync.Enabled = True
     End Sub
 
     Private Sub frmCollection_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -74,6 +76,8 @@ Partial Public Class frmRPCollection
         p_strFromScreen = "collection"
         ' 3: the manual dialer list is made and the account screen works through it; otherwise back to the menu.
         If m_shoWhereToGo = 3 Then
+            ' No account is handed over: the account screen opens on the list's first.
+            p_strAccountNumber = ""
             frmRPAccount.Show()
         Else
             frmRPMenu.Show()
@@ -289,8 +293,8 @@ Partial Public Class frmRPCollection
     ''' Writes the chosen worklist into Contact1 (the second dialer exchange file, p_strOnlinePath7A) as
     ''' the phone dialer writes a manual campaign: the table is emptied, then one row per account, each
     ''' account once (lstAccounts). The account screen then takes over (m_shoWhereToGo = 3).
-    ''' Lists keyed by debtor (possible garnishments, verify addresses, needed searches) fill IdNumber
-    ''' instead of ACCOUNTNO.
+    ''' Lists keyed by debtor (possible garnishments, verify addresses, needed searches) write the
+    ''' debtor's accounts from DebtorIndex.
     ''' </summary>
     Private Sub cmdManualDialer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdManualDialer.Click
 
@@ -301,6 +305,7 @@ Partial Public Class frmRPCollection
         Dim strDatabase As String
         Dim strId1 As String
         Dim strColumn As String = "ACCOUNTNO"
+        Dim strSQL As String
         Dim intPos As Integer
 
         If lstChosen Is Nothing OrElse lstChosen.Items.Count = 0 Then
@@ -341,16 +346,32 @@ Partial Public Class frmRPCollection
             strItem = Microsoft.VisualBasic.Left(strItem, intPos - 1)
             strKey = Microsoft.VisualBasic.Left(strItem, InStr(strItem & "#", "#") - 1)
 
-            strId1 = strKey & "#" & strOnlineID & "#" & strDatabase
-            If strKey > "" And Not lstAccounts.Items.Contains(strId1) Then
-                lstAccounts.Items.Add(strId1)
-                m_command7A.CommandText = "INSERT INTO Contact1 (" & strColumn & ", strDatabase, OnlineID) VALUES (?, ?, ?);"
-                m_command7A.Parameters.Clear()
-                m_command7A.Parameters.AddWithValue("Key", strKey)
-                m_command7A.Parameters.AddWithValue("strDatabase", strDatabase)
-                m_command7A.Parameters.AddWithValue("OnlineID", strOnlineID)
-                m_command7A.ExecuteNonQuery()
+            ' A debtor's key stands for the debtor's accounts (DebtorIndex): the account screen walks accounts.
+            m_recSelectAccounts = New DataTable()
+            If strColumn = "IdNumber" Then
+                strSQL = "SELECT AccountNumber FROM DebtorIndex WHERE IdNumber = ?"
+                If Val(strDatabase) > 1 Then strSQL = strSQL & " AND OnlineID = ?"
+                m_daDataAdapterAccounts = New OleDbDataAdapter(strSQL & " ORDER BY AccountNumber;", ConnectionFor(Val(strDatabase)))
+                m_daDataAdapterAccounts.SelectCommand.Parameters.AddWithValue("IdNumber", strKey)
+                If Val(strDatabase) > 1 Then m_daDataAdapterAccounts.SelectCommand.Parameters.AddWithValue("OnlineID", strOnlineID)
+                m_daDataAdapterAccounts.Fill(m_recSelectAccounts)
+            Else
+                m_recSelectAccounts.Columns.Add("AccountNumber")
+                m_recSelectAccounts.Rows.Add(strKey)
             End If
+            For Each rowAccount As DataRow In m_recSelectAccounts.Rows
+                strKey = Trim(rowAccount("AccountNumber").ToString)
+                strId1 = strKey & "#" & strOnlineID & "#" & strDatabase
+                If strKey > "" And Not lstAccounts.Items.Contains(strId1) Then
+                    lstAccounts.Items.Add(strId1)
+                    m_command7A.CommandText = "INSERT INTO Contact1 (ACCOUNTNO, strDatabase, OnlineID) VALUES (?, ?, ?);"
+                    m_command7A.Parameters.Clear()
+                    m_command7A.Parameters.AddWithValue("Key", strKey)
+                    m_command7A.Parameters.AddWithValue("strDatabase", strDatabase)
+                    m_command7A.Parameters.AddWithValue("OnlineID", strOnlineID)
+                    m_command7A.ExecuteNonQuery()
+                End If
+            Next
             ProgressBar1.Value += 1
             System.Windows.Forms.Application.DoEvents()
         Next
@@ -382,6 +403,57 @@ Partial Public Class frmRPCollection
             MsgBox("Unable to update RecoveryPro's Sync Time")
         End Try
         TimerSync.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the signed-in user's CurrentSigned and SignOutTime (UTC) fresh in the chosen database, as the
+    ''' menu's UserTimer does, so the lapse test of the other sign-ins does not take the user as gone.
+    ''' </summary>
+    Private Sub TimerUser_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerUser.Tick
+        Dim cmdUser As OleDbCommand
+
+        TimerUser.Enabled = False
+
+        m_strSQL = "UPDATE Users SET CurrentSigned = ?, SignOutTime = ? WHERE UserName = ?"
+        If p_shoDataBase > 1 Or p_shoHasOnline = 1 Then m_strSQL = m_strSQL & " AND OnlineID = ?"
+        m_strSQL = m_strSQL & ";"
+
+        Select Case p_shoDataBase
+            Case 1
+                If p_shoHasOnline = 1 And p_shoHasInternet = 1 Then
+                    GetOnlineConnection(m_ConnectionDB1)
+                    cmdUser = m_commandUserDB1
+                Else
+                    GetLocalConnection(m_Connection2, "You have failed to connect to your local database. RecoveryPro will now close.")
+                    cmdUser = m_commandUser2
+                End If
+            Case 2
+                GetConnectionDB2()
+                cmdUser = m_commandUserDB2
+            Case 3
+                GetConnectionDB3()
+                cmdUser = m_commandUserDB3
+            Case 4
+                GetConnectionDB4()
+                cmdUser = m_commandUserDB4
+            Case Else
+                GetConnectionDB5()
+                cmdUser = m_commandUserDB5
+        End Select
+
+        Try
+            cmdUser.CommandText = m_strSQL
+            cmdUser.Parameters.Clear()
+            cmdUser.Parameters.AddWithValue("CurrentSigned", Date.UtcNow)
+            cmdUser.Parameters.AddWithValue("SignOutTime", Date.UtcNow)
+            cmdUser.Parameters.AddWithValue("UserName", If(p_strUserID(p_shoDataBase), ""))
+            If p_shoDataBase > 1 Or p_shoHasOnline = 1 Then cmdUser.Parameters.AddWithValue("OnlineID", p_strOnlineID(p_shoDataBase))
+            cmdUser.ExecuteNonQuery()
+        Catch ex As Exception
+            ' A busy database misses one tick; the next one writes the time again.
+        End Try
+
+        TimerUser.Enabled = True
     End Sub
 
 #End Region

@@ -13,6 +13,8 @@ Partial Public Class frmRPGarnishees
 	Private m_ConnectionDB4 As OleDbConnection = New OleDbConnection(p_strOnlinePathDB4)
 	Private m_ConnectionDB5 As OleDbConnection = New OleDbConnection(p_strOnlinePathDB5)
 	Private m_ConnectionW As OleDbConnection = New OleDbConnection(p_strOnlinePathW)
+	Private m_Connection2 As OleDbConnection = New OleDbConnection(p_strUserPathPrefix & p_strUsersPath & p_strUserPassword)
+	Private m_ConnectionDB1 As OleDbConnection = New OleDbConnection(p_strOnlinePathDB1)
 	Private m_command As OleDbCommand = New OleDbCommand("", m_Connection)
 	Private m_command1 As OleDbCommand = New OleDbCommand("", m_Connection1)
 	Private m_commandDB2 As OleDbCommand = New OleDbCommand("", m_ConnectionDB2)
@@ -20,6 +22,8 @@ Partial Public Class frmRPGarnishees
 	Private m_commandDB4 As OleDbCommand = New OleDbCommand("", m_ConnectionDB4)
 	Private m_commandDB5 As OleDbCommand = New OleDbCommand("", m_ConnectionDB5)
 	Private m_commandW As OleDbCommand = New OleDbCommand("", m_ConnectionW)
+	Private m_commandUser2 As OleDbCommand = New OleDbCommand("", m_Connection2)
+	Private m_commandUserDB1 As OleDbCommand = New OleDbCommand("", m_ConnectionDB1)
 	Private m_daDataAdapter As OleDbDataAdapter
 	Private m_recSelect As DataTable = New DataTable()
 	

@@ -66,6 +66,8 @@ Partial Public Class frmRPGarnishees
         PopulateNameList()
         PopulateLetterList()
         cmdNew.Enabled = True
+        TimerUser.Enabled = True
+        TimerSync.Enabled = True
     End Sub
 
     Private Sub frmGarnishees_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -510,6 +512,58 @@ Partial Public Class frmRPGarnishees
         TimerSync.Enabled = True
     End Sub
 
+    ''' <summary>
+    ''' Keeps the signed-in user's CurrentSigned and SignOutTime (UTC) fresh in the chosen database, as the
+    ''' menu's UserTimer does, so the lapse test of the other sign-ins does not take the user as gone.
+    ''' </summary>
+    Private Sub TimerUser_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerUser.Tick
+        Dim cmdUser As OleDbCommand
+        Dim strSQL As String
+
+        TimerUser.Enabled = False
+
+        strSQL = "UPDATE Users SET CurrentSigned = ?, SignOutTime = ? WHERE UserName = ?"
+        If p_shoDataBase > 1 Or p_shoHasOnline = 1 Then strSQL = strSQL & " AND OnlineID = ?"
+        strSQL = strSQL & ";"
+
+        Select Case p_shoDataBase
+            Case 1
+                If p_shoHasOnline = 1 And p_shoHasInternet = 1 Then
+                    GetOnlineConnection(m_ConnectionDB1)
+                    cmdUser = m_commandUserDB1
+                Else
+                    GetConnection2()
+                    cmdUser = m_commandUser2
+                End If
+            Case 2
+                GetConnectionDB2()
+                cmdUser = m_commandDB2
+            Case 3
+                GetConnectionDB3()
+                cmdUser = m_commandDB3
+            Case 4
+                GetConnectionDB4()
+                cmdUser = m_commandDB4
+            Case Else
+                GetConnectionDB5()
+                cmdUser = m_commandDB5
+        End Select
+
+        Try
+            cmdUser.CommandText = strSQL
+            cmdUser.Parameters.Clear()
+            cmdUser.Parameters.AddWithValue("CurrentSigned", Date.UtcNow)
+            cmdUser.Parameters.AddWithValue("SignOutTime", Date.UtcNow)
+            cmdUser.Parameters.AddWithValue("UserName", If(p_strUserID(p_shoDataBase), ""))
+            If p_shoDataBase > 1 Or p_shoHasOnline = 1 Then cmdUser.Parameters.AddWithValue("OnlineID", p_strOnlineID(p_shoDataBase))
+            cmdUser.ExecuteNonQuery()
+        Catch ex As Exception
+            ' A busy database misses one tick; the next one writes the time again.
+        End Try
+
+        TimerUser.Enabled = True
+    End Sub
+
 #End Region
 
 #Region "Connections"
@@ -547,6 +601,25 @@ DiaErr2:
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         If MsgBox("Your local server is busy. Do you want to try to reconnect?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Server Busy - Retry?") = MsgBoxResult.No Then
             MsgBox("There was a problem finding the RecoveryProBK.mdb (backup) database. See preferences for options or contact support.", MsgBoxStyle.Critical)
+            Me.Close()
+        Else
+            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
+            Resume
+        End If
+    End Sub
+
+    Private Sub GetConnection2()
+        On Error GoTo DiaErr4
+        Dim intCount As Short
+        If m_Connection2.State = ConnectionState.Broken Then m_Connection2.Close()
+        If m_Connection2.State = ConnectionState.Closed Then m_Connection2.Open()
+        Exit Sub
+DiaErr4:
+        intCount = intCount + 1
+        If intCount < 10 Then Resume
+        System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+        If MsgBox("Your local server is busy. Do you want to try to reconnect?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Server Busy - Retry?") = MsgBoxResult.No Then
+            MsgBox("You have failed to connect to your local database. The Garnishees screen will now close.", MsgBoxStyle.Critical)
             Me.Close()
         Else
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
@@ -619,6 +692,8 @@ L0:
         If m_ConnectionDB4.State = ConnectionState.Open Or m_ConnectionDB4.State = ConnectionState.Broken Then m_ConnectionDB4.Close()
         If m_ConnectionDB5.State = ConnectionState.Open Or m_ConnectionDB5.State = ConnectionState.Broken Then m_ConnectionDB5.Close()
         If m_ConnectionW.State = ConnectionState.Open Or m_ConnectionW.State = ConnectionState.Broken Then m_ConnectionW.Close()
+        If m_Connection2.State = ConnectionState.Open Or m_Connection2.State = ConnectionState.Broken Then m_Connection2.Close()
+        If m_ConnectionDB1.State = ConnectionState.Open Or m_ConnectionDB1.State = ConnectionState.Broken Then m_ConnectionDB1.Close()
     End Sub
 
 #End Region

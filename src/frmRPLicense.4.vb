@@ -91,8 +91,13 @@ Partial Public Class frmRPLicense
         CloseConnections()
 
         p_strFromScreen = "license"
-        ' Back to the menu, unless it stayed open (entry refused) or the program is ending.
-        If p_shoDontCloseMain = 0 And p_shoSkipShutDown = 0 Then frmRPMenu.Show()
+        ' A lost connection the user gave up on ends the program; otherwise back to the menu, unless it
+        ' stayed open (entry refused).
+        If p_shoSkipShutDown = 1 Then
+            frmRPShutDown.Close()
+        ElseIf p_shoDontCloseMain = 0 Then
+            frmRPMenu.Show()
+        End If
 
     End Sub
 

@@ -80,6 +80,7 @@ Partial Public Class frmRPMenu
         If cmdSwatch IsNot Nothing Then p_clrFontColorDefault = cmdSwatch.ForeColor
         For Each cmdButton As Button In HoverButtons()
             cmdButton.BackColor = p_clrBackColorDefault
+            cmdButton.ForeColor = p_clrFontColorDefault
         Next
 
         ' Accounts per database (billing reads them) on the first showing and after an account was added.
@@ -680,18 +681,26 @@ Partial Public Class frmRPMenu
     Private Sub cmdOwedCreditors_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdOwedCreditors.Click
         Cursor.Current = Cursors.WaitCursor
         CloseConnections()
+        p_shoDontCloseMain = 0
         frmRPOwedCreditors.Show()
-        m_shoWhereToGo = 1
-        Me.Close()
+        ' A wrong password sets p_shoDontCloseMain while the screen is shown: the menu stays.
+        If p_shoDontCloseMain = 0 Then
+            m_shoWhereToGo = 1
+            Me.Close()
+        End If
         Cursor.Current = Cursors.Default
     End Sub
 
     Private Sub cmdPhoneDialer_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdPhoneDialer.Click
         Cursor.Current = Cursors.WaitCursor
         CloseConnections()
+        p_shoDontCloseMain = 0
         frmRPPhoneDialer.Show()
-        m_shoWhereToGo = 1
-        Me.Close()
+        ' A wrong password sets p_shoDontCloseMain while the screen is shown: the menu stays.
+        If p_shoDontCloseMain = 0 Then
+            m_shoWhereToGo = 1
+            Me.Close()
+        End If
         Cursor.Current = Cursors.Default
     End Sub
 

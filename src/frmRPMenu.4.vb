@@ -13,6 +13,8 @@ Partial Public Class frmRPMenu
         Dim sizScreen As Size
 
         Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
+        ' Before the window is mapped: the designer's Minimized would leave it iconified under a window manager.
+        Me.WindowState = FormWindowState.Maximized
 
         sizScreen = System.Windows.Forms.SystemInformation.PrimaryMonitorSize
         intScreenHeight = sizScreen.Height

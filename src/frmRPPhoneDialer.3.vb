@@ -90,6 +90,8 @@ Partial Public Class frmRPPhoneDialer
         CloseConnections()
         ' 1: the manual list is made and the account screen works through it; otherwise back to the menu.
         If m_shoWhereToGo = 1 Then
+            ' No account is handed over: the account screen opens on the list's first.
+            p_strAccountNumber = ""
             frmRPAccount.Show()
         Else
             frmRPMenu.Show()

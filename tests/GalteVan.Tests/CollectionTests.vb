@@ -178,6 +178,38 @@ Public Class CollectionTests
     End Sub
 
     <Fact>
+    Public Sub ManualDialerListOpensOnItsOwnFirstAccount()
+        Dim form = OpenCollection(True,
+            Account("A1", "ADMIN"), LatePayment("A1", -3),
+            Account("A2", "ADMIN"), LatePayment("A2", -3))
+        ' An account of an earlier list was the last one open.
+        p_strAccountNumber = "A9"
+        form.rdoLatePayments.Checked = True
+
+        form.cmdManualDialer.PerformClick()
+
+        Dim screen = Application.OpenForms.OfType(Of frmRPAccount)().Single()
+        Assert.Equal(Query("Contact1.mdb", "SELECT ACCOUNTNO FROM Contact1").Rows(0)(0), p_strAccountNumber)
+        Assert.Equal("Record #: 1 of 2", screen.lblDebtorCount.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ManualDialerFromADebtorListHandsOverTheDebtorsAccounts()
+        Dim form = OpenCollection(True,
+            "UPDATE PreferencesOther SET VerifyDays = '180'",
+            Account("A1", "ADMIN"), Account("A2", "ADMIN"),
+            "INSERT INTO Debtors (IdNumber, OnlineID, Active_Debtor, VerifiedAddress, Judgment, D_ADDRESS, D_CITY, D_State, D_Zip, Address_Date, Address_Verified_Date) VALUES ('D1', 'local', 1, 1, 1, '1 Elm St', 'Dover', 'DE', '19901', '" & Iso(-400) & "', '" & Iso(-400) & "')",
+            "INSERT INTO DebtorIndex (AccountNumber, IdNumber, OnlineID) VALUES ('A2', 'D1', 'local'), ('A1', 'D1', 'local')")
+        form.rdoVerifyAddresses.Checked = True
+
+        form.cmdManualDialer.PerformClick()
+
+        Assert.Equal({"A1", "A2"}, Query("Contact1.mdb", "SELECT ACCOUNTNO FROM Contact1").Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString))
+        Assert.Equal("A1", p_strAccountNumber)
+        Assert.Equal("Record #: 1 of 2", Application.OpenForms.OfType(Of frmRPAccount)().Single().lblDebtorCount.Text)
+    End Sub
+
+    <Fact>
     Public Sub ManualDialerWithoutAChosenListSaysSo()
         Dim form = OpenCollection(True)
         Using answers As New MessageAnswers("OK")

@@ -6,7 +6,7 @@ Public Class LicenseTests
     Implements IDisposable
 
     ''' <summary>Types strAnswer into the program's password InputBox (a form titled "Password Required") and clicks OK.</summary>
-    Private Class PasswordAnswer
+    Friend Class PasswordAnswer
         Implements IDisposable
         Private ReadOnly m_strAnswer As String
         Private WithEvents m_Timer As New Timer With {.Interval = 50}
@@ -29,6 +29,20 @@ Public Class LicenseTests
         End Sub
     End Class
 
+    ''' <summary>
+    ''' The program's host (its default instance, hidden as the login leaves it), without the FormClosed that ends
+    ''' the process with End: the test sees the host close and the runner lives on.
+    ''' </summary>
+    Friend Shared Function HostWithoutItsEnd() As frmRPShutDown
+        Dim forms = GetType(frmRPShutDown).Assembly.GetType("GalteVan.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Dim host As frmRPShutDown = forms.GetType().GetProperty("frmRPShutDown").GetValue(forms)
+        RemoveHandler host.FormClosed, DirectCast([Delegate].CreateDelegate(GetType(FormClosedEventHandler), host, "frmShutDown_FormClosed"), FormClosedEventHandler)
+        RemoveHandler host.Shown, DirectCast([Delegate].CreateDelegate(GetType(EventHandler), host, "frmShutDown_Shown"), EventHandler)
+        host.Show()
+        host.Hide()
+        Return host
+    End Function
+
     Private Sub OpenAsTheMenuDoes(strPassword As String)
         TestData.Fresh()
         p_shoHasInternet = 1
@@ -40,6 +54,7 @@ Public Class LicenseTests
     Public Sub WithoutTheLicenceServerTheScreenShowsTheLocalStatusThenTakesTheProgramsNoConnectionPath()
         OpenAsTheMenuDoes("")
         p_lngAccountCount = 7
+        Dim host = HostWithoutItsEnd()
         Dim license As New frmRPLicense
         Using answers As New MessageAnswers("No", "OK")
             license.Show()
@@ -53,6 +68,9 @@ Public Class LicenseTests
         Assert.True(license.rdo5.Checked)
         Assert.True(license.IsDisposed)
         Assert.Equal(0, license.lstSearches.Items.Count)
+        ' "RecoveryPro will now close": the host is closed, and no menu comes back.
+        Assert.True(host.IsDisposed)
+        Assert.Empty(Application.OpenForms.OfType(Of frmRPMenu)())
     End Sub
 
     <Fact>

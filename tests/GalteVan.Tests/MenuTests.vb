@@ -239,6 +239,21 @@ Public Class MenuTests
     End Sub
 
     <Theory>
+    <InlineData("cmdOwedCreditors_Click")>
+    <InlineData("cmdPhoneDialer_Click")>
+    Public Sub AWrongPreferencePasswordKeepsTheMenu(strHandler As String)
+        Dim menu = SignedInMenu()
+        p_strPassword(1) = "secret"
+        Using typed As New LicenseTests.PasswordAnswer("guess"), answers As New MessageAnswers("OK")
+            CallPrivate(menu, strHandler, menu, EventArgs.Empty)
+            LoginTests.Pump()
+            Assert.Contains("Invalid Password", answers.Messages)
+        End Using
+        Assert.False(menu.IsDisposed)
+        Assert.True(menu.Visible)
+    End Sub
+
+    <Theory>
     <InlineData("cmdQuickCollection_Click", "frmRPCollection")>
     <InlineData("cmdGarnishees_Click", "frmRPGarnishees")>
     Public Sub ClosingAScreenReturnsToTheMenu(strHandler As String, strForm As String)

@@ -186,12 +186,15 @@ Public Class PhoneDialerTests
         MakeData()
         Dim dialer = OpenDialer()
         Pick(dialer, dialer.lstNameList, "Acme Bank")
+        ' An account of an earlier list was the last one open: the account screen opens on this list's first.
+        p_strAccountNumber = "A9"
 
         dialer.cmdManualDialer.PerformClick()
 
         Dim rows = Query("Contact1.mdb", "SELECT ACCOUNTNO, CAST(strDatabase AS TEXT) AS strDatabase FROM Contact1 ORDER BY ACCOUNTNO").Rows.Cast(Of DataRow)()
         Assert.Equal({"A1", "A2"}, rows.Select(Function(r) r("ACCOUNTNO").ToString))
         Assert.All(rows, Sub(r) Assert.Equal("1", r("strDatabase")))
+        Assert.Equal(rows.First()("ACCOUNTNO").ToString, p_strAccountNumber)
         Assert.Equal(0, PowerList().Rows.Count)
         Assert.True(dialer.IsDisposed)
     End Sub
