@@ -105,6 +105,25 @@ Public Class AdminTests
         Assert.EndsWith("#C1", CStr(admin.lstAccess.Items(0)))
     End Sub
 
+    ' A lost connection the user gives up on: "RecoveryPro will now close" closes the screen and the host, and no
+    ' menu comes back.
+    <Fact>
+    Public Sub GivingUpOnALostConnectionEndsTheProgram()
+        TwoCollectorsThreeAccounts()
+        Dim host = LicenseTests.HostWithoutItsEnd()
+        Dim admin As New frmRPAdmin
+        admin.Show()
+        Application.DoEvents()
+        Dim unreachable = admin.GetType().GetField("m_ConnectionDB2", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(admin)
+        Using answers As New MessageAnswers("No", "OK")
+            CallPrivate(admin, "GetConnection", unreachable)
+            Assert.Contains("You need an internet connection to run RecoveryPro", answers.Messages)
+        End Using
+        Assert.True(admin.IsDisposed)
+        Assert.True(host.IsDisposed)
+        Assert.Empty(Application.OpenForms.OfType(Of frmRPMenu)())
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
