@@ -2,23 +2,29 @@ Imports System.Data.OleDb
 Partial Public Class frmRPPreferences
     Inherits System.Windows.Forms.Form
 
-    Private Sub txtState4_Leave(ByVal Sender As Object, ByVal e As System.EventArgs) Handles txtState4.Leave
+    Private Sub txtState_Leave(ByVal Sender As Object, ByVal e As System.EventArgs) Handles txtState1.Leave, txtState2.Leave, txtState3.Leave, txtState4.Leave
 
 
         Dim shoState As Int16
         Dim shoCharacter As Int16
+        ' Any of the four state boxes: its number and the name it had before this edit.
+        Dim shoBox As Int16 = CShort(Val(Microsoft.VisualBasic.Right(Sender.Name, 1)))
+        Dim strOldState As String = Choose(shoBox, m_strState1, m_strState2, m_strState3, m_strState4)
         Sender.text = Trim(Sender.text)
 
         shoState = 0
         shoCharacter = 0
         If Sender.text > "" Then
-            If Sender.Text = txtState1.Text Then
+            If Sender IsNot txtState1 And Sender.Text = txtState1.Text Then
                 shoState = 1
             End If
-            If Sender.Text = txtState2.Text Then
+            If Sender IsNot txtState2 And Sender.Text = txtState2.Text Then
                 shoState = 1
             End If
-            If Sender.Text = txtState3.Text Then
+            If Sender IsNot txtState3 And Sender.Text = txtState3.Text Then
+                shoState = 1
+            End If
+            If Sender IsNot txtState4 And Sender.Text = txtState4.Text Then
                 shoState = 1
             End If
 
@@ -58,10 +64,10 @@ Partial Public Class frmRPPreferences
                     cboStateName.Items.Add(txtState4.Text)
                 End If
 
-                If txtState4.Text <> m_strState4 And m_strState4 > "" Then
+                If Sender.Text <> strOldState And strOldState > "" Then
                     System.Windows.Forms.Cursor.Current = Cursors.WaitCursor()
-                    m_strWrite = "UPDATE StateAPRHistory SET StateName = '" & txtState4.Text
-                    m_strWrite = m_strWrite & "' WHERE StateName = '" & Replace(m_strState4, "'", "''") & "'"
+                    m_strWrite = "UPDATE StateAPRHistory SET StateName = '" & Sender.Text
+                    m_strWrite = m_strWrite & "' WHERE StateName = '" & Replace(strOldState, "'", "''") & "'"
                     If p_shoDataBase > 1 Then
                         m_strWrite = m_strWrite & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "'"
                     End If
@@ -83,7 +89,7 @@ Partial Public Class frmRPPreferences
                     If p_shoHasOnline = 1 Or p_shoDataBase > 1 Then
                         Dim strSQL As String
                         strSQL = "SELECT AccountNumber FROM Payment1"
-                        strSQL = strSQL & " WHERE StateName = '" & Replace(m_strState4, "'", "''") & "'"
+                        strSQL = strSQL & " WHERE StateName = '" & Replace(strOldState, "'", "''") & "'"
                         If p_shoDataBase > 1 Then
                             strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "'"
                         End If
@@ -129,8 +135,8 @@ Partial Public Class frmRPPreferences
 
                     End If
 
-                    m_strWrite = "UPDATE Payment1 SET StateName = '" & txtState4.Text
-                    m_strWrite = m_strWrite & "' WHERE StateName = '" & Replace(m_strState4, "'", "''") & "'"
+                    m_strWrite = "UPDATE Payment1 SET StateName = '" & Sender.Text
+                    m_strWrite = m_strWrite & "' WHERE StateName = '" & Replace(strOldState, "'", "''") & "'"
                     If p_shoDataBase > 1 Then
                         m_strWrite = m_strWrite & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "'"
                     End If
@@ -162,7 +168,7 @@ Partial Public Class frmRPPreferences
                     If p_shoHasOnline = 1 Or p_shoDataBase > 1 Then
                         Dim strSQL As String
                         strSQL = "SELECT AccountNumber FROM Payment2"
-                        strSQL = strSQL & " WHERE StateName = '" & Replace(m_strState4, "'", "''") & "'"
+                        strSQL = strSQL & " WHERE StateName = '" & Replace(strOldState, "'", "''") & "'"
                         If p_shoDataBase > 1 Then
                             strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "'"
                         End If
@@ -208,8 +214,8 @@ Partial Public Class frmRPPreferences
 
                     End If
 
-                    m_strWrite = "UPDATE Payment2 SET StateName = '" & txtState4.Text
-                    m_strWrite = m_strWrite & "' WHERE StateName = '" & Replace(m_strState4, "'", "''") & "'"
+                    m_strWrite = "UPDATE Payment2 SET StateName = '" & Sender.Text
+                    m_strWrite = m_strWrite & "' WHERE StateName = '" & Replace(strOldState, "'", "''") & "'"
                     If p_shoDataBase > 1 Then
                         m_strWrite = m_strWrite & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "'"
                     End If
@@ -237,8 +243,13 @@ Partial Public Class frmRPPreferences
                         End If
                     End If
 
-                    m_strState4 = txtState4.Text
-                    m_shoStateNumber = 4
+                    Select Case shoBox
+                        Case 1 : m_strState1 = Sender.Text
+                        Case 2 : m_strState2 = Sender.Text
+                        Case 3 : m_strState3 = Sender.Text
+                        Case Else : m_strState4 = Sender.Text
+                    End Select
+                    m_shoStateNumber = shoBox
                     Call PopulateStateAPRHistory()
                     System.Windows.Forms.Cursor.Current = Cursors.Default()
 

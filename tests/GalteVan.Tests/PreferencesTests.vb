@@ -332,6 +332,27 @@ Public Class PreferencesTests
         p_shoHasLoanMod(1) = 0
     End Sub
 
+    ' A state box renamed: the accounts and rate history of the old name take the new one; a name another box
+    ' holds is refused.
+    <Fact>
+    Public Sub ARenamedStateMovesItsAccountsAndADuplicateIsRefused()
+        LocalAdmin()
+        Execute("DraraFenData.mdb", "UPDATE PreferencesOther SET State1 = 'Ohio', State4 = 'Iowa'; INSERT INTO Payment1 (AccountNumber, StateName) VALUES ('A1', 'Ohio'); " &
+                "INSERT INTO StateAPRHistory (StateName, NewAPR, StartDate, EnteredDate) VALUES ('Ohio', '5', '2026-01-01', '2026-01-02')")
+        Dim prefs = Open()
+        prefs.txtState1.Text = "Texas"
+        CallPrivate(prefs, "txtState_Leave", prefs.txtState1, EventArgs.Empty)
+        Assert.Equal("Texas", Query("DraraFenData.mdb", "SELECT StateName FROM Payment1 WHERE AccountNumber = 'A1'").Rows(0)(0))
+        Assert.Equal("Texas", Query("DraraFenData.mdb", "SELECT StateName FROM StateAPRHistory").Rows(0)(0))
+
+        Using answers As New MessageAnswers("OK")
+            prefs.txtState2.Text = "Iowa"
+            CallPrivate(prefs, "txtState_Leave", prefs.txtState2, EventArgs.Empty)
+            Assert.Equal({"Iowa is already being used."}, answers.Messages)
+        End Using
+        Assert.Equal("", prefs.txtState2.Text)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Reset()
     End Sub
