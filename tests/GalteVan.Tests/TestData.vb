@@ -59,7 +59,8 @@ Module TestData
         Dim table As New DataTable
         Using con As New SqliteConnection("Data Source=" & DataFile(strFile))
             con.Open()
-            Using da As New SqliteDataAdapter(strSQL, con)
+            ' The command is disposed here, before its connection closes: Mono's adapter leaves it to the finalizer.
+            Using cmd As New SqliteCommand(strSQL, con), da As New SqliteDataAdapter(cmd)
                 da.Fill(table)
             End Using
         End Using
