@@ -115,6 +115,9 @@ Public Class AccountLetterTests
         End Sub
         Private Sub m_Timer_Tick(sender As Object, e As EventArgs) Handles m_Timer.Tick
             For Each dlg In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.Modal AndAlso f.GetType().Name <> "MessageBoxForm").ToList()
+                ' The garnishee screen is closed once its Shown work has started its timers, as a user could:
+                ' closed sooner, that work would start them on a closed screen, to tick on in later tests.
+                If TypeOf dlg Is frmRPGarnishees AndAlso Not DirectCast(dlg, frmRPGarnishees).TimerUser.Enabled Then Continue For
                 Closed.Add(dlg.GetType().Name)
                 dlg.DialogResult = DialogResult.OK
                 If TypeOf dlg Is frmRPGarnishees Then dlg.Close()

@@ -31,6 +31,10 @@ Module TestData
     End Function
 
     Public Function Fresh() As String
+        ' What the last test left is finalized here, while no window draws: Mono's drawing library (libgdiplus,
+        ' pango, cairo) is not safe from the finalizer thread while the test's thread draws.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         ResetGlobals()
         Dim strFolder As String = Path.Combine(Path.GetTempPath(), "galtevan-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(strFolder, "c:\drarafen\application\application files"))
