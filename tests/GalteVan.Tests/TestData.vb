@@ -26,6 +26,23 @@ Module TestData
         p_strTodaysDate(3) = CStr(Today.AddDays(2))
     End Sub
 
+    ''' <summary>
+    ''' Stops every timer the last test left running. A screen closed while its Shown work waits in DoEvents
+    ''' starts its timers after its close, and they would tick in later tests against other data (a keep-alive
+    ''' tick then asks "Online server is busy", a box no test answers). Mono keeps them in its X11 driver's queues.
+    ''' </summary>
+    Private Sub StopTimers()
+        Dim driver As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
+        Dim queues = CType(driver.GetField("MessageQueues", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing), Collections.Hashtable)
+        If queues Is Nothing Then Return
+        For Each queue In queues.Values.Cast(Of Object)().ToList()
+            Dim timers = CType(queue.GetType().GetField("timer_list", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(queue), Collections.ArrayList)
+            For Each t As Timer In timers.ToArray()
+                t.Stop()
+            Next
+        Next
+    End Sub
+
     Private Function CopyOf(value As Object) As Object
         Return If(TypeOf value Is Array, DirectCast(value, Array).Clone(), value)
     End Function
@@ -35,6 +52,7 @@ Module TestData
         ' pango, cairo) is not safe from the finalizer thread while the test's thread draws.
         GC.Collect()
         GC.WaitForPendingFinalizers()
+        StopTimers()
         ResetGlobals()
         Dim strFolder As String = Path.Combine(Path.GetTempPath(), "galtevan-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(strFolder, "c:\drarafen\application\application files"))
