@@ -111,6 +111,8 @@ Partial Public Class frmRPToDoList
         GetLetterTypes()
 
         PopulateLists()
+        ' A Cancel while the lists load has closed the screen.
+        If m_shoCancel = 1 Then Exit Sub
 
         TimerUser.Enabled = True
         TimerSync.Enabled = True

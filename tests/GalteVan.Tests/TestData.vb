@@ -27,18 +27,21 @@ Module TestData
     End Sub
 
     ''' <summary>
-    ''' Stops every timer the last test left running. A screen closed while its Shown work waits in DoEvents
-    ''' starts its timers after its close, and they would tick in later tests against other data (a keep-alive
-    ''' tick then asks "Online server is busy", a box no test answers). Mono keeps them in its X11 driver's queues.
+    ''' Stops the program's timers the last test left running. A screen closed while its Shown work waits in
+    ''' DoEvents starts its timers after its close, and they would tick in later tests against other data (a
+    ''' keep-alive tick then asks "Online server is busy", a box no test answers). Mono keeps the timers in its
+    ''' X11 driver's queues; its own (the mouse hover) are left alone.
     ''' </summary>
     Private Sub StopTimers()
         Dim driver As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
         Dim queues = CType(driver.GetField("MessageQueues", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing), Collections.Hashtable)
         If queues Is Nothing Then Return
+        Dim tick As FieldInfo = GetType(Timer).GetField("Tick", BindingFlags.Instance Or BindingFlags.NonPublic)
         For Each queue In queues.Values.Cast(Of Object)().ToList()
             Dim timers = CType(queue.GetType().GetField("timer_list", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(queue), Collections.ArrayList)
             For Each t As Timer In timers.ToArray()
-                t.Stop()
+                Dim handler = CType(tick.GetValue(t), [Delegate])
+                If handler IsNot Nothing AndAlso handler.Target IsNot Nothing AndAlso handler.Target.GetType().Assembly Is GetType(frmRPMenu).Assembly Then t.Stop()
             Next
         Next
     End Sub

@@ -328,6 +328,7 @@ Public Class ToDoListTests
         p_strLastToDo = "latepayments"
         form.cmdExit.PerformClick()
         Assert.True(form.IsDisposed)
+        Assert.False(form.TimerUser.Enabled)
         Assert.Equal("todolist", p_strFromScreen)
         Assert.Equal("", p_strLastToDo)
         Assert.Equal(0, p_shoOpenfrmToDoList)
@@ -392,6 +393,7 @@ Public Class ToDoListTests
         form.Show()
         Application.DoEvents()
         Assert.True(form.IsDisposed)
+        Assert.False(form.TimerUser.Enabled)
         Assert.Equal("todolist", p_strFromScreen)
     End Sub
 
