@@ -12,6 +12,11 @@ Namespace Global.System.Data.OleDb
         Friend Sqlite As SqliteConnection
         Friend FilePath As String
 
+        ' Mono.Data.Sqlite closes a connection nobody closed from the finalizer thread, and SQLite's close there
+        ' has corrupted the heap while the program ran on. So each open connection is held here, and the next
+        ' Open closes, on the program's own thread, those whose OleDbConnection is gone.
+        Private Shared ReadOnly s_Opened As New List(Of KeyValuePair(Of WeakReference, SqliteConnection))
+
         Public Sub New(ByVal connectionString As String)
             m_strConnectionString = connectionString
         End Sub
@@ -40,6 +45,7 @@ Namespace Global.System.Data.OleDb
             If State = ConnectionState.Open Then Throw New InvalidOperationException("The connection was not closed. The connection's current state is open.")
             If ConnectionString = "" Then Throw New InvalidOperationException("The ConnectionString property has not been initialized.")
             Dim strSource As String = DataSource(ConnectionString)
+            CloseDropped()
             Dim strFile As String = FindFile(strSource)
             If strFile Is Nothing Then Throw New Exception("Could not find file '" & strSource & "'.")
             ' A statement on a locked database waits up to 5 seconds (the commands' timeout) before it fails.
@@ -52,11 +58,28 @@ Namespace Global.System.Data.OleDb
             End Try
             Sqlite = cnn
             FilePath = strFile
+            SyncLock s_Opened
+                s_Opened.Add(New KeyValuePair(Of WeakReference, SqliteConnection)(New WeakReference(Me), cnn))
+            End SyncLock
         End Sub
 
         Public Sub Close()
-            If Sqlite IsNot Nothing Then Sqlite.Dispose()
+            If Sqlite IsNot Nothing Then
+                SyncLock s_Opened
+                    s_Opened.RemoveAll(Function(pair) pair.Value Is Sqlite)
+                End SyncLock
+                Sqlite.Dispose()
+            End If
             Sqlite = Nothing
+        End Sub
+
+        Private Shared Sub CloseDropped()
+            SyncLock s_Opened
+                For Each pair As KeyValuePair(Of WeakReference, SqliteConnection) In s_Opened.FindAll(Function(p) Not p.Key.IsAlive)
+                    pair.Value.Dispose()
+                    s_Opened.Remove(pair)
+                Next
+            End SyncLock
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
