@@ -26,36 +26,15 @@ Module TestData
         p_strTodaysDate(3) = CStr(Today.AddDays(2))
     End Sub
 
-    ''' <summary>
-    ''' Stops the program's timers the last test left running. A screen closed while its Shown work waits in
-    ''' DoEvents starts its timers after its close, and they would tick in later tests against other data (a
-    ''' keep-alive tick then asks "Online server is busy", a box no test answers). Mono keeps the timers in its
-    ''' X11 driver's queues; its own (the mouse hover) are left alone.
-    ''' </summary>
-    Private Sub StopTimers()
-        Dim driver As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
-        Dim queues = CType(driver.GetField("MessageQueues", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing), Collections.Hashtable)
-        If queues Is Nothing Then Return
-        Dim tick As FieldInfo = GetType(Timer).GetField("Tick", BindingFlags.Instance Or BindingFlags.NonPublic)
-        For Each queue In queues.Values.Cast(Of Object)().ToList()
-            Dim timers = CType(queue.GetType().GetField("timer_list", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(queue), Collections.ArrayList)
-            For Each t As Timer In timers.ToArray()
-                Dim handler = CType(tick.GetValue(t), [Delegate])
-                If handler IsNot Nothing AndAlso handler.Target IsNot Nothing AndAlso handler.Target.GetType().Assembly Is GetType(frmRPMenu).Assembly Then t.Stop()
-            Next
-        Next
-    End Sub
-
     Private Function CopyOf(value As Object) As Object
         Return If(TypeOf value Is Array, DirectCast(value, Array).Clone(), value)
     End Function
 
     Public Function Fresh() As String
-        ' What the last test left is finalized here, while no window draws: Mono's drawing library (libgdiplus,
-        ' pango, cairo) is not safe from the finalizer thread while the test's thread draws.
+        ' What the last test left is finalized here, while the test's thread waits: native crashes (libX11 under
+        ' libgdiplus, SQLite) were seen with the finalizer thread at work beside it.
         GC.Collect()
         GC.WaitForPendingFinalizers()
-        StopTimers()
         ResetGlobals()
         Dim strFolder As String = Path.Combine(Path.GetTempPath(), "galtevan-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(strFolder, "c:\drarafen\application\application files"))

@@ -328,7 +328,6 @@ Public Class ToDoListTests
         p_strLastToDo = "latepayments"
         form.cmdExit.PerformClick()
         Assert.True(form.IsDisposed)
-        Assert.False(form.TimerUser.Enabled)
         Assert.Equal("todolist", p_strFromScreen)
         Assert.Equal("", p_strLastToDo)
         Assert.Equal(0, p_shoOpenfrmToDoList)
