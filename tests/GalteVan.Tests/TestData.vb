@@ -31,8 +31,8 @@ Module TestData
     End Function
 
     Public Function Fresh() As String
-        ' What the last test left is finalized here, while the test's thread waits: native crashes (libX11 under
-        ' libgdiplus, SQLite) were seen with the finalizer thread at work beside it.
+        ' What the last test left is finalized here, while the test's thread waits: native crashes (libgdiplus's
+        ' Font finalizer, SQLite's close) were seen with the finalizer thread at work beside it.
         GC.Collect()
         GC.WaitForPendingFinalizers()
         ResetGlobals()
