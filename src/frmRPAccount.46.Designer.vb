@@ -4562,7 +4562,7 @@ Partial Class frmRPAccount
         '
         Me.lblDebtor1.Location = New System.Drawing.Point(6, 6)
         Me.lblDebtor1.Name = "lblDebtor1"
-        Me.lblDebtor1.Size = New System.Drawing.Size(66, 20)
+        Me.lblDebtor1.Size = New System.Drawing.Size(406, 20)
         Me.lblDebtor1.TabIndex = 0
         Me.lblDebtor1.Text = "Debtor 1"
         '
@@ -7627,7 +7627,7 @@ Partial Class frmRPAccount
         '
         Me.lblDebtor2.Location = New System.Drawing.Point(6, 6)
         Me.lblDebtor2.Name = "lblDebtor2"
-        Me.lblDebtor2.Size = New System.Drawing.Size(66, 20)
+        Me.lblDebtor2.Size = New System.Drawing.Size(406, 20)
         Me.lblDebtor2.TabIndex = 0
         Me.lblDebtor2.Text = "Debtor 2"
         '

@@ -319,6 +319,15 @@ Partial Public Class frmRPAccount
         UpdatePayments()
     End Sub
 
+    ''' <summary>
+    ''' The collection fee is saved with the expenses, and changes their adjusted totals.
+    ''' </summary>
+    Private Sub chkCollectionFee_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCollectionFee.CheckedChanged
+        If m_shoOnShow = 1 Then Exit Sub
+        m_shoExpensesChanged = 1
+        UpdatePayments()
+    End Sub
+
     Private Sub ExpenseDates_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles txtExpenseDate1.Leave, txtExpenseDate2.Leave, txtExpenseDate3.Leave, txtExpenseDate4.Leave, _
         txtExpenseDate5.Leave, txtExpenseDate6.Leave, txtExpenseDate7.Leave, txtExpenseDate8.Leave, _

@@ -11,7 +11,7 @@ Partial Public Class frmRPMenu
         Dim shoLogs As Short
         Dim strName As String = ""
 
-        Me.WindowState = FormWindowState.Maximized
+        Me.WindowState = FormWindowState.Normal
         System.Windows.Forms.Application.DoEvents()
         Cursor.Current = Cursors.WaitCursor
 

@@ -14,7 +14,8 @@ Partial Public Class frmRPMenu
 
         Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
         ' Before the window is mapped: the designer's Minimized would leave it iconified under a window manager.
-        Me.WindowState = FormWindowState.Maximized
+        ' Normal, not Maximized: the form keeps the size of its controls (AutoSize) and stands centred.
+        Me.WindowState = FormWindowState.Normal
 
         sizScreen = System.Windows.Forms.SystemInformation.PrimaryMonitorSize
         intScreenHeight = sizScreen.Height

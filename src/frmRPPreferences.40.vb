@@ -178,6 +178,7 @@ Partial Public Class frmRPPreferences
                 cboHeaderName.Items.Add(strHeader)
             End If
         Next
+        cboDefaultHeader.Text = m_strDefaultHeader
     End Sub
 
     Private Sub PopulateHeadersFields()
@@ -262,6 +263,7 @@ Partial Public Class frmRPPreferences
                 cboDefaultPool.Items.Add(strPool)
             End If
         Next
+        cboDefaultPool.Text = m_strDefaultPool
     End Sub
 
     Private Sub PopulatePoolFields()

@@ -2624,5 +2624,7 @@ INSERT INTO CompanyInfo (DefaultHeader, DefaultPool) VALUES ('Main', 'Main');
 -- LetterHeaders' 'Main' row is the one the sign-in upgrade copies from CompanyInfo (frmRPLogin.9.vb:170),
 -- whose letterhead columns are empty here, as is a fresh install's company ID.
 INSERT INTO LetterHeaders (HeaderName, CoNameLH, ContactLH, Address1LH, Address2LH, PhoneLH, WebsiteLH, EnvelopeReturnName, OnlineID) VALUES ('Main', '', '', '', '', '', '', '', '');
+-- The debt pool 'Main' that new accounts go to (frmRPMenu.7.vb:312) and the sign-in upgrade names, with its letter head.
+INSERT INTO DebtPools (DebtPool, HeaderName, OnlineID) VALUES ('Main', 'Main', '');
 INSERT INTO DefinedLabels (OnlineID) VALUES ('');
 COMMIT;

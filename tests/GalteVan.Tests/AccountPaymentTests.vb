@@ -295,6 +295,23 @@ Public Class AccountPaymentTests
 
     ' An account made with the menu's Add New gets its payment and expenses rows when it opens; a payment and an
     ' expense recorded on it are saved and shown when it opens again.
+    ' The collection fee box changed alone is saved, and the adjusted expenses follow it at once.
+    <Fact>
+    Public Sub CollectionFeeBoxAloneIsSaved()
+        MakeAccount()
+        Execute("DraraFenData.mdb", "UPDATE Expenses SET ExpenseAmount1 = 25; UPDATE Payment1 SET CollectionFee = 1")
+        Dim frm = OpenAccount()
+        Dim chk = CType(Box(frm, "chkCollectionFee"), CheckBox)
+        Assert.True(chk.Checked)
+        Assert.Equal("$0.00", Box(frm, "lblAdjustedTotalExpenses").Text)
+        chk.Checked = False
+        Assert.Equal("$25.00", Box(frm, "lblAdjustedTotalExpenses").Text)
+        Save(frm)
+        Dim row = Query("DraraFenData.mdb", "SELECT CollectionFee, AdjustedTotalExpenses FROM Payment1 WHERE AccountNumber = 'A100'").Rows(0)
+        Assert.False(CBool(row("CollectionFee")))
+        Assert.Equal(25.0, CDbl(row("AdjustedTotalExpenses")))
+    End Sub
+
     <Fact>
     Public Sub NewAccountKeepsItsPaymentAndExpense()
         TestData.Fresh()

@@ -25,7 +25,6 @@ Public Class AccountTests
                 "INSERT INTO Payment1 (AccountNumber, OnlineID) VALUES ('A100', 'LOCAL1')",
                 "INSERT INTO Payment1 (AccountNumber, OnlineID) VALUES ('A200', 'LOCAL1')",
                 "INSERT INTO Creditors (IdNumber, OnlineID, C_CreditorsIDName, Active_Creditor) VALUES ('C1', 'LOCAL1', 'Acme Lending', 1)",
-                "INSERT INTO DebtPools (DebtPool, HeaderName) VALUES ('Main', 'Main')",
                 "INSERT INTO DebtPools (DebtPool, HeaderName) VALUES ('Second', 'Second')")
         Execute("Users.mdb", "INSERT INTO Users (UserName) VALUES ('TESTER')", "INSERT INTO Users (UserName) VALUES ('SAM')")
 

@@ -73,15 +73,14 @@ Public Class PreferencesListsTests
         CallPrivate(prefs, "lstLetterHeaders_MouseDoubleClick", prefs.lstLetterHeaders, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
         prefs.txtHeaderName.Text = "First Bank"
         CallPrivate(prefs, "cmdSaveHeader_Click", prefs.cmdSaveHeader, EventArgs.Empty)
-        Assert.Equal({"Portfolio A:First Bank"}, Names("SELECT DebtPool, HeaderName FROM DebtPools"))
+        Assert.Equal({"Main:Main", "Portfolio A:First Bank"}, Names("SELECT DebtPool, HeaderName FROM DebtPools ORDER BY DebtPool"))
 
-        prefs.cboDefaultHeader.Text = "Main"
         PreferencesTests.ClickItem(prefs, prefs.lstLetterHeaders, "First Bank")
         Using answers As New MessageAnswers("Yes")
             CallPrivate(prefs, "cmdDeleteHeader_Click", prefs.cmdDeleteHeader, EventArgs.Empty)
         End Using
         Assert.Equal({"Main:Acme:"}, Names("SELECT HeaderName, CoNameLH, PhoneLH FROM LetterHeaders"))
-        Assert.Equal({"Portfolio A:Main"}, Names("SELECT DebtPool, HeaderName FROM DebtPools"))
+        Assert.Equal({"Main:Main", "Portfolio A:Main"}, Names("SELECT DebtPool, HeaderName FROM DebtPools ORDER BY DebtPool"))
 
         ' The company's letterhead, which the reports print, is the Main letter head.
         prefs.cmdSave.PerformClick()
@@ -102,9 +101,39 @@ Public Class PreferencesListsTests
     End Sub
 
     <Fact>
+    Public Sub TheMainDebtPoolOfAFreshInstallTakesAnotherLetterHead()
+        PreferencesTests.LocalAdmin()
+        PreferencesTests.Execute("DraraFenData.mdb", "INSERT INTO LetterHeaders (HeaderName) VALUES ('Bank')")
+        Dim prefs = PreferencesTests.Open()
+        Assert.Equal({"Main"}, prefs.lstDebtPools.Items.Cast(Of String)())
+        prefs.cboHeaderName.Text = "Bank"
+        CallPrivate(prefs, "cmdSavePool_Click", prefs.cmdSavePool, EventArgs.Empty)
+        Assert.Equal({"Main:Bank"}, Names("SELECT DebtPool, HeaderName FROM DebtPools"))
+    End Sub
+
+    <Fact>
+    Public Sub TheSavedDefaultHeaderAndPoolAreShownAndCanNotBeDeleted()
+        PreferencesTests.LocalAdmin()
+        PreferencesTests.Execute("DraraFenData.mdb", "INSERT INTO LetterHeaders (HeaderName) VALUES ('Bank'); INSERT INTO DebtPools (DebtPool, HeaderName) VALUES ('West', 'Bank');" &
+            "UPDATE CompanyInfo SET DefaultHeader = 'Bank', DefaultPool = 'West'")
+        Dim prefs = PreferencesTests.Open()
+        Assert.Equal("Bank", prefs.cboDefaultHeader.Text)
+        Assert.Equal("West", prefs.cboDefaultPool.Text)
+        PreferencesTests.ClickItem(prefs, prefs.lstLetterHeaders, "Bank")
+        PreferencesTests.ClickItem(prefs, prefs.lstDebtPools, "West")
+        Using answers As New MessageAnswers("OK")
+            CallPrivate(prefs, "cmdDeleteHeader_Click", prefs.cmdDeleteHeader, EventArgs.Empty)
+            CallPrivate(prefs, "cmdDeletePool_Click", prefs.cmdDeletePool, EventArgs.Empty)
+            Assert.Equal({"You can not delete the default header!", "You can not delete the default debt pool!"}, answers.Messages)
+        End Using
+        Assert.Equal({"Main:Main", "West:Bank"}, Names("SELECT DebtPool, HeaderName FROM DebtPools ORDER BY DebtPool"))
+        Assert.Equal({"Bank", "Main"}, Names("SELECT HeaderName FROM LetterHeaders ORDER BY HeaderName"))
+    End Sub
+
+    <Fact>
     Public Sub ADeletedDebtPoolsUsersAndAccountsGoToTheDefaultPool()
         PreferencesTests.LocalAdmin()
-        PreferencesTests.Execute("DraraFenData.mdb", "INSERT INTO DebtPools (DebtPool, HeaderName) VALUES ('Main', 'Main'); INSERT INTO LetterHeaders (HeaderName) VALUES ('Bank')")
+        PreferencesTests.Execute("DraraFenData.mdb", "INSERT INTO LetterHeaders (HeaderName) VALUES ('Bank')")
         Dim prefs = PreferencesTests.Open()
         CallPrivate(prefs, "cmdNewPool_Click", prefs.cmdNewPool, EventArgs.Empty)
         prefs.txtDebtPool.Text = "Portfolio B"
@@ -114,7 +143,6 @@ Public Class PreferencesListsTests
         Assert.Equal({"Main", "Portfolio B"}, prefs.cboDefaultPool.Items.Cast(Of String)())
 
         PreferencesTests.Execute("DraraFenData.mdb", "INSERT INTO Judgment (AccountNumber, DebtPool) VALUES ('B1', 'Portfolio B'); INSERT INTO UserDebtPools (UserName, DebtPool) VALUES ('admin', 'Portfolio B')")
-        prefs.cboDefaultPool.Text = "Main"
         PreferencesTests.ClickItem(prefs, prefs.lstDebtPools, "Portfolio B")
         Assert.Equal("Bank", prefs.cboHeaderName.Text)
         Using answers As New MessageAnswers("Yes")
