@@ -13,7 +13,6 @@ Partial Public Class frmRPMenu
         Dim sizScreen As Size
 
         Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-        ' Before the window is mapped: the designer's Minimized would leave it iconified under a window manager.
         ' Normal, not Maximized: the form keeps the size of its controls (AutoSize) and stands centred.
         Me.WindowState = FormWindowState.Normal
 

@@ -411,7 +411,7 @@ Partial Public Class frmRPPreferences
 
     '******************************
     ' G8. DEBT POOLS
-    Private Sub DebtPool_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDebtPool.TextChanged, cboHeaderName.TextChanged
+    Private Sub DebtPool_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDebtPool.TextChanged, cboHeaderName.SelectedIndexChanged
         If m_shoFirstThrough = 1 Then
             m_shoPoolChanged = 1
             cmdSavePool.Enabled = True

@@ -107,6 +107,7 @@ Public Class PreferencesListsTests
         Dim prefs = PreferencesTests.Open()
         Assert.Equal({"Main"}, prefs.lstDebtPools.Items.Cast(Of String)())
         prefs.cboHeaderName.Text = "Bank"
+        Assert.True(prefs.cmdSavePool.Enabled)
         CallPrivate(prefs, "cmdSavePool_Click", prefs.cmdSavePool, EventArgs.Empty)
         Assert.Equal({"Main:Bank"}, Names("SELECT DebtPool, HeaderName FROM DebtPools"))
     End Sub
