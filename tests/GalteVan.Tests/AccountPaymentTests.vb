@@ -293,8 +293,6 @@ Public Class AccountPaymentTests
         Assert.Equal("Postage", row("NonExpenseMemo1"))
     End Sub
 
-    ' An account made with the menu's Add New gets its payment and expenses rows when it opens; a payment and an
-    ' expense recorded on it are saved and shown when it opens again.
     ' The collection fee box changed alone is saved, and the adjusted expenses follow it at once.
     <Fact>
     Public Sub CollectionFeeBoxAloneIsSaved()
@@ -312,6 +310,8 @@ Public Class AccountPaymentTests
         Assert.Equal(25.0, CDbl(row("AdjustedTotalExpenses")))
     End Sub
 
+    ' An account made with the menu's Add New gets its payment and expenses rows when it opens; a payment and an
+    ' expense recorded on it are saved and shown when it opens again.
     <Fact>
     Public Sub NewAccountKeepsItsPaymentAndExpense()
         TestData.Fresh()
