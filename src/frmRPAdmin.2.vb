@@ -4,15 +4,19 @@ Partial Public Class frmRPAdmin
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' A form closed in its own Load (no administrative privileges) returns from Show under .NET; Mono
-    ''' disposes it there and then fails to make the disposed form visible. That failure is the refusal, not
-    ''' an error.
+    ''' A form closed in its own Load (no administrative privileges) returns from Show under .NET, with no
+    ''' Shown; Mono disposes it there, then raises Shown on the disposed form, which is not passed on, and can
+    ''' fail to make the disposed form visible. That failure is the refusal, not an error.
     ''' </summary>
     Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
         Try
             MyBase.SetVisibleCore(value)
         Catch ex As ObjectDisposedException When Me.IsDisposed
         End Try
+    End Sub
+
+    Protected Overrides Sub OnShown(ByVal e As System.EventArgs)
+        If Not Me.IsDisposed Then MyBase.OnShown(e)
     End Sub
 
     Private Sub frmAdmin_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load

@@ -1286,7 +1286,7 @@ Partial Class frmRPLicense
 		Me.Name = "frmRPLicense"
 		Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
 		Me.Text = "RecoveryPro - License Information"
-		Me.WindowState = System.Windows.Forms.FormWindowState.Minimized
+		Me.WindowState = System.Windows.Forms.FormWindowState.Normal
 		Me.GroupBox1.ResumeLayout(False)
 		Me.GroupBox1.PerformLayout()
 		Me.Panel1.ResumeLayout(False)

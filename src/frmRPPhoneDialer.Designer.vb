@@ -697,7 +697,7 @@ Partial Class frmRPPhoneDialer
         Me.Name = "frmPhoneDialer"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "RecoveryPro - Auto Phone Dialer"
-        Me.WindowState = System.Windows.Forms.FormWindowState.Minimized
+        Me.WindowState = System.Windows.Forms.FormWindowState.Normal
         Me.Panel6.ResumeLayout(False)
         Me.Panel6.PerformLayout()
         Me.Panel2.ResumeLayout(False)

@@ -182,7 +182,7 @@ Partial Class frmRPPreferences
         Me.Name = "frmRPPreferences"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "RecoveryPro - Preferences"
-        Me.WindowState = System.Windows.Forms.FormWindowState.Minimized
+        Me.WindowState = System.Windows.Forms.FormWindowState.Normal
         Me.TabControl1.ResumeLayout(False)
         Me.TabCompanyInfo.ResumeLayout(False)
         Me.TabCompanyInfo.PerformLayout()

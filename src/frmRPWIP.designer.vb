@@ -1849,7 +1849,7 @@ Partial Class frmRPWIP
         Me.Name = "frmRPWIP"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "RecoveryPro - Needed Searches"
-        Me.WindowState = System.Windows.Forms.FormWindowState.Minimized
+        Me.WindowState = System.Windows.Forms.FormWindowState.Normal
         Me.Panel2.ResumeLayout(False)
         Me.Panel1.ResumeLayout(False)
         Me.pnlWhichOne.ResumeLayout(False)
