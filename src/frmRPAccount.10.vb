@@ -117,10 +117,10 @@ Partial Public Class frmRPAccount
                 rdoDebtor2.Text = "Debtor 2"
             End If
 
-            ' The entry leaves the list before the connection check and before any delete. Every
-            ' early exit below therefore leaves it off the list while some or all of its rows are
-            ' still in the database. Items.Remove takes out the first item equal to this text.
-            lstDebtorList.Items.Remove(lstDebtorList.Text)
+            ' The entry's text is kept here, and the entry leaves the list only after all four
+            ' deletes have run. Every early exit before that point therefore leaves it on the
+            ' list. Items.Remove takes out the first item equal to this text.
+            Dim strListText As String = lstDebtorList.Text
 
             ' Server databases, any code above 1, need a live connection before anything is
             ' deleted. The internet timer is disabled for the check and enabled again only when a
@@ -947,6 +947,8 @@ Partial Public Class frmRPAccount
                         End If
                     End Try
             End Select
+
+            lstDebtorList.Items.Remove(strListText)
 
             ' The sync queue is updated when the online option is on or the database is a server
             ' one. For Access with p_shoHasOnline = 1 there is no connection check, and the online
