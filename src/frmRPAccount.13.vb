@@ -21,7 +21,7 @@ Partial Public Class frmRPAccount
         ' Must start empty because the loop below only appends to it. Sixty passes give a
         ' separator of exactly 60 dashes.
         Dim Dashline As String = ""
-        Dim I As Short
+        Dim I As Integer
         Dim lStrUCaseName1 As String
         Dim lStrUCaseName2 As String
         Dim lStrUCaseTemp As String
