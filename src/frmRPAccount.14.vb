@@ -24,8 +24,8 @@ Partial Public Class frmRPAccount
         Dim strInputChar As String
         Dim strOutput As String
         Dim strSeperator As String
-        Dim intLoop As Short
-        Dim intLen As Short
+        Dim intLoop As Integer
+        Dim intLen As Integer
         ' An empty note box leaves the remarks unchanged. Only the exact empty string counts as
         ' empty. A note of only spaces passes this check and adds a stamped header followed by a
         ' blank line.
@@ -66,9 +66,8 @@ Partial Public Class frmRPAccount
             ' The buffer is shared by all fields and must be reset here. Without the reset, the
             ' previous field's escaped text would be kept in front of this one.
             strSingleQoute = ""
-            ' intLen is a Short, so a trimmed value longer than 32,767 characters raises an
-            ' overflow exception on this assignment. The remarks field grows with each note added
-            ' above.
+            ' intLen is an Integer, so it holds the length of any trimmed value without overflow.
+            ' The remarks field grows with each note added above.
             intLen = Len(strInputData)
             For intLoop = 1 To intLen
                 ' Mid counts from 1, which matches the loop running from 1 to the length.
