@@ -18,10 +18,12 @@ Partial Public Class frmRPAccount
 		txtIDNumber2Letters.Text = ""
 		chkNeither2.Checked = False
 
-		' The default settlement entry is by percent. The dollar option is disabled, so a cleared
-		' schedule cannot start in dollar mode.
+		' The default settlement entry is by percent. The dollar option is disabled, and neither option
+		' stays checked, so a cleared schedule carries no mode over from the last debtor.
 		rdoSettlePer2.Enabled = True
 		rdoSettleDollar2.Enabled = False
+		rdoSettlePer2.Checked = False
+		rdoSettleDollar2.Checked = False
 		' The default payment frequency is monthly. The day count below is cleared to match, so no
 		' leftover value survives under the monthly choice.
 		rdoDays2.Checked = False

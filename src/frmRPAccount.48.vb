@@ -1535,6 +1535,8 @@ Partial Public Class frmRPAccount
 
         rdoSettlePer1.Enabled = True
         rdoSettleDollar1.Enabled = False
+        rdoSettlePer1.Checked = False
+        rdoSettleDollar1.Checked = False
         rdoDays1.Checked = False
         rdoMonthly1.Checked = True
         txtNumberofDays1.Text = ""
