@@ -576,6 +576,7 @@ Partial Public Class frmRPAccount
                 Dim BirthDate As DateTime = DateTime.Parse(txtD_DOB1.Text)
                 Dim Age As Long
                 Age = DateDiff(DateInterval.Year, BirthDate, Today, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+                If Today < BirthDate.AddYears(CInt(Age)) Then Age = Age - 1
                 lblAge1.Text = Trim(Str(Age))
             End If
 
@@ -590,7 +591,8 @@ Partial Public Class frmRPAccount
         ' The lock owner is read from the loaded row and upper-cased before the comparison below.
         ' That comparison with m_strUserId is an exact, case-sensitive match, so the user id has
         ' to be held in upper case for a user to be recognised as the owner of their own lock.
-        m_strWhoOpenedD1 = Trim(CStr(m_recSelect.Rows(0)("WhoOpened").ToString))
+        m_strWhoOpenedD1 = ""
+        If m_recSelect.Rows.Count > 0 Then m_strWhoOpenedD1 = Trim(CStr(m_recSelect.Rows(0)("WhoOpened").ToString))
         m_strWhoOpenedD1 = UCase(m_strWhoOpenedD1)
 
         ' The lock flag is reset on every load, so a lock seen on the previous debtor does not
@@ -625,6 +627,8 @@ Partial Public Class frmRPAccount
                 txtPhone2Date1.ReadOnly = True
                 txtD_SSN1.ReadOnly = True
                 txtD_DOB1.ReadOnly = True
+                txtSubPrimeDate11.ReadOnly = True
+                txtSubPrimeDate21.ReadOnly = True
                 txtSubSearchDate11.ReadOnly = True
                 txtSubSearchDate21.ReadOnly = True
                 txtESearchDate11.ReadOnly = True

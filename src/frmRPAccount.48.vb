@@ -750,6 +750,8 @@ Partial Public Class frmRPAccount
         txtPhone2Date1.ReadOnly = False
         txtD_SSN1.ReadOnly = False
         txtD_DOB1.ReadOnly = False
+        txtSubPrimeDate11.ReadOnly = False
+        txtSubPrimeDate21.ReadOnly = False
         txtSubSearchDate11.ReadOnly = False
         txtSubSearchDate21.ReadOnly = False
         txtESearchDate11.ReadOnly = False
