@@ -922,6 +922,9 @@ Partial Public Class frmRPAccount
                 ' DateDiff counts year boundaries crossed, not completed years. For example, a DOB
                 ' of 12/31/1990 gives 30 on 1/1/2020, although the person is 29.
                 Dim shoAge As Int64 = DateDiff(DateInterval.Year, dtmD_DOB, Today)
+                If dtmD_DOB.AddYears(CInt(shoAge)) > Today Then
+                    shoAge = shoAge - 1
+                End If
                 ' Str puts a leading space before a positive number, and Trim removes it. For
                 ' example, Str(34) gives " 34" and the label shows "34".
                 lblAge2.Text = Trim(Str(shoAge))
