@@ -776,6 +776,8 @@ Partial Public Class frmRPAccount
 		
 		Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 		If lstDebtorList.Items.Count > 0 Then
+			chkActivePayments.Checked = False
+			chkActiveExecution.Checked = False
 			For lngCounter = 1 To lstDebtorList.Items.Count
 				m_shoStatusBar3 = m_shoStatusBar3 + 1
 				If m_shoStatusBar3 > m_shoMaxBar3 Then
@@ -828,8 +830,6 @@ Partial Public Class frmRPAccount
 				m_recSelect.Clear()
 				m_daDataAdapter.Fill(m_recSelect)
 				If m_recSelect.Rows.Count > 0 Then
-					chkActivePayments.Checked = False
-					chkActiveExecution.Checked = False
 					sX = Trim(m_recSelect.Rows(0)("Active_Payment").ToString)
 					If UCase(sX) = "TRUE" Then
 						chkActivePayments.Checked = True
@@ -900,8 +900,8 @@ Partial Public Class frmRPAccount
 						Catch excpt3 As Exception
 							If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
 								MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excpt3.Message & "   " & excpt3.StackTrace & "     strSQL = " & sSQL & "     Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
+								Exit Sub
 							End If
-							Exit Sub
 						End Try
 					End Try
 				End Try
@@ -929,8 +929,8 @@ Partial Public Class frmRPAccount
 							Catch excpt3 As Exception
 								If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
 									MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excpt3.Message & "   " & excpt3.StackTrace & "     strSQL = " & sSQL & "     Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
+									Exit Sub
 								End If
-								Exit Sub
 							End Try
 						End Try
 					End Try
@@ -959,8 +959,8 @@ Partial Public Class frmRPAccount
 						Catch excpt3 As Exception
 							If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
 								MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excpt3.Message & "   " & excpt3.StackTrace & "     strSQL = " & sSQL & "     Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
+								Exit Sub
 							End If
-							Exit Sub
 						End Try
 					End Try
 				End Try
@@ -988,8 +988,8 @@ Partial Public Class frmRPAccount
 						Catch excpt3 As Exception
 							If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
 								MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excpt3.Message & "   " & excpt3.StackTrace & "     strSQL = " & sSQL & "     Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
+								Exit Sub
 							End If
-							Exit Sub
 						End Try
 					End Try
 				End Try
@@ -1017,8 +1017,8 @@ Partial Public Class frmRPAccount
 						Catch excpt3 As Exception
 							If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
 								MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excpt3.Message & "   " & excpt3.StackTrace & "     strSQL = " & sSQL & "     Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
+								Exit Sub
 							End If
-							Exit Sub
 						End Try
 					End Try
 				End Try
@@ -1046,8 +1046,8 @@ Partial Public Class frmRPAccount
 						Catch excpt3 As Exception
 							If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
 								MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excpt3.Message & "   " & excpt3.StackTrace & "     strSQL = " & sSQL & "     Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
+								Exit Sub
 							End If
-							Exit Sub
 						End Try
 					End Try
 				End Try
