@@ -718,6 +718,8 @@ Partial Public Class frmRPAccount
                             Catch ex3 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                Else
+                                    MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex3.Message, vbCritical)
                                 End If
                                 Exit Sub
                             End Try
@@ -1087,8 +1089,12 @@ Partial Public Class frmRPAccount
             If m_ConnectionM.State = ConnectionState.Closed Or m_ConnectionM.State = ConnectionState.Broken Then
                 GetConnectionM()
             End If
-            m_commandM.CommandText = p_strSQL & p_strSQL2
-            m_commandM.ExecuteNonQuery()
+            Try
+                m_commandM.CommandText = p_strSQL & p_strSQL2
+                m_commandM.ExecuteNonQuery()
+            Catch ex As Exception
+                MsgBox("Unable to save to the marked temporary database.")
+            End Try
 
             If p_shoDataBase > 1 Then
                 p_strSQL = p_strSQL & p_strSQL2
