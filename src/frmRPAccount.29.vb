@@ -546,6 +546,8 @@ Partial Public Class frmRPAccount
                             Catch excError2 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excError2.Message & "   " & excError2.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical + vbOKOnly)
+                                Else
+                                    MsgBox("The payment1 update did not take. " & excError2.Message, vbCritical + vbOKOnly)
                                 End If
                                 Exit Sub
                             End Try
@@ -574,6 +576,8 @@ Partial Public Class frmRPAccount
                                 Catch excError2 As Exception
                                     If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                         MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excError2.Message & "   " & excError2.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical + vbOKOnly)
+                                    Else
+                                        MsgBox("The payment1 update did not take. " & excError2.Message, vbCritical + vbOKOnly)
                                     End If
                                     Exit Sub
                                 End Try
@@ -602,6 +606,8 @@ Partial Public Class frmRPAccount
                             Catch excError2 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excError2.Message & "   " & excError2.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical + vbOKOnly)
+                                Else
+                                    MsgBox("The payment1 update did not take. " & excError2.Message, vbCritical + vbOKOnly)
                                 End If
                                 Exit Sub
                             End Try
@@ -629,6 +635,8 @@ Partial Public Class frmRPAccount
                             Catch excError2 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excError2.Message & "   " & excError2.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical + vbOKOnly)
+                                Else
+                                    MsgBox("The payment1 update did not take. " & excError2.Message, vbCritical + vbOKOnly)
                                 End If
                                 Exit Sub
                             End Try
@@ -657,6 +665,8 @@ Partial Public Class frmRPAccount
                             Catch excError2 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excError2.Message & "   " & excError2.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical + vbOKOnly)
+                                Else
+                                    MsgBox("The payment1 update did not take. " & excError2.Message, vbCritical + vbOKOnly)
                                 End If
                                 Exit Sub
                             End Try
@@ -685,6 +695,8 @@ Partial Public Class frmRPAccount
                             Catch excError2 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excError2.Message & "   " & excError2.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical + vbOKOnly)
+                                Else
+                                    MsgBox("The payment1 update did not take. " & excError2.Message, vbCritical + vbOKOnly)
                                 End If
                                 Exit Sub
                             End Try
@@ -907,6 +919,8 @@ Partial Public Class frmRPAccount
                             Catch excError2 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excError2.Message & "   " & excError2.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical + vbOKOnly)
+                                Else
+                                    MsgBox("The payment1 update did not take. " & excError2.Message, vbCritical + vbOKOnly)
                                 End If
                                 Exit Sub
                             End Try
@@ -935,6 +949,8 @@ Partial Public Class frmRPAccount
                                 Catch excError2 As Exception
                                     If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                         MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excError2.Message & "   " & excError2.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical + vbOKOnly)
+                                    Else
+                                        MsgBox("The payment1 update did not take. " & excError2.Message, vbCritical + vbOKOnly)
                                     End If
                                     Exit Sub
                                 End Try
@@ -964,6 +980,8 @@ Partial Public Class frmRPAccount
                             Catch excError2 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excError2.Message & "   " & excError2.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical + vbOKOnly)
+                                Else
+                                    MsgBox("The payment1 update did not take. " & excError2.Message, vbCritical + vbOKOnly)
                                 End If
                                 Exit Sub
                             End Try
@@ -992,6 +1010,8 @@ Partial Public Class frmRPAccount
                             Catch excError2 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excError2.Message & "   " & excError2.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical + vbOKOnly)
+                                Else
+                                    MsgBox("The payment1 update did not take. " & excError2.Message, vbCritical + vbOKOnly)
                                 End If
                                 Exit Sub
                             End Try
@@ -1020,6 +1040,8 @@ Partial Public Class frmRPAccount
                             Catch excError2 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excError2.Message & "   " & excError2.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical + vbOKOnly)
+                                Else
+                                    MsgBox("The payment1 update did not take. " & excError2.Message, vbCritical + vbOKOnly)
                                 End If
                                 Exit Sub
                             End Try
@@ -1048,6 +1070,8 @@ Partial Public Class frmRPAccount
                             Catch excError2 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & excError2.Message & "   " & excError2.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical + vbOKOnly)
+                                Else
+                                    MsgBox("The payment1 update did not take. " & excError2.Message, vbCritical + vbOKOnly)
                                 End If
                                 Exit Sub
                             End Try
