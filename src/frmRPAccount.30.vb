@@ -362,7 +362,31 @@ Partial Public Class frmRPAccount
                     GetConnection()
                 End If
                 m_command.CommandText = strSQL
-                m_command.ExecuteNonQuery()
+                Try
+                    m_command.ExecuteNonQuery()
+                Catch ex As Exception
+                    If InStr(UCase(ex.Message), "GENERAL NETWORK ERROR") > 0 _
+                        Or InStr(UCase(ex.Message), "COULD NOT UPDATE; CURRENTLY LOCKED") > 0 _
+                        Or InStr(UCase(ex.Message), "TIMEOUT EXPIRED") > 0 Then
+
+                        Thread.Sleep(p_shoTimer * 7)
+
+                        Try
+                            m_command.ExecuteNonQuery()
+                        Catch ex2 As Exception
+                            MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " &
+                                    Trim(Str(Err.Number)) & "     " & ex2.Message & "   " & ex2.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.",
+                                    MsgBoxStyle.Critical)
+                            Exit Sub
+                        End Try
+
+                    Else
+                        MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " &
+                                Trim(Str(Err.Number)) & "     " & ex.Message & "   " & ex.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.",
+                                MsgBoxStyle.Critical)
+                        Exit Sub
+                    End If
+                End Try
 
                 '3/26/2019
                 If p_shoUseBK = 1 Then
