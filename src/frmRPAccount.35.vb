@@ -232,9 +232,9 @@ Partial Public Class frmRPAccount
             cmdLetterSave1.Enabled = False
             chkRestrict1.Enabled = False
             strSelectedName = lstDocList1.Text
-            ' This keeps the text after the first "#", so "Lease.pdf ... #42" gives "42". If there
-            ' is no "#", InStr returns 0 and the whole text is kept.
-            strSelectedName = Microsoft.VisualBasic.Right(strSelectedName, Len(strSelectedName) - InStr(strSelectedName, "#"))
+            ' This keeps the text after the last "#", so "Lease.pdf ... #42" gives "42". If there
+            ' is no "#", InStrRev returns 0 and the whole text is kept.
+            strSelectedName = Microsoft.VisualBasic.Right(strSelectedName, Len(strSelectedName) - InStrRev(strSelectedName, "#"))
             lstDocList1.SelectedIndex = -1
             ' Reopening the document already shown would ask about saving and reload it for
             ' nothing, so that case is skipped.
@@ -370,6 +370,8 @@ Partial Public Class frmRPAccount
             TimerInternet.Enabled = False
             CheckInternet()
             If p_shoHasInternet = 0 Then
+                Panel4.Visible = False
+                Cursor.Current = Cursors.Default
                 Exit Sub
             End If
             TimerInternet.Enabled = True
