@@ -58,6 +58,7 @@ Partial Public Class frmRPAccount
         dtmAddedDate = Now()
 
         strName = Trim(txtLetterName1.Text)
+        strNewCode = strName
         ' Check for bad single quotes
         If InStr(strName, "'", CompareMethod.Binary) > 0 Then
             strNewCode = ""
@@ -68,7 +69,6 @@ Partial Public Class frmRPAccount
                 End If
                 strNewCode = strNewCode & strLetter
             Next
-            txtLetterName1.Text = strNewCode
         End If
         ' Online databases keep one DocCounter row per OnlineID. The local database has no filter
         ' and takes the first row returned.
@@ -414,9 +414,9 @@ Partial Public Class frmRPAccount
         strSQL = strSQL & " AccountNumber, FTPUsername, FTPPassword,"
         strSQL = strSQL & " FTPServer, HttpServer, IsLoanMod, RestrictedDoc"
         strSQL = strSQL & ") VALUES ("
-        ' Not passed through QuoteSqlText, because the text box already holds doubled quotes from
+        ' Not passed through QuoteSqlText, because strNewCode already holds doubled quotes from
         ' the pass above.
-        strSQL = strSQL & "'" & Trim(txtLetterName1.Text) & "'"
+        strSQL = strSQL & "'" & strNewCode & "'"
         strSQL = strSQL & ", '" & QuoteSqlText(lblOnlineDocName1.Text) & "'"
         ' The date is turned into text with the current culture's date format. The text stored
         ' therefore follows the machine's regional settings.
