@@ -42,7 +42,7 @@ Partial Public Class frmRPAccount
         End If
 
         z8888 = "SELECT Creditors.* FROM Creditors" & _
-        " WHERE IDNumber = '" & m_strCreditorID & "'"
+        " WHERE IDNumber = '" & EscapeQuotes(m_strCreditorID) & "'"
         If p_shoDataBase > 1 Then
             z8888 = z8888 & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
         End If
