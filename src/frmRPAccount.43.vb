@@ -89,7 +89,12 @@ Partial Public Class frmRPAccount
 
         Dim network As Object = CreateObject("WScript.Network")
 
-        PrintDialog1.ShowDialog()
+        If PrintDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+            EnableButtons()
+            lstLetters.Enabled = True
+            Cursor.Current = Cursors.Default
+            Exit Sub
+        End If
 
         ' The report prints to the Windows default printer, so the default is switched to the
         ' printer picked in the dialog. It is set back to m_strOldPrinter after printing.
@@ -250,6 +255,8 @@ Partial Public Class frmRPAccount
         reportDocument1.FileName = lblPathName.Text
         ' Start and end page 0 print every page; copies are collated.
         reportDocument1.PrintToPrinter(intCopies, True, 0, 0)
+Done_Print:
+        On Error Resume Next
         EnableButtons()
         lstLetters.Enabled = True
         Cursor.Current = Cursors.Default
@@ -264,9 +271,9 @@ Err_Print:
         strMessage = strMessage & "  You will need to go to Preferences and check your path."
         MsgBox(strMessage, MsgBoxStyle.Critical)
         Cursor.Current = Cursors.WaitCursor
-        ' Resume Next continues after the failing statement, so buttons are re-enabled and the
+        ' Resume Done_Print skips the remaining report steps, so buttons are re-enabled and the
         ' default printer is restored even after the message.
-        Resume Next
+        Resume Done_Print
         network.SetDefaultPrinter(m_strOldPrinter)
 
     End Sub
