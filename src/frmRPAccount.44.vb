@@ -50,7 +50,7 @@ Partial Public Class frmRPAccount
         For intCount = 1 To 2
             Select Case intCount
                 Case 1
-                    strSQL = "UPDATE DefinedFields SET HistoryDate = '" & datHistoryUTCDateTime & "'"
+                    strSQL = "UPDATE DefinedFields SET HistoryDate = '" & datHistoryUTCDateTime.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
                     strSQL = strSQL & " WHERE AccountNumber = '" & strAccountNumber & "'"
                 Case 2
                     If p_shoDataBase = 1 Then
@@ -232,12 +232,6 @@ Partial Public Class frmRPAccount
                     End Try
             End Select
         Next intCount
-
-        strSQL = "DELETE FROM DefinedFields WHERE AccountNumber = '" & strAccountNumber & "'"
-        strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
-        If m_ConnectionM.State = ConnectionState.Closed Or m_ConnectionM.State = ConnectionState.Broken Then GetConnectionM()
-        m_commandM.CommandText = strSQL
-        m_commandM.ExecuteNonQuery()
 
         strA = Trim(txtUserDefined1.Text)
         strUserDefined1 = strA
@@ -760,6 +754,12 @@ Partial Public Class frmRPAccount
                     End If
                 End Try
         End Select
+
+        strSQL = "DELETE FROM DefinedFields WHERE AccountNumber = '" & strAccountNumber & "'"
+        strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
+        If m_ConnectionM.State = ConnectionState.Closed Or m_ConnectionM.State = ConnectionState.Broken Then GetConnectionM()
+        m_commandM.CommandText = strSQL
+        m_commandM.ExecuteNonQuery()
 
         strSQL = "INSERT INTO DefinedFields ("
         strSQL = strSQL & "UserDefinedDF1, UserDefinedDF2, UserDefinedDF3, UserDefinedDF4,"
