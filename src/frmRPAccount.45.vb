@@ -278,7 +278,7 @@ Partial Public Class frmRPAccount
             ' their font changes only if they inherit it from a scaled ancestor.
             For Each TabCtrl1 In tbcMain.TabPages
                 For Each ctrlContainer In TabCtrl1.Controls
-                    If UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                    If UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And ctrlContainer.Font IsNot TabCtrl1.Font Then
                         newFontSIze = CShort(ctrlContainer.Font.Size * y)
                         ctrlContainer.Font = New System.Drawing.Font(ctrlContainer.Font.FontFamily, newFontSIze, ctrlContainer.Font.Style)
                     End If
