@@ -68,6 +68,7 @@ Partial Public Class frmRPAccount
         Dim shoIndex, shoIndex2 As Short
         Dim shoCounter As Short
         Dim shoRecordsAffected As Short
+        Dim blnPrinting As Boolean
 
         Dim strDate(5) As String
         Dim strCourtCosts1(5) As String
@@ -86,7 +87,7 @@ Partial Public Class frmRPAccount
         ' whole user session, so every exit path below must set m_strOldPrinter back.
         Dim WSHShell = CreateObject("WScript.Network")
 
-        PrintDialog1.ShowDialog()
+        If PrintDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' PrintToPrinter further down is given no printer name, so the statement goes to whichever
         ' printer is the default at that moment.
         WSHShell.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)
@@ -238,6 +239,10 @@ Partial Public Class frmRPAccount
                 TimerInternet.Enabled = False
                 CheckInternet()
                 If p_shoHasInternet = 0 Then
+                    Panel2.Visible = False
+                    Timer4.Enabled = False
+                    EnableButtons()
+                    Cursor.Current = Cursors.Default
                     WSHShell.SetDefaultPrinter(m_strOldPrinter)
                     Exit Sub
                 End If
@@ -319,9 +324,11 @@ Partial Public Class frmRPAccount
 
             Loop Until shoCounter > 50 Or shoRecordsAffected = 1
 
+            blnPrinting = True
             reportDocument1.FileName = m_strJDStatementOfAccountPath
             ' One copy, collated. Start and end page 0 print all pages.
             reportDocument1.PrintToPrinter(1, True, 0, 0)
+            blnPrinting = False
 
 
         End If
@@ -384,13 +391,17 @@ Partial Public Class frmRPAccount
         WSHShell.SetDefaultPrinter(m_strOldPrinter)
         Exit Sub
 
-' Reached from any runtime error after On Error GoTo. shoIndex2 makes the invalid-path message
+' Reached from any runtime error after On Error GoTo. shoIndex2 makes the error message
 ' appear only once per click, even if several statements fail.
 SkipPrint:
         Cursor.Current = Cursors.Default
         If shoIndex2 = 0 Then
             Timer4.Enabled = False
-            strPromptMessage = "You have an invalid path for the Statement Of Account letter - Go to Preferences."
+            If blnPrinting Then
+                strPromptMessage = "You have an invalid path for the Statement Of Account letter - Go to Preferences."
+            Else
+                strPromptMessage = "An error occurred while preparing the Statement Of Account: " & Err.Description
+            End If
             MsgBox(strPromptMessage, MsgBoxStyle.Critical)
             shoIndex2 = 1
             Timer4.Enabled = True
