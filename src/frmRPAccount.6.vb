@@ -30,6 +30,7 @@ Partial Public Class frmRPAccount
         ' becomes the default.
         PrintDialog1.ShowDialog()
         oWsh.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)
+        Try
 
         ' The work tables on the W connection are emptied before any check, so even a cancelled or
         ' rejected run leaves them empty.
@@ -351,11 +352,13 @@ Partial Public Class frmRPAccount
         End If
         m_commandW.CommandText = strSQL
         m_commandW.ExecuteNonQuery()
-        Panel2.Visible = False
-        Timer4.Enabled = False
-        oWsh.SetDefaultPrinter(m_strOldPrinter)
-        EnableButtons()
-        Cursor.Current = Cursors.Default
+        Finally
+            Panel2.Visible = False
+            Timer4.Enabled = False
+            oWsh.SetDefaultPrinter(m_strOldPrinter)
+            EnableButtons()
+            Cursor.Current = Cursors.Default
+        End Try
 
     End Sub
 
