@@ -214,10 +214,14 @@ Partial Public Class frmRPAccount
                 ' Windows default for every program until it is restored below.
                 objNetwork = CreateObject("WScript.Network")
 
-                PrintDialog1.ShowDialog()
+                If PrintDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+                    EnableButtons()
+                    lstLetters.Enabled = True
+                    Cursor.Current = Cursors.Default
+                    Exit Sub
+                End If
 
-                ' The dialog result is not read, so this uses whatever printer name the dialog's
-                ' settings hold.
+                ' This uses the printer name chosen in the dialog's settings.
                 objNetwork.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)
 
                 'Remove the Creditors table of all contents
