@@ -84,7 +84,13 @@ Partial Public Class frmRPAccount
 
         objWshNetwork = CreateObject("WScript.Network")
 
-        PrintDialog1.ShowDialog()
+        If PrintDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+            Panel2.Visible = False
+            Timer4.Enabled = False
+            EnableButtons()
+            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+            Exit Sub
+        End If
 
         ' The selected printer becomes the Windows default for the whole run. It is set back to
         ' m_strOldPrinter at the end and on the no-internet exit.
@@ -355,6 +361,10 @@ Partial Public Class frmRPAccount
             CheckInternet()
             If p_shoHasInternet = 0 Then
                 objWshNetwork.SetDefaultPrinter(m_strOldPrinter) 'Sets the old printer back to the default printer
+                Panel2.Visible = False
+                Timer4.Enabled = False
+                EnableButtons()
+                System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                 Exit Sub
             Else
                 TimerInternet.Enabled = True
