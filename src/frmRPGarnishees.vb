@@ -133,8 +133,10 @@ Partial Public Class frmRPGarnishees
             Call CheckGarnishees()
             Call SaveRecord()
             ' ClearFields also resets both change flags and disables Save. m_shoIDFieldsChanged is
-            ' read below only after this call.
+            ' kept across this call so the wait below can read it.
+            Dim l_shoIDFieldsChanged As Short = m_shoIDFieldsChanged
             Call ClearFields()
+            m_shoIDFieldsChanged = l_shoIDFieldsChanged
             Call DisableFields()
 
             'Wait for the minimum display time after saving the record
@@ -194,7 +196,7 @@ Partial Public Class frmRPGarnishees
             lstOtherNames.SelectedIndex = -1
 
             ' Double-clicking the record already shown does nothing: no save prompt and no reload.
-            If txtIdNumber.Text = l_strName Then Exit Sub
+            If txtIdNumber.Text = l_strName Then cmdDelete.Enabled = False : Exit Sub
 
             If m_shoAddressChanged = 1 Then
 
@@ -247,12 +249,12 @@ Partial Public Class frmRPGarnishees
             txtIdNumber.Text = l_strName
             Call EnableFields()
             Call PopulateFields()
+            ' The loaded record now counts as an existing one.
+            m_shoIsNew = 0
 
         End If
 
         cmdDelete.Enabled = False
-        ' Whatever was double-clicked, the shown record now counts as an existing one.
-        m_shoIsNew = 0
 
     End Sub
     Private Sub CommandButtons_MouseLeave(ByVal Sender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdNew.MouseLeave, cmdSave.MouseLeave, cmdClose.MouseLeave, cmdDelete.MouseLeave, cmdOpenLetter3.MouseLeave
