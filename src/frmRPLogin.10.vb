@@ -357,9 +357,9 @@ Partial Public Class frmRPLogin
             WriteBK()
             ' This copy must run before the Other1 and Other2 drops further down, because those
             ' drops would delete the text first. Notes becomes Other1, two spaces, then Other2, so
-            ' "Main St" and "Suite 4" give "Main St  Suite 4". With Jet's + operator, a Null on
-            ' either side makes the result Null, so such a row gets a Null Notes.
-            m_strSQL = "UPDATE Garnishees SET Notes = Other1 + '  ' + Other2;"
+            ' "Main St" and "Suite 4" give "Main St  Suite 4". Jet's & operator treats a Null as
+            ' an empty string, so text in either column is kept even when the other is Null.
+            m_strSQL = "UPDATE Garnishees SET Notes = Other1 & '  ' & Other2;"
             WriteBK()
             m_strSQL = "ALTER TABLE DBChanges ADD COLUMN Notes20120604 Char(1);"
             WriteBK()
