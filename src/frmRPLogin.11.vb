@@ -708,6 +708,7 @@ Partial Public Class frmRPLogin
             m_recSelectR.Clear()
             m_daDataAdapterR.Fill(m_recSelectR)
         Catch ex As Exception
+            Dim blnUpdate6Failed As Boolean = False
             Try
                 ' After the update runs, the secondary "B" column decides which marker is written.
                 ' On the first pending login only the "B" column is added. On the next login the
@@ -717,8 +718,10 @@ Partial Public Class frmRPLogin
                 UpdateOnline6()
             Catch ex5 As Exception
                 MsgBox("There was an error in the UpdateOnline6 routine. Please notify support with this message!", MsgBoxStyle.Critical)
+                blnUpdate6Failed = True
             End Try
             ' A successful read of the "B" column means the update has already run once before.
+            If Not blnUpdate6Failed Then
             Try
                 m_strSQL = "SELECT UpdateDone20110726B FROM DBChanges;"
                 Select Case m_shoUpdateOnline
@@ -766,6 +769,7 @@ Partial Public Class frmRPLogin
                 m_strSQL = "ALTER TABLE DBChanges ADD UpdateDone20110726B varchar(1);"
                 WriteOnline()
             End Try
+            End If
         End Try
 
         m_shoStatusBar = m_shoStatusBar + 1
@@ -815,13 +819,16 @@ Partial Public Class frmRPLogin
             m_recSelectR.Clear()
             m_daDataAdapterR.Fill(m_recSelectR)
         Catch ex As Exception
+            Dim blnUpdate7Failed As Boolean = False
             Try
                 ' Same two-login pattern as the step above: the update runs, then the "B" column
                 ' decides whether the primary marker or the "B" marker is added.
                 UpdateOnline7()
             Catch ex5 As Exception
                 MsgBox("There was an error in the UpdateOnline7 routine. Please notify support with this message!", MsgBoxStyle.Critical)
+                blnUpdate7Failed = True
             End Try
+            If Not blnUpdate7Failed Then
             Try
                 m_strSQL = "SELECT UpdateDone20120127B FROM DBChanges;"
                 Select Case m_shoUpdateOnline
@@ -865,6 +872,7 @@ Partial Public Class frmRPLogin
                 m_strSQL = "ALTER TABLE DBChanges ADD UpdateDone20120127B varchar(1);"
                 WriteOnline()
             End Try
+            End If
         End Try
 
         m_shoStatusBar = m_shoStatusBar + 1
@@ -916,13 +924,16 @@ Partial Public Class frmRPLogin
             m_recSelectR.Clear()
             m_daDataAdapterR.Fill(m_recSelectR)
         Catch ex As Exception
+            Dim blnUpdate8Failed As Boolean = False
             Try
                 ' Same two-login pattern: a missing "B" column gets "B" added, and a present one
                 ' gets the primary marker added, both in DBChanges1.
                 UpdateOnline8()
             Catch ex5 As Exception
                 MsgBox("There was an error in the UpdateOnline8 routine. Please notify support with this message!", MsgBoxStyle.Critical)
+                blnUpdate8Failed = True
             End Try
+            If Not blnUpdate8Failed Then
             Try
                 m_strSQL = "SELECT UpdateDone20120813B FROM DBChanges1;"
                 Select Case m_shoUpdateOnline
@@ -966,6 +977,7 @@ Partial Public Class frmRPLogin
                 m_strSQL = "ALTER TABLE DBChanges1 ADD UpdateDone20120813B varchar(1);"
                 WriteOnline()
             End Try
+            End If
         End Try
 
         m_shoStatusBar = m_shoStatusBar + 1
