@@ -18,7 +18,7 @@ Partial Public Class frmRPLogin
 
         Dim strIDNumber As String
         Dim strAccountNumber As String
-        Dim shoRow As Short
+        Dim shoRow As Integer
         'REV20111120
         Dim strAssignDeleted As String
         Dim strAssignDefault As String
