@@ -512,9 +512,9 @@ Partial Public Class frmRPLogin
             m_strSQL = "ALTER TABLE Garnishees ADD Notes VarChar(Max);"
             WriteOnline()
             ' With SQL Server's default NULL handling, + yields NULL when either part is NULL.
-            ' Other1 'A' with Other2 'B' gives 'A  B', while Other1 'A' with a NULL Other2 gives
-            ' NULL.
-            m_strSQL = "UPDATE Garnishees SET Notes = Other1 + '  ' + Other2;"
+            ' Other1 'A' with Other2 'B' gives 'A  B', and ISNULL turns a NULL part into an empty
+            ' string, so Other1 'A' with a NULL Other2 gives 'A  '.
+            m_strSQL = "UPDATE Garnishees SET Notes = ISNULL(Other1, '') + '  ' + ISNULL(Other2, '');"
             WriteOnline()
             m_strSQL = "ALTER TABLE DBChanges ADD Notes20120604 varChar(1);"
             WriteOnline()
