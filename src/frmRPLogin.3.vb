@@ -19,6 +19,10 @@ Partial Public Class frmRPLogin
         l_strSQL = l_strSQL & " WHERE OnlineID = CompanyID;"
         If m_Connection4.State = ConnectionState.Closed Or m_Connection4.State = ConnectionState.Broken Then
             GetConnection4()
+            If m_Connection4.State <> ConnectionState.Open Then
+                Cursor.Current = Cursors.Default
+                Exit Sub
+            End If
         End If
         m_daDataAdapter = New OleDbDataAdapter(l_strSQL, m_Connection4)
         ' Fill appends to any rows already in the table, so it is emptied first; otherwise a
