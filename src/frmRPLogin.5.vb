@@ -3524,40 +3524,42 @@ Partial Public Class frmRPLogin
                                     strIdNumber = Trim(m_recSelect.Rows(0).Item("IdNumber").ToString())
                                     '
                                     m_strSQL = "UPDATE Garnishments SET"
-                                    ' Trim(CStr(intCount8)) gives the digit 1 to 4, which builds
-                                    ' the column names DebtorID1 through DebtorID4.
-                                    m_strSQL = m_strSQL & " DebtorID" & Trim(CStr(intCount8))
+                                    ' Each UPDATE writes the ID column that matches the SSN slot it
+                                    ' tests, DebtorID1 through DebtorID4.
+                                    m_strSQL = m_strSQL & " DebtorID1"
                                     m_strSQL = m_strSQL & " = '" & Replace(strIdNumber, "'", "''") & "'"
                                     m_strSQL = m_strSQL & " WHERE DebtorSSN1 = '" & Replace(strDSSNI(intCount8), "'", "''") & "';"
                                     WriteMain()
                                     m_strSQL = "UPDATE Garnishments SET"
-                                    m_strSQL = m_strSQL & " DebtorID" & Trim(CStr(intCount8))
+                                    m_strSQL = m_strSQL & " DebtorID2"
                                     m_strSQL = m_strSQL & " = '" & Replace(strIdNumber, "'", "''") & "'"
                                     m_strSQL = m_strSQL & " WHERE DebtorSSN2 = '" & Replace(strDSSNI(intCount8), "'", "''") & "';"
                                     WriteMain()
                                     m_strSQL = "UPDATE Garnishments SET"
-                                    m_strSQL = m_strSQL & " DebtorID" & Trim(CStr(intCount8))
+                                    m_strSQL = m_strSQL & " DebtorID3"
                                     m_strSQL = m_strSQL & " = '" & Replace(strIdNumber, "'", "''") & "'"
                                     m_strSQL = m_strSQL & " WHERE DebtorSSN3 = '" & Replace(strDSSNI(intCount8), "'", "''") & "';"
                                     WriteMain()
                                     m_strSQL = "UPDATE Garnishments SET"
-                                    m_strSQL = m_strSQL & " DebtorID" & Trim(CStr(intCount8))
+                                    m_strSQL = m_strSQL & " DebtorID4"
                                     m_strSQL = m_strSQL & " = '" & Replace(strIdNumber, "'", "''") & "'"
                                     m_strSQL = m_strSQL & " WHERE DebtorSSN4 = '" & Replace(strDSSNI(intCount8), "'", "''") & "';"
                                     WriteMain()
 
                                     'Update Active Execution.
                                     '
+                                    If strActive = "TRUE" Then
                                     m_strSQL = "UPDATE Debtors" & _
                                       " SET Active_Execution ="
                                     ' strActive goes in without quotes as the Boolean literal TRUE
                                     ' or FALSE.
                                     m_strSQL = m_strSQL & strActive
-                                    ' This update runs for every garnishment row that names the
-                                    ' debtor, so the value from the last such row processed is the
-                                    ' one that remains.
+                                    ' This update runs only for active garnishment rows, so a
+                                    ' debtor named on any active garnishment stays TRUE after the
+                                    ' reset above.
                                     m_strSQL = m_strSQL & " WHERE IdNumber = '" & Replace(strIdNumber, "'", "''") & "';"
                                     WriteMain()
+                                    End If
                                 Else
                                     '?orphan?
                                 End If
