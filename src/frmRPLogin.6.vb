@@ -14,7 +14,7 @@ Partial Public Class frmRPLogin
     Private Sub UpdateMainData4()
         ' strDebtPool is used only as a scratch path string in the restore-file step.
         Dim strDebtPool As String = ""
-        Dim shoCounter As Short
+        Dim shoCounter As Integer
         Dim strIDNumber As String
         Dim strAcctNumber As String
         Dim strSource As String
@@ -355,8 +355,7 @@ Partial Public Class frmRPLogin
             ' Letter12 set. Judgment is matched on AccountNumber alone and Debtors on IdNumber
             ' alone, so every row that shares either value is switched on.
             If m_recSelectMain4.Rows.Count > 0 Then
-                ' shoCounter is a Short, so this loop covers at most 32,768 rows. A larger row
-                ' count overflows when the upper bound is converted.
+                ' shoCounter is an Integer, so this loop covers every row that was read.
                 For shoCounter = 0 To m_recSelectMain4.Rows.Count - 1
                     strIDNumber = Trim(m_recSelectMain4.Rows(shoCounter)("IdNumber").ToString)
                     strAcctNumber = Trim(m_recSelectMain4.Rows(shoCounter)("AccountNumber").ToString)
