@@ -575,14 +575,23 @@ Partial Public Class frmRPLogin
             ' moving those drops ahead of this block would lose the data.
             m_strSQL = "ALTER TABLE Garnishees ADD COLUMN Notes memo;"
             WriteMain()
-            WriteHistory()
 
             ' Merges the two old columns with two spaces between them, so 'A' and 'B' give 'A  B'.
-            ' In Jet SQL the '+' operator propagates Null. A row where either Other1 or Other2 is
-            ' Null gets Null in Notes, not the value of the other column.
-            m_strSQL = "UPDATE Garnishees SET Notes = Other1 + '  ' + Other2;"
+            ' In Jet SQL the '&' operator treats Null as an empty string, so a row where only one
+            ' of Other1 or Other2 holds text keeps that text in Notes.
+            m_strSQL = "UPDATE Garnishees SET Notes = Other1 & '  ' & Other2;"
             WriteMain()
-            WriteHistory()
+
+            Try
+                m_strSQL = "SELECT Notes FROM Garnishees;"
+                ReadHistory5()
+            Catch ex2 As Exception
+                m_strSQL = "ALTER TABLE Garnishees ADD COLUMN Notes memo;"
+                WriteHistory()
+
+                m_strSQL = "UPDATE Garnishees SET Notes = Other1 & '  ' & Other2;"
+                WriteHistory()
+            End Try
 
             ' Written to the main database only, after the merge has run on both.
             m_strSQL = "ALTER TABLE DBChanges ADD COLUMN Notes20120604 Char(1);"
