@@ -2555,24 +2555,24 @@ Partial Public Class frmRPLogin
                                     ' used.
                                     strDebtorId1 = Trim(m_recSelect.Rows(0).Item("IdNumber").ToString)
                                     m_strSQL = "UPDATE Garnishments SET"
-                                    ' The column suffix comes from the slot number, so slot 3
-                                    ' writes DebtorID3.
-                                    m_strSQL = m_strSQL & " DebtorID" & Trim(CStr(shoCount2))
+                                    ' The column suffix matches the DebtorSSN column that holds
+                                    ' this number, so a match in DebtorSSN3 writes DebtorID3.
+                                    m_strSQL = m_strSQL & " DebtorID1"
                                     m_strSQL = m_strSQL & " = '" & Replace(strDebtorId1, "'", "''") & "'"
                                     m_strSQL = m_strSQL & " WHERE DebtorSSN1 = '" & Replace(strArray(shoCount2), "'", "''") & "';"
                                     WriteBK()
                                     m_strSQL = "UPDATE Garnishments SET"
-                                    m_strSQL = m_strSQL & " DebtorID" & Trim(CStr(shoCount2))
+                                    m_strSQL = m_strSQL & " DebtorID2"
                                     m_strSQL = m_strSQL & " = '" & Replace(strDebtorId1, "'", "''") & "'"
                                     m_strSQL = m_strSQL & " WHERE DebtorSSN2 = '" & Replace(strArray(shoCount2), "'", "''") & "';"
                                     WriteBK()
                                     m_strSQL = "UPDATE Garnishments SET"
-                                    m_strSQL = m_strSQL & " DebtorID" & Trim(CStr(shoCount2))
+                                    m_strSQL = m_strSQL & " DebtorID3"
                                     m_strSQL = m_strSQL & " = '" & Replace(strDebtorId1, "'", "''") & "'"
                                     m_strSQL = m_strSQL & " WHERE DebtorSSN3 = '" & Replace(strArray(shoCount2), "'", "''") & "';"
                                     WriteBK()
                                     m_strSQL = "UPDATE Garnishments SET"
-                                    m_strSQL = m_strSQL & " DebtorID" & Trim(CStr(shoCount2))
+                                    m_strSQL = m_strSQL & " DebtorID4"
                                     m_strSQL = m_strSQL & " = '" & Replace(strDebtorId1, "'", "''") & "'"
                                     m_strSQL = m_strSQL & " WHERE DebtorSSN4 = '" & Replace(strArray(shoCount2), "'", "''") & "';"
                                     WriteBK()
