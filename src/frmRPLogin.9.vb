@@ -18,7 +18,7 @@ Partial Public Class frmRPLogin
     ''' </summary>
     Private Sub UpdateBKData4()
         Dim strRestorePath As String = ""
-        Dim lngCustRow As Int16
+        Dim lngCustRow As Integer
         Dim strChar1 As String
         Dim strCoName As String
         Dim strName As String
@@ -1527,8 +1527,8 @@ Partial Public Class frmRPLogin
                     ' length. That error is caught by the Catch below, so the marker column
                     ' further down is still added.
                     strRestorePath = Strings.Left(strRestorePath, Len(strRestorePath) - 17) & "Restore"
+                    Kill(strRestorePath & "\*.*")
                 End If
-                Kill(strRestorePath & "\*.*")
             Catch exErr3 As Exception
             End Try
 
