@@ -181,7 +181,7 @@ Partial Public Class frmRPMenu
                                             m_command2.CommandText = strSQL
                                             m_command2.ExecuteNonQuery()
                                         Catch ex3 As Exception
-                                            MsgBox("RecoveryPro - Menu Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex2.Message & "   " & ex2.StackTrace & "     strSQL = " & strSQL & "    Please contact support at support@supportdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
+                                            MsgBox("RecoveryPro - Menu Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & strSQL & "    Please contact support at support@supportdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
                                         End Try
                                     End Try
                                 End Try
@@ -450,7 +450,7 @@ Partial Public Class frmRPMenu
                                                 m_command2.CommandText = strSQL
                                                 m_command2.ExecuteNonQuery()
                                             Catch ex3 As Exception
-                                                MsgBox("RecoveryPro - Menu Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex2.Message & "   " & ex2.StackTrace & "     strSQL = " & strSQL & "    Please contact support at support@supportdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
+                                                MsgBox("RecoveryPro - Menu Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & strSQL & "    Please contact support at support@supportdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
                                             End Try
                                         End Try
                                     End Try
