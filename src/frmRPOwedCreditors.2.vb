@@ -125,7 +125,7 @@ Partial Public Class frmRPOwedCreditors
             "are going to print."
         Dim strMessageTitle As String = "Ready to Print?"
         iChoice = MsgBox(strSendMessage, MsgBoxStyle.OkCancel, strMessageTitle)
-        If iChoice = vbCancel Then
+        If iChoice = vbCancel OrElse PrintDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
             cmdExit.Enabled = True
             cmdStatement.Enabled = True
             cmdSummary.Enabled = True
@@ -148,8 +148,8 @@ Partial Public Class frmRPOwedCreditors
         Dim WinXP As Object
         ' creates the WSH object
         WinXP = CreateObject("WScript.Network")
-        PrintDialog1.ShowDialog()
         WinXP.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)
+        Try
 
         Panel2.Visible = True
         ProgressBar1.Maximum = 100
@@ -242,6 +242,7 @@ Partial Public Class frmRPOwedCreditors
                 m_commandW.ExecuteNonQuery()
 
                 'start the loop to see if this account number matches 
+                iCount = 0
                 Do
                     iCount = iCount + 1
                     strSQL = "UPDATE MonthlyStatementsTable"
@@ -1073,6 +1074,7 @@ Partial Public Class frmRPOwedCreditors
                 m_commandW.ExecuteNonQuery()
 
                 'start the loop to see if this account number matches 
+                iCount = 0
                 Do
                     iCount = iCount + 1
                     strSQL = "UPDATE MonthlyDetailTable"
@@ -1406,6 +1408,7 @@ Partial Public Class frmRPOwedCreditors
         m_commandW.CommandText = strSQL
         m_commandW.ExecuteNonQuery()
 
+        Finally
         Panel2.Visible = False
         Timer4.Enabled = False
         cmdExit.Enabled = True
@@ -1426,6 +1429,7 @@ Partial Public Class frmRPOwedCreditors
         ' sets default printer back
         WinXP.SetDefaultPrinter(m_strOldPrinter)
         Cursor.Current = Cursors.Default
+        End Try
 
 
     End Sub

@@ -43,8 +43,8 @@ Public Class OwedCreditorsTests
     End Sub
 
     ''' <summary>
-    ''' Closes the print dialog the statements open (under Mono a CommonDialog+DialogForm) with Cancel, as a user
-    ''' keeping the printer already chosen: the code prints to PrinterSettings' printer whatever the answer.
+    ''' Closes the print dialog the statements open (under Mono a CommonDialog+DialogForm) with OK, as a user
+    ''' printing to the printer already chosen.
     ''' </summary>
     Private Class PrintDialogAnswer
         Implements IDisposable
@@ -58,7 +58,7 @@ Public Class OwedCreditorsTests
         Private Sub m_Timer_Tick(sender As Object, e As EventArgs) Handles m_Timer.Tick
             For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible).ToList()
                 Shown += 1
-                dialog.DialogResult = DialogResult.Cancel
+                dialog.DialogResult = DialogResult.OK
             Next
         End Sub
 
