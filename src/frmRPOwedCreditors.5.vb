@@ -205,7 +205,7 @@ Partial Public Class frmRPOwedCreditors
 
                 ' Each entry is the name, 100 spaces and then "#" plus the ID. The padding pushes
                 ' the ID past the visible width of the list. The click handler cuts the entry at
-                ' the first "#" and trims the padding off the name.
+                ' the last "#" and trims the padding off the name.
                 strCn = strName & Space(100) & "#" & strValue
 
                 lstCreditorNames.Items.Add(strCn)
@@ -232,12 +232,12 @@ Partial Public Class frmRPOwedCreditors
         ' A SelectedIndex of -1 means nothing is selected, so the labels keep their previous text.
         If lstCreditorNames.SelectedIndex > -1 Then
             strName = lstCreditorNames.Text
-            ' Takes the text after the first "#". For "Acme" + 100 spaces + "#42" (length 107),
-            ' InStr returns 105 and Right keeps 107 - 105 = 2 characters, "42".
-            strValue = Strings.Right(strName, Len(strName) - InStr(strName, "#"))
+            ' Takes the text after the last "#". For "Acme" + 100 spaces + "#42" (length 107),
+            ' InStrRev returns 105 and Right keeps 107 - 105 = 2 characters, "42".
+            strValue = Strings.Right(strName, Len(strName) - InStrRev(strName, "#"))
             ' Takes the text before the "#", which is "Acme" followed by 100 spaces in the example
             ' above. The Trim below removes the padding.
-            strName = Strings.Left(lstCreditorNames.Text, InStr(lstCreditorNames.Text, "#") - 1)
+            strName = Strings.Left(lstCreditorNames.Text, InStrRev(lstCreditorNames.Text, "#") - 1)
 
             lblCreditorName.Text = Trim(strName)
             lblIdNumber.Text = Trim(strValue)
