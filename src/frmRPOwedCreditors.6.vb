@@ -99,6 +99,7 @@ Partial Public Class frmRPOwedCreditors
         'judgment
         strSQL = "SELECT Judgment.* FROM Judgment WHERE (CreditorID = '" + m_strCreditorID + "'"
         strSQL = strSQL + " OR CreditorID2 = '" + m_strCreditorID + "')"
+        shoCount = 1
         If shoCount = 1 Then
             If chkCollection.Visible = True Then
                 If chkCollection.Checked = True Then
