@@ -49,6 +49,9 @@ Partial Public Class frmRPOwedCreditors
             ' step, because there is no file to attach.
             m_strEmail = ""
             Exit Sub
+        Finally
+            crReportDocument.Close()
+            crReportDocument.Dispose()
         End Try
 
         ' Create a mail message with the pdf attached 
@@ -57,7 +60,7 @@ Partial Public Class frmRPOwedCreditors
 
             ' MailAddress throws on an empty or badly formed address, so an empty m_strEmail or
             ' m_strReplyTo ends in the Catch below and the statement is printed.
-            Dim MailMessage As New MailMessage(New MailAddress(m_strReplyTo), New MailAddress(m_strEmail))
+            Using MailMessage As New MailMessage(New MailAddress(m_strReplyTo), New MailAddress(m_strEmail))
             With MailMessage
                 .Subject = Trim(Me.txtSubject.Text)
                 .Body = Trim(Me.txtMessage.Text)
@@ -68,7 +71,7 @@ Partial Public Class frmRPOwedCreditors
                 ' This must be the same path the export wrote to in dDisk.DiskFileName.
                 .Attachments.Add(New Attachment(m_fileName & "\" & m_SaveName))
             End With
-            Dim SmtpMail As New SmtpClient()
+            Using SmtpMail As New SmtpClient()
             With SmtpMail
                 .UseDefaultCredentials = False
                 .Credentials = New System.Net.NetworkCredential(m_strOutEmail, m_strEmailPassword)
@@ -78,8 +81,10 @@ Partial Public Class frmRPOwedCreditors
                 .Port = m_lngSMPTPort
                 .Send(MailMessage)
             End With
+            End Using
             ' Releases the attached PDF, which the next statement for the same creditor writes again.
             MailMessage.Attachments.Dispose()
+            End Using
 
 
         Catch ex As Exception

@@ -32,6 +32,13 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             File.WriteAllText(dDisk.DiskFileName, "Report: " & FileName & vbCrLf & "Format: " & m_ExportOptions.ExportFormatType.ToString & vbCrLf)
         End Sub
 
+        ''' <summary>Nothing is held open: there is no report engine.</summary>
+        Public Sub Close()
+        End Sub
+
+        Public Sub Dispose()
+        End Sub
+
     End Class
 
 End Namespace
