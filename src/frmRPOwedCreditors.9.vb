@@ -122,8 +122,11 @@ Partial Public Class frmRPOwedCreditors
         ' Adding code here to force default printer to the one selected by the user
 
         objNetwork = CreateObject("WScript.Network")
-        PrintDialog1.ShowDialog()
+        If PrintDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+            Exit Sub
+        End If
         objNetwork.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)
+        Try
 
         Cursor.Current = Cursors.WaitCursor
 
@@ -1237,6 +1240,14 @@ Partial Public Class frmRPOwedCreditors
                 m_daDataAdapterGar.Fill(m_recSelectGar)
                 If m_recSelectGar.Rows.Count > 0 Then
 
+                    strCurrentPrincipal = ""
+                    strCurrentInterest = ""
+                    strCurrentRecoveryFees = ""
+                    strCurrentOJCFees = ""
+                    strCurrentCourtCosts = ""
+                    strCurrentBalance = ""
+                    strPerDiem = ""
+
                     ' get the last payments
                     strSQL = "SELECT Payment1.* FROM Payment1"
                     strSQL = strSQL & " WHERE AccountNumber = '" & strAccountNumber & "'"
@@ -1571,13 +1582,13 @@ Partial Public Class frmRPOwedCreditors
                     strSQL = strSQL & " Amount, AwardDate, InterestDate,"
                     strSQL = strSQL & " APR, CourtCost, OJCFees, OnlineID"
                     strSQL = strSQL & ") VALUES ("
-                    strSQL = strSQL & "'" & strAccountNumber & "'"
-                    strSQL = strSQL & ", '" & strCaseNumber & "'"
+                    strSQL = strSQL & "'" & Replace(strAccountNumber, "'", "''") & "'"
+                    strSQL = strSQL & ", '" & Replace(strCaseNumber, "'", "''") & "'"
                     strSQL = strSQL & ", '" & strJDAgreementName & "'"
                     strSQL = strSQL & ", '" & strAmount & "'"
                     strSQL = strSQL & ", '" & strAwardDate & "'"
                     strSQL = strSQL & ", '" & strInterestDate & "'"
-                    strSQL = strSQL & ", '" & strAPR & "'"
+                    strSQL = strSQL & ", '" & Replace(strAPR, "'", "''") & "'"
                     strSQL = strSQL & ", '" & strCourtCosts & "'"
                     strSQL = strSQL & ", '" & strOJCFees & "'"
                     strSQL = strSQL & ", '" & strOnlineID & "');"
@@ -2063,6 +2074,7 @@ Jump1:
         Cursor.Current = Cursors.Default
 
 
+        Finally
         ' Set the default printer back to the original setting made on the printer
         objNetwork.SetDefaultPrinter(m_strOldPrinter)
 
@@ -2071,6 +2083,7 @@ Jump1:
 
         EnableButtons()
         Cursor.Current = Cursors.Default
+        End Try
 
     End Sub
 
