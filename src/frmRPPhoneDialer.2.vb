@@ -372,14 +372,29 @@ Partial Public Class frmRPPhoneDialer
                 ' of Contact1 at the end.
                 Select Case Val(l_strDataBase)
                     ' Database 1 gets its terminator here because only the path above 1 added one,
-                    ' so every statement ends with exactly one semicolon. This branch has no Try,
-                    ' so a failure on either connection leaves SaveCampaign as an exception and
-                    ' the error message box is never shown.
+                    ' so every statement ends with exactly one semicolon. The main connection uses
+                    ' the same retry pattern as databases 2–5. A failure on the second connection
+                    ' leaves SaveCampaign as an exception and the error message box is never shown.
                     Case 1
                         strSQL = strSQL & ";"
                         If m_Connection.State = ConnectionState.Closed Or m_Connection.State = ConnectionState.Broken Then GetConnection()
                         m_command.CommandText = strSQL
-                        m_command.ExecuteNonQuery()
+                        Try
+                            m_command.ExecuteNonQuery()
+                        Catch ex As Exception
+                            If InStr(UCase(ex.Message), "GENERAL NETWORK ERROR") > 0 Or InStr(UCase(ex.Message), "COULD NOT UPDATE; CURRENTLY LOCKED") > 0 Or InStr(UCase(ex.Message), "TIMEOUT EXPIRED") > 0 Then
+                                System.Threading.Thread.Sleep(p_shoTimer * 7)
+                                Try
+                                    m_command.ExecuteNonQuery()
+                                Catch exc As Exception
+                                    MsgBox("RecoveryPro - Phone Dialer - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & exc.Message & "   " & exc.StackTrace & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
+                                    Exit Sub
+                                End Try
+                            Else
+                                MsgBox("RecoveryPro - Phone Dialer - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex.Message & "   " & ex.StackTrace & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
+                                Exit Sub
+                            End If
+                        End Try
                         ' With p_shoUseBK = 1, the same statement is run a second time on
                         ' m_Connection1. This happens for database 1 only.
                         If p_shoUseBK = 1 Then
