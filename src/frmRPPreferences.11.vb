@@ -848,8 +848,9 @@ Partial Public Class frmRPPreferences
             shoDays = CShort(Int(curNewBalance(0) / curPerDiem))
             txtTemp.Text = Date.FromOADate(Today.ToOADate - Date.FromOADate(shoDays).ToOADate)
         End If
-        ' A zero per diem, from a zero APR or zero principal, sets the start date to today.
-        If curPerDiem = 0 Then
+        ' A per diem of zero or less, from a zero APR or a principal of zero or less, sets the
+        ' start date to today.
+        If curPerDiem <= 0 Then
             txtTemp.Text = Today
         End If
         datEndDate = CDate(txtTemp.Text)
@@ -937,9 +938,10 @@ Partial Public Class frmRPPreferences
             DatabaseWrite()
         End If
 
-        ' This deletes every Payment2 row of the account, whatever its MMInsert value. Kept
-        ' entries beyond the four slots are inserted again further down.
+        ' This deletes the account's Payment2 rows that were read above; rows with MMInsert set
+        ' stay. Kept entries beyond the four slots are inserted again further down.
         strData = "DELETE FROM Payment2 WHERE AccountNumber = '" & strAccount & "'"
+        strData = strData & " AND (Payment2.MMInsert = '' OR Payment2.MMInsert IS NULL)"
         If p_shoDataBase > 1 Then
             strData = strData & " AND OnlineID = '" & strOnlineID & "'"
         End If
@@ -1138,8 +1140,7 @@ Partial Public Class frmRPPreferences
                     strData = strData & ", DebtorPay5 = '" & Replace(strDebtor(shoTemp1), "'", "''") & "'"
                     strData = strData & ", lastaccounttype5 = '" & Replace(strAccountType(shoTemp1), "'", "''") & "'"
                     ' Slot 5 also stores the principal, interest and court cost owed just after
-                    ' its entry. It also stores the per diem, the start date, and today's interest
-                    ' and principal. These are written only when a fifth kept entry exists.
+                    ' its entry. These are written only when a fifth kept entry exists.
                     txtTemp.Text = FormatCurrency(Str(curNewPrincipal(shoTemp1)), -1)
                     curNewPrincipal(shoTemp1) = CDec(txtTemp.Text)
                     strData = strData & ", lastprincipalowed = '" & CDec(curNewPrincipal(shoTemp1)) & "'"
@@ -1147,10 +1148,6 @@ Partial Public Class frmRPPreferences
                     curNewBalance(shoTemp1) = CDec(txtTemp.Text)
                     strData = strData & ", lastinterestowed = '" & CDec(curNewBalance(shoTemp1)) & "'"
                     strData = strData & ", lastcourtowed = '" & CDec(curCourtOwed(shoTemp1)) & "'"
-                    strData = strData & ", PerDiem = " & CDec(curPerDiem)
-                    strData = strData & ", InterestStartDate = '" & CDate(datEndDate) & "'"
-                    strData = strData & ", CurrentInterest = '" & CDec(curNewBalance(0)) & "'"
-                    strData = strData & ", CurrentPrincipal = '" & CDec(curNewPrincipal(0)) & "'"
                     strData = strData & " WHERE AccountNumber = '" & strAccount & "'"
                     If p_shoDataBase > 1 Then
                         strData = strData & " AND OnlineID = '" & strOnlineID & "'"
@@ -1245,6 +1242,10 @@ Partial Public Class frmRPPreferences
         strData = strData & ", savedrecoveryfees = '" & CDec(curSavedRecoveryFees) & "'"
         strData = strData & ", savedcreditorfees = '" & CDec(curSavedCreditorFees) & "'"
         strData = strData & ", savedcourtcosts = '" & CDec(curSavedCourtCosts) & "'"
+        strData = strData & ", PerDiem = " & CDec(curPerDiem)
+        strData = strData & ", InterestStartDate = '" & CDate(datEndDate) & "'"
+        strData = strData & ", CurrentInterest = '" & CDec(curNewBalance(0)) & "'"
+        strData = strData & ", CurrentPrincipal = '" & CDec(curNewPrincipal(0)) & "'"
         strData = strData & " WHERE AccountNumber = '" & strAccount & "'"
         If p_shoDataBase > 1 Then
             strData = strData & " AND OnlineID = '" & strOnlineID & "'"
