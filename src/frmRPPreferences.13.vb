@@ -634,9 +634,9 @@ Err_Handler3:
             TheName = lstRemote.Text
             ' The text is "contact + 100 spaces + #id". For "Ops" and id 42, Len is 106 and "#" is
             ' at 104, so Right takes 2 characters ("42") and Left takes 103, which trims to "Ops".
-            TheCode = Trim(VB.Right(TheName, Len(TheName) - InStr(TheName, "#")))
-            ' The first "#" is taken as the separator, so a contact name containing "#" splits in
-            ' the wrong place.
+            TheCode = Trim(VB.Right(TheName, Len(TheName) - InStrRev(TheName, "#")))
+            ' The last "#" is taken as the separator, so a contact name containing "#" keeps its
+            ' full text.
             TheName = Trim(VB.Left(TheName, Len(TheName) - Len(TheCode) - 1))
             lblCompanyName.Text = TheName
             lblNewID.Text = TheCode
@@ -651,8 +651,9 @@ Err_Handler3:
             m_recSelect.Clear()
             m_daDataAdapter.Fill(m_recSelect)
             ' The id is checked against RPSUsers before Remove is enabled; if it is missing,
-            ' cmdRemove keeps whatever state it had.
+            ' cmdRemove is disabled.
             If m_recSelect.Rows.Count = 0 Then
+                cmdRemove.Enabled = False
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                 MsgBox("Unable to find your remote user. Contact RPS support!", MsgBoxStyle.Critical)
                 Exit Sub
