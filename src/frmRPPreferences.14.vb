@@ -56,20 +56,6 @@ Partial Public Class frmRPPreferences
             Exit Sub
         End If
 
-        If (lstRemote.Items.Count > 0) Then
-            shoNumberOfRemoteUsers = lstRemote.Items.Count - 1
-
-
-            'Make sure this is not already taken
-            For shoCounter = 0 To shoNumberOfRemoteUsers
-                ' InStr matches when the new ID appears anywhere in the text of a list item.
-                If InStr(lstRemote.Items(shoCounter), Trim(txtNewID.Text)) > 0 Then
-                    MsgBox("You already have this remote user in your system!", MsgBoxStyle.Critical)
-                    Exit Sub
-                End If
-            Next shoCounter
-        End If
-
         Cursor.Current = Cursors.WaitCursor
 
         'need rpsdb to company being added
@@ -122,6 +108,13 @@ Partial Public Class frmRPPreferences
         strOnlineID2 = Trim(m_recSelect.Rows(0)("OnlineID2").ToString)
         strOnlineID3 = Trim(m_recSelect.Rows(0)("OnlineID3").ToString)
         strOnlineID4 = Trim(m_recSelect.Rows(0)("OnlineID4").ToString)
+
+        'Make sure this is not already taken: our ID already sits in one of the remote user's slots
+        If strOnlineID = p_strOnlineID(p_shoDataBase) Or strOnlineID2 = p_strOnlineID(p_shoDataBase) Or strOnlineID3 = p_strOnlineID(p_shoDataBase) Or strOnlineID4 = p_strOnlineID(p_shoDataBase) Then
+            Cursor.Current = Cursors.Default
+            MsgBox("You already have this remote user in your system!", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
 
         strCompanyName = Trim(txtCompanyName.Text)
 
