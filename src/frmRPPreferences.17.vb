@@ -22,10 +22,9 @@ Partial Public Class frmRPPreferences
         While InStr(p, "\") > 0
             p = Microsoft.VisualBasic.Right(p, Len(p) - InStr(p, "\"))
         End While
-        ' Drops exactly four characters, which assumes the name ends in a dot and a three-letter
-        ' extension: "J8Final.doc" gives "J8Final". This line runs outside the Try, so a name
-        ' shorter than four characters raises an error here rather than showing the message below.
-        p = Microsoft.VisualBasic.Left(p, Len(p) - 4)
+        ' Drops the extension, whatever its length: "J8Final.doc" and "J8Final.docx" both give
+        ' "J8Final".
+        p = System.IO.Path.GetFileNameWithoutExtension(p)
         ' The sample PDF on the server must carry the same base name as the local template file.
         p = "http://www.letterhost.example/SampleLetters/" & p & ".pdf"
         Try
@@ -50,7 +49,7 @@ Partial Public Class frmRPPreferences
         While InStr(p, "\") > 0
             p = Microsoft.VisualBasic.Right(p, Len(p) - InStr(p, "\"))
         End While
-        p = Microsoft.VisualBasic.Left(p, Len(p) - 4)
+        p = System.IO.Path.GetFileNameWithoutExtension(p)
         p = "http://www.letterhost.example/SampleLetters/" & p & ".pdf"
         Try
             System.Diagnostics.Process.Start(p)
@@ -71,7 +70,7 @@ Partial Public Class frmRPPreferences
         While InStr(p, "\") > 0
             p = Microsoft.VisualBasic.Right(p, Len(p) - InStr(p, "\"))
         End While
-        p = Microsoft.VisualBasic.Left(p, Len(p) - 4)
+        p = System.IO.Path.GetFileNameWithoutExtension(p)
         p = "http://www.letterhost.example/SampleLetters/" & p & ".pdf"
         Try
             System.Diagnostics.Process.Start(p)
@@ -92,7 +91,7 @@ Partial Public Class frmRPPreferences
         While InStr(p, "\") > 0
             p = Microsoft.VisualBasic.Right(p, Len(p) - InStr(p, "\"))
         End While
-        p = Microsoft.VisualBasic.Left(p, Len(p) - 4)
+        p = System.IO.Path.GetFileNameWithoutExtension(p)
         p = "http://www.letterhost.example/SampleLetters/" & p & ".pdf"
         Try
             System.Diagnostics.Process.Start(p)
@@ -113,7 +112,7 @@ Partial Public Class frmRPPreferences
         While InStr(p, "\") > 0
             p = Microsoft.VisualBasic.Right(p, Len(p) - InStr(p, "\"))
         End While
-        p = Microsoft.VisualBasic.Left(p, Len(p) - 4)
+        p = System.IO.Path.GetFileNameWithoutExtension(p)
         p = "http://www.letterhost.example/SampleLetters/" & p & ".pdf"
         Try
             System.Diagnostics.Process.Start(p)
@@ -134,7 +133,7 @@ Partial Public Class frmRPPreferences
         While InStr(p, "\") > 0
             p = Microsoft.VisualBasic.Right(p, Len(p) - InStr(p, "\"))
         End While
-        p = Microsoft.VisualBasic.Left(p, Len(p) - 4)
+        p = System.IO.Path.GetFileNameWithoutExtension(p)
         p = "http://www.letterhost.example/SampleLetters/" & p & ".pdf"
         Try
             System.Diagnostics.Process.Start(p)
@@ -154,7 +153,7 @@ Partial Public Class frmRPPreferences
         While InStr(p, "\") > 0
             p = Microsoft.VisualBasic.Right(p, Len(p) - InStr(p, "\"))
         End While
-        p = Microsoft.VisualBasic.Left(p, Len(p) - 4)
+        p = System.IO.Path.GetFileNameWithoutExtension(p)
         p = "http://www.letterhost.example/SampleLetters/" & p & ".pdf"
         Try
             System.Diagnostics.Process.Start(p)
@@ -175,7 +174,7 @@ Partial Public Class frmRPPreferences
         While InStr(p, "\") > 0
             p = Microsoft.VisualBasic.Right(p, Len(p) - InStr(p, "\"))
         End While
-        p = Microsoft.VisualBasic.Left(p, Len(p) - 4)
+        p = System.IO.Path.GetFileNameWithoutExtension(p)
         p = "http://www.letterhost.example/SampleLetters/" & p & ".pdf"
         Try
             System.Diagnostics.Process.Start(p)
@@ -195,7 +194,7 @@ Partial Public Class frmRPPreferences
         While InStr(p, "\") > 0
             p = Microsoft.VisualBasic.Right(p, Len(p) - InStr(p, "\"))
         End While
-        p = Microsoft.VisualBasic.Left(p, Len(p) - 4)
+        p = System.IO.Path.GetFileNameWithoutExtension(p)
         p = "http://www.letterhost.example/SampleLetters/" & p & ".pdf"
         Try
             System.Diagnostics.Process.Start(p)
@@ -216,7 +215,7 @@ Partial Public Class frmRPPreferences
         While InStr(p, "\") > 0
             p = Microsoft.VisualBasic.Right(p, Len(p) - InStr(p, "\"))
         End While
-        p = Microsoft.VisualBasic.Left(p, Len(p) - 4)
+        p = System.IO.Path.GetFileNameWithoutExtension(p)
         p = "http://www.letterhost.example/SampleLetters/" & p & ".pdf"
         Try
             System.Diagnostics.Process.Start(p)
@@ -237,7 +236,7 @@ Partial Public Class frmRPPreferences
         While InStr(p, "\") > 0
             p = Microsoft.VisualBasic.Right(p, Len(p) - InStr(p, "\"))
         End While
-        p = Microsoft.VisualBasic.Left(p, Len(p) - 4)
+        p = System.IO.Path.GetFileNameWithoutExtension(p)
         p = "http://www.letterhost.example/SampleLetters/" & p & ".pdf"
         Try
             System.Diagnostics.Process.Start(p)
@@ -258,7 +257,7 @@ Partial Public Class frmRPPreferences
         While InStr(p, "\") > 0
             p = Microsoft.VisualBasic.Right(p, Len(p) - InStr(p, "\"))
         End While
-        p = Microsoft.VisualBasic.Left(p, Len(p) - 4)
+        p = System.IO.Path.GetFileNameWithoutExtension(p)
         p = "http://www.letterhost.example/SampleLetters/" & p & ".pdf"
         Try
             System.Diagnostics.Process.Start(p)
@@ -279,7 +278,7 @@ Partial Public Class frmRPPreferences
         While InStr(p, "\") > 0
             p = Microsoft.VisualBasic.Right(p, Len(p) - InStr(p, "\"))
         End While
-        p = Microsoft.VisualBasic.Left(p, Len(p) - 4)
+        p = System.IO.Path.GetFileNameWithoutExtension(p)
         p = "http://www.letterhost.example/SampleLetters/" & p & ".pdf"
         Try
             System.Diagnostics.Process.Start(p)
@@ -299,7 +298,7 @@ Partial Public Class frmRPPreferences
         While InStr(p, "\") > 0
             p = Microsoft.VisualBasic.Right(p, Len(p) - InStr(p, "\"))
         End While
-        p = Microsoft.VisualBasic.Left(p, Len(p) - 4)
+        p = System.IO.Path.GetFileNameWithoutExtension(p)
         p = "http://www.letterhost.example/SampleLetters/" & p & ".pdf"
         Try
             System.Diagnostics.Process.Start(p)
@@ -320,7 +319,7 @@ Partial Public Class frmRPPreferences
         While InStr(p, "\") > 0
             p = Microsoft.VisualBasic.Right(p, Len(p) - InStr(p, "\"))
         End While
-        p = Microsoft.VisualBasic.Left(p, Len(p) - 4)
+        p = System.IO.Path.GetFileNameWithoutExtension(p)
         p = "http://www.letterhost.example/SampleLetters/" & p & ".pdf"
         Try
             System.Diagnostics.Process.Start(p)
