@@ -99,12 +99,12 @@ Partial Public Class frmRPPreferences
         ' that sit directly on the form get their own bounds scaled here, and their contents are
         ' scaled in the later loops.
         For Each ctl As Control In Me.Controls
-            ' Type names are compared as full names, so only exactly Panel and GroupBox skip the
-            ' font change. A type derived from Panel, such as FlowLayoutPanel or TableLayoutPanel,
-            ' has its font scaled, and so does a TabControl. Containers are skipped because a
+            ' Type names are compared as full names, so only exactly Panel, GroupBox and TabControl
+            ' skip the font change. A type derived from Panel, such as FlowLayoutPanel or
+            ' TableLayoutPanel, has its font scaled. Containers are skipped because a
             ' control with no font of its own takes its parent's font. A rebuilt container font
             ' would reach its children before their own pass scales them again.
-            If UCase(ctl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(ctl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+            If UCase(ctl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(ctl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And UCase(ctl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.TABCONTROL" Then
                 ' The three-argument Font constructor measures size in points. A control whose
                 ' font used another unit, such as pixels, changes size by more than the ratio. The
                 ' constructor needs a size above 0. If the ratio is small enough that j rounds to
