@@ -442,9 +442,9 @@ Partial Public Class frmRPPreferences
     m_recSelect.Clear()
     m_daDataAdapter.Fill(m_recSelect)
 
-    If m_recSelect.Rows.Count > 0 Then
+    lstHistory.Items.Clear()
 
-      lstHistory.Items.Clear()
+    If m_recSelect.Rows.Count > 0 Then
 
       For lngInd1 = 0 To m_recSelect.Rows.Count - 1
 
@@ -472,7 +472,7 @@ Partial Public Class frmRPPreferences
 
         strLine = strStartDate & strEnteredDate & strNewAPR & strStateName
 
-        lstHistory.Items.Add(strLine)
+        If m_shoStateNumber = 0 Or UCase(Trim(m_recSelect.Rows(lngInd1).Item("StateName").ToString)) = UCase(Trim(strStateName)) Then lstHistory.Items.Add(strLine)
 
       Next lngInd1
 
