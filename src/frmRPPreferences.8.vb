@@ -499,11 +499,11 @@ Partial Public Class frmRPPreferences
         '
         ' PATH
         '
-        strValue = Trim(txtDBPathMain.Text) : strValue = Strings.Left(strValue, Len(strValue) - p_shoNameLengthMain)
+        strValue = Trim(txtDBPathMain.Text) : strValue = Strings.Left(strValue, Math.Max(0, Len(strValue) - p_shoNameLengthMain))
         p_strInitialDirectoryMain = strValue
-        strValue = Trim(txtDBPathBackUp.Text) : strValue = Strings.Left(strValue, Len(strValue) - p_shoNameLengthBK)
+        strValue = Trim(txtDBPathBackUp.Text) : strValue = Strings.Left(strValue, Math.Max(0, Len(strValue) - p_shoNameLengthBK))
         p_strInitialDirectoryBK = strValue
-        strValue = Trim(txtDBPathUsers.Text) : strValue = Strings.Left(strValue, Len(strValue) - p_shoNameLengthUsers)
+        strValue = Trim(txtDBPathUsers.Text) : strValue = Strings.Left(strValue, Math.Max(0, Len(strValue) - p_shoNameLengthUsers))
         p_strInitialDirectoryUsers = strValue
 
         p_strRecoveryProPath = Trim(txtDBPathMain.Text)
