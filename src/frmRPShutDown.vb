@@ -83,9 +83,9 @@ Public Class frmRPShutDown
             ' only position 1 runs, whatever p_shoHasOnline says. Example: HasOnline 1 and
             ' HasInternet 1 give positions 1 to 6, and HasOnline 0 gives 1 to 5.
             If p_shoHasInternet = 0 Then shoLoop = 1
-            Try
-                Dim strUserNameList As String
-                For shoPos = 1 To shoLoop
+            Dim strUserNameList As String
+            For shoPos = 1 To shoLoop
+                Try
                     ' VB's Or evaluates both sides, so p_strOnlineID(shoPos) is read even for
                     ' positions 1 and 6, and the array must be indexable up to 6. A Nothing entry
                     ' compares as "" here, so an online position with no ID is skipped.
@@ -121,9 +121,9 @@ Public Class frmRPShutDown
                                 n_cmndU.CommandText = strSQL
                                 SetUserParameters(n_cmndU, strUserNameList, shoPos)
                                 ' The local statements have no inner Try. A failure here, or on
-                                ' the main or backup lock statements, lands in the empty Catch
-                                ' after the loop. That silently skips every remaining position and
-                                ' table and goes straight on to the SyncIDTable reset.
+                                ' the main or backup lock statements, lands in the Catch at the
+                                ' end of this position. That reports the error, skips the rest of
+                                ' this position's tables and goes on to the next position.
                                 n_cmndU.ExecuteNonQuery()
                             Case 2
                                 If n_OleDbConnectionOnline2.State = ConnectionState.Broken Then n_OleDbConnectionOnline2.Close()
@@ -463,10 +463,11 @@ Public Class frmRPShutDown
                             n_cmnd.ExecuteNonQuery()
                         End If
                     End If
-                Next shoPos
-            Catch excep As Exception
-
-            End Try
+                Catch excep As Exception
+                    MsgBox("RecoveryPro - Shut Down Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & Space(5) & excep.Message & Space(3) & excep.StackTrace & Space(5) &
+                           "Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
+                End Try
+            Next shoPos
             Try
                 'Release SyncID record in SyncICControllerIDTable in the SyncIDTable online DB. We could get meeting on this table so we put a Sleep in.
                 strSQL = "UPDATE SyncIDTable SET SyncID = ''" & ";"
@@ -505,6 +506,15 @@ Public Class frmRPShutDown
             If p_shoReLog = 1 Then
                 ' Cleared first so that a later shutdown is not taken for another relogin.
                 p_shoReLog = 0
+                n_OleDbConnection.Dispose()
+                n_OleDbConnectionBK.Dispose()
+                n_OleDbConnectionU.Dispose()
+                n_OleDbConnectionOnline1.Dispose()
+                n_OleDbConnectionOnline2.Dispose()
+                n_OleDbConnectionOnline3.Dispose()
+                n_OleDbConnectionOnline4.Dispose()
+                n_OleDbConnectionOnline5.Dispose()
+                n_OleDbConnectionW.Dispose()
                 frmRPLogin.Show()
                 ' Exit Sub keeps the process alive for the login form. The second SyncIDTable
                 ' reset, the update download and End are all skipped.
