@@ -21,9 +21,8 @@ Partial Public NotInheritable Class frmRPSplashScreen
         Dim str2 As String
         Dim strChar As String
         Dim strCompanyName As String
-        ' i is a Short and is the counter for every row loop in this method, which caps those
-        ' loops at 32767.
-        Dim i As Short
+        ' i is an Integer and is the counter for every row loop in this method.
+        Dim i As Integer
 
         Dim strName As String
         Dim strAddress As String
@@ -655,9 +654,7 @@ Partial Public NotInheritable Class frmRPSplashScreen
                 ' such row read. A row with a NULL IDNUMBER gives str1 = "" and matches no row, so
                 ' its email is not restored. NULL emails come back as empty strings.
                 If m_recSelectC.Rows.Count > 0 Then
-                    ' i is a Short, so the loop limit Rows.Count - 1 must fit in 32767. With more
-                    ' than 32768 rows, converting the limit raises OverflowException before the
-                    ' first pass, after the old columns are already dropped.
+                    ' i is an Integer, so the loop limit Rows.Count - 1 always fits.
                     For i = 0 To m_recSelectC.Rows.Count - 1
 
                         strData1 = Trim(m_recSelectC.Rows(i).Item("C_PrimaryEmail").ToString)
@@ -685,8 +682,7 @@ Partial Public NotInheritable Class frmRPSplashScreen
                 ' Debtors.D_EMAIL is restored the same way, with the same rules for shared
                 ' IDNUMBERs, NULL IDNUMBERs and NULL values.
                 If m_recSelectD.Rows.Count > 0 Then
-                    ' This loop has the same Short limit: more than 32768 Debtors rows overflow i
-                    ' before the first pass.
+                    ' This loop uses the same Integer counter, so the Debtors row count always fits.
                     For i = 0 To m_recSelectD.Rows.Count - 1
 
                         strData1 = Trim(m_recSelectD.Rows(i).Item("D_EMAIL").ToString)
@@ -1751,8 +1747,7 @@ Partial Public NotInheritable Class frmRPSplashScreen
                 ' value, and NULL EstValue comes back as ''.
                 If m_recSelectC.Rows.Count > 0 Then
 
-                    ' i is a Short, so more than 32768 Creditors rows overflow the loop limit
-                    ' before the first pass, after EstValue has already been dropped.
+                    ' i is an Integer, so the Creditors row count always fits the loop limit.
                     For i = 0 To m_recSelectC.Rows.Count - 1
 
                         strData1 = Trim(m_recSelectC.Rows(i).Item("EstValue").ToString)
