@@ -132,9 +132,10 @@ PROC_ERR:
         Select Case MsgBox(l_strMessage, l_intStyle, l_strTitle)
             Case MsgBoxResult.No
                 MsgBox("You have failed to connect to your local database. RecoveryPro will now close.", MsgBoxStyle.Critical)
-                ' Closing the form returns here, and the method then ends normally, so the caller
-                ' carries on.
+                ' Closing the form returns here, so the application is then ended outright and
+                ' the caller does not carry on.
                 Me.Close()
+                End
             Case Else
                 Cursor.Current = Cursors.WaitCursor
                 ' Each Yes retries once more, with no limit.
@@ -181,6 +182,7 @@ PROC_ERR:
             Case MsgBoxResult.No
                 MsgBox("There was a problem finding the RecoveryProBK.mdb (backup) database. See preferences for options or contact support. RecoveryPro will now shut down.", MsgBoxStyle.Critical)
                 Me.Close()
+                End
             Case Else
                 Cursor.Current = Cursors.WaitCursor
                 Resume
@@ -225,6 +227,7 @@ PROC_ERR:
             Case MsgBoxResult.No
                 MsgBox("You have failed to connect to your local database. RecoveryPro will now close.", MsgBoxStyle.Critical)
                 Me.Close()
+                End
             Case Else
                 Cursor.Current = Cursors.WaitCursor
                 Resume
