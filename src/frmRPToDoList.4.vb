@@ -361,8 +361,9 @@ Partial Public Class frmRPToDoList
 
         Try
             If l_shoCurrentDatabase = 1 Then
-                ' Every debtor on an account in scope gets NeedVerify reset to FALSE here. Only
-                ' the verify-addresses section below sets it back to TRUE, one debtor at a time.
+                ' When the verify-addresses section runs in this pass, every debtor on an account
+                ' in scope gets NeedVerify reset to FALSE here. Only that section sets it back to
+                ' TRUE, one debtor at a time.
                 ' Database 1 uses the UPDATE ... INNER JOIN ... SET form, and databases 2 to 5 use
                 ' UPDATE ... SET ... FROM ... JOIN.
                 l_strSQL = "UPDATE Debtors INNER JOIN"
@@ -371,16 +372,20 @@ Partial Public Class frmRPToDoList
                 l_strSQL = l_strSQL & " AND (DebtorIndex.AccountNumber = Judgment.AccountNumber))"
                 l_strSQL = l_strSQL & " ON (Debtors.OnlineID = DebtorIndex.OnlineID)"
                 l_strSQL = l_strSQL & " AND (Debtors.IDNumber = DebtorIndex.IDNumber)"
-                l_strSQL = l_strSQL & " SET Debtors.CurrentDate = '" & l_strCurrentDate & "',"
-                l_strSQL = l_strSQL & " Debtors.NeedVerify = FALSE"
+                l_strSQL = l_strSQL & " SET Debtors.CurrentDate = '" & l_strCurrentDate & "'"
+                If m_shoPopDone = 0 Or p_strLastToDo = "verifyaddresses" Then
+                    l_strSQL = l_strSQL & ", Debtors.NeedVerify = FALSE"
+                End If
                 If l_shoFilter = 1 Then
                     l_strSQL = l_strSQL & " WHERE Judgment.WhoAssigned = '" & Replace(l_strAssignedTo, "'", "''") & "'"
                 End If
                 l_strSQL = l_strSQL & ";"
             Else
                 l_strSQL = "UPDATE Debtors"
-                l_strSQL = l_strSQL & " SET Debtors.CurrentDate = '" & l_strCurrentDate & "',"
-                l_strSQL = l_strSQL & " Debtors.NeedVerify = FALSE"
+                l_strSQL = l_strSQL & " SET Debtors.CurrentDate = '" & l_strCurrentDate & "'"
+                If m_shoPopDone = 0 Or p_strLastToDo = "verifyaddresses" Then
+                    l_strSQL = l_strSQL & ", Debtors.NeedVerify = FALSE"
+                End If
                 l_strSQL = l_strSQL & " FROM Debtors"
                 l_strSQL = l_strSQL & " JOIN DebtorIndex ON ((Debtors.OnlineID = DebtorIndex.OnlineID)"
                 l_strSQL = l_strSQL & " AND (Debtors.IDNumber = DebtorIndex.IDNumber))"
