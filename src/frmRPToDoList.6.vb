@@ -875,7 +875,7 @@ Partial Public Class frmRPToDoList
                         l_strSQL = l_strSQL & " PaperType = '2'"
                     End If
 
-                    If m_shoOtherPaperFile(l_shoCount) = 1 Then
+                    If m_shoOtherPaperFile(l_shoCount) = 1 And m_shoPerforatedFile(l_shoCount) = 0 Then
                         l_strSQL = l_strSQL & " PaperType = '3'"
                     End If
 
@@ -1038,7 +1038,7 @@ Partial Public Class frmRPToDoList
                         l_strSQL = l_strSQL & " PaperType = '2'"
                     End If
 
-                    If m_shoOtherPaperFile(l_shoCount + 12) = 1 Then
+                    If m_shoOtherPaperFile(l_shoCount + 12) = 1 And m_shoPerforatedFile(l_shoCount + 12) = 0 Then
                         l_strSQL = l_strSQL & " PaperType = '3'"
                     End If
 
@@ -1194,7 +1194,7 @@ Partial Public Class frmRPToDoList
                         l_strSQL = l_strSQL & " PaperType = '2'"
                     End If
 
-                    If m_shoOtherPaperFile(l_shoCount + 24) = 1 Then
+                    If m_shoOtherPaperFile(l_shoCount + 24) = 1 And m_shoPerforatedFile(l_shoCount + 24) = 0 Then
                         l_strSQL = l_strSQL & " PaperType = '3'"
                     End If
 
