@@ -146,7 +146,19 @@ Partial Public Class frmRPAccount
 
         ' The chosen printer is applied by changing the Windows default printer through
         ' WScript.Network; m_strOldPrinter is set back as the default at the end.
-        PrintDialog1.ShowDialog()
+        If PrintDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+
+            Panel2.Visible = False
+
+            Timer4.Enabled = False
+
+            EnableButtons()
+
+            Cursor.Current = Cursors.Default
+
+            Exit Sub
+
+        End If
 
         ' Dump the existing printer settings.
 

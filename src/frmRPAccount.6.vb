@@ -26,9 +26,9 @@ Partial Public Class frmRPAccount
         ' report. Every exit path below must set it back to m_strOldPrinter, and any new early
         ' exit needs the same call.
         oWsh = CreateObject("WScript.Network")
-        ' The dialog result is not checked. Whatever printer the dialog holds when it closes
+        ' Cancel leaves before anything is changed; otherwise the printer chosen in the dialog
         ' becomes the default.
-        PrintDialog1.ShowDialog()
+        If PrintDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         oWsh.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)
         Try
 
