@@ -29,7 +29,7 @@ Partial Public Class frmRPAccount
         Dim p_strReviewDescription1 As String, p_strReviewDescription2 As String, p_strReviewDescription3 As String, p_strReviewDescription8 As String, p_strReviewDescription4 As String, p_strReasonForClose As String
         Dim p_strReviewDescription5 As String, p_strReviewDescription6 As String, p_strToday As String, p_strHistoryRestoreID As String, p_intT As Short, p_strCreditorID As String, p_strLine4 As String, p_intEveryOther As Short
         Dim p_intC As Short, p_strPNameLine1 As String, p_intD As Short, p_datNowUTC As Date, p_strJCDefault As String, p_datNow As Date, p_strJDDefault As String, p_strQueryA As String, p_strAMDefault As String, p_strTest As String
-        Dim p_strAWDefault As String, p_intA As Short, p_intB As Short, p_intField As Int16, p_shoDidWork As Short, p_strSQL2W9 As String
+        Dim p_strAWDefault As String, p_intA As Integer, p_intB As Short, p_intField As Int16, p_shoDidWork As Short, p_strSQL2W9 As String
         Dim p_intTableNumber As Short, p_strPNameLine2 As String, p_strPNameLine3 As String, p_strCountyPrefix As String, p_strCountyPostfix As String, p_strClientNotes As String
 
 
