@@ -749,6 +749,8 @@ Partial Public Class frmRPAccount
                                 Catch ex6 As Exception
                                     If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                         MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex6.Message & "   " & ex6.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                    Else
+                                        MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex6.Message, vbCritical)
                                     End If
                                     Exit Sub
                                 End Try
@@ -779,6 +781,8 @@ Partial Public Class frmRPAccount
                             Catch ex3 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                Else
+                                    MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex3.Message, vbCritical)
                                 End If
                                 Exit Sub
                             End Try
@@ -808,6 +812,8 @@ Partial Public Class frmRPAccount
                             Catch ex3 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                Else
+                                    MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex3.Message, vbCritical)
                                 End If
                                 Exit Sub
                             End Try
@@ -837,6 +843,8 @@ Partial Public Class frmRPAccount
                             Catch ex3 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                Else
+                                    MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex3.Message, vbCritical)
                                 End If
                                 Exit Sub
                             End Try
@@ -866,6 +874,8 @@ Partial Public Class frmRPAccount
                             Catch ex3 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                Else
+                                    MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex3.Message, vbCritical)
                                 End If
                                 Exit Sub
                             End Try
@@ -1129,6 +1139,8 @@ Partial Public Class frmRPAccount
                             Catch ex3 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                Else
+                                    MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex3.Message, vbCritical)
                                 End If
                                 Exit Sub
                             End Try
@@ -1158,6 +1170,8 @@ Partial Public Class frmRPAccount
                                 Catch ex6 As Exception
                                     If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                         MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex6.Message & "   " & ex6.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                    Else
+                                        MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex6.Message, vbCritical)
                                     End If
                                     Exit Sub
                                 End Try
@@ -1188,6 +1202,8 @@ Partial Public Class frmRPAccount
                             Catch ex3 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                Else
+                                    MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex3.Message, vbCritical)
                                 End If
                                 Exit Sub
                             End Try
@@ -1217,6 +1233,8 @@ Partial Public Class frmRPAccount
                             Catch ex3 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                Else
+                                    MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex3.Message, vbCritical)
                                 End If
                                 Exit Sub
                             End Try
@@ -1246,6 +1264,8 @@ Partial Public Class frmRPAccount
                             Catch ex3 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                Else
+                                    MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex3.Message, vbCritical)
                                 End If
                                 Exit Sub
                             End Try
@@ -1275,6 +1295,8 @@ Partial Public Class frmRPAccount
                             Catch ex3 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                Else
+                                    MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex3.Message, vbCritical)
                                 End If
                                 Exit Sub
                             End Try
@@ -1433,6 +1455,8 @@ Partial Public Class frmRPAccount
                             Catch ex3 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                Else
+                                    MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex3.Message, vbCritical)
                                 End If
                                 Exit Sub
                             End Try
@@ -1462,6 +1486,8 @@ Partial Public Class frmRPAccount
                                 Catch ex6 As Exception
                                     If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                         MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex6.Message & "   " & ex6.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                    Else
+                                        MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex6.Message, vbCritical)
                                     End If
                                     Exit Sub
                                 End Try
@@ -1492,6 +1518,8 @@ Partial Public Class frmRPAccount
                             Catch ex3 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                Else
+                                    MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex3.Message, vbCritical)
                                 End If
                                 Exit Sub
                             End Try
@@ -1521,6 +1549,8 @@ Partial Public Class frmRPAccount
                             Catch ex3 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                Else
+                                    MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex3.Message, vbCritical)
                                 End If
                                 Exit Sub
                             End Try
@@ -1550,6 +1580,8 @@ Partial Public Class frmRPAccount
                             Catch ex3 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                Else
+                                    MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex3.Message, vbCritical)
                                 End If
                                 Exit Sub
                             End Try
@@ -1579,6 +1611,8 @@ Partial Public Class frmRPAccount
                             Catch ex3 As Exception
                                 If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Then
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & p_strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", vbCritical)
+                                Else
+                                    MsgBox("RecoveryPro - Account Screen - Unable to save the account record.     " & ex3.Message, vbCritical)
                                 End If
                                 Exit Sub
                             End Try
