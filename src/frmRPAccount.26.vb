@@ -1419,8 +1419,12 @@ Partial Public Class frmRPAccount
             If m_ConnectionM.State = ConnectionState.Closed Or m_ConnectionM.State = ConnectionState.Broken Then
                 GetConnectionM()
             End If
-            m_commandM.CommandText = p_strSQL & p_strSQL2
-            m_commandM.ExecuteNonQuery()
+            Try
+                m_commandM.CommandText = p_strSQL & p_strSQL2
+                m_commandM.ExecuteNonQuery()
+            Catch ex As Exception
+                MsgBox("Unable to save to the marked temporary database.")
+            End Try
 
             If p_shoDataBase > 1 Then
                 p_strSQL = p_strSQL & p_strSQL2
