@@ -584,7 +584,24 @@ Partial Public Class frmRPAccount
                     GetConnectionM()
                 End If
                 m_commandM.CommandText = strSQL
-                m_commandM.ExecuteNonQuery()
+                Try
+                    m_commandM.ExecuteNonQuery()
+                Catch ex As Exception
+                    If InStr(UCase(ex.Message), "GENERAL NETWORK ERROR") > 0 Or
+                        InStr(UCase(ex.Message), "COULD NOT UPDATE; CURRENTLY LOCKED") > 0 Or
+                        InStr(UCase(ex.Message), "TIMEOUT EXPIRED") > 0 Then
+                        System.Threading.Thread.Sleep(p_shoTimer * 7)
+                        Try
+                            m_commandM.ExecuteNonQuery()
+                        Catch ex2 As Exception
+                            MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex2.Message & "   " & ex2.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
+                            Exit Sub
+                        End Try
+                    Else
+                        MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex.Message & "   " & ex.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
+                        Exit Sub
+                    End If
+                End Try
             End If
         End If
         strCreditorID = m_strTxtC_CreditorsIDName1
@@ -1116,7 +1133,24 @@ Partial Public Class frmRPAccount
             GetConnectionM()
         End If
         m_commandM.CommandText = strSQL & p
-        m_commandM.ExecuteNonQuery()
+        Try
+            m_commandM.ExecuteNonQuery()
+        Catch ex As Exception
+            If InStr(UCase(ex.Message), "GENERAL NETWORK ERROR") > 0 Or
+                InStr(UCase(ex.Message), "COULD NOT UPDATE; CURRENTLY LOCKED") > 0 Or
+                InStr(UCase(ex.Message), "TIMEOUT EXPIRED") > 0 Then
+                System.Threading.Thread.Sleep(p_shoTimer * 7)
+                Try
+                    m_commandM.ExecuteNonQuery()
+                Catch ex2 As Exception
+                    MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex2.Message & "   " & ex2.StackTrace & "     strSQL = " & strSQL & p & "     Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
+                    Exit Sub
+                End Try
+            Else
+                MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex.Message & "   " & ex.StackTrace & "     strSQL = " & strSQL & p & "     Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
+                Exit Sub
+            End If
+        End Try
 
         If m_shoIsLockedC1 = 0 Then
 

@@ -756,7 +756,30 @@ Partial Public Class frmRPAccount
                     GetConnectionM()
                 End If
                 m_commandM.CommandText = strSQLI
-                m_commandM.ExecuteNonQuery()
+                Try
+                    m_commandM.ExecuteNonQuery()
+                Catch ex As Exception
+                    If InStr(UCase(ex.Message), "GENERAL NETWORK ERROR") > 0 _
+                        Or InStr(UCase(ex.Message), "COULD NOT UPDATE; CURRENTLY LOCKED") > 0 _
+                        Or InStr(UCase(ex.Message), "TIMEOUT EXPIRED") > 0 Then
+                        System.Threading.Thread.Sleep(p_shoTimer * 7)
+                        Try
+                            m_commandM.ExecuteNonQuery()
+                        Catch ex1 As Exception
+                            MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & _
+                                "     " & ex1.Message & _
+                                "   " & ex1.StackTrace & _
+                                 "     strSQL = " & strSQLI & "     Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
+                            Exit Sub
+                        End Try
+                    Else
+                        MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & _
+                            "     " & ex.Message & _
+                            "   " & ex.StackTrace & _
+                             "     strSQL = " & strSQLI & "     Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
+                        Exit Sub
+                    End If
+                End Try
             End If
 
         End If
