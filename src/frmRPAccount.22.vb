@@ -372,7 +372,7 @@ Partial Public Class frmRPAccount
         For i = 1 To 2
             Select Case i
                 Case 1
-                    strSQL = "UPDATE Creditors SET HistoryDate = '" & strNewNotesDate & "'"
+                    strSQL = "UPDATE Creditors SET HistoryDate = '" & strNewNotesDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
                     strSQL = strSQL & " WHERE IDNumber = '" & QuoteText(m_strCreditor1ID) & "'"
                 Case 2
                     If p_shoDataBase = 1 Then

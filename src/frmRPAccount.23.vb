@@ -484,7 +484,7 @@ Partial Public Class frmRPAccount
             Select Case i
 
                 Case 1
-                    strSQLI = "UPDATE Creditors SET HistoryDate = '" & CStr(m_datNow) & "'"
+                    strSQLI = "UPDATE Creditors SET HistoryDate = '" & m_datNow.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
                     strSQLI = strSQLI & " WHERE IDNumber = '" & m_strCreditor2ID & "'"
                 Case 2
                     If p_shoDataBase = 1 Then

@@ -42,7 +42,7 @@ Partial Public Class frmRPAccount
         For p_intTableNumber = 1 To 2
             Select Case p_intTableNumber
                 Case 1
-                    p_strSQL = "UPDATE Judgment SET HistoryDate = " & Chr(39) & p_datNowUTC & Chr(39)
+                    p_strSQL = "UPDATE Judgment SET HistoryDate = " & Chr(39) & p_datNowUTC.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & Chr(39)
                     p_strSQL = p_strSQL & " WHERE AccountNumber = " & Chr(39) & m_strAccountNumber & Chr(39)
                 Case 2
                     If p_shoDataBase = 1 Then
