@@ -48,7 +48,10 @@ Partial Public Class frmRPAccount
         If sender Is txtD_DOB1 Then
             If txtD_DOB1.Text = "" Then lblAge1.Text = ""
             If txtD_DOB1.Text > "" And IsDate(txtD_DOB1.Text) Then
-                lblAge1.Text = Trim(Str(DateDiff(DateInterval.Year, DateTime.Parse(txtD_DOB1.Text), Today, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)))
+                Dim BirthDate As DateTime = DateTime.Parse(txtD_DOB1.Text)
+                Dim Age As Long = DateDiff(DateInterval.Year, BirthDate, Today, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+                If Today < BirthDate.AddYears(CInt(Age)) Then Age = Age - 1
+                lblAge1.Text = Trim(Str(Age))
             End If
         End If
     End Sub
@@ -171,7 +174,10 @@ Partial Public Class frmRPAccount
         If sender Is txtD_DOB2 Then
             If txtD_DOB2.Text = "" Then lblAge2.Text = ""
             If txtD_DOB2.Text > "" And IsDate(txtD_DOB2.Text) Then
-                lblAge2.Text = Trim(Str(DateDiff(DateInterval.Year, DateTime.Parse(txtD_DOB2.Text), Today, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)))
+                Dim BirthDate As DateTime = DateTime.Parse(txtD_DOB2.Text)
+                Dim Age As Long = DateDiff(DateInterval.Year, BirthDate, Today, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+                If Today < BirthDate.AddYears(CInt(Age)) Then Age = Age - 1
+                lblAge2.Text = Trim(Str(Age))
             End If
         End If
     End Sub
