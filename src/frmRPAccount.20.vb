@@ -952,7 +952,7 @@ Partial Public Class frmRPAccount
 
         ' Another user's name in WhoOpened makes the record read-only and skips every database
         ' write below. The list covers text boxes, the Pick buttons and the notes boxes.
-        ' Checkboxes, cboLastResult2 and the SubPrime date boxes are not changed here. A field
+        ' Checkboxes and cboLastResult2 are not changed here. A field
         ' added to the form must be added here to be protected for a locked debtor.
         If m_strWhoOpenedD2 > "" And m_strWhoOpenedD2 <> m_strUserId Then
             ' Shows the uppercased value of WhoOpened.
@@ -978,6 +978,8 @@ Partial Public Class frmRPAccount
             txtPhone2Date2.ReadOnly = True
             txtD_SSN2.ReadOnly = True
             txtD_DOB2.ReadOnly = True
+            txtSubPrimeDate12.ReadOnly = True
+            txtSubPrimeDate22.ReadOnly = True
             txtSubSearchDate12.ReadOnly = True
             txtSubSearchDate22.ReadOnly = True
             txtESearchDate12.ReadOnly = True

@@ -1001,6 +1001,8 @@ Partial Public Class frmRPAccount
         txtPhone2Date2.ReadOnly = False
         txtD_SSN2.ReadOnly = False
         txtD_DOB2.ReadOnly = False
+        txtSubPrimeDate12.ReadOnly = False
+        txtSubPrimeDate22.ReadOnly = False
         txtSubSearchDate12.ReadOnly = False
         txtSubSearchDate22.ReadOnly = False
         txtESearchDate12.ReadOnly = False
