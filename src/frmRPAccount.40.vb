@@ -144,8 +144,8 @@ Partial Public Class frmRPAccount
         If p_shoDataBase > 1 And p_shoHasInternet = 0 Then
             Exit Sub
         End If
-        z8888 = "SELECT Judgment.* FROM Judgment WHERE (CreditorID = '" & m_strCreditorID & "'"
-        z8888 = z8888 & " OR CreditorID2 = '" & m_strCreditorID & "')"
+        z8888 = "SELECT Judgment.* FROM Judgment WHERE (CreditorID = '" & EscapeQuotes(m_strCreditorID) & "'"
+        z8888 = z8888 & " OR CreditorID2 = '" & EscapeQuotes(m_strCreditorID) & "')"
         If p_shoDataBase > 1 Then
             z8888 = z8888 & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
         End If
