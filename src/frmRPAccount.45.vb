@@ -302,7 +302,7 @@ Partial Public Class frmRPAccount
 
             For Each TabCtrl2 In tbcControl1.TabPages
                 For Each ctrlContainer In TabCtrl2.Controls
-                    If UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                    If UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And ctrlContainer.Font IsNot TabCtrl2.Font Then
                         newFontSIze = CShort(ctrlContainer.Font.Size * y)
                         ctrlContainer.Font = New System.Drawing.Font(ctrlContainer.Font.FontFamily, newFontSIze, ctrlContainer.Font.Style)
                     End If
@@ -322,7 +322,7 @@ Partial Public Class frmRPAccount
 
             For Each TabCtrl3 In tbcControl2.TabPages
                 For Each ctrlContainer In TabCtrl3.Controls
-                    If UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                    If UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And ctrlContainer.Font IsNot TabCtrl3.Font Then
                         newFontSIze = CShort(ctrlContainer.Font.Size * y)
                         ctrlContainer.Font = New System.Drawing.Font(ctrlContainer.Font.FontFamily, newFontSIze, ctrlContainer.Font.Style)
                     End If
@@ -343,7 +343,7 @@ Partial Public Class frmRPAccount
 
             For Each TabCtrl4 In tbcControl3.TabPages
                 For Each ctrlContainer In TabCtrl4.Controls
-                    If UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                    If UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And ctrlContainer.Font IsNot TabCtrl4.Font Then
                         newFontSIze = CShort(ctrlContainer.Font.Size * y)
                         ctrlContainer.Font = New System.Drawing.Font(ctrlContainer.Font.FontFamily, newFontSIze, ctrlContainer.Font.Style)
                     End If
@@ -363,7 +363,7 @@ Partial Public Class frmRPAccount
 
             For Each TabCtrl5 In tbcControl4.TabPages
                 For Each ctrlContainer In TabCtrl5.Controls
-                    If UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                    If UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And ctrlContainer.Font IsNot TabCtrl5.Font Then
                         newFontSIze = CShort(ctrlContainer.Font.Size * y)
                         ctrlContainer.Font = New System.Drawing.Font(ctrlContainer.Font.FontFamily, newFontSIze, ctrlContainer.Font.Style)
                     End If
@@ -383,7 +383,7 @@ Partial Public Class frmRPAccount
 
             For Each TabCtrl6 In TabControl5.TabPages
                 For Each ctrlContainer In TabCtrl6.Controls
-                    If UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                    If UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(ctrlContainer.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And ctrlContainer.Font IsNot TabCtrl6.Font Then
                         newFontSIze = CShort(ctrlContainer.Font.Size * y)
                         ctrlContainer.Font = New System.Drawing.Font(ctrlContainer.Font.FontFamily, newFontSIze, ctrlContainer.Font.Style)
                     End If
@@ -405,7 +405,7 @@ Partial Public Class frmRPAccount
             ' listed twice would have its children scaled twice. A container in none of these
             ' lists leaves its children at their designed size and position.
             For Each GrpBox1 In GroupBox1.Controls
-                If UCase(GrpBox1.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(GrpBox1.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(GrpBox1.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(GrpBox1.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And GrpBox1.Font IsNot GroupBox1.Font Then
                     newFontSIze = CShort(GrpBox1.Font.Size * y)
                     GrpBox1.Font = New System.Drawing.Font(GrpBox1.Font.FontFamily, newFontSIze, GrpBox1.Font.Style)
                 End If
@@ -423,7 +423,7 @@ Partial Public Class frmRPAccount
             Next
 
             For Each GrpBox2 In GroupBox2.Controls
-                If UCase(GrpBox2.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(GrpBox2.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(GrpBox2.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(GrpBox2.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And GrpBox2.Font IsNot GroupBox2.Font Then
                     newFontSIze = CShort(GrpBox2.Font.Size * y)
                     GrpBox2.Font = New System.Drawing.Font(GrpBox2.Font.FontFamily, newFontSIze, GrpBox2.Font.Style)
                 End If
@@ -441,7 +441,7 @@ Partial Public Class frmRPAccount
             Next
 
             For Each GrpBox3 In GroupBox3.Controls
-                If UCase(GrpBox3.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(GrpBox3.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(GrpBox3.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(GrpBox3.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And GrpBox3.Font IsNot GroupBox3.Font Then
                     newFontSIze = CShort(GrpBox3.Font.Size * y)
                     GrpBox3.Font = New System.Drawing.Font(GrpBox3.Font.FontFamily, newFontSIze, GrpBox3.Font.Style)
                 End If
@@ -459,7 +459,7 @@ Partial Public Class frmRPAccount
             Next
 
             For Each GrpBox4 In GroupBox4.Controls
-                If UCase(GrpBox4.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(GrpBox4.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(GrpBox4.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(GrpBox4.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And GrpBox4.Font IsNot GroupBox4.Font Then
                     newFontSIze = CShort(GrpBox4.Font.Size * y)
                     GrpBox4.Font = New System.Drawing.Font(GrpBox4.Font.FontFamily, newFontSIze, GrpBox4.Font.Style)
                 End If
@@ -477,7 +477,7 @@ Partial Public Class frmRPAccount
             Next
 
             For Each Pnl1 In Panel1.Controls
-                If UCase(Pnl1.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl1.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(Pnl1.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl1.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And Pnl1.Font IsNot Panel1.Font Then
                     newFontSIze = CShort(Pnl1.Font.Size * y)
                     Pnl1.Font = New System.Drawing.Font(Pnl1.Font.FontFamily, newFontSIze, Pnl1.Font.Style)
                 End If
@@ -495,7 +495,7 @@ Partial Public Class frmRPAccount
             Next
 
             For Each Pnl10 In Panel10.Controls
-                If UCase(Pnl10.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl10.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(Pnl10.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl10.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And Pnl10.Font IsNot Panel10.Font Then
                     newFontSIze = CShort(Pnl10.Font.Size * y)
                     Pnl10.Font = New System.Drawing.Font(Pnl10.Font.FontFamily, newFontSIze, Pnl10.Font.Style)
                 End If
@@ -513,7 +513,7 @@ Partial Public Class frmRPAccount
             Next
 
             For Each Pnl11 In Panel11.Controls
-                If UCase(Pnl11.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl11.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(Pnl11.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl11.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And Pnl11.Font IsNot Panel11.Font Then
                     newFontSIze = CShort(Pnl11.Font.Size * y)
                     Pnl11.Font = New System.Drawing.Font(Pnl11.Font.FontFamily, newFontSIze, Pnl11.Font.Style)
                 End If
@@ -531,7 +531,7 @@ Partial Public Class frmRPAccount
             Next
 
             For Each Pnl12 In Panel12.Controls
-                If UCase(Pnl12.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl12.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(Pnl12.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl12.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And Pnl12.Font IsNot Panel12.Font Then
                     newFontSIze = CShort(Pnl12.Font.Size * y)
                     Pnl12.Font = New System.Drawing.Font(Pnl12.Font.FontFamily, newFontSIze, Pnl12.Font.Style)
                 End If
@@ -549,7 +549,7 @@ Partial Public Class frmRPAccount
             Next
 
             For Each Pnl13 In Panel13.Controls
-                If UCase(Pnl13.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl13.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(Pnl13.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl13.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And Pnl13.Font IsNot Panel13.Font Then
                     newFontSIze = CShort(Pnl13.Font.Size * y)
                     Pnl13.Font = New System.Drawing.Font(Pnl13.Font.FontFamily, newFontSIze, Pnl13.Font.Style)
                 End If
@@ -567,7 +567,7 @@ Partial Public Class frmRPAccount
             Next
 
             For Each Pnl14 In Panel14.Controls
-                If UCase(Pnl14.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl14.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(Pnl14.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl14.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And Pnl14.Font IsNot Panel14.Font Then
                     newFontSIze = CShort(Pnl14.Font.Size * y)
                     Pnl14.Font = New System.Drawing.Font(Pnl14.Font.FontFamily, newFontSIze, Pnl14.Font.Style)
                 End If
@@ -603,7 +603,7 @@ Partial Public Class frmRPAccount
             Next
 
             For Each Pnl3 In Panel3.Controls
-                If UCase(Pnl3.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl3.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(Pnl3.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl3.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And Pnl3.Font IsNot Panel3.Font Then
                     newFontSIze = CShort(Pnl3.Font.Size * y)
                     Pnl3.Font = New System.Drawing.Font(Pnl3.Font.FontFamily, newFontSIze, Pnl3.Font.Style)
                 End If
@@ -621,7 +621,7 @@ Partial Public Class frmRPAccount
             Next
 
             For Each Pnl6 In Panel6.Controls
-                If UCase(Pnl6.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl6.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(Pnl6.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl6.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And Pnl6.Font IsNot Panel6.Font Then
                     newFontSIze = CShort(Pnl6.Font.Size * y)
                     Pnl6.Font = New System.Drawing.Font(Pnl6.Font.FontFamily, newFontSIze, Pnl6.Font.Style)
                 End If
@@ -639,7 +639,7 @@ Partial Public Class frmRPAccount
             Next
 
             For Each Pnl7 In Panel7.Controls
-                If UCase(Pnl7.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl7.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(Pnl7.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl7.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And Pnl7.Font IsNot Panel7.Font Then
                     newFontSIze = CShort(Pnl7.Font.Size * y)
                     Pnl7.Font = New System.Drawing.Font(Pnl7.Font.FontFamily, newFontSIze, Pnl7.Font.Style)
                 End If
@@ -675,7 +675,7 @@ Partial Public Class frmRPAccount
             Next
 
             For Each Pnl9 In Panel9.Controls
-                If UCase(Pnl9.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl9.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(Pnl9.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl9.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And Pnl9.Font IsNot Panel9.Font Then
                     newFontSIze = CShort(Pnl9.Font.Size * y)
                     Pnl9.Font = New System.Drawing.Font(Pnl9.Font.FontFamily, newFontSIze, Pnl9.Font.Style)
                 End If
@@ -693,7 +693,7 @@ Partial Public Class frmRPAccount
             Next
 
             For Each Pnl99 In Panel99.Controls
-                If UCase(Pnl99.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl99.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(Pnl99.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(Pnl99.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And Pnl99.Font IsNot Panel99.Font Then
                     newFontSIze = CShort(Pnl99.Font.Size * y)
                     Pnl99.Font = New System.Drawing.Font(Pnl99.Font.FontFamily, newFontSIze, Pnl99.Font.Style)
                 End If
@@ -711,7 +711,7 @@ Partial Public Class frmRPAccount
             Next
 
             For Each PnlLetter1 In PanelLetter1.Controls
-                If UCase(PnlLetter1.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(PnlLetter1.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(PnlLetter1.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(PnlLetter1.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And PnlLetter1.Font IsNot PanelLetter1.Font Then
                     newFontSIze = CShort(PnlLetter1.Font.Size * y)
                     PnlLetter1.Font = New System.Drawing.Font(PnlLetter1.Font.FontFamily, newFontSIze, PnlLetter1.Font.Style)
                 End If
@@ -729,7 +729,7 @@ Partial Public Class frmRPAccount
             Next
 
             For Each PnlLetter2 In PanelLetter2.Controls
-                If UCase(PnlLetter2.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(PnlLetter2.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(PnlLetter2.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(PnlLetter2.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And PnlLetter2.Font IsNot PanelLetter2.Font Then
                     newFontSIze = CShort(PnlLetter2.Font.Size * y)
                     PnlLetter2.Font = New System.Drawing.Font(PnlLetter2.Font.FontFamily, newFontSIze, PnlLetter2.Font.Style)
                 End If
