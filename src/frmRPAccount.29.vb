@@ -70,7 +70,7 @@ Partial Public Class frmRPAccount
             Select Case shoCounter
                 Case 1 'Update Payment in connected database
                     strSQL = "UPDATE Payment1 SET" _
-                    + " HistoryDate = '" + CStr(dateNow) + "'"
+                    + " HistoryDate = '" + dateNow.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) + "'"
                     strSQL = strSQL + " WHERE AccountNumber = '" + m_strAccountNumber + "'"
 
                 Case 2 'Add HistoryDat to Payment1H

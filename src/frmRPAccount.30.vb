@@ -48,7 +48,7 @@ Partial Public Class frmRPAccount
                 Case Is = 1
 
                     strSQL = "UPDATE Expenses"
-                    strSQL = strSQL & " SET HistoryDate = '" & dtmHistoryDate & "'"
+                    strSQL = strSQL & " SET HistoryDate = '" & dtmHistoryDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
 
                     strSQL = strSQL & " WHERE AccountNumber = '" & m_strAccountNumber & "'"
 
