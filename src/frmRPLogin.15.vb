@@ -288,7 +288,7 @@ Partial Public Class frmRPLogin
                             If m_recSelectOnline6.Rows.Count > 0 Then
                                 strIdNumber = Trim(m_recSelectOnline6.Rows(0).Item("IdNumber").ToString())
                                 For shoRow = 1 To 4
-                                    m_strSQL = "UPDATE Garnishments SET DebtorID" & Trim(CStr(intCount2)) & " = ?"
+                                    m_strSQL = "UPDATE Garnishments SET DebtorID" & Trim(CStr(shoRow)) & " = ?"
                                     m_strSQL = m_strSQL & " WHERE DebtorSSN" & Trim(CStr(shoRow)) & " = ?;"
                                     cmdOnline.Parameters.Clear()
                                     cmdOnline.Parameters.AddWithValue("DebtorID", strIdNumber)
