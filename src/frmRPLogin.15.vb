@@ -241,8 +241,8 @@ Partial Public Class frmRPLogin
         Application.DoEvents()
 
         ' Garnishments get DebtorID1 to 4 from the debtors whose D_SSN matches their SSN slots, and
-        ' each such debtor takes its Active_Execution from the garnishment. The step is detected by
-        ' the DebtorID1 column itself.
+        ' each such debtor on an active garnishment gets Active_Execution TRUE. The step is detected
+        ' by the DebtorID1 column itself.
         Try
             m_strSQL = "SELECT DebtorID1 FROM Garnishments;"
             ReadOnline7()
@@ -296,12 +296,14 @@ Partial Public Class frmRPLogin
                                     WriteOnline()
                                     cmdOnline.Parameters.Clear()
                                 Next
-                                m_strSQL = "UPDATE Debtors SET Active_Execution = " & strActive
-                                m_strSQL = m_strSQL & " WHERE IdNumber = ?;"
-                                cmdOnline.Parameters.Clear()
-                                cmdOnline.Parameters.AddWithValue("IdNumber", strIdNumber)
-                                WriteOnline()
-                                cmdOnline.Parameters.Clear()
+                                If strActive = "TRUE" Then
+                                    m_strSQL = "UPDATE Debtors SET Active_Execution = " & strActive
+                                    m_strSQL = m_strSQL & " WHERE IdNumber = ?;"
+                                    cmdOnline.Parameters.Clear()
+                                    cmdOnline.Parameters.AddWithValue("IdNumber", strIdNumber)
+                                    WriteOnline()
+                                    cmdOnline.Parameters.Clear()
+                                End If
                             End If
                         End If
                     Next

@@ -2505,7 +2505,7 @@ Partial Public Class frmRPLogin
             m_strSQL = "UPDATE Debtors SET Active_Execution = FALSE;"
             WriteBK()
             ' Every garnishment is read, not only active ones. Inactive garnishments still link
-            ' their debtors and set the flag to FALSE.
+            ' their debtors but leave the flag as it is.
             m_strSQL = "SELECT DebtorSSN1, DebtorSSN2, DebtorSSN3, DebtorSSN4,"
             m_strSQL = m_strSQL & " ActiveGarnishment FROM Garnishments;"
             ReadBK3()
@@ -2576,15 +2576,16 @@ Partial Public Class frmRPLogin
                                     m_strSQL = m_strSQL & " = '" & Replace(strDebtorId1, "'", "''") & "'"
                                     m_strSQL = m_strSQL & " WHERE DebtorSSN4 = '" & Replace(strArray(shoCount2), "'", "''") & "';"
                                     WriteBK()
-                                    ' A debtor on several garnishments ends with the flag from the
-                                    ' last garnishment processed in read order, whether TRUE or
-                                    ' FALSE.
-                                    m_strSQL = "UPDATE Debtors SET Active_Execution ="
-                                    ' This is the bare TRUE or FALSE prepared above, placed
-                                    ' without quotes.
-                                    m_strSQL = m_strSQL & strSubPrimeT
-                                    m_strSQL = m_strSQL & " WHERE IdNumber = '" & Replace(strDebtorId1, "'", "''") & "';"
-                                    WriteBK()
+                                    ' Only an active garnishment sets the flag, so a debtor named
+                                    ' on any active garnishment stays TRUE after the reset above.
+                                    If strSubPrimeT = "TRUE" Then
+                                        m_strSQL = "UPDATE Debtors SET Active_Execution ="
+                                        ' This is the bare TRUE or FALSE prepared above, placed
+                                        ' without quotes.
+                                        m_strSQL = m_strSQL & strSubPrimeT
+                                        m_strSQL = m_strSQL & " WHERE IdNumber = '" & Replace(strDebtorId1, "'", "''") & "';"
+                                        WriteBK()
+                                    End If
                                 End If
                             End If
                         Next    'shoCount2
