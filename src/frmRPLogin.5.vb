@@ -968,13 +968,12 @@ Partial Public Class frmRPLogin
             ' An empty Garnishees table skips the loop. The marker is still added below, so the
             ' step does not run again.
             If m_recSelectGarn.Rows.Count > 0 Then
-                Dim intCount1 As Short
+                Dim intCount1 As Integer
                 Dim intCount2 As Short
                 Dim strName As String
                 Dim strChar As String
                 Dim strAdded As String
-                ' intCount1 is a Short, so the loop can only address rows up to index 32,767. A
-                ' larger Garnishees table overflows the counter.
+                ' intCount1 is an Integer, so the loop covers every garnishee row that was read.
                 For intCount1 = 0 To m_recSelectGarn.Rows.Count - 1 Step 1
                     ' A null column becomes an empty string through ToString and Trim. The WHERE
                     ' clause below then needs the stored column to equal '', and a NULL column
@@ -3460,7 +3459,7 @@ Partial Public Class frmRPLogin
                 ' therefore ends up FALSE.
                 WriteMain()
 
-                Dim rowIndex3 As Short
+                Dim rowIndex3 As Integer
                 ' The array is declared 0 To 4. Slot 0 is unused, so slots 1 to 4 line up with
                 ' DebtorSSN1 to DebtorSSN4 and with intCount8.
                 Dim strDSSNI(4) As String
@@ -3476,7 +3475,7 @@ Partial Public Class frmRPLogin
                 ReadMain3()
                 ' With no garnishments, only the Active_Execution reset above takes effect.
                 If m_recSelectMain3.Rows.Count > 0 Then
-                    ' rowIndex3 is a Short, which limits this loop to row indexes up to 32,767.
+                    ' rowIndex3 is an Integer, so this loop covers every garnishment row read.
                     For rowIndex3 = 0 To m_recSelectMain3.Rows.Count - 1 Step 1
                         ' A null SSN becomes an empty string through ToString and is skipped by
                         ' the test below.

@@ -21,7 +21,7 @@ Partial Public Class frmRPLogin
         Dim shoLen As Short, shoPosition As Short, strTemp As String
         Dim strLName As String, strFName As String, strMInit As String
         Dim strLName2 As String, strFName2 As String, strMInit2 As String
-        Dim strBank As String, shoCount As Short, strText As String
+        Dim strBank As String, shoCount As Integer, strText As String
         Dim strArray(4) As String, strXmit As String
         Dim shoCount2 As Short, strSubPrime As String, strSubPrimeT As String
         Dim strDebtorId1 As String, strActiveGarnishment As String, dubDebtorPay As Double
@@ -757,9 +757,7 @@ Partial Public Class frmRPLogin
             ' then never runs again, even if garnishees are added later.
             If m_recSelectGarn.Rows.Count > 0 Then
                 With m_recSelectGarn
-                    ' The counter is a Short, so Rows.Count - 1 must fit in it. More than 32768
-                    ' rows makes the loop bound overflow, and the exception leaves this Sub before
-                    ' the marker is written.
+                    ' The counter is an Integer, so the loop covers every garnishee row read.
                     For shoCount = 0 To .Rows.Count - 1
                         ' The variable names do not match their contents. strLName holds ListName,
                         ' strFName holds FullName, strMInit holds Address1, strLName2 holds
@@ -2513,8 +2511,7 @@ Partial Public Class frmRPLogin
             ' FALSE set above.
             If m_recSelectBK3.Rows.Count > 0 Then
                 With m_recSelectBK3
-                    ' The counter is a Short, so the same 32768-row bound applies as in the
-                    ' garnishee loop above.
+                    ' The counter is an Integer, as in the garnishee loop above.
                     For shoCount = 0 To .Rows.Count - 1
                         ' strArray(0) is unused. Slots 1 to 4 line up with shoCount2 and with the
                         ' column suffixes DebtorID1 to DebtorID4.
