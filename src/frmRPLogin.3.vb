@@ -125,10 +125,12 @@ lbl_ConnectionBroken:
             If l_ans = MsgBoxResult.No Then
                 MsgBox("You have failed to connect to your local database (local main). RecoveryPro will now close.", MsgBoxStyle.Critical)
                 ' These are set before Me.Close() so they already hold when the form's closing
-                ' events run. This Sub then returns normally and its caller carries on.
+                ' events run. The application is then ended outright, so the caller does not
+                ' carry on.
                 m_shoWhereToGo = 0
                 m_shoSkipShutDown = 1
                 Me.Close()
+                End
             Else
                 Cursor.Current = Cursors.WaitCursor
                 ' The counter is not reset, so after a Yes every further failure goes straight
@@ -163,6 +165,7 @@ lbl_ConnectionBroken:
                 m_shoWhereToGo = 0
                 m_shoSkipShutDown = 1
                 Me.Close()
+                End
             Else
                 Cursor.Current = Cursors.WaitCursor
                 Resume
@@ -192,6 +195,7 @@ lbl_ConnectionBroken:
                 m_shoWhereToGo = 0
                 m_shoSkipShutDown = 1
                 Me.Close()
+                End
             Else
                 Cursor.Current = Cursors.WaitCursor
                 Resume
@@ -221,6 +225,7 @@ lbl_ConnectionBroken:
                 m_shoWhereToGo = 0
                 m_shoSkipShutDown = 1
                 Me.Close()
+                End
             Else
                 Cursor.Current = Cursors.WaitCursor
                 Resume
