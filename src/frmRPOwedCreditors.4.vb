@@ -18,9 +18,11 @@ Partial Public Class frmRPOwedCreditors
         ' The Windows default printer is switched to the one picked in the dialog. It is set back
         ' to m_strOldPrinter on the no-statements, cancel and completion paths below.
         Dim WshNetwork = CreateObject("WScript.Network")
-        ' The dialog result is not checked. On Cancel, PrinterSettings keeps the printer it
-        ' already held, and that printer becomes the default.
-        PrintDialog1.ShowDialog()
+        ' On Cancel nothing prints and the default printer is left as it is.
+        If PrintDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+            Exit Sub
+        End If
 
         WshNetwork.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)
 

@@ -905,7 +905,9 @@ Partial Public Class frmRPToDoList
         End If
 
         Dim objNetwork As Object = CreateObject("WScript.Network")
-        PrintDialog1.ShowDialog()
+        If PrintDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+            Exit Sub
+        End If
         objNetwork.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)
 
         DisableButtons()
@@ -971,7 +973,9 @@ Partial Public Class frmRPToDoList
         End If
 
         Dim objNetwork As Object = CreateObject("WScript.Network")
-        PrintDialog1.ShowDialog()
+        If PrintDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+            Exit Sub
+        End If
         objNetwork.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)
 
         DisableButtons()
