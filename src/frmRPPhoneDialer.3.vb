@@ -213,8 +213,8 @@ Partial Public Class frmRPPhoneDialer
         Dim strItem As String
         If lstNameList.SelectedIndex > -1 Then
             strItem = lstNameList.Text
-            lblCreditor.Text = Trim(Microsoft.VisualBasic.Left(strItem, InStr(strItem, "#") - 1))
-            txtIdNumber.Text = Trim(Microsoft.VisualBasic.Right(strItem, Len(strItem) - InStr(strItem, "#")))
+            lblCreditor.Text = Trim(Microsoft.VisualBasic.Left(strItem, InStrRev(strItem, "#") - 1))
+            txtIdNumber.Text = Trim(Microsoft.VisualBasic.Right(strItem, Len(strItem) - InStrRev(strItem, "#")))
             chkCreditor.Checked = True
         End If
     End Sub
