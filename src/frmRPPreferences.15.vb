@@ -353,11 +353,9 @@ Partial Public Class frmRPPreferences
             Loop Until InStr(strFileName, "\") = 0
 
             'Remove the ".rpt" from the end 
-            strFileName = Microsoft.VisualBasic.Left(strFileName, Len(strFileName) - 4)
-            ' Trimming four characters assumes a four-character extension such as .rpt, so
-            ' SrptDemandC2.rpt becomes SrptDemandC2 and the request is for SrptDemandC2.pdf. A
-            ' name shorter than four characters makes Left throw, and that call is outside the
-            ' Try.
+            strFileName = System.IO.Path.GetFileNameWithoutExtension(strFileName)
+            ' The extension is dropped whatever its length, so SrptDemandC2.rpt becomes
+            ' SrptDemandC2 and the request is for SrptDemandC2.pdf.
             strFileName = "http://www.sampleletters.example/SampleLetters/" & strFileName & ".pdf"
 
             ' Process.Start hands the URL to the shell's default browser. The Catch sees only
@@ -393,7 +391,7 @@ Partial Public Class frmRPPreferences
             Loop Until InStr(strFileName, "\") = 0
 
             'Remove the ".rpt" from the end 
-            strFileName = Microsoft.VisualBasic.Left(strFileName, Len(strFileName) - 4)
+            strFileName = System.IO.Path.GetFileNameWithoutExtension(strFileName)
             strFileName = "http://www.sampleletters.example/SampleLetters/" & strFileName & ".pdf"
 
             Try
@@ -424,7 +422,7 @@ Partial Public Class frmRPPreferences
             Loop Until InStr(strFileName, "\") = 0
 
             'Remove the ".rpt" from the end 
-            strFileName = Microsoft.VisualBasic.Left(strFileName, Len(strFileName) - 4)
+            strFileName = System.IO.Path.GetFileNameWithoutExtension(strFileName)
             strFileName = "http://www.sampleletters.example/SampleLetters/" & strFileName & ".pdf"
 
             Try

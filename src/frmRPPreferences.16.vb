@@ -39,9 +39,8 @@ Partial Public Class frmRPPreferences
             path = Microsoft.VisualBasic.Right(path, Len(path) - InStr(path, "\"))
         Loop
 
-        ' The last four characters are removed whatever they are, so the name must end in a
-        ' four-character extension such as ".pdf". "A.pdf" becomes "A".
-        path = VB.Left(path, Len(path) - 4) ' Strip off the .PDF
+        ' The extension is removed whatever its length: "A.pdf" and "A.docx" both become "A".
+        path = System.IO.Path.GetFileNameWithoutExtension(path) ' Strip off the .PDF
 
         ' The bare name goes under the sample folder, and a lowercase ".pdf" is added back
         ' whatever the case of the local extension. "A" becomes ".../SampleLetters/A.pdf". The
@@ -83,7 +82,7 @@ Partial Public Class frmRPPreferences
             path = Microsoft.VisualBasic.Right(path, Len(path) - InStr(path, "\"))
         Loop
 
-        path = VB.Left(path, Len(path) - 4) ' Strip off the .PDF
+        path = System.IO.Path.GetFileNameWithoutExtension(path) ' Strip off the .PDF
 
         path = "http://www.letterlibrary.example/SampleLetters/" & path & ".pdf"
 
@@ -117,7 +116,7 @@ Partial Public Class frmRPPreferences
             path = Microsoft.VisualBasic.Right(path, Len(path) - InStr(path, "\"))
         Loop
 
-        path = VB.Left(path, Len(path) - 4) ' Strip off the .PDF
+        path = System.IO.Path.GetFileNameWithoutExtension(path) ' Strip off the .PDF
 
         path = "http://www.letterlibrary.example/SampleLetters/" & path & ".pdf"
 
@@ -151,7 +150,7 @@ Partial Public Class frmRPPreferences
             path = Microsoft.VisualBasic.Right(path, Len(path) - InStr(path, "\"))
         Loop
 
-        path = VB.Left(path, Len(path) - 4) ' Strip off the .PDF
+        path = System.IO.Path.GetFileNameWithoutExtension(path) ' Strip off the .PDF
 
         path = "http://www.letterlibrary.example/SampleLetters/" & path & ".pdf"
 
@@ -185,7 +184,7 @@ Partial Public Class frmRPPreferences
             path = Microsoft.VisualBasic.Right(path, Len(path) - InStr(path, "\"))
         Loop
 
-        path = VB.Left(path, Len(path) - 4) ' Strip off the .PDF
+        path = System.IO.Path.GetFileNameWithoutExtension(path) ' Strip off the .PDF
 
         path = "http://www.letterlibrary.example/SampleLetters/" & path & ".pdf"
 
@@ -219,7 +218,7 @@ Partial Public Class frmRPPreferences
             path = Microsoft.VisualBasic.Right(path, Len(path) - InStr(path, "\"))
         Loop
 
-        path = VB.Left(path, Len(path) - 4) ' Strip off the .PDF
+        path = System.IO.Path.GetFileNameWithoutExtension(path) ' Strip off the .PDF
 
         path = "http://www.letterlibrary.example/SampleLetters/" & path & ".pdf"
 
@@ -253,7 +252,7 @@ Partial Public Class frmRPPreferences
             path = Microsoft.VisualBasic.Right(path, Len(path) - InStr(path, "\"))
         Loop
 
-        path = VB.Left(path, Len(path) - 4) ' Strip off the .PDF
+        path = System.IO.Path.GetFileNameWithoutExtension(path) ' Strip off the .PDF
 
         path = "http://www.letterlibrary.example/SampleLetters/" & path & ".pdf"
 
@@ -287,7 +286,7 @@ Partial Public Class frmRPPreferences
             path = Microsoft.VisualBasic.Right(path, Len(path) - InStr(path, "\"))
         Loop
 
-        path = VB.Left(path, Len(path) - 4) ' Strip off the .PDF
+        path = System.IO.Path.GetFileNameWithoutExtension(path) ' Strip off the .PDF
 
         path = "http://www.letterlibrary.example/SampleLetters/" & path & ".pdf"
 
@@ -321,7 +320,7 @@ Partial Public Class frmRPPreferences
             path = Microsoft.VisualBasic.Right(path, Len(path) - InStr(path, "\"))
         Loop
 
-        path = VB.Left(path, Len(path) - 4) ' Strip off the .PDF
+        path = System.IO.Path.GetFileNameWithoutExtension(path) ' Strip off the .PDF
 
         path = "http://www.letterlibrary.example/SampleLetters/" & path & ".pdf"
 
@@ -361,7 +360,7 @@ Partial Public Class frmRPPreferences
             path = Microsoft.VisualBasic.Right(path, Len(path) - InStr(path, "\"))
         Loop
 
-        path = VB.Left(path, Len(path) - 4) ' Strip off the .PDF
+        path = System.IO.Path.GetFileNameWithoutExtension(path) ' Strip off the .PDF
 
         path = "http://www.letterlibrary.example/SampleLetters/" & path & ".pdf"
 
@@ -395,7 +394,7 @@ Partial Public Class frmRPPreferences
             path = Microsoft.VisualBasic.Right(path, Len(path) - InStr(path, "\"))
         Loop
 
-        path = VB.Left(path, Len(path) - 4) ' Strip off the .PDF
+        path = System.IO.Path.GetFileNameWithoutExtension(path) ' Strip off the .PDF
 
         path = "http://www.letterlibrary.example/SampleLetters/" & path & ".pdf"
 
@@ -429,7 +428,7 @@ Partial Public Class frmRPPreferences
             path = Microsoft.VisualBasic.Right(path, Len(path) - InStr(path, "\"))
         Loop
 
-        path = VB.Left(path, Len(path) - 4) ' Strip off the .PDF
+        path = System.IO.Path.GetFileNameWithoutExtension(path) ' Strip off the .PDF
 
         path = "http://www.letterlibrary.example/SampleLetters/" & path & ".pdf"
 
@@ -463,7 +462,7 @@ Partial Public Class frmRPPreferences
             path = Microsoft.VisualBasic.Right(path, Len(path) - InStr(path, "\"))
         Loop
 
-        path = VB.Left(path, Len(path) - 4) ' Strip off the .PDF
+        path = System.IO.Path.GetFileNameWithoutExtension(path) ' Strip off the .PDF
 
         path = "http://www.letterlibrary.example/SampleLetters/" & path & ".pdf"
 
@@ -497,7 +496,7 @@ Partial Public Class frmRPPreferences
             path = Microsoft.VisualBasic.Right(path, Len(path) - InStr(path, "\"))
         Loop
 
-        path = VB.Left(path, Len(path) - 4) ' Strip off the .PDF
+        path = System.IO.Path.GetFileNameWithoutExtension(path) ' Strip off the .PDF
 
         path = "http://www.letterlibrary.example/SampleLetters/" & path & ".pdf"
 
@@ -531,7 +530,7 @@ Partial Public Class frmRPPreferences
             path = Microsoft.VisualBasic.Right(path, Len(path) - InStr(path, "\"))
         Loop
 
-        path = VB.Left(path, Len(path) - 4) ' Strip off the .PDF
+        path = System.IO.Path.GetFileNameWithoutExtension(path) ' Strip off the .PDF
 
         path = "http://www.letterlibrary.example/SampleLetters/" & path & ".pdf"
 
@@ -565,7 +564,7 @@ Partial Public Class frmRPPreferences
             path = Microsoft.VisualBasic.Right(path, Len(path) - InStr(path, "\"))
         Loop
 
-        path = VB.Left(path, Len(path) - 4) ' Strip off the .PDF
+        path = System.IO.Path.GetFileNameWithoutExtension(path) ' Strip off the .PDF
 
         path = "http://www.letterlibrary.example/SampleLetters/" & path & ".pdf"
 

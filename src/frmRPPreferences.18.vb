@@ -447,7 +447,7 @@ Partial Public Class frmRPPreferences
 	    Do Until InStr(strSample, "\") = 0
 	        strSample = Microsoft.VisualBasic.Right(strSample, Len(strSample) - InStr(strSample, "\"))
 	    Loop 
-	    strSample = Microsoft.VisualBasic.Left(strSample, Len(strSample) - 4)
+	    strSample = System.IO.Path.GetFileNameWithoutExtension(strSample)
 	    strSample = "http://www.letterhost.example/SampleLetters/" & strSample & ".pdf"
 	    Try
 	        Process.Start(strSample)
@@ -471,7 +471,7 @@ Partial Public Class frmRPPreferences
 	    Do Until InStr(strSample, "\") = 0
 	        strSample = Microsoft.VisualBasic.Right(strSample, Len(strSample) - InStr(strSample, "\"))
 	    Loop 
-	    strSample = Microsoft.VisualBasic.Left(strSample, Len(strSample) - 4)
+	    strSample = System.IO.Path.GetFileNameWithoutExtension(strSample)
 	    strSample = "http://www.letterhost.example/SampleLetters/" & strSample & ".pdf"
 	    Try
 	        Process.Start(strSample)
