@@ -10,9 +10,9 @@ Public Class AccountDebtorTests
     ''' <summary>
     ''' A main database (as the splash makes it from its template) holding account A100 with two debtors
     ''' (D1, D2), two creditors (C1, C2) and a user-defined field, plus debtor D3 of account A200 and
-    ''' creditor C3 of no account; then the screen opened on A100 by user TESTER.
+    ''' creditor C3 of no account, changed by any statements given; then the screen opened on A100 by user TESTER.
     ''' </summary>
-    Private Function OpenAccount() As frmRPAccount
+    Private Function OpenAccount(ParamArray strChanges() As String) As frmRPAccount
         TestData.Fresh()
         File.Copy(DataFile("DraraFenT1.mdb"), DataFile("DraraFenData.mdb"))
         Exec("INSERT INTO Judgment (AccountNumber, CreditorID, CreditorID2, DebtPool, OnlineID) VALUES ('A100', 'C1', 'C2', 'Main', 'CO1')",
@@ -28,6 +28,7 @@ Public Class AccountDebtorTests
              "INSERT INTO DebtorIndex (AccountNumber, IdNumber, OnlineID) VALUES ('A200', 'D3', 'CO1')",
              "INSERT INTO Payment1 (AccountNumber, OnlineID) VALUES ('A100', 'CO1')",
              "INSERT INTO DefinedFields (AccountNumber, UserDefinedDF3, OnlineID) VALUES ('A100', 'blue', 'CO1')")
+        Exec(strChanges)
         p_shoDataBase = 1
         p_strOnlineID(1) = "CO1"
         p_strCompanyID = "CO1"
@@ -109,6 +110,33 @@ Public Class AccountDebtorTests
         Assert.Equal(#5/6/2024#, CDate(Value("SELECT Search02_date FROM Debtors WHERE IdNumber = 'D2'")))
         Assert.Equal("9 Oak Rd, Dover, DE, 19901", Value("SELECT Address FROM HistoryD WHERE IdNumber = 'D1'"))
         Assert.Equal(0, Flag(form, "m_shoDebtor1Changed"))
+    End Sub
+
+    ' The age of a debtor whose birthday is tomorrow has not yet gone up this year.
+    <Fact>
+    Public Sub TheAgeCountsOnlyTheBirthdaysPassed()
+        Dim strBirth = Today.AddDays(1).AddYears(-40).ToString("M/d/yyyy")
+        Dim form = OpenAccount("UPDATE Debtors SET D_DOB = '" & strBirth & "' WHERE IdNumber IN ('D1', 'D2')")
+
+        Assert.Equal("39", Field(form, "lblAge1").Text)
+        Assert.Equal("39", Field(form, "lblAge2").Text)
+    End Sub
+
+    ' Remarks grown past 32,767 characters, with a quote in them, are saved with the new note on top.
+    <Fact>
+    Public Sub LongRemarksWithAQuoteAreSavedUnderTheNewNote()
+        Dim strOld = "Don't call. " & New String("x"c, 33000)
+        Dim form = OpenAccount("UPDATE Debtors SET Remarks = '" & strOld.Replace("'", "''") & "' WHERE IdNumber IN ('D1', 'D2')")
+
+        Field(form, "txtNewNotes1").Text = "Called back"
+        Field(form, "txtNewNotes2").Text = "Left word"
+        Save(form)
+
+        For Each strID In {"D1", "D2"}
+            Dim strRemarks = Value("SELECT Remarks FROM Debtors WHERE IdNumber = '" & strID & "'")
+            Assert.Contains(If(strID = "D1", "Called back", "Left word"), strRemarks)
+            Assert.EndsWith(strOld, strRemarks)
+        Next
     End Sub
 
     <Fact>

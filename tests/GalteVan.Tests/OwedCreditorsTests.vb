@@ -44,21 +44,23 @@ Public Class OwedCreditorsTests
 
     ''' <summary>
     ''' Closes the print dialog the statements open (under Mono a CommonDialog+DialogForm) with OK, as a user
-    ''' printing to the printer already chosen.
+    ''' printing to the printer already chosen, or with the answer given.
     ''' </summary>
     Private Class PrintDialogAnswer
         Implements IDisposable
         Public Shown As Integer
         Private WithEvents m_Timer As New Timer With {.Interval = 50}
+        Private ReadOnly m_Answer As DialogResult
 
-        Public Sub New()
+        Public Sub New(Optional answer As DialogResult = DialogResult.OK)
+            m_Answer = answer
             m_Timer.Start()
         End Sub
 
         Private Sub m_Timer_Tick(sender As Object, e As EventArgs) Handles m_Timer.Tick
             For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible).ToList()
                 Shown += 1
-                dialog.DialogResult = DialogResult.OK
+                dialog.DialogResult = m_Answer
             Next
         End Sub
 
@@ -96,6 +98,13 @@ Public Class OwedCreditorsTests
     Public Sub PrintsTheMonthlyCreditorStatements()
         MakeData()
         Dim screen = OpenScreen()
+
+        ' Cancel in the print dialog prints nothing and gives the screen back.
+        Using answers As New MessageAnswers("OK"), printer As New PrintDialogAnswer(DialogResult.Cancel)
+            screen.cmdStatement.PerformClick()
+        End Using
+        Assert.False(File.Exists("PrintLog.txt"))
+        Assert.True(screen.cmdStatement.Enabled)
 
         Using answers As New MessageAnswers("OK"), printer As New PrintDialogAnswer
             screen.cmdStatement.PerformClick()

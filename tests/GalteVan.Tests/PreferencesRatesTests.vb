@@ -20,6 +20,8 @@ Public Class PreferencesRatesTests
     <Fact>
     Public Sub ANewStateRateRecalculatesTheBalancesOfThatStateAndDeletingItPutsThemBack()
         TwoJudgments()
+        ' An entry marked MMInsert takes no part in the recalculation and stays.
+        PreferencesTests.Execute("DraraFenData.mdb", "INSERT INTO Payment2 (AccountNumber, Payment, MMInsert) VALUES ('R1', 5, 'X')")
         Dim prefs = PreferencesTests.Open()
         prefs.cboStateName.Text = "NY"
         prefs.txtNewAPR.Text = "0"
@@ -30,6 +32,9 @@ Public Class PreferencesRatesTests
         Assert.Equal({"NY", "0"}, history(0).ItemArray.Select(Function(o) o.ToString()))
         ' Ten per cent on 1000 for the 181 days to the new rate, then nothing.
         Assert.Equal(1000D + Math.Round(1000D * 0.1D * 181D / 365D, 2), Balance("R1"))
+        Dim payment = Query("DraraFenData.mdb", "SELECT PerDiem, CurrentPrincipal FROM Payment1 WHERE AccountNumber = 'R1'").Rows(0)
+        Assert.Equal({0D, 1000D}, payment.ItemArray.Select(Function(o) CDec(o)))
+        Assert.Single(Query("DraraFenData.mdb", "SELECT * FROM Payment2 WHERE AccountNumber = 'R1' AND MMInsert = 'X'").Rows)
         Assert.Empty(Query("DraraFenData.mdb", "SELECT CurrentBalance FROM Payment1 WHERE AccountNumber = 'R2' AND CurrentBalance IS NOT NULL").Rows)
         Assert.Single(prefs.lstHistory.Items)
 
