@@ -1,7 +1,7 @@
 Imports Mono.Data.Sqlite
 
 ''' <summary>
-''' The account screen's debtors and creditors (issue 11): the slots load, edits are saved, debtors and
+''' The account screen's debtors and creditors: the slots load, edits are saved, debtors and
 ''' creditors are added, opened, changed and removed. The account is opened as the menu opens it.
 ''' </summary>
 Public Class AccountDebtorTests

@@ -2,7 +2,7 @@ Imports Mono.Data.Sqlite
 
 ''' <summary>
 ''' The account screen's letters, manual forms, attached documents, garnishments, debtor exam and the
-''' delete button (issue 13), on frmRPAccount opened as the menu opens it.
+''' delete button, on frmRPAccount opened as the menu opens it.
 ''' </summary>
 Public Class AccountLetterTests
     Implements IDisposable

@@ -1,7 +1,7 @@
 Imports Mono.Data.Sqlite
 
 ''' <summary>
-''' The account screen (issue 6): open an account as the menu opens it, the lock, a missing account, save,
+''' The account screen: open an account as the menu opens it, the lock, a missing account, save,
 ''' close, type/assignee/debt pool kept across a reopen, and Next/Previous through the dialer's list.
 ''' </summary>
 Public Class AccountTests
