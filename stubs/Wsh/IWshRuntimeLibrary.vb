@@ -7,7 +7,7 @@ Imports System.Runtime.InteropServices
 
 Namespace Global.IWshRuntimeLibrary
 
-    ''' <summary>The shell object's interface (named by an Imports alias in frmRPWIP.2.vb).</summary>
+    ''' <summary>The shell object's interface (named by an Imports alias in frmRPWIP.Fields.vb).</summary>
     Public Interface WshShell
     End Interface
 
@@ -31,7 +31,7 @@ Namespace Global.IWshRuntimeLibrary
         Sub Save()
     End Interface
 
-    ''' <summary>The shortcut object's interface (named by an Imports alias in frmRPAccount.34.vb).</summary>
+    ''' <summary>The shortcut object's interface (named by an Imports alias in frmRPAccount.ButtonsAndTabNames.vb).</summary>
     Public Interface WshShortcut
         Inherits IWshShortcut
     End Interface
