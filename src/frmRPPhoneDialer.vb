@@ -577,6 +577,90 @@ Partial Public Class frmRPPhoneDialer
                                     Exit Sub
                                 End If
                             End Try
+                        ElseIf shoDB = 3 Then
+                            If m_ConnectionDB3.State = ConnectionState.Closed Or
+                                m_ConnectionDB3.State = ConnectionState.Broken Then
+                                GetConnectionDB3()
+                            End If
+                            m_commandDB3.CommandText = strSQL
+                            Try
+                                m_commandDB3.ExecuteNonQuery()
+                            Catch ex As Exception
+                                If InStr(UCase(ex.Message), "GENERAL NETWORK ERROR") > 0 _
+                                    Or InStr(UCase(ex.Message), "COULD NOT UPDATE; CURRENTLY LOCKED") > 0 _
+                                    Or InStr(UCase(ex.Message), "TIMEOUT EXPIRED") > 0 Then
+                                    Sleep(p_shoTimer * 7)
+                                    Try
+                                        m_commandDB3.ExecuteNonQuery()
+                                    Catch ex1 As Exception
+                                        MsgBox("DraraFen - Phone Dialer - Run Time Error Number: " & Trim(Str(Err.Number)) _
+                & "     " & ex1.Message & "   " & ex1.StackTrace _
+                   & "     Please contact support at support@dialer-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                                        Exit Sub
+                                    End Try
+                                Else
+                                    MsgBox("DraraFen - Phone Dialer - Run Time Error Number: " & Trim(Str(Err.Number)) _
+                & "     " & ex.Message & "   " & ex.StackTrace _
+                   & "     Please contact support at support@dialer-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                                    Exit Sub
+                                End If
+                            End Try
+                        ElseIf shoDB = 4 Then
+                            If m_ConnectionDB4.State = ConnectionState.Closed Or
+                                m_ConnectionDB4.State = ConnectionState.Broken Then
+                                GetConnectionDB4()
+                            End If
+                            m_commandDB4.CommandText = strSQL
+                            Try
+                                m_commandDB4.ExecuteNonQuery()
+                            Catch ex As Exception
+                                If InStr(UCase(ex.Message), "GENERAL NETWORK ERROR") > 0 _
+                                    Or InStr(UCase(ex.Message), "COULD NOT UPDATE; CURRENTLY LOCKED") > 0 _
+                                    Or InStr(UCase(ex.Message), "TIMEOUT EXPIRED") > 0 Then
+                                    Sleep(p_shoTimer * 7)
+                                    Try
+                                        m_commandDB4.ExecuteNonQuery()
+                                    Catch ex1 As Exception
+                                        MsgBox("DraraFen - Phone Dialer - Run Time Error Number: " & Trim(Str(Err.Number)) _
+                & "     " & ex1.Message & "   " & ex1.StackTrace _
+                   & "     Please contact support at support@dialer-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                                        Exit Sub
+                                    End Try
+                                Else
+                                    MsgBox("DraraFen - Phone Dialer - Run Time Error Number: " & Trim(Str(Err.Number)) _
+                & "     " & ex.Message & "   " & ex.StackTrace _
+                   & "     Please contact support at support@dialer-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                                    Exit Sub
+                                End If
+                            End Try
+                        ElseIf shoDB = 5 Then
+                            If m_ConnectionDB5.State = ConnectionState.Closed Or
+                                m_ConnectionDB5.State = ConnectionState.Broken Then
+                                GetConnectionDB5()
+                            End If
+                            m_commandDB5.CommandText = strSQL
+                            Try
+                                m_commandDB5.ExecuteNonQuery()
+                            Catch ex As Exception
+                                If InStr(UCase(ex.Message), "GENERAL NETWORK ERROR") > 0 _
+                                    Or InStr(UCase(ex.Message), "COULD NOT UPDATE; CURRENTLY LOCKED") > 0 _
+                                    Or InStr(UCase(ex.Message), "TIMEOUT EXPIRED") > 0 Then
+                                    Sleep(p_shoTimer * 7)
+                                    Try
+                                        m_commandDB5.ExecuteNonQuery()
+                                    Catch ex1 As Exception
+                                        MsgBox("DraraFen - Phone Dialer - Run Time Error Number: " & Trim(Str(Err.Number)) _
+                & "     " & ex1.Message & "   " & ex1.StackTrace _
+                   & "     Please contact support at support@dialer-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                                        Exit Sub
+                                    End Try
+                                Else
+                                    MsgBox("DraraFen - Phone Dialer - Run Time Error Number: " & Trim(Str(Err.Number)) _
+                & "     " & ex.Message & "   " & ex.StackTrace _
+                   & "     Please contact support at support@dialer-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                                    Exit Sub
+                                End If
+                            End Try
                         End If
                         s += 1
                     Loop

@@ -181,6 +181,39 @@ Public Class PhoneDialerTests
         Assert.Equal(3, PowerList().Rows.Count)
     End Sub
 
+    ''' <summary>
+    ''' Reset all on online database n (a file here, the only one offered): the debtor last worked before the
+    ''' reset date is marked to be called again, and its sync row goes to that database's RPSyncD.
+    ''' </summary>
+    <Theory>
+    <InlineData(3)>
+    <InlineData(4)>
+    <InlineData(5)>
+    Public Sub ResetAllOnAnOnlineDatabaseQueuesTheDebtorsSync(n As Integer)
+        MakeData()
+        Dim strFile = "Online" & n & ".mdb"
+        Exec(strFile, File.ReadAllText(Path.Combine(TestData.Repo, "src", "Data", "Main.sql")) &
+             "INSERT INTO Debtors (IdNumber, OnlineID, D_LAST_NAME, D_Phone1, LastDate, RecNum) VALUES ('D1', 'ON', 'Last1', '5551230001', '2020-01-01 00:00:00', '');" &
+             "INSERT INTO DebtorIndex (IdNumber, AccountNumber, OnlineID) VALUES ('D1', 'A1', 'ON');" &
+             "INSERT INTO Judgment (AccountNumber, OnlineID, WhoAssigned, Judgment) VALUES ('A1', 'ON', 'admin', 1);")
+        GetType(RecoveryModule).GetField("p_strOnlinePathDB" & n).SetValue(Nothing, p_strConnectionString & "C:\DraraFen\" & strFile & p_strMainPassPost)
+        p_strOnlineID(1) = ""
+        p_strOnlineID(n) = "ON"
+        p_strUserID(n) = "admin"
+        p_shoIsAdmin(n) = 1
+        Dim dialer = OpenDialer()
+        Assert.Equal(n, p_shoDataBase)
+        dialer.rdoResetAll.Checked = True
+        dialer.txtDays.Text = "30"
+
+        Using answers As New MessageAnswers("OK")
+            dialer.cmdPowerDialer.PerformClick()
+        End Using
+
+        Assert.Equal("1", Query(strFile, "SELECT RecNum FROM Debtors WHERE IdNumber = 'D1'").Rows(0)(0))
+        Assert.Equal({"D1 ON"}, Query(strFile, "SELECT IdNumber || ' ' || OnlineID FROM RPSyncD").Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString))
+    End Sub
+
     <Fact>
     Public Sub ManualDialingWritesTheListAndHandsOver()
         MakeData()
