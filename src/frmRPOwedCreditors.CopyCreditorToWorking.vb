@@ -354,6 +354,11 @@ Partial Public Class frmRPOwedCreditors
                     strSolicitation = Trim(m_recSelectPrint.Rows(i).Item("Solicitation").ToString)
                     strAccountType = Trim(m_recSelectPrint.Rows(i).Item("AccountType").ToString)
                     strAccountStatus = Trim(m_recSelectPrint.Rows(i).Item("AccountStatus").ToString)
+                    ' As with the Payment1 amounts below, a blank or NULL amount is copied as zero,
+                    ' because CType cannot convert an empty string to Decimal.
+                    If strAmount = "" Then strAmount = "$0.00"
+                    If strCourtCost = "" Then strCourtCost = "$0.00"
+                    If strOJCFees = "" Then strOJCFees = "$0.00"
 
                     ' CheckAccount runs after the judgment fields hold this row's values and
                     ' before the Judgment insert.
@@ -397,8 +402,6 @@ Partial Public Class frmRPOwedCreditors
                     sSQL = sSQL & ", " & AddSqlValue(sqlValues, m_strCounty)
                     sSQL = sSQL & ", " & AddSqlValue(sqlValues, m_strCountyUpperCase)
                     sSQL = sSQL & ", " & AddSqlValue(sqlValues, m_strState)
-                    ' Amount, CourtCost and OJCFees get no blank default. A NULL or empty value in
-                    ' any of them makes CType throw, which ends the copy at this judgment.
                     sSQL = sSQL & ", " & AddSqlValue(sqlValues, CType(strAmount, Decimal))
                     sSQL = sSQL & ", " & AddSqlValue(sqlValues, strAwardDate)
                     sSQL = sSQL & ", " & AddSqlValue(sqlValues, strInterestDate)

@@ -278,4 +278,25 @@ Public Class OwedCreditorsTests
         Next
     End Sub
 
+    ''' <summary>Copies one creditor and its accounts from the company database into the working database.</summary>
+    Private Shared Sub CopyCreditor(screen As frmRPOwedCreditors, strID As String)
+        screen.GetType().GetField("m_strCreditorID", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(screen, strID)
+        CallPrivate(screen, "Populate4Query4")
+    End Sub
+
+    <Fact>
+    Public Sub CopiesJudgmentsWithBlankAmountsToTheWorkingDatabase()
+        MakeData()
+        ' A1's amount, court cost and fees are NULL; A2 has an amount and a blank court cost.
+        Exec("DraraFenData.mdb", "UPDATE Judgment SET Amount = 500, CourtCost = '' WHERE AccountNumber = 'A2';")
+        Dim screen = OpenScreen()
+
+        CopyCreditor(screen, "C1")
+
+        ' Both of C1's judgments and their summaries are copied, each missing amount as zero.
+        Dim judgments = Query("W.mdb", "SELECT AccountNumber, Amount, CourtCost, OJCFees FROM Judgment ORDER BY AccountNumber")
+        Assert.Equal({"A1 0 0 0", "A2 500 0 0"}, judgments.Rows.Cast(Of DataRow)().Select(Function(r) r(0) & " " & CDec(r(1)) & " " & CDec(r(2)) & " " & CDec(r(3))))
+        Assert.Equal(2, Query("W.mdb", "SELECT AccountNumber FROM Payment1").Rows.Count)
+    End Sub
+
 End Class
