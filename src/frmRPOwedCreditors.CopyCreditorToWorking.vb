@@ -17,8 +17,8 @@ Partial Public Class frmRPOwedCreditors
     ''' <summary>
     ''' Copies one creditor, m_strCreditorID, from the source database chosen by p_shoDataBase into
     ''' the working database reached through m_ConnectionW. It copies, in order, the Creditors row,
-    ''' each Judgment naming the creditor as CreditorID or CreditorID2, the Payment1 summary of each
-    ''' judgment it inserts, and then Payment2 history rows. Source rows are read into shared
+    ''' each Judgment naming the creditor as CreditorID or CreditorID2, and the Payment1 summary and
+    ''' Payment2 history rows of each judgment it inserts. Source rows are read into shared
     ''' DataTables, and every write goes through ExecuteWithValues. Any exception from a query, a
     ''' conversion or an insert leaves this method at once, and rows inserted by earlier statements
     ''' are not removed here.
@@ -28,9 +28,8 @@ Partial Public Class frmRPOwedCreditors
         Dim i As Short
         Dim j As Short
         Dim strCreditorID As String
-        ' Starts as "" so the Payment2 query after the judgment loop has a value even when no
-        ' judgment row was read. After that loop it holds the AccountNumber of the last judgment
-        ' row read.
+        ' Holds the AccountNumber of the judgment row being read, which keys the Payment1 and
+        ' Payment2 rows copied with it.
         Dim strAccountNumber As String = ""
         Dim strCreditorID3 As String
         Dim strAmount As String
@@ -267,12 +266,12 @@ Partial Public Class frmRPOwedCreditors
             ' through i. Refilling that table inside the loop would change the rows being walked.
             For i = 0 To (m_recSelectPrint.Rows.Count - 1)
                 ' Both flags are reset for every judgment row. Only shoInsert decides whether the
-                ' row and its Payment1 summary are copied.
+                ' row, its Payment1 summary and its Payment2 history are copied.
                 Dim shoInsert As Short = 0
                 Dim shoUpdate As Short = 0
 
                 ' Read for every judgment row, whether or not it is inserted. It is used below for
-                ' the lookup, the inserts and the Payment1 query.
+                ' the lookup, the inserts and the Payment1 and Payment2 queries.
                 strAccountNumber = Trim(m_recSelectPrint.Rows(i).Item("AccountNumber").ToString)
                 strCreditorID3 = Trim(m_recSelectPrint.Rows(i).Item("CreditorID2").ToString)
 
@@ -785,101 +784,101 @@ Partial Public Class frmRPOwedCreditors
                         Next
                     End If
 
+                    sqlValues = New List(Of Object)
+                    sSQL = "SELECT Payment2.* FROM Payment2 WHERE AccountNumber = " & AddSqlValue(sqlValues, strAccountNumber)
+                    ' Only Payment2 rows whose MMInsert is an empty string or NULL are copied. Both tests are
+                    ' needed because NULL never equals '' in SQL.
+                    sSQL = sSQL & " AND (Payment2.MMInsert = '' OR Payment2.MMInsert IS NULL)"
+
+                    If p_shoDataBase > 1 Then
+                        sSQL = sSQL & " AND OnlineID = " & AddSqlValue(sqlValues, p_strOnlineID(p_shoDataBase)) & ";"
+                    End If
+                    Select Case p_shoDataBase
+                        Case 1
+                            sSQL = sSQL & ";"
+                            If (m_Connection.State = ConnectionState.Closed) Or (m_Connection.State = ConnectionState.Broken) Then GetConnection()
+                            m_daDataAdapterP = New OleDbDataAdapter(sSQL, m_Connection)
+                        Case 2
+                            If (m_ConnectionDB2.State = ConnectionState.Closed) Or (m_ConnectionDB2.State = ConnectionState.Broken) Then GetConnectionDB2()
+                            m_daDataAdapterP = New OleDbDataAdapter(sSQL, m_ConnectionDB2)
+                        Case 3
+                            If (m_ConnectionDB3.State = ConnectionState.Closed) Or (m_ConnectionDB3.State = ConnectionState.Broken) Then GetConnectionDB3()
+                            m_daDataAdapterP = New OleDbDataAdapter(sSQL, m_ConnectionDB3)
+                        Case 4
+                            If (m_ConnectionDB4.State = ConnectionState.Closed) Or (m_ConnectionDB4.State = ConnectionState.Broken) Then GetConnectionDB4()
+                            m_daDataAdapterP = New OleDbDataAdapter(sSQL, m_ConnectionDB4)
+                        Case 5
+                            If (m_ConnectionDB5.State = ConnectionState.Closed) Or (m_ConnectionDB5.State = ConnectionState.Broken) Then GetConnectionDB5()
+                            m_daDataAdapterP = New OleDbDataAdapter(sSQL, m_ConnectionDB5)
+                    End Select
+                    SetSelectValues(m_daDataAdapterP, sqlValues)
+                    ' Clearing drops the last Payment1 rows read into this shared table, so only Payment2 rows
+                    ' are walked below.
+                    m_recSelectP.Clear()
+                    m_daDataAdapterP.Fill(m_recSelectP)
+
+                    If m_recSelectP.Rows.Count > 0 Then
+                        For j = 0 To (m_recSelectP.Rows.Count - 1)
+                            ' After ToString and Trim, a NULL field and an empty one both read as "", so both
+                            ' are stored as NULL below.
+                            strPaymentDate = Trim(m_recSelectP.Rows(j).Item("PaymentDate").ToString)
+                            strPayment = Trim(m_recSelectP.Rows(j).Item("Payment").ToString)
+                            strRebate = Trim(m_recSelectP.Rows(j).Item("Rebate").ToString)
+                            strAppInterest = Trim(m_recSelectP.Rows(j).Item("AppInterest").ToString)
+                            strRecovery_Fees = Trim(m_recSelectP.Rows(j).Item("Recovery_Fees").ToString)
+                            strOJC_Fees = Trim(m_recSelectP.Rows(j).Item("OJC_Fees").ToString)
+                            strCourt_Costs = Trim(m_recSelectP.Rows(j).Item("Court_Costs").ToString)
+
+                            sqlValues = New List(Of Object)
+                            sSQL = "INSERT INTO Payment2 ("
+                            sSQL = sSQL & "AccountNumber, PaymentDate, Payment, Rebate,"
+                            sSQL = sSQL & " AppInterest, Recovery_Fees, OJC_Fees, Court_Costs,"
+                            sSQL = sSQL & " OnlineID"
+                            sSQL = sSQL & ") VALUES ("
+                            sSQL = sSQL & AddSqlValue(sqlValues, strAccountNumber)
+                            ' Unlike Payment1, a blank Payment2 field is stored as NULL rather than as zero.
+                            If strPaymentDate > "" Then
+                                sSQL = sSQL & ", " & AddSqlValue(sqlValues, CType(strPaymentDate, Date))
+                            Else
+                                sSQL = sSQL & ", NULL"
+                            End If
+                            If strPayment > "" Then
+                                sSQL = sSQL & ", " & AddSqlValue(sqlValues, CType(strPayment, Decimal))
+                            Else
+                                sSQL = sSQL & ", NULL"
+                            End If
+                            If strRebate > "" Then
+                                sSQL = sSQL & ", " & AddSqlValue(sqlValues, CType(strRebate, Decimal))
+                            Else
+                                sSQL = sSQL & ", NULL"
+                            End If
+                            If strAppInterest > "" Then
+                                sSQL = sSQL & ", " & AddSqlValue(sqlValues, CType(strAppInterest, Decimal))
+                            Else
+                                sSQL = sSQL & ", NULL"
+                            End If
+                            If strRecovery_Fees > "" Then
+                                sSQL = sSQL & ", " & AddSqlValue(sqlValues, CType(strRecovery_Fees, Decimal))
+                            Else
+                                sSQL = sSQL & ", NULL"
+                            End If
+                            If strOJC_Fees > "" Then
+                                sSQL = sSQL & ", " & AddSqlValue(sqlValues, CType(strOJC_Fees, Decimal))
+                            Else
+                                sSQL = sSQL & ", NULL"
+                            End If
+                            If strCourt_Costs > "" Then
+                                sSQL = sSQL & ", " & AddSqlValue(sqlValues, CType(strCourt_Costs, Decimal))
+                            Else
+                                sSQL = sSQL & ", NULL"
+                            End If
+                            sSQL = sSQL & ", " & AddSqlValue(sqlValues, p_strOnlineID(p_shoDataBase)) & ");"
+                            ExecuteWithValues(sSQL, sqlValues)
+                        Next
+                    End If
+
                 End If
 
-            Next
-        End If
-
-        sqlValues = New List(Of Object)
-        sSQL = "SELECT Payment2.* FROM Payment2 WHERE AccountNumber = " & AddSqlValue(sqlValues, strAccountNumber)
-        ' Only Payment2 rows whose MMInsert is an empty string or NULL are copied. Both tests are
-        ' needed because NULL never equals '' in SQL.
-        sSQL = sSQL & " AND (Payment2.MMInsert = '' OR Payment2.MMInsert IS NULL)"
-
-        If p_shoDataBase > 1 Then
-            sSQL = sSQL & " AND OnlineID = " & AddSqlValue(sqlValues, p_strOnlineID(p_shoDataBase)) & ";"
-        End If
-        Select Case p_shoDataBase
-            Case 1
-                sSQL = sSQL & ";"
-                If (m_Connection.State = ConnectionState.Closed) Or (m_Connection.State = ConnectionState.Broken) Then GetConnection()
-                m_daDataAdapterP = New OleDbDataAdapter(sSQL, m_Connection)
-            Case 2
-                If (m_ConnectionDB2.State = ConnectionState.Closed) Or (m_ConnectionDB2.State = ConnectionState.Broken) Then GetConnectionDB2()
-                m_daDataAdapterP = New OleDbDataAdapter(sSQL, m_ConnectionDB2)
-            Case 3
-                If (m_ConnectionDB3.State = ConnectionState.Closed) Or (m_ConnectionDB3.State = ConnectionState.Broken) Then GetConnectionDB3()
-                m_daDataAdapterP = New OleDbDataAdapter(sSQL, m_ConnectionDB3)
-            Case 4
-                If (m_ConnectionDB4.State = ConnectionState.Closed) Or (m_ConnectionDB4.State = ConnectionState.Broken) Then GetConnectionDB4()
-                m_daDataAdapterP = New OleDbDataAdapter(sSQL, m_ConnectionDB4)
-            Case 5
-                If (m_ConnectionDB5.State = ConnectionState.Closed) Or (m_ConnectionDB5.State = ConnectionState.Broken) Then GetConnectionDB5()
-                m_daDataAdapterP = New OleDbDataAdapter(sSQL, m_ConnectionDB5)
-        End Select
-        SetSelectValues(m_daDataAdapterP, sqlValues)
-        ' Clearing drops the last Payment1 rows read into this shared table, so only Payment2 rows
-        ' are walked below.
-        m_recSelectP.Clear()
-        m_daDataAdapterP.Fill(m_recSelectP)
-
-        If m_recSelectP.Rows.Count > 0 Then
-            For j = 0 To (m_recSelectP.Rows.Count - 1)
-                ' After ToString and Trim, a NULL field and an empty one both read as "", so both
-                ' are stored as NULL below.
-                strPaymentDate = Trim(m_recSelectP.Rows(j).Item("PaymentDate").ToString)
-                strPayment = Trim(m_recSelectP.Rows(j).Item("Payment").ToString)
-                strRebate = Trim(m_recSelectP.Rows(j).Item("Rebate").ToString)
-                strAppInterest = Trim(m_recSelectP.Rows(j).Item("AppInterest").ToString)
-                strRecovery_Fees = Trim(m_recSelectP.Rows(j).Item("Recovery_Fees").ToString)
-                strOJC_Fees = Trim(m_recSelectP.Rows(j).Item("OJC_Fees").ToString)
-                strCourt_Costs = Trim(m_recSelectP.Rows(j).Item("Court_Costs").ToString)
-
-                sqlValues = New List(Of Object)
-                sSQL = "INSERT INTO Payment2 ("
-                sSQL = sSQL & "AccountNumber, PaymentDate, Payment, Rebate,"
-                sSQL = sSQL & " AppInterest, Recovery_Fees, OJC_Fees, Court_Costs,"
-                sSQL = sSQL & " OnlineID"
-                sSQL = sSQL & ") VALUES ("
-                sSQL = sSQL & AddSqlValue(sqlValues, strAccountNumber)
-                ' Unlike Payment1, a blank Payment2 field is stored as NULL rather than as zero.
-                If strPaymentDate > "" Then
-                    sSQL = sSQL & ", " & AddSqlValue(sqlValues, CType(strPaymentDate, Date))
-                Else
-                    sSQL = sSQL & ", NULL"
-                End If
-                If strPayment > "" Then
-                    sSQL = sSQL & ", " & AddSqlValue(sqlValues, CType(strPayment, Decimal))
-                Else
-                    sSQL = sSQL & ", NULL"
-                End If
-                If strRebate > "" Then
-                    sSQL = sSQL & ", " & AddSqlValue(sqlValues, CType(strRebate, Decimal))
-                Else
-                    sSQL = sSQL & ", NULL"
-                End If
-                If strAppInterest > "" Then
-                    sSQL = sSQL & ", " & AddSqlValue(sqlValues, CType(strAppInterest, Decimal))
-                Else
-                    sSQL = sSQL & ", NULL"
-                End If
-                If strRecovery_Fees > "" Then
-                    sSQL = sSQL & ", " & AddSqlValue(sqlValues, CType(strRecovery_Fees, Decimal))
-                Else
-                    sSQL = sSQL & ", NULL"
-                End If
-                If strOJC_Fees > "" Then
-                    sSQL = sSQL & ", " & AddSqlValue(sqlValues, CType(strOJC_Fees, Decimal))
-                Else
-                    sSQL = sSQL & ", NULL"
-                End If
-                If strCourt_Costs > "" Then
-                    sSQL = sSQL & ", " & AddSqlValue(sqlValues, CType(strCourt_Costs, Decimal))
-                Else
-                    sSQL = sSQL & ", NULL"
-                End If
-                sSQL = sSQL & ", " & AddSqlValue(sqlValues, p_strOnlineID(p_shoDataBase)) & ");"
-                ExecuteWithValues(sSQL, sqlValues)
             Next
         End If
 

@@ -299,4 +299,21 @@ Public Class OwedCreditorsTests
         Assert.Equal(2, Query("W.mdb", "SELECT AccountNumber FROM Payment1").Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub CopiesThePaymentHistoryOfEachCopiedJudgmentOnce()
+        MakeData()
+        ' A4 is shared as A2 is (C2 first, C1 second); each account has one payment.
+        Exec("DraraFenData.mdb", "UPDATE Judgment SET Amount = 0, CourtCost = 0, OJCFees = 0;" &
+            "INSERT INTO Judgment (AccountNumber, CaseNumber, CreditorID, CreditorID2, Amount, CourtCost, OJCFees) VALUES ('A4', 'K-4', 'C2', 'C1', 0, 0, 0);" &
+            "INSERT INTO Payment2 (AccountNumber, Payment) VALUES ('A1', 10), ('A2', 20), ('A3', 30), ('A4', 40);")
+        Dim screen = OpenScreen()
+
+        ' C2 copies A2, A3 and A4; C1 then copies A1 and finds A2 and A4 already copied.
+        CopyCreditor(screen, "C2")
+        CopyCreditor(screen, "C1")
+
+        Dim payments = Query("W.mdb", "SELECT AccountNumber, Payment FROM Payment2 ORDER BY AccountNumber")
+        Assert.Equal({"A1 10", "A2 20", "A3 30", "A4 40"}, payments.Rows.Cast(Of DataRow)().Select(Function(r) r(0) & " " & CDec(r(1))))
+    End Sub
+
 End Class
