@@ -407,7 +407,7 @@ Partial Public Class frmRPOwedCreditors
             strSQL = "SELECT casenumber, CreditorID2"
             strSQL = strSQL & " FROM Judgment WHERE AccountNumber = '"
             strSQL = strSQL & strAccountNumber
-            strSQL = strSQL & "' AND (Satisfied = TRUE OR Closed = TRUE)"
+            strSQL = strSQL & "' AND (Satisfied = FALSE OR Satisfied IS NULL) AND (Closed = FALSE OR Closed IS NULL)"
             If p_shoDataBase > 1 Then
                 strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
                 m_strSQL = strSQL

@@ -7,6 +7,7 @@ Public Class OwedCreditorsTests
 
     Private Const Monthly As String = "C:\RecoveryPro\Letters\rptCreditorStatementMonthly1.rpt"
     Private Const Status As String = "C:\RecoveryPro\Letters\rptCreditorStatus1.rpt"
+    Private Const Account As String = "C:\RecoveryPro\Letters\rptStatementOfAccount1.rpt"
 
     ''' <summary>Runs statements on a database file of the data folder, as the program's other writers would.</summary>
     Private Shared Sub Exec(strFile As String, strSQL As String)
@@ -97,6 +98,8 @@ Public Class OwedCreditorsTests
     <Fact>
     Public Sub PrintsTheMonthlyCreditorStatements()
         MakeData()
+        Exec("DraraFenData.mdb", "UPDATE PreferencesOther SET JCStatementOfAccount = '" & Account & "';" &
+                                 "UPDATE Judgment SET Closed = 1 WHERE AccountNumber = 'A1';")
         Dim screen = OpenScreen()
 
         ' Cancel in the print dialog prints nothing and gives the screen back.
@@ -116,6 +119,11 @@ Public Class OwedCreditorsTests
         Dim log = File.ReadAllLines("PrintLog.txt")
         Assert.Equal(2, log.Count(Function(l) l.StartsWith(Monthly & vbTab)))
         Assert.Equal(1, log.Count(Function(l) l.StartsWith(Monthly.Replace("1.rpt", "2.rpt") & vbTab)))
+        ' Statements of account for the open A2, each with its second creditor's sheet (...2.rpt); none for the closed
+        ' A1, which has no second creditor.
+        Dim intSheets = log.Count(Function(l) l.StartsWith(Account.Replace("1.rpt", "2.rpt") & vbTab))
+        Assert.NotEqual(0, intSheets)
+        Assert.Equal(intSheets, log.Count(Function(l) l.StartsWith(Account & vbTab)))
         ' The work tables the reports read are emptied after the run.
         For Each strTable In {"Judgment", "Payment1", "Payment2", "Creditors"}
             Assert.Equal(0, Query("W.mdb", "SELECT * FROM " & strTable).Rows.Count)
