@@ -111,7 +111,7 @@ Partial Public Class frmRPOwedCreditors
                     If m_strUserDefinedType1 = "1" Then strSQL = strSQL + " OR UserDefined1 = True"
                     If m_strUserDefinedType2 = "1" Then strSQL = strSQL + " OR UserDefined2 = True"
                     If m_strUserDefinedType3 = "1" Then strSQL = strSQL + " OR UserDefined3 = True"
-                    strSQL = strSQL + ")"
+                    If m_strUserDefinedType1 = "1" Or m_strUserDefinedType2 = "1" Or m_strUserDefinedType3 = "1" Then strSQL = strSQL + ")"
                 Else
                     If m_strUserDefinedType1 = "0" Or m_strUserDefinedType2 = "0" Or m_strUserDefinedType3 = "0" Then
                         strSQL = strSQL + " AND (Judgment = True"
@@ -121,7 +121,7 @@ Partial Public Class frmRPOwedCreditors
                     If m_strUserDefinedType1 = "0" Then strSQL = strSQL + " OR UserDefined1 = True"
                     If m_strUserDefinedType2 = "0" Then strSQL = strSQL + " OR UserDefined2 = True"
                     If m_strUserDefinedType3 = "0" Then strSQL = strSQL + " OR UserDefined3 = True"
-                    strSQL = strSQL + ")"
+                    If m_strUserDefinedType1 = "0" Or m_strUserDefinedType2 = "0" Or m_strUserDefinedType3 = "0" Then strSQL = strSQL + ")"
                 End If
             End If
         End If
