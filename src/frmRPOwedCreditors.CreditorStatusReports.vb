@@ -668,10 +668,11 @@ Partial Public Class frmRPOwedCreditors
                         End If
                         shoTemp = 0
                         shoDocument = 1
+                        If chkCollection.Visible = True And chkCollection.Checked = True Then shoDocument = 2
                         Do
 
                             ' This second scan looks for cases where the creditor is CreditorID2,
-                            ' using the same status order as the first scan.
+                            ' using the same start and status order as the first scan.
                             sqlCommand = "SELECT caseNumber FROM Judgment WHERE CreditorID2 = '"
                             sqlCommand = sqlCommand & strCreditorSQL & "'"
                             If p_shoDataBase > 1 Then

@@ -148,6 +148,19 @@ Public Class OwedCreditorsTests
         Assert.Equal(2, log.Count(Function(l) l.StartsWith(Status & vbTab)))
         Assert.Equal(1, log.Count(Function(l) l.StartsWith(Status.Replace("1.rpt", "2.rpt") & vbTab)))
         Assert.Equal(0, Query("W.mdb", "SELECT * FROM Creditors").Rows.Count)
+
+        ' With the Collection box shown and checked, only collection cases count, in both scans: A1 is one, C1 its first
+        ' creditor and C2 its second, so C1 gets the first report and C2 the second; A2's judgment gives neither.
+        Exec("DraraFenData.mdb", "UPDATE Judgment SET Judgment = 0, Collection = 1, CreditorID2 = 'C2' WHERE AccountNumber = 'A1';" &
+                                 "UPDATE Judgment SET CreditorID2 = '' WHERE AccountNumber = 'A2';")
+        File.Delete("PrintLog.txt")
+        screen.chkCollection.Visible = True
+        screen.chkCollection.Checked = True
+        Using answers As New MessageAnswers("OK"), printer As New PrintDialogAnswer
+            screen.cmdSummary.PerformClick()
+        End Using
+        Assert.Equal({"C:\RecoveryPro\Letters\rptCreditorStatusH1.rpt" & vbTab & "1" & vbTab,
+                      "C:\RecoveryPro\Letters\rptCreditorStatusH2.rpt" & vbTab & "1" & vbTab}, File.ReadAllLines("PrintLog.txt"))
     End Sub
 
     <Fact>
