@@ -64,7 +64,8 @@ Partial Public Class frmRPPreferences
                     cboStateName.Items.Add(txtState4.Text)
                 End If
 
-                If Sender.Text <> strOldState And strOldState > "" Then
+                ' A box left empty renames nothing: the accounts and history keep the name they hold.
+                If Sender.Text <> strOldState And strOldState > "" And Sender.Text > "" Then
                     System.Windows.Forms.Cursor.Current = Cursors.WaitCursor()
                     m_strWrite = "UPDATE StateAPRHistory SET StateName = '" & Sender.Text
                     m_strWrite = m_strWrite & "' WHERE StateName = '" & Replace(strOldState, "'", "''") & "'"

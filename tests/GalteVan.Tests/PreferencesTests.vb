@@ -333,7 +333,7 @@ Public Class PreferencesTests
     End Sub
 
     ' A state box renamed: the accounts and rate history of the old name take the new one; a name another box
-    ' holds is refused.
+    ' holds is refused, and a box cleared renames nothing.
     <Fact>
     Public Sub ARenamedStateMovesItsAccountsAndADuplicateIsRefused()
         LocalAdmin()
@@ -351,6 +351,12 @@ Public Class PreferencesTests
             Assert.Equal({"Iowa is already being used."}, answers.Messages)
         End Using
         Assert.Equal("", prefs.txtState2.Text)
+
+        ' A box cleared renames nothing: the accounts and history keep their state.
+        prefs.txtState1.Text = ""
+        CallPrivate(prefs, "txtState_Leave", prefs.txtState1, EventArgs.Empty)
+        Assert.Equal("Texas", Query("DraraFenData.mdb", "SELECT StateName FROM Payment1 WHERE AccountNumber = 'A1'").Rows(0)(0))
+        Assert.Equal("Texas", Query("DraraFenData.mdb", "SELECT StateName FROM StateAPRHistory").Rows(0)(0))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
