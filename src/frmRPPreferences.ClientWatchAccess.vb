@@ -157,7 +157,24 @@ Partial Public Class frmRPPreferences
                 msgResponse = MsgBox(strQuestion, styButtons, stlCaption)
                 If msgResponse = MsgBoxResult.Yes Then
                     lstAccess.Enabled = False
+                    ' SaveAccess clears the flag only once it has saved; a check that stops it leaves the edits on screen.
+                    m_shoAccessChanged = 1
                     SaveAccess()
+                    If m_shoAccessChanged = 1 Then
+                        cmdCreditorsWith.Enabled = True
+                        cmdCreditorsWithOut.Enabled = True
+                        cmdCloseIndy.Enabled = True
+                        If chkHasOnline.Enabled Then
+                            cmdCreate.Enabled = True
+                        End If
+                        cmdSave.Enabled = True
+                        If p_shoHasOnline = 1 Then
+                            cmdEnter.Enabled = True
+                        End If
+                        cmdCancel.Enabled = True
+                        lstAccess.Enabled = True
+                        Exit Sub
+                    End If
                     m_shoAccessChanged = 0
                     CreditorsClick()
                 End If

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The users tab of the preferences screen: users and their rights, a stuck sign-in, and deleting a user whose
-''' records go to another.
+''' The users tab of the preferences screen: users and their rights, a stuck sign-in, deleting a user whose
+''' records go to another, and the clients' ClientWatch sign-ins.
 ''' </summary>
 Public Class PreferencesUsersTests
     Implements IDisposable
@@ -83,6 +83,25 @@ Public Class PreferencesUsersTests
         Dim rows = Query("DraraFenData.mdb", "SELECT AccountNumber, WhoAssigned, ReviewAssigned3 FROM Judgment ORDER BY AccountNumber")
         Assert.Equal({"A1:admin:", "E1:admin:", "E2:admin:admin"}, rows.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(":", r.ItemArray)))
         Assert.DoesNotContain(prefs.lstUsers.Items.Cast(Of String)(), Function(s) s.EndsWith("#erin"))
+    End Sub
+
+    ' A client's ClientWatch sign-in: edits a save refuses stay on screen when another client is picked.
+    <Fact>
+    Public Sub ClientWatchEditsTheSaveRefusesAreKept()
+        PreferencesTests.LocalAdmin()
+        PreferencesTests.Execute("DraraFenData.mdb", "UPDATE PreferencesOther SET CompanyUser = 'acme'; INSERT INTO Creditors (C_CreditorsIDName, IDNUMBER, OnlineID, UserName, CPassword) VALUES ('First', 'C1', 'local', 'first', 'pw1'), ('Second', 'C2', 'local', 'second', 'pw2')")
+        Dim prefs = PreferencesTests.Open()
+        p_shoHasInternet = 1
+        CallPrivate(prefs, "cmdCreditorsWith_Click", prefs.cmdCreditorsWith, EventArgs.Empty)
+        PreferencesTests.ClickItem(prefs, prefs.lstAccess, "C1")
+        prefs.txtClientPass.Text = "new pw"
+        Using answers As New MessageAnswers("Yes", "OK")
+            PreferencesTests.ClickItem(prefs, prefs.lstAccess, "C2")
+            Assert.Equal({"Do you want to save changes to first?", "You can only use A - Z and 0 - 9 in these fields!"}, answers.Messages)
+        End Using
+        Assert.Equal({"C1", "new pw"}, {prefs.txtCNumber.Text, prefs.txtClientPass.Text})
+        Assert.True(prefs.lstAccess.Enabled And prefs.cmdCreditorsWith.Enabled)
+        Assert.Equal("pw1", Query("DraraFenData.mdb", "SELECT CPassword FROM Creditors WHERE IDNUMBER = 'C1'").Rows(0)(0))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
