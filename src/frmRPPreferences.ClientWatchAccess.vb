@@ -443,13 +443,13 @@ Partial Public Class frmRPPreferences
         End If
 
         strSQL = "UPDATE Creditors SET UserName = '" & Trim(txtClientUser.Text) & "'"
-        strSQL = strSQL & ", CPassword = '" & Trim(txtClientPass.Text) & "'"
+        strSQL = strSQL & ", CPassword = ?"
         strSQL = strSQL & " WHERE IdNumber = '" & txtCNumber.Text & "'"
         If p_shoDataBase > 1 Then
             strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "'"
         End If
         m_strWrite = strSQL & ";"
-        DatabaseWrite()
+        DatabaseWrite(Trim(txtClientPass.Text))
         If p_shoHasOnline = 1 Or p_shoDataBase > 1 Then
             strSQL = "INSERT INTO RPSyncC (IDNumber, OnlineID"
             strSQL = strSQL & ") VALUES ("

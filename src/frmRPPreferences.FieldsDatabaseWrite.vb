@@ -75,34 +75,38 @@ Partial Public Class frmRPPreferences
     ''' p_shoUseBK = 1) for database 1, the online database 2 to 5 otherwise, with TRUE/FALSE quoted as
     ''' those servers take them. m_shoReturn holds the rows affected. Three tries, reconnecting between
     ''' them; after the third the error is shown and m_shoWhereToGo is reset, as the hand-written copies do.
+    ''' objValues, when given, fill the statement's ? marks in order.
     ''' </summary>
-    Private Sub DatabaseWrite()
+    Private Sub DatabaseWrite(ByVal ParamArray objValues() As Object)
         Dim strSQL As String = m_strWrite
         Select Case p_shoDataBase
             Case 1
-                m_shoReturn = WriteThreeTimes(m_Connection, m_command, strSQL, AddressOf GetConnection)
+                m_shoReturn = WriteThreeTimes(m_Connection, m_command, strSQL, AddressOf GetConnection, objValues)
                 If p_shoUseBK = 1 Then
-                    WriteThreeTimes(m_Connection1, m_command1, strSQL, AddressOf GetConnection1)
+                    WriteThreeTimes(m_Connection1, m_command1, strSQL, AddressOf GetConnection1, objValues)
                 End If
             Case 2 To 5
                 m_strSQL = strSQL
                 OnlineSQL()
                 strSQL = m_strSQL
                 Select Case p_shoDataBase
-                    Case 2 : m_shoReturn = WriteThreeTimes(m_ConnectionDB2, m_commandDB2, strSQL, AddressOf GetConnectionDB2)
-                    Case 3 : m_shoReturn = WriteThreeTimes(m_ConnectionDB3, m_commandDB3, strSQL, AddressOf GetConnectionDB3)
-                    Case 4 : m_shoReturn = WriteThreeTimes(m_ConnectionDB4, m_commandDB4, strSQL, AddressOf GetConnectionDB4)
-                    Case 5 : m_shoReturn = WriteThreeTimes(m_ConnectionDB5, m_commandDB5, strSQL, AddressOf GetConnectionDB5)
+                    Case 2 : m_shoReturn = WriteThreeTimes(m_ConnectionDB2, m_commandDB2, strSQL, AddressOf GetConnectionDB2, objValues)
+                    Case 3 : m_shoReturn = WriteThreeTimes(m_ConnectionDB3, m_commandDB3, strSQL, AddressOf GetConnectionDB3, objValues)
+                    Case 4 : m_shoReturn = WriteThreeTimes(m_ConnectionDB4, m_commandDB4, strSQL, AddressOf GetConnectionDB4, objValues)
+                    Case 5 : m_shoReturn = WriteThreeTimes(m_ConnectionDB5, m_commandDB5, strSQL, AddressOf GetConnectionDB5, objValues)
                 End Select
         End Select
     End Sub
 
-    Private Function WriteThreeTimes(ByVal conConnection As OleDbConnection, ByVal cmdCommand As OleDbCommand, ByVal strSQL As String, ByVal GetConnectionX As MethodInvoker) As Short
+    Private Function WriteThreeTimes(ByVal conConnection As OleDbConnection, ByVal cmdCommand As OleDbCommand, ByVal strSQL As String, ByVal GetConnectionX As MethodInvoker, ByVal ParamArray objValues() As Object) As Short
         Dim shoTry As Short
         For shoTry = 1 To 3
             If conConnection.State = ConnectionState.Closed Or conConnection.State = ConnectionState.Broken Then GetConnectionX()
             Try
                 cmdCommand.Parameters.Clear()
+                For Each objValue As Object In objValues
+                    cmdCommand.Parameters.AddWithValue("?", objValue)
+                Next
                 cmdCommand.CommandText = strSQL
                 Return CShort(Math.Min(cmdCommand.ExecuteNonQuery(), Short.MaxValue))
             Catch ex As Exception
@@ -112,6 +116,9 @@ Partial Public Class frmRPPreferences
                     MsgBox("RecoveryPro - Preferences Screen - Run Time Error Number: " & Trim(Str(Err.Number)) & "     " & ex.Message & "   " & ex.StackTrace & "     strSQL = " & strSQL & "        Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.", MsgBoxStyle.Critical)
                     m_shoWhereToGo = 0
                 End If
+            Finally
+                ' The shared command is left without values for the next caller.
+                cmdCommand.Parameters.Clear()
             End Try
         Next
         Return 0

@@ -111,7 +111,7 @@ Partial Public Class frmRPPreferences
             strSQL = strSQL & " ProcessServe, PICases, LoanMod, OnlineID"
             strSQL = strSQL & ") VALUES ("
             strSQL = strSQL & "'" & Trim(txtUserName.Text) & "'"
-            strSQL = strSQL & ", '" & Trim(txtUserPassword.Text) & "'"
+            strSQL = strSQL & ", ?"
             strSQL = strSQL & ", 'No'"
             strSQL = strSQL & ", " & chkAdmin.Checked
             strSQL = strSQL & ", " & chkSeeMain.Checked
@@ -133,6 +133,8 @@ Partial Public Class frmRPPreferences
                         m_Connection2.State = ConnectionState.Broken Then
                     GetConnection2()
                 End If
+                m_command2.Parameters.Clear()
+                m_command2.Parameters.AddWithValue("@UserPassword", Trim(txtUserPassword.Text))
                 Try
                     m_command2.CommandText = strSQL
                     m_command2.ExecuteNonQuery()
@@ -166,6 +168,7 @@ Partial Public Class frmRPPreferences
                         End Try
                     End Try
                 End Try
+                m_command2.Parameters.Clear()
                 If p_shoHasOnline = 1 And p_shoHasInternet = 1 Then
                     m_strSQL = strSQL
                     OnlineSQL()
@@ -174,6 +177,8 @@ Partial Public Class frmRPPreferences
                             m_ConnectionDB1.State = ConnectionState.Broken Then
                         GetConnectionDB1()
                     End If
+                    m_commandDB1.Parameters.Clear()
+                    m_commandDB1.Parameters.AddWithValue("@UserPassword", Trim(txtUserPassword.Text))
                     Try
                         m_commandDB1.CommandText = strSQL
                         m_commandDB1.ExecuteNonQuery()
@@ -210,15 +215,18 @@ Partial Public Class frmRPPreferences
 
                         End Try
                     End Try
+                    m_commandDB1.Parameters.Clear()
                 End If
             Else
                 m_strWrite = strSQL
-                DatabaseWrite()
+                DatabaseWrite(Trim(txtUserPassword.Text))
                 If p_strOnlineID(p_shoDataBase) = p_strCompanyID Then
                     If m_Connection2.State = ConnectionState.Closed Or
                         m_Connection2.State = ConnectionState.Broken Then
                         GetConnection2()
                     End If
+                    m_command2.Parameters.Clear()
+                    m_command2.Parameters.AddWithValue("@UserPassword", Trim(txtUserPassword.Text))
                     Try
                         m_command2.CommandText = strSQL
                         m_command2.ExecuteNonQuery()
@@ -253,6 +261,7 @@ Partial Public Class frmRPPreferences
 
                         End Try
                     End Try
+                    m_command2.Parameters.Clear()
                 End If
             End If
 
@@ -277,7 +286,7 @@ Partial Public Class frmRPPreferences
         If m_shoUserIsNew = 0 Then
             strSQL = "UPDATE Users SET"
             strSQL = strSQL & " UserName = '" & Trim(txtUserName.Text) & "'"
-            strSQL = strSQL & ", UserPassword = '" & Trim(txtUserPassword.Text) & "'"
+            strSQL = strSQL & ", UserPassword = ?"
             strSQL = strSQL & ", Admin = " & chkAdmin.Checked
             strSQL = strSQL & ", SeeMain = " & chkSeeMain.Checked
             strSQL = strSQL & ", AddAcc = " & chkAddAcc.Checked
@@ -299,6 +308,8 @@ Partial Public Class frmRPPreferences
                         m_Connection2.State = ConnectionState.Broken Then
                     GetConnection2()
                 End If
+                m_command2.Parameters.Clear()
+                m_command2.Parameters.AddWithValue("@UserPassword", Trim(txtUserPassword.Text))
                 Try
                     m_command2.CommandText = strSQL
                     m_command2.ExecuteNonQuery()
@@ -333,6 +344,7 @@ Partial Public Class frmRPPreferences
 
                     End Try
                 End Try
+                m_command2.Parameters.Clear()
                 If p_shoHasOnline = 1 And p_shoHasInternet = 1 Then
                     m_strSQL = strSQL
                     OnlineSQL()
@@ -341,6 +353,8 @@ Partial Public Class frmRPPreferences
                             m_ConnectionDB1.State = ConnectionState.Broken Then
                         GetConnectionDB1()
                     End If
+                    m_commandDB1.Parameters.Clear()
+                    m_commandDB1.Parameters.AddWithValue("@UserPassword", Trim(txtUserPassword.Text))
                     Try
                         m_commandDB1.CommandText = strSQL
                         m_commandDB1.ExecuteNonQuery()
@@ -377,15 +391,18 @@ Partial Public Class frmRPPreferences
 
                         End Try
                     End Try
+                    m_commandDB1.Parameters.Clear()
                 End If
             Else
                 m_strWrite = strSQL
-                DatabaseWrite()
+                DatabaseWrite(Trim(txtUserPassword.Text))
                 If p_strOnlineID(p_shoDataBase) = p_strCompanyID Then
                     If m_Connection2.State = ConnectionState.Closed Or
             m_Connection2.State = ConnectionState.Broken Then
                         GetConnection2()
                     End If
+                    m_command2.Parameters.Clear()
+                    m_command2.Parameters.AddWithValue("@UserPassword", Trim(txtUserPassword.Text))
                     Try
                         m_command2.CommandText = strSQL
                         m_command2.ExecuteNonQuery()
@@ -420,6 +437,7 @@ Partial Public Class frmRPPreferences
 
                         End Try
                     End Try
+                    m_command2.Parameters.Clear()
                 End If
             End If
         End If

@@ -27,10 +27,22 @@ Public Class PreferencesUsersTests
         Assert.True(prefs.chkAddAcc.Checked)
         prefs.chkAddAcc.Checked = False
         prefs.chkDeleteRecord.Checked = True
+        prefs.txtUserPassword.Text = "c2"
         CallPrivate(prefs, "cmdSaveUser_Click", prefs.cmdSaveUser, EventArgs.Empty)
         carol = User("carol")
-        Assert.Equal({"False", "True"}, {carol("AddAcc"), carol("DeleteRecord")}.Select(Function(o) o.ToString()))
+        Assert.Equal({"c2", "False", "True"}, {carol("UserPassword"), carol("AddAcc"), carol("DeleteRecord")}.Select(Function(o) o.ToString()))
         Assert.Single(Query("Users.mdb", "SELECT * FROM Users WHERE UserName = 'carol'").Rows)
+
+        ' A save the database refuses: the error shown names the statement, not the password.
+        p_shoTimer = 1
+        PreferencesTests.Execute("Users.mdb", "CREATE TRIGGER Refuse BEFORE UPDATE ON Users BEGIN SELECT RAISE(ABORT, 'refused'); END")
+        PreferencesTests.ClickItem(prefs, prefs.lstUsers, "carol")
+        prefs.txtUserPassword.Text = "Secret7"
+        Using answers As New MessageAnswers("OK")
+            CallPrivate(prefs, "cmdSaveUser_Click", prefs.cmdSaveUser, EventArgs.Empty)
+            Assert.Contains("UserPassword = ?", answers.Messages.Single())
+            Assert.DoesNotContain("Secret7", answers.Messages.Single())
+        End Using
     End Sub
 
     <Fact>
@@ -85,9 +97,10 @@ Public Class PreferencesUsersTests
         Assert.DoesNotContain(prefs.lstUsers.Items.Cast(Of String)(), Function(s) s.EndsWith("#erin"))
     End Sub
 
-    ' A client's ClientWatch sign-in: edits a save refuses stay on screen when another client is picked.
+    ' A client's ClientWatch sign-in: edits a save refuses stay on screen when another client is picked, to be saved
+    ' once put right.
     <Fact>
-    Public Sub ClientWatchEditsTheSaveRefusesAreKept()
+    Public Sub ClientWatchEditsTheSaveRefusesAreKeptAndSavedOnceRight()
         PreferencesTests.LocalAdmin()
         PreferencesTests.Execute("DraraFenData.mdb", "UPDATE PreferencesOther SET CompanyUser = 'acme'; INSERT INTO Creditors (C_CreditorsIDName, IDNUMBER, OnlineID, UserName, CPassword) VALUES ('First', 'C1', 'local', 'first', 'pw1'), ('Second', 'C2', 'local', 'second', 'pw2')")
         Dim prefs = PreferencesTests.Open()
@@ -102,10 +115,14 @@ Public Class PreferencesUsersTests
         Assert.Equal({"C1", "new pw"}, {prefs.txtCNumber.Text, prefs.txtClientPass.Text})
         Assert.True(prefs.lstAccess.Enabled And prefs.cmdCreditorsWith.Enabled)
         Assert.Equal("pw1", Query("DraraFenData.mdb", "SELECT CPassword FROM Creditors WHERE IDNUMBER = 'C1'").Rows(0)(0))
+        prefs.txtClientPass.Text = "newpw1"
+        CallPrivate(prefs, "cmdSave1_Click", prefs.cmdSave1, EventArgs.Empty)
+        Assert.Equal("newpw1", Query("DraraFenData.mdb", "SELECT CPassword FROM Creditors WHERE IDNUMBER = 'C1'").Rows(0)(0))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         PreferencesTests.Reset()
+        p_shoTimer = 1000
         For i = 1 To 5
             p_shoSeeRates(i) = 0
         Next
