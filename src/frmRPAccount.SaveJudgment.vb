@@ -932,8 +932,10 @@ Partial Public Class frmRPAccount
         If p_shoDidWork = 0 Then
             If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Or p_strCompanyID = p_strEltatorID Then
                 MsgBox("The update did not take")
-                Exit Sub
+            Else
+                MsgBox("Account Screen - Unable to save the account record.", vbCritical)
             End If
+            Exit Sub
         End If
 
         If p_intC > 1 Then
@@ -1353,8 +1355,10 @@ Partial Public Class frmRPAccount
         If p_shoDidWork = 0 Then
             If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Or p_strCompanyID = p_strEltatorID Then
                 MsgBox("The update did not take")
-                Exit Sub
+            Else
+                MsgBox("Account Screen - Unable to save the account record.", vbCritical)
             End If
+            Exit Sub
         End If
 
         If p_intC > 1 Then
@@ -1675,8 +1679,10 @@ Partial Public Class frmRPAccount
         If p_shoDidWork = 0 Then
             If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strMibelioID Or p_strCompanyID = p_strEltatorID Then
                 MsgBox("The update did not take")
-                Exit Sub
+            Else
+                MsgBox("Account Screen - Unable to save the account record.", vbCritical)
             End If
+            Exit Sub
         End If
 
         If p_intC > 1 Then

@@ -163,6 +163,20 @@ Public Class AccountPaymentTests
         Assert.Equal("John Doe", row("DNameLine1"))
     End Sub
 
+    ' A judgment save whose case number is not found written back (the account deleted meanwhile at
+    ' another desk) tells the user it was not saved.
+    <Fact>
+    Public Sub JudgmentSaveThatDidNotTakeIsTold()
+        MakeAccount()
+        Dim frm = OpenAccount()
+        Execute("DraraFenData.mdb", "DELETE FROM Judgment WHERE AccountNumber = 'A100'")
+        Box(frm, "txtCaseNumber").Text = "CASE-77"
+        Using answers As New MessageAnswers("OK")
+            Click(frm, "cmdSave")
+            Assert.Contains("Account Screen - Unable to save the account record.", answers.Messages)
+        End Using
+    End Sub
+
     ' J11: a review row and its promise to pay are added, changed and deleted through Save.
     <Fact>
     Public Sub ReviewDiaryRowIsAddedChangedAndDeleted()
