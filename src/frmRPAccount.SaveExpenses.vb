@@ -698,6 +698,8 @@ Partial Public Class frmRPAccount
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " &
                                         Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.",
                                         MsgBoxStyle.Critical)
+                                Else
+                                    MsgBox("Account Screen - Unable to save the Expenses record.     " & ex3.Message, MsgBoxStyle.Critical)
                                 End If
                                 Exit Sub
                             End Try
@@ -729,6 +731,8 @@ Partial Public Class frmRPAccount
                                         MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " &
                                             Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.",
                                             MsgBoxStyle.Critical)
+                                    Else
+                                        MsgBox("Account Screen - Unable to save the Expenses record.     " & ex3.Message, MsgBoxStyle.Critical)
                                     End If
                                     Exit Sub
                                 End Try
@@ -763,6 +767,8 @@ Partial Public Class frmRPAccount
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " &
                                         Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.",
                                         MsgBoxStyle.Critical)
+                                Else
+                                    MsgBox("Account Screen - Unable to save the Expenses record.     " & ex3.Message, MsgBoxStyle.Critical)
                                 End If
                                 Exit Sub
                             End Try
@@ -795,6 +801,8 @@ Partial Public Class frmRPAccount
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " &
                                         Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.",
                                         MsgBoxStyle.Critical)
+                                Else
+                                    MsgBox("Account Screen - Unable to save the Expenses record.     " & ex3.Message, MsgBoxStyle.Critical)
                                 End If
                                 Exit Sub
                             End Try
@@ -827,6 +835,8 @@ Partial Public Class frmRPAccount
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " &
                                         Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.",
                                         MsgBoxStyle.Critical)
+                                Else
+                                    MsgBox("Account Screen - Unable to save the Expenses record.     " & ex3.Message, MsgBoxStyle.Critical)
                                 End If
                                 Exit Sub
                             End Try
@@ -859,6 +869,8 @@ Partial Public Class frmRPAccount
                                     MsgBox("RecoveryPro - Account Screen - Run Time Error Number: " &
                                         Trim(Str(Err.Number)) & "     " & ex3.Message & "   " & ex3.StackTrace & "     strSQL = " & strSQL & "     Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart RecoveryPro.",
                                         MsgBoxStyle.Critical)
+                                Else
+                                    MsgBox("Account Screen - Unable to save the Expenses record.     " & ex3.Message, MsgBoxStyle.Critical)
                                 End If
                                 Exit Sub
                             End Try
@@ -934,8 +946,10 @@ Partial Public Class frmRPAccount
         If found = 0 Then
             If p_strCompanyID = p_strBrianID Or p_strCompanyID = p_strPaulID Or p_strCompanyID = p_strJamesID Then
                 MsgBox("The update did not take")
-                Exit Sub
+            Else
+                MsgBox("Account Screen - Unable to save the Expenses record.", MsgBoxStyle.Critical)
             End If
+            Exit Sub
         End If
 
         If counter > 1 Then

@@ -307,6 +307,28 @@ Public Class AccountPaymentTests
         Assert.Equal("Postage", row("NonExpenseMemo1"))
     End Sub
 
+    ' An expenses write that still fails after its retries (the record locked at another desk throughout),
+    ' or that is not found written back (the record deleted there), tells the user the expenses were not saved.
+    <Fact>
+    Public Sub ExpensesThatCannotBeWrittenAreTold()
+        MakeAccount()
+        Execute("DraraFenData.mdb", "CREATE TRIGGER ExpensesLocked BEFORE UPDATE OF ExpenseAmount1 ON Expenses " &
+                "BEGIN SELECT RAISE(ABORT, 'Could not update; currently locked.'); END;")
+        Dim frm = OpenAccount()
+        Box(frm, "txtExpenseAmount1").Text = "25"
+        Using answers As New MessageAnswers("OK")
+            Click(frm, "cmdSave")
+            Assert.Contains(answers.Messages, Function(m) m.StartsWith("Account Screen - Unable to save the Expenses record."))
+        End Using
+
+        Execute("DraraFenData.mdb", "DROP TRIGGER ExpensesLocked; DELETE FROM Expenses;")
+        Box(frm, "txtExpenseDate1").Text = CStr(Today)
+        Using answers As New MessageAnswers("OK")
+            Click(frm, "cmdSave")
+            Assert.Equal({"Account Screen - Unable to save the Expenses record."}, answers.Messages)
+        End Using
+    End Sub
+
     ' The collection fee box changed alone is saved, and the adjusted expenses follow it at once.
     <Fact>
     Public Sub CollectionFeeBoxAloneIsSaved()
