@@ -784,22 +784,22 @@ Partial Public Class frmRPAccount
                             z8888 = z8888 & ", '" & CDec(a_OweFees2) & "'"
                             z8888 = z8888 & ", '" & CDec(a_OweCosts2) & "'"
                             z8888 = z8888 & ", '" & CDec(a_OweTotal2) & "'"
-                            z8888 = z8888 & ", '" & CDec(lblTotalInterest.Text) & "'"
-                            z8888 = z8888 & ", '" & CDec(lblInterestPaid2Date.Text) & "'"
-                            z8888 = z8888 & ", '" & CDec(lblTotalPayments.Text) & "'"
+                            z8888 = z8888 & ", '" & RowAmount(m_recSelectP.Rows(a_CNT3), "GrossInterest") & "'"
+                            z8888 = z8888 & ", '" & RowAmount(m_recSelectP.Rows(a_CNT3), "InterestPaid2Date") & "'"
+                            z8888 = z8888 & ", '" & RowAmount(m_recSelectP.Rows(a_CNT3), "TotalPayments") & "'"
 
-                            z8888 = z8888 & ", '" & CDec(lblCostsFeesExpenses.Text) & "'"
-                            z8888 = z8888 & ", '" & CDec(lblAdjCostsFeesExpenses.Text) & "'"
-                            z8888 = z8888 & ", '" & CDec(lblCostsExpenses.Text) & "'"
-                            z8888 = z8888 & ", '" & CDec(lblAdjCostsExpenses.Text) & "'"
-                            z8888 = z8888 & ", '" & CDec(lblOwedCostsFeesExpenses.Text) & "'"
-                            z8888 = z8888 & ", '" & CDec(lblAdjOwedCostsFeesExpenses.Text) & "'"
-                            z8888 = z8888 & ", '" & CDec(lblOwedCostsExpenses.Text) & "'"
-                            z8888 = z8888 & ", '" & CDec(lblAdjOwedCostsExpenses.Text) & "'"
-                            z8888 = z8888 & ", '" & CDec(lblPaidCostsFeesExpenses.Text) & "'"
-                            z8888 = z8888 & ", '" & CDec(lblAdjPaidCostsFeesExpenses.Text) & "'"
-                            z8888 = z8888 & ", '" & CDec(lblPaidCostsExpenses.Text) & "'"
-                            z8888 = z8888 & ", '" & CDec(lblAdjPaidCostsExpenses.Text) & "'"
+                            z8888 = z8888 & ", '" & RowAmount(m_recSelectP.Rows(a_CNT3), "CostsFeesExpenses") & "'"
+                            z8888 = z8888 & ", '" & RowAmount(m_recSelectP.Rows(a_CNT3), "AdjCostsFeesExpenses") & "'"
+                            z8888 = z8888 & ", '" & RowAmount(m_recSelectP.Rows(a_CNT3), "CostsExpenses") & "'"
+                            z8888 = z8888 & ", '" & RowAmount(m_recSelectP.Rows(a_CNT3), "AdjCostsExpenses") & "'"
+                            z8888 = z8888 & ", '" & RowAmount(m_recSelectP.Rows(a_CNT3), "OwedCostsFeesExpenses") & "'"
+                            z8888 = z8888 & ", '" & RowAmount(m_recSelectP.Rows(a_CNT3), "AdjOwedCostsFeesExpenses") & "'"
+                            z8888 = z8888 & ", '" & RowAmount(m_recSelectP.Rows(a_CNT3), "OwedCostsExpenses") & "'"
+                            z8888 = z8888 & ", '" & RowAmount(m_recSelectP.Rows(a_CNT3), "AdjOwedCostsExpenses") & "'"
+                            z8888 = z8888 & ", '" & RowAmount(m_recSelectP.Rows(a_CNT3), "PaidCostsFeesExpenses") & "'"
+                            z8888 = z8888 & ", '" & RowAmount(m_recSelectP.Rows(a_CNT3), "AdjPaidCostsFeesExpenses") & "'"
+                            z8888 = z8888 & ", '" & RowAmount(m_recSelectP.Rows(a_CNT3), "PaidCostsExpenses") & "'"
+                            z8888 = z8888 & ", '" & RowAmount(m_recSelectP.Rows(a_CNT3), "AdjPaidCostsExpenses") & "'"
                             For a_Count = 2 To 12
                                 z8888 = z8888 & ", '" & a_AppMemo(a_Count) & "'"
                                 z8888 = z8888 & ", '" & EscapeQuotes(a_CreditorDate(a_Count)) & "'"
@@ -822,6 +822,15 @@ Partial Public Class frmRPAccount
             Next a_Num
         End If
     End Sub
+
+    ''' <summary>
+    ''' A currency column of a copied row as an amount, an empty one as $0.00 as the row's other amounts are.
+    ''' </summary>
+    Private Function RowAmount(ByVal row As DataRow, ByVal strColumn As String) As Decimal
+        Dim strValue As String = Trim(row.Item(strColumn).ToString)
+        If strValue = "" Then strValue = "$0.00"
+        Return CDec(strValue)
+    End Function
 
     Private Function EscapeQuotes(ByVal value As String) As String
         If value Is Nothing Then

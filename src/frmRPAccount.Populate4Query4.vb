@@ -843,8 +843,8 @@ Partial Public Class frmRPAccount
                                 strSQL = strSQL & ", NULL"
                             End If
                             ' 62 placeholders: 47 from LastPayment1 through OweTotal2, with
-                            ' OnlineID among them, and 15 from the form labels. They must stay in
-                            ' the same order as the column list.
+                            ' OnlineID among them, and 15 from GrossInterest through
+                            ' AdjPaidCostsExpenses. They must stay in the same order as the column list.
                             strSQL = strSQL & ", ?, ?, ?, ?, ?, ?, ?, ?, ?, ?"
                             strSQL = strSQL & ", ?, ?, ?, ?, ?, ?, ?, ?, ?, ?"
                             strSQL = strSQL & ", ?, ?, ?, ?, ?, ?, ?, ?, ?, ?"
@@ -853,10 +853,7 @@ Partial Public Class frmRPAccount
                             strSQL = strSQL & ", ?, ?, ?, ?, ?, ?, ?, ?, ?, ?"
                             strSQL = strSQL & ", ?, ?"
                             strSQL = strSQL & ");"
-                            ' The last 15 values come from the form's labels, not from the source
-                            ' row. Every Payment1 row inserted during this call gets the same 15
-                            ' values, and each label must hold text CDec can parse when this runs.
-                            ' GrossInterest is filled from lblTotalInterest.
+                            ' The last 15 values are the source row's own totals, an empty one as $0.00.
                             lstValues.AddRange(New Object() {
                                 CDec(strLastPayment1), CDec(strLastPayment2), CDec(strLastPayment3),
                                 CDec(strLastPayment4), CDec(strLastPayment5),
@@ -875,14 +872,14 @@ Partial Public Class frmRPAccount
                                 CDec(strPaidPrincipal), CDec(strPaidFees), CDec(strPaidCosts), CDec(strPaidTotal),
                                 p_strOnlineID(p_shoDataBase),
                                 CDec(strOwePrincipal2), CDec(strOweFees2), CDec(strOweCosts2), CDec(strOweTotal2),
-                                CDec(lblTotalInterest.Text), CDec(lblInterestPaid2Date.Text),
-                                CDec(lblTotalPayments.Text), CDec(lblCostsFeesExpenses.Text),
-                                CDec(lblAdjCostsFeesExpenses.Text), CDec(lblCostsExpenses.Text),
-                                CDec(lblAdjCostsExpenses.Text), CDec(lblOwedCostsFeesExpenses.Text),
-                                CDec(lblAdjOwedCostsFeesExpenses.Text), CDec(lblOwedCostsExpenses.Text),
-                                CDec(lblAdjOwedCostsExpenses.Text), CDec(lblPaidCostsFeesExpenses.Text),
-                                CDec(lblAdjPaidCostsFeesExpenses.Text), CDec(lblPaidCostsExpenses.Text),
-                                CDec(lblAdjPaidCostsExpenses.Text)})
+                                RowAmount(m_recSelectP.Rows(shoLoop2), "GrossInterest"), RowAmount(m_recSelectP.Rows(shoLoop2), "InterestPaid2Date"),
+                                RowAmount(m_recSelectP.Rows(shoLoop2), "TotalPayments"), RowAmount(m_recSelectP.Rows(shoLoop2), "CostsFeesExpenses"),
+                                RowAmount(m_recSelectP.Rows(shoLoop2), "AdjCostsFeesExpenses"), RowAmount(m_recSelectP.Rows(shoLoop2), "CostsExpenses"),
+                                RowAmount(m_recSelectP.Rows(shoLoop2), "AdjCostsExpenses"), RowAmount(m_recSelectP.Rows(shoLoop2), "OwedCostsFeesExpenses"),
+                                RowAmount(m_recSelectP.Rows(shoLoop2), "AdjOwedCostsFeesExpenses"), RowAmount(m_recSelectP.Rows(shoLoop2), "OwedCostsExpenses"),
+                                RowAmount(m_recSelectP.Rows(shoLoop2), "AdjOwedCostsExpenses"), RowAmount(m_recSelectP.Rows(shoLoop2), "PaidCostsFeesExpenses"),
+                                RowAmount(m_recSelectP.Rows(shoLoop2), "AdjPaidCostsFeesExpenses"), RowAmount(m_recSelectP.Rows(shoLoop2), "PaidCostsExpenses"),
+                                RowAmount(m_recSelectP.Rows(shoLoop2), "AdjPaidCostsExpenses")})
 
                             If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
                                 GetConnectionW()

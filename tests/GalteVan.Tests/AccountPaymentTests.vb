@@ -472,6 +472,25 @@ Public Class AccountPaymentTests
         Assert.Equal(1, Query("W.mdb", "SELECT * FROM Payment1 WHERE AccountNumber = 'A100'").Rows.Count)
     End Sub
 
+    ' The creditor statements stage each of the creditor's accounts with its own payment totals, not the
+    ' totals of the account on the screen.
+    <Fact>
+    Public Sub CreditorStagingCopiesEachAccountsOwnTotals()
+        MakeAccount()
+        Execute("DraraFenData.mdb", "INSERT INTO Judgment (AccountNumber, CaseNumber, Amount, CourtCost, OJCFees, CreditorID) VALUES ('A200', 'CASE-2', 500, 0, 0, 'C1');" &
+                "INSERT INTO Payment1 (AccountNumber, GrossInterest, TotalPayments, AdjPaidCostsExpenses) VALUES ('A200', 12.5, 300, 7);")
+        Dim frm = OpenAccount()
+        frm.GetType().GetField("m_strCreditorID", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frm, "C1")
+        For Each strMethod In {"Populate4Query", "Populate4Query4"}
+            Execute("W.mdb", "DELETE FROM Creditors; DELETE FROM Judgment; DELETE FROM Payment1;")
+            CallPrivate(frm, strMethod)
+            Dim row = Query("W.mdb", "SELECT GrossInterest, TotalPayments, AdjPaidCostsExpenses FROM Payment1 WHERE AccountNumber = 'A200'").Rows(0)
+            Assert.Equal(12.5, CDbl(row("GrossInterest")))
+            Assert.Equal(300.0, CDbl(row("TotalPayments")))
+            Assert.Equal(7.0, CDbl(row("AdjPaidCostsExpenses")))
+        Next
+    End Sub
+
     ' The debt pool's letter header goes to the work database the statements print from, and the reset
     ' after printing puts the Main header back.
     <Fact>
