@@ -586,8 +586,8 @@ Partial Public Class frmRPAccount
                 strSQL = strSQL & ", '" & m_strTxtD_State1 & "'"
                 strSQL = strSQL & ", '" & m_strTxtD_Zip1 & "'"
                 strSQL = strSQL & ", '" & p_strOnlineID(p_shoDataBase) & "'"
-                strSQL = strSQL & ", '" & txtLetterSettlePer1.Text & "'"
-                strSQL = strSQL & ", '" & txtLetterSettle1.Text & "'"
+                strSQL = strSQL & ", '" & Replace(txtLetterSettlePer1.Text, "'", "''") & "'"
+                strSQL = strSQL & ", '" & Replace(txtLetterSettle1.Text, "'", "''") & "'"
                 strSQL = strSQL & ", '" & m_strTxtNotes1 & "'"
                 strSQL = strSQL & ");"
                 Select Case p_shoDataBase

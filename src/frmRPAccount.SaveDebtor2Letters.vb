@@ -946,8 +946,8 @@ Partial Public Class frmRPAccount
                                 strSQL = strSQL & ", '" & m_strTxtD_State2 & "'"
                                 strSQL = strSQL & ", '" & m_strTxtD_Zip2 & "'"
                                 strSQL = strSQL & ", '" & p_strOnlineID(p_shoDataBase) & "'"
-                                strSQL = strSQL & ", '" & txtLetterSettlePer2.Text & "'"
-                                strSQL = strSQL & ", '" & txtLetterSettle2.Text & "'"
+                                strSQL = strSQL & ", '" & Replace(txtLetterSettlePer2.Text, "'", "''") & "'"
+                                strSQL = strSQL & ", '" & Replace(txtLetterSettle2.Text, "'", "''") & "'"
                                 strSQL = strSQL & ", '" & m_strTxtNotes2 & "'"
                                 strSQL = strSQL & ");"
                                 Select Case p_shoDataBase

@@ -135,7 +135,8 @@ Public Class AccountLetterTests
     End Function
 
     ' J31, J33: debtor 1's schedule laid out every 14 days from the start date, with a payroll copy, and
-    ' debtor 2's monthly; both saved, read back on opening, and the letter queue rebuilt.
+    ' debtor 2's monthly; both saved, read back on opening, and the letter queue rebuilt, also with a
+    ' settlement typed with a quote.
     <Fact>
     Public Sub DebtorLetterSchedulesAreSavedAndReadBack()
         Dim form = OpenAccount()
@@ -150,13 +151,15 @@ Public Class AccountLetterTests
         Assert.Equal(CStr(datStart), Box(form, "txtDueDate021").Text)
         Assert.Equal(CStr(datStart.AddDays(14)), Box(form, "txtDueDate121").Text)
         Assert.True(Check(form, "chkActivePayment1").Checked)
+        CType(Box(form, "rdoSettleDollar1"), RadioButton).Checked = True
+        Box(form, "txtLetterSettle1").Text = "300 (client's OK)"
 
         Check(form, "chkLetter122").Checked = True
         Box(form, "txtPaymentStartDate2").Text = CStr(datStart)
         CType(Box(form, "rdoMonthly2"), RadioButton).Checked = True
         Click(form, "cmdResetDates2")
         Assert.Equal(CStr(datStart), Box(form, "txtDueDate122").Text)
-        Box(form, "txtLetterSettle2").Text = "250"
+        Box(form, "txtLetterSettle2").Text = "250 (client's offer)"
         Save(form)
 
         Dim row1 = Query("DraraFenData.mdb", "SELECT * FROM DebtorLetters WHERE AccountNumber = 'A100' AND IdNumber = 'D1'").Rows(0)
@@ -169,7 +172,8 @@ Public Class AccountLetterTests
         Dim row2 = Query("DraraFenData.mdb", "SELECT * FROM DebtorLetters WHERE AccountNumber = 'A100' AND IdNumber = 'D2'").Rows(0)
         Assert.True(CBool(row2("LetterMonthly")), "LetterMonthly")
         Assert.Equal(datStart, CDate(row2("DueDateLetter12")))
-        Assert.Equal("250", row2("LetterSettle").ToString)
+        Assert.Equal("250 (client's offer)", row2("LetterSettle").ToString)
+        Assert.Equal("250 (client's offer)", Value("SELECT LetterSettle FROM LetterTable WHERE AccountNumber = 'A100' AND IdNumber = 'D2' AND LetterNumber = '12'"))
         ' The queue: letters 2 and 12 of debtor 1 and the payroll copy of letter 12 (number 24).
         Assert.Equal("3", Value("SELECT COUNT(*) FROM LetterTable WHERE AccountNumber = 'A100' AND IdNumber = 'D1' AND LetterNumber IN ('2', '12', '24')"))
         form.Dispose()
