@@ -478,6 +478,8 @@ Partial Public Class frmRPPreferences
         End If
 
         m_shoUserIsNew = 0
+        txtUserIdNumber.Text = Trim(txtUserName.Text)
+        m_strStartName = txtUserName.Text
         m_shoUserChanged = 0
         cmdSaveUser.Enabled = False
 

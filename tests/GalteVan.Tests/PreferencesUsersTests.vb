@@ -22,6 +22,10 @@ Public Class PreferencesUsersTests
         Dim carol = User("carol")
         Assert.Equal({"c1", "No", "False", "True", "True", "False"}, {carol("UserPassword"), carol("LoggedIn"), carol("Admin"), carol("SeeMain"), carol("AddAcc"), carol("DeleteRecord")}.Select(Function(o) o.ToString()))
         Assert.Equal("Main", Query("DraraFenData.mdb", "SELECT DebtPool FROM UserDebtPools WHERE UserName = 'carol'").Rows(0)(0))
+        ' A second save straight after the first changes the saved user.
+        prefs.chkAssignAcc.Checked = True
+        CallPrivate(prefs, "cmdSaveUser_Click", prefs.cmdSaveUser, EventArgs.Empty)
+        Assert.Equal("True", User("carol")("AssignAcc").ToString())
 
         PreferencesTests.ClickItem(prefs, prefs.lstUsers, "carol")
         Assert.True(prefs.chkAddAcc.Checked)
